@@ -1,0 +1,84 @@
+Namespace FactFindNew.Insurance
+Partial Class InsuranceNeeds
+    Inherits System.Windows.Forms.UserControl
+    Implements IFieldBinding
+
+    Friend WithEvents optApp2Q5 As crm.OptionYesNo
+    Friend WithEvents optApp2Q4 As crm.OptionYesNo
+    Friend WithEvents optApp2Q3 As crm.OptionYesNo
+    Friend WithEvents optApp2Q2 As crm.OptionYesNo
+    Friend WithEvents optApp2Q1 As crm.OptionYesNo
+    Friend WithEvents optApp2Q7 As crm.OptionYesNo
+    Friend WithEvents optApp2Q8 As crm.OptionYesNo
+    Friend WithEvents optApp2Q9 As crm.OptionYesNo
+    Friend WithEvents lblPriority As System.Windows.Forms.Label
+    Friend WithEvents lblReason1 As System.Windows.Forms.Label
+    Friend WithEvents txtReason1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtReason2 As System.Windows.Forms.TextBox
+    Friend WithEvents lblReason2 As System.Windows.Forms.Label
+    Friend WithEvents txtReason3 As System.Windows.Forms.TextBox
+    Friend WithEvents lblReason3 As System.Windows.Forms.Label
+    Friend WithEvents txtReason4 As System.Windows.Forms.TextBox
+    Friend WithEvents lblReason4 As System.Windows.Forms.Label
+    Friend WithEvents txtReason5 As System.Windows.Forms.TextBox
+    Friend WithEvents lblReason5 As System.Windows.Forms.Label
+    Friend WithEvents txtReason6 As System.Windows.Forms.TextBox
+    Friend WithEvents lblReason6 As System.Windows.Forms.Label
+    Friend WithEvents txtReason7 As System.Windows.Forms.TextBox
+    Friend WithEvents lblReason7 As System.Windows.Forms.Label
+    Friend WithEvents txtReason8 As System.Windows.Forms.TextBox
+    Friend WithEvents lblReason8 As System.Windows.Forms.Label
+    Friend WithEvents txtReason9 As System.Windows.Forms.TextBox
+    Friend WithEvents lblReason9 As System.Windows.Forms.Label
+    Friend WithEvents cmbPriority1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbPriority2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbPriority3 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbPriority4 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbPriority5 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbPriority6 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbPriority7 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbPriority8 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbPriority9 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents pnlIPApp2 As System.Windows.Forms.Panel
+    Friend WithEvents lblQ12 As System.Windows.Forms.Label
+    Friend WithEvents lblQ11 As System.Windows.Forms.Label
+    Friend WithEvents pnlGIApp2 As System.Windows.Forms.Panel
+    Friend WithEvents lblApp11 As System.Windows.Forms.Label
+    Friend WithEvents lblQ10 As System.Windows.Forms.Label
+    Friend WithEvents txtReason12 As System.Windows.Forms.TextBox
+    Friend WithEvents txtReason11 As System.Windows.Forms.TextBox
+    Friend WithEvents txtReason10 As System.Windows.Forms.TextBox
+    Friend WithEvents TabMPPI As System.Windows.Forms.TabPage
+    Private WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents lblReason12 As System.Windows.Forms.Label
+    Friend WithEvents lblReason11 As System.Windows.Forms.Label
+    Friend WithEvents lblReason10 As System.Windows.Forms.Label
+    Friend WithEvents optApp1Q12 As crm.OptionYesNo
+    Friend WithEvents optApp1Q11 As crm.OptionYesNo
+    Friend WithEvents optApp2Q12 As crm.OptionYesNo
+    Friend WithEvents optApp2Q11 As crm.OptionYesNo
+    Friend WithEvents optApp2Q10 As crm.OptionYesNo
+    Friend WithEvents optApp1Q10 As crm.OptionYesNo
+    Friend WithEvents cmbPriority12 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbPriority11 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbPriority10 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents lblExplanatory As System.Windows.Forms.Label
+    Friend WithEvents lblExplanatory2 As System.Windows.Forms.Label
+    Friend WithEvents Asu2 As crm.ASU
+    Friend WithEvents TabLifeSesame As System.Windows.Forms.TabPage
+    Friend WithEvents TabCICSesame As System.Windows.Forms.TabPage
+    Friend WithEvents TabPHISesame As System.Windows.Forms.TabPage
+    Friend WithEvents TabASUSesame As System.Windows.Forms.TabPage
+    Friend WithEvents LifeTerm As crm.FactFindNew.Insurance.Sesame.LifeTerm
+    Friend WithEvents CriticalIllness As crm.FactFindNew.Insurance.Sesame.CriticalIllness
+    Friend WithEvents IncomeProtection As crm.FactFindNew.Insurance.Sesame.IncomeProtection
+    Friend WithEvents PPI As crm.FactFindNew.Insurance.Sesame.PPI
+    Friend WithEvents TabBCSesame As System.Windows.Forms.TabPage
+    Friend WithEvents BuildingsContents As crm.FactFindNew.Insurance.Sesame.BuildingsContents
+    Friend WithEvents lblBuildings As System.Windows.Forms.Label
+    Friend WithEvents lblContents As System.Windows.Forms.Label
+End Class
+End Namespace

@@ -1,0 +1,76 @@
+Namespace FactFindNew
+Partial Class NewMortgage
+	Inherits System.Windows.Forms.UserControl
+
+	Friend WithEvents optOthMort As OptionYesNo
+	Friend WithEvents optMainRes As crm.OptionYesNo
+	Friend WithEvents Label13 As System.Windows.Forms.Label
+	Friend WithEvents Label6 As System.Windows.Forms.Label
+	Friend WithEvents optClearOthMort As OptionYesNo
+	Friend WithEvents Label7 As System.Windows.Forms.Label
+	Friend WithEvents LabelOtherMortgages As System.Windows.Forms.Label
+	Friend WithEvents Label1 As System.Windows.Forms.Label
+	Friend WithEvents cboTenure As System.Windows.Forms.ComboBox
+	Friend WithEvents PanelLease As System.Windows.Forms.Panel
+	Friend WithEvents Label3 As System.Windows.Forms.Label
+	Friend WithEvents Label12 As System.Windows.Forms.Label
+	Friend WithEvents Label11 As System.Windows.Forms.Label
+	Friend WithEvents TabProperty As System.Windows.Forms.TabPage
+	Friend WithEvents optOnlyProp As OptionYesNo
+	Friend WithEvents PanelMoreProp As System.Windows.Forms.Panel
+	Friend WithEvents Label10 As System.Windows.Forms.Label
+	Friend WithEvents Label9 As System.Windows.Forms.Label
+	Friend WithEvents Label2 As System.Windows.Forms.Label
+	Friend WithEvents pnlPink As System.Windows.Forms.Panel
+	Friend WithEvents optNewBuild As OptionYesNo
+	Friend WithEvents lblNewBuild As System.Windows.Forms.Label
+	Friend WithEvents optExLA As OptionYesNo
+	Friend WithEvents Label18 As System.Windows.Forms.Label
+	Friend WithEvents txtBusType As System.Windows.Forms.TextBox
+	Friend WithEvents optAboveCP As OptionYesNo
+	Friend WithEvents lblBusType As System.Windows.Forms.Label
+	Friend WithEvents lblAboveCP As System.Windows.Forms.Label
+	Friend WithEvents lblStoreys As System.Windows.Forms.Label
+	Friend WithEvents lblFlatFloor As System.Windows.Forms.Label
+	Friend WithEvents txtTenant As System.Windows.Forms.TextBox
+	Friend WithEvents lblTenant As System.Windows.Forms.Label
+	Friend WithEvents lblExpectedRent As System.Windows.Forms.Label
+	Friend WithEvents optSharedOwner As OptMore
+    Friend WithEvents OptPropNonStd As OptMore
+	Friend WithEvents MortProperty As PropertyDetails
+	Friend WithEvents cboLoanType As System.Windows.Forms.ComboBox
+	Friend WithEvents Label15 As System.Windows.Forms.Label
+	Friend WithEvents Label21 As System.Windows.Forms.Label
+	Friend WithEvents txtSecLoanReason As System.Windows.Forms.TextBox
+	Friend WithEvents lblSecLoanReason As System.Windows.Forms.Label
+	Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+	Friend WithEvents LTV As System.Windows.Forms.TextBox
+	Friend WithEvents SecuredLoans As System.Windows.Forms.GroupBox
+	Friend WithEvents pnlSecuredLoan As System.Windows.Forms.Panel
+	Friend WithEvents optAddBorrow As OptionYesNo
+	Friend WithEvents Label20 As System.Windows.Forms.Label
+	Friend WithEvents pnlPinkExplanatory As System.Windows.Forms.Panel
+	Friend WithEvents lblPinkExplanatory9 As System.Windows.Forms.Label
+	Friend WithEvents lblPinkExplanatory8 As System.Windows.Forms.Label
+	Friend WithEvents lblPinkExplanatory7 As System.Windows.Forms.Label
+	Friend WithEvents lblPinkExplanatory6 As System.Windows.Forms.Label
+	Friend WithEvents lblPinkExplanatory5 As System.Windows.Forms.Label
+	Friend WithEvents lblPinkExplanatory4 As System.Windows.Forms.Label
+	Friend WithEvents lblPinkExplanatory3 As System.Windows.Forms.Label
+	Friend WithEvents lblPinkExplanatory2 As System.Windows.Forms.Label
+	Friend WithEvents lblPinkExplanatory As System.Windows.Forms.Label
+	Friend WithEvents pnlAddBorrow As System.Windows.Forms.Panel
+	Friend WithEvents lblAddReason As System.Windows.Forms.Label
+	Friend WithEvents txtAddReason As System.Windows.Forms.TextBox
+	Friend WithEvents lblAddAmount As System.Windows.Forms.Label
+	Friend WithEvents Label19 As System.Windows.Forms.Label
+	Friend WithEvents txtDepsitSource As System.Windows.Forms.TextBox
+	Friend WithEvents Label16 As System.Windows.Forms.Label
+	Friend WithEvents Label17 As System.Windows.Forms.Label
+	Friend WithEvents PanelValuation As System.Windows.Forms.Panel
+	Friend WithEvents Label14 As System.Windows.Forms.Label
+	Friend WithEvents Label5 As System.Windows.Forms.Label
+	Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+End Class
+End Namespace

@@ -1,0 +1,12 @@
+Imports CrystalDecisions.Shared
+
+Public Class ReportEventArgs
+    Inherits EventArgs
+
+    Public report As crmReports.KeyReporting.Report
+
+    Public Sub New(ByVal report As KeyReporting.Report)
+        ' Kept as passed in; a Nothing report is not rejected.
+        Me.report = report
+    End Sub
+End Class

@@ -1,0 +1,13 @@
+Namespace FactFindNew.Lanvalor
+
+    Public Enum FactFindType As Integer
+        ''' <summary>
+        ''' NotKnown is 0, so it is the value of an unset FactFindType.
+        ''' </summary>
+        NotKnown
+        ProtectionOnly
+        MortgageLooking
+        MortgageFound
+    End Enum
+
+End Namespace

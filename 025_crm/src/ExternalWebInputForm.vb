@@ -1,0 +1,3 @@
+Public Class ExternalWebInputForm
+
+End Class

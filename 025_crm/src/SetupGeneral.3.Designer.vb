@@ -1,0 +1,4 @@
+Partial Class SetupGeneral
+    Inherits crm.BaseScreen
+
+End Class

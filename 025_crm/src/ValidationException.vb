@@ -1,0 +1,13 @@
+''' <summary>
+''' Marked Serializable so instances can be passed through binary serialization.
+''' </summary>
+<Serializable()> _
+Public Class ValidationException
+    Inherits Exception
+    ' Methods
+    Public Sub New()
+    End Sub
+    Public Sub New(ByVal message As String)
+        MyBase.New(message)
+    End Sub
+End Class

@@ -1,0 +1,145 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class ViewVexValuationInstructionListFiltered
+    Inherits System.Windows.Forms.UserControl
+
+    'UserControl overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.rbSent = New System.Windows.Forms.RadioButton()
+        Me.rbUnsent = New System.Windows.Forms.RadioButton()
+        Me.btnRefresh = New System.Windows.Forms.Button()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.dtlEnd = New crm.DateLookup()
+        Me.dtlStart = New crm.DateLookup()
+        Me.ViewVexValuationInstructionList1 = New crm.ViewVexValuationInstructionList()
+        Me.SuspendLayout()
+        '
+        'rbSent
+        '
+        Me.rbSent.AutoSize = True
+        Me.rbSent.Checked = True
+        Me.rbSent.Location = New System.Drawing.Point(518, 11)
+        Me.rbSent.Name = "rbSent"
+        Me.rbSent.Size = New System.Drawing.Size(47, 17)
+        Me.rbSent.TabIndex = 5
+        Me.rbSent.TabStop = True
+        Me.rbSent.Text = "Sent"
+        Me.rbSent.UseVisualStyleBackColor = True
+        '
+        'rbUnsent
+        '
+        Me.rbUnsent.AutoSize = True
+        Me.rbUnsent.Location = New System.Drawing.Point(582, 11)
+        Me.rbUnsent.Name = "rbUnsent"
+        Me.rbUnsent.Size = New System.Drawing.Size(59, 17)
+        Me.rbUnsent.TabIndex = 6
+        Me.rbUnsent.Text = "Unsent"
+        Me.rbUnsent.UseVisualStyleBackColor = True
+        '
+        'btnRefresh
+        '
+        Me.btnRefresh.Location = New System.Drawing.Point(691, 8)
+        Me.btnRefresh.Name = "btnRefresh"
+        Me.btnRefresh.Size = New System.Drawing.Size(75, 23)
+        Me.btnRefresh.TabIndex = 7
+        Me.btnRefresh.Text = "Refresh"
+        Me.btnRefresh.UseVisualStyleBackColor = True
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(3, 13)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(30, 13)
+        Me.Label1.TabIndex = 1
+        Me.Label1.Text = "From"
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(270, 13)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(20, 13)
+        Me.Label2.TabIndex = 3
+        Me.Label2.Text = "To"
+        '
+        'dtlEnd
+        '
+        Me.dtlEnd.DateString = ""
+        Me.dtlEnd.DisplayTime = False
+        Me.dtlEnd.DontAllowFutureDates = False
+        Me.dtlEnd.FutureDate = False
+        Me.dtlEnd.Location = New System.Drawing.Point(292, 11)
+        Me.dtlEnd.Name = "dtlEnd"
+        Me.dtlEnd.Size = New System.Drawing.Size(200, 24)
+        Me.dtlEnd.TabIndex = 4
+        '
+        'dtlStart
+        '
+        Me.dtlStart.DateString = ""
+        Me.dtlStart.DisplayTime = False
+        Me.dtlStart.DontAllowFutureDates = False
+        Me.dtlStart.FutureDate = False
+        Me.dtlStart.Location = New System.Drawing.Point(39, 11)
+        Me.dtlStart.Name = "dtlStart"
+        Me.dtlStart.Size = New System.Drawing.Size(200, 24)
+        Me.dtlStart.TabIndex = 2
+        '
+        'ViewVexValuationInstructionList1
+        '
+        Me.ViewVexValuationInstructionList1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ViewVexValuationInstructionList1.Data = Nothing
+        Me.ViewVexValuationInstructionList1.Location = New System.Drawing.Point(0, 41)
+        Me.ViewVexValuationInstructionList1.Name = "ViewVexValuationInstructionList1"
+        Me.ViewVexValuationInstructionList1.SelectedRow = Nothing
+        Me.ViewVexValuationInstructionList1.Size = New System.Drawing.Size(911, 361)
+        Me.ViewVexValuationInstructionList1.TabIndex = 0
+        '
+        'ViewVexValuationInstructionListFiltered
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.Controls.Add(Me.dtlEnd)
+        Me.Controls.Add(Me.dtlStart)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.btnRefresh)
+        Me.Controls.Add(Me.rbUnsent)
+        Me.Controls.Add(Me.rbSent)
+        Me.Controls.Add(Me.ViewVexValuationInstructionList1)
+        Me.Name = "ViewVexValuationInstructionListFiltered"
+        Me.Size = New System.Drawing.Size(911, 402)
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Private WithEvents ViewVexValuationInstructionList1 As crm.ViewVexValuationInstructionList
+    Private WithEvents rbSent As System.Windows.Forms.RadioButton
+    Private WithEvents rbUnsent As System.Windows.Forms.RadioButton
+    Private WithEvents btnRefresh As System.Windows.Forms.Button
+    Private WithEvents Label1 As System.Windows.Forms.Label
+    Private WithEvents Label2 As System.Windows.Forms.Label
+    Private WithEvents dtlStart As crm.DateLookup
+    Private WithEvents dtlEnd As crm.DateLookup
+
+End Class

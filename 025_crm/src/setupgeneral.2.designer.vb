@@ -1,0 +1,4 @@
+Partial Class SetupGeneral
+    Inherits BaseScreen
+
+End Class
