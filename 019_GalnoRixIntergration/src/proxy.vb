@@ -62,7 +62,7 @@ Public Class Proxy
          If (ProxyExist() And ProxyEnabled()) Then
             ws.Proxy = GetProxy()
          End If
-      Catch ex As Security.SecurityException
+      Catch ex As System.Security.SecurityException
 
       End Try
       ' enable decompression

@@ -1,0 +1,54 @@
+Option Strict On
+Option Explicit On
+
+
+Namespace My
+
+    ''' <summary>
+    ''' Application settings of this library. A program can override them in its .config file,
+    ''' section applicationSettings / GalnoRix.Intergration.My.MySettings.
+    ''' </summary>
+    <Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute(), _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.VisualStudio.Editors.SettingsDesigner.SettingsSingleFileGenerator", "9.0.0.0"), _
+     Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)> _
+    Partial Friend NotInheritable Class MySettings
+        Inherits Global.System.Configuration.ApplicationSettingsBase
+
+        Private Shared defaultInstance As MySettings = CType(Global.System.Configuration.ApplicationSettingsBase.Synchronized(New MySettings), MySettings)
+
+        Public Shared ReadOnly Property [Default]() As MySettings
+            Get
+                Return defaultInstance
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' The MI service (errorws.MI); by default the stand-in on this machine.
+        ''' </summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl), _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/Central/Mi.asmx")> _
+        Public ReadOnly Property GalnoRix_Intergration_errorws_MI() As String
+            Get
+                Return CType(Me("GalnoRix_Intergration_errorws_MI"), String)
+            End Get
+        End Property
+    End Class
+End Namespace
+
+Namespace My
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(), _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()> _
+    Friend Module MySettingsProperty
+
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")> _
+        Friend ReadOnly Property Settings() As Global.GalnoRix.Intergration.My.MySettings
+            Get
+                Return Global.GalnoRix.Intergration.My.MySettings.Default
+            End Get
+        End Property
+    End Module
+End Namespace
