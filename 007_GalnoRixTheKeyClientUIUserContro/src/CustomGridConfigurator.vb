@@ -528,7 +528,10 @@ Public Class CustomGridConfigurator
             _MyResultConfigXML = sb.ToString()
 
             ' Marks the grid rows as unchanged so the FormClosing prompt about lost changes is not
-            ' shown when Me.Close runs just below.
+            ' shown when Me.Close runs just below. The grid is unbound first: Mono's grid writes
+            ' its current cell back into the row when the accept resets the rows, which marked the
+            ' row changed again.
+            ColumnHeadingsAndFormatDataGridView.DataSource = Nothing
             _MyColumnsAndFormatDataSet.AcceptChanges()
             Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()

@@ -12,4 +12,15 @@ Public Enum CustomGridResultType
     AdminDiaryTasksResults
     AdminContactsResults
     CommissionsDueResults
+    ''' <summary>
+    ''' The names the screens use for the same result sets. Each keeps its set's ResultID, the key
+    ''' of the stored grid layouts.
+    ''' </summary>
+    Client = ClientSearchResults
+    Products = CaseSearchResults
+    Mortgages = ClientProductResults
+    PipelineSales = AdminPipelineSalesResults
+    DiaryTasks = AdminDiaryTasksResults
+    eAccountSearch = AdminContactsResults
+    Commission = CommissionsDueResults
 End Enum

@@ -459,7 +459,7 @@ Public Class CustomisableDataGridView
     ''' <param name="resultConfigXml">String</param>
     ''' <param name="customGridConfigXmlFileName">String</param>
     ''' <remarks></remarks>
-    Public Sub ShowResults(ByRef resultContainer As System.Windows.Forms.Panel, ByRef resultDataSet As System.Data.DataSet, ByVal resultType As CustomGridResultType, ByVal userRef As String, ByVal resultConfigXml As String, ByVal customGridConfigXmlFileName As String, ByRef gridContextMenu As System.Windows.Forms.ContextMenu) Implements ICustomisableGrid.ShowResults
+    Public Sub ShowResults(ByRef resultContainer As System.Windows.Forms.Panel, ByRef resultDataSet As System.Data.DataSet, ByVal resultType As CustomGridResultType, ByVal userRef As String, ByVal resultConfigXml As String, ByVal customGridConfigXmlFileName As String, Optional ByRef gridContextMenu As System.Windows.Forms.ContextMenu = Nothing) Implements ICustomisableGrid.ShowResults
 
         Me._MyResultContainer = resultContainer
         Me._MyResultDataSet = resultDataSet

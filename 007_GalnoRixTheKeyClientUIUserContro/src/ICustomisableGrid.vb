@@ -16,7 +16,7 @@ Public Interface ICustomisableGrid
                            ByVal userRef As String, _
                            ByVal resultConfigXml As String, _
                            ByVal customGridConfigXmlFileName As String, _
-                           ByRef gridContextMenu As Windows.Forms.ContextMenu)
+                           Optional ByRef gridContextMenu As Windows.Forms.ContextMenu = Nothing)
 
     Sub ShowConfig(ByVal resultType As CustomGridResultType, _
                    ByVal resultConfigXml As String, _
