@@ -461,6 +461,34 @@ Partial Public Class Client
 
 
     End Function
+
+    ''' <summary>
+    ''' Uploads the file of each added or changed document (GetTempPath and DocRef.ext), compressed
+    ''' as SystemData.Save sends templates, under ClientRef\DocRef.ext: the folder and name that
+    ''' LoadDoc asks GetFile2 for. A document whose file is not in the temp folder changed only in
+    ''' its details and sends no file. Stops at the first failed upload and returns False.
+    ''' </summary>
+    Private Function SubmitDocumentFiles(ByVal dbDocs As DataTable, ByVal dbChanges As ClientDataSet, ByVal ws As crmWS, ByVal ShowErrors As Boolean) As Boolean
+        For Each row As ClientDataSet.DocumentsRow In dbDocs.Rows
+            Dim fileName As String = row.DocRef & "." & row.ext
+            If Not System.IO.File.Exists(GetTempPath() & fileName) Then Continue For
+            Try
+                Dim cp As New Compress
+                Dim data As Byte() = cp.Compress(DataAccess.ReadFile(GetTempPath() & fileName))
+                If data Is Nothing OrElse Not ws.UploadFile2(LoginToken.GetToken(), row.ClientRef & "\" & fileName, data) Then
+                    m_lastError = "WS uploadFile method failed for " & fileName
+                    If ShowErrors Then DataAccess.MsgBox(m_lastError, MsgBoxStyle.Information, "The Key")
+                    Return False
+                End If
+            Catch ex As Exception
+                m_lastError = ex.ToString
+                DataAccess.ShowError(ex, "WS document upload failed")
+                If ShowErrors Then DataAccess.MsgBox("WS document upload failed", MsgBoxStyle.Information, "The Key")
+                Return False
+            End Try
+        Next
+        Return True
+    End Function
 #End Region
 
     Public Sub New(ByVal DBvalue As DataAccess.DBSetting, ByVal UserRef As String, Optional ByVal token As String = "")

@@ -3,7 +3,7 @@ Imports crmDBA.DataAccess
 Imports System.Text
 Imports crmDBA.Core
 Imports System.Transactions
-Imports crmDBA.Client.ClientDataSet
+Imports crmDBA.ClientDataSet
 Imports System.Text.RegularExpressions
 Imports MagicKey.Business.Utilities.Tasks
 Imports MagicKey.Business.Utilities.Appointments

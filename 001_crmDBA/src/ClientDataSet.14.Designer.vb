@@ -756,7 +756,7 @@ Partial Public Class ClientDataSet
         Public Event ComplaintRowDeleted As ComplaintRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub AddComplaintRow(ByVal row As ComplaintRow)
+        Public Overloads Sub AddComplaintRow(ByVal row As ComplaintRow)
             Me.Rows.Add(row)
         End Sub
         

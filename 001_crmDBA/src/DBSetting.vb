@@ -3,6 +3,16 @@ Imports System.IO
 Partial Public Module DataAccess
 
     ''' <summary>
+    ''' The values of DBSetting.SyncDirection: 0 no sync, 1 upload to the other database, 2 download,
+    ''' 3 both, as the Support program's Network screen cycles them.
+    ''' </summary>
+    Public Enum SyncType
+        SyncUpload = 1
+        SyncDownload = 2
+        Both = 3
+    End Enum
+
+    ''' <summary>
     ''' XmlSerializer saves and loads the public fields and read/write properties, and it needs this
     ''' class's parameterless constructor.
     ''' </summary>

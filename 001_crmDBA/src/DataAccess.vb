@@ -221,7 +221,7 @@ Retry:
     ''' Builds a quoted SQL literal. It trims the text, doubles embedded quotes and maps Nothing or
     ''' DBNull to ''. Example: " it's " becomes 'it''s'.
     ''' </summary>
-    Friend Function dbS(ByVal strSQL) As String
+    Public Function dbS(ByVal strSQL) As String
         If strSQL Is DBNull.Value Then strSQL = String.Empty
         If strSQL Is Nothing Then strSQL = String.Empty
         Dim retval As String
@@ -442,6 +442,85 @@ Retry:
             End Try
         End If
     End Function
+
+    ''' <summary>
+    ''' Runs a SELECT and returns its result as Tables(0). "WS" asks the web service (getDataSetWS2)
+    ''' with the retries of RunSQL; the other methods read through DBdata. On failure the result is
+    ''' Nothing and errMessage says why.
+    ''' </summary>
+    Function GetDataSet(ByVal strSQL As String, ByVal pDBsetting As DBSetting, Optional ByRef errMessage As String = "") As DataSet
+        If pDBsetting.Method = "WS" Then
+Retry:
+            Try
+                Dim ws As crmWS = GetWS(pDBsetting)
+                GetDataSet = ws.getDataSetWS2(LoginToken.GetToken, strSQL)
+                ws = Nothing
+            Catch ex As Exception
+                If isConnectionError(ex.Message) Then
+                    If MsgBox("Unable to connect to the remote server, Please check you are connected to the internet.", MsgBoxStyle.RetryCancel, "Connection Error") = MsgBoxResult.Retry Then
+                        GoTo Retry
+                    End If
+                ElseIf isTokenError(ex.Message) AndAlso LoginToken.ReNewExpiredToken Then
+                    GoTo Retry
+                End If
+                errMessage = ex.Message
+                RecordToErrorTextFile(ex, pDBsetting, strSQL)
+                Return Nothing
+            End Try
+        Else
+            Dim db As New DBdata(strSQL, pDBsetting)
+            If db.table Is Nothing Then
+                errMessage = "Error reading data: " & strSQL
+                Return Nothing
+            End If
+            Return db.ds
+        End If
+    End Function
+
+    ''' <summary>
+    ''' Lines up the rows of changes.Tables(table) with the rows just read into target, by UID, so
+    ''' that target.Merge(changes) leaves each row in the state its adapter must write. A new or
+    ''' changed row whose UID is stored becomes a change of the stored values; a changed row that is
+    ''' no longer stored becomes new; a deletion of a row that is no longer stored is dropped. A
+    ''' table missing from either set, or without a UID column, is left as it is.
+    ''' </summary>
+    Public Sub properUpdate(ByRef target As DataSet, ByRef changes As DataSet, ByVal table As String, ByVal pDBsetting As DBSetting)
+        If target Is Nothing OrElse changes Is Nothing Then Exit Sub
+        If Not target.Tables.Contains(table) OrElse Not changes.Tables.Contains(table) Then Exit Sub
+        Dim stored As DataTable = target.Tables(table)
+        Dim changed As DataTable = changes.Tables(table)
+        If Not stored.Columns.Contains("UID") OrElse Not changed.Columns.Contains("UID") Then Exit Sub
+
+        For Each dr As DataRow In changed.Select(Nothing, Nothing, DataViewRowState.Added Or DataViewRowState.ModifiedCurrent Or DataViewRowState.Deleted)
+            Dim isDeleted As Boolean = (dr.RowState = DataRowState.Deleted)
+            Dim uid As String = dbnonull(dr("UID", If(isDeleted, DataRowVersion.Original, DataRowVersion.Current)))
+            Dim found() As DataRow = stored.Select("[UID] = " & dbS(uid))
+            If found.Length = 0 Then
+                ' Nothing stored to delete or to change: a deletion goes, a change is inserted.
+                dr.AcceptChanges()
+                If Not isDeleted Then dr.SetAdded()
+            ElseIf isDeleted Then
+                dr.RejectChanges()
+                CopyRowValues(found(0), dr)
+                dr.AcceptChanges()
+                dr.Delete()
+            Else
+                ' The stored values become the original ones, the values to save the current ones.
+                Dim current() As Object = dr.ItemArray
+                CopyRowValues(found(0), dr)
+                dr.AcceptChanges()
+                dr.ItemArray = current
+            End If
+        Next
+    End Sub
+
+    Private Sub CopyRowValues(ByVal source As DataRow, ByVal target As DataRow)
+        For Each dc As DataColumn In target.Table.Columns
+            If source.Table.Columns.Contains(dc.ColumnName) AndAlso Not dc.ReadOnly Then
+                target(dc) = source(dc.ColumnName)
+            End If
+        Next
+    End Sub
 
     ''' <summary>
     ''' Only "MSJET" runs stored procedures; every other method returns False.

@@ -3,7 +3,6 @@ Option Explicit On
 
 Imports System.Data.SqlClient
 Imports crmDBA.dsSesame
-Imports crmDba.ClientDataSet
 
 Public Class SesameData
 

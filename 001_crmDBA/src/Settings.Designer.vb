@@ -3,6 +3,8 @@ Option Explicit On
 
 
 
+Namespace My
+
 <Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute(),  _
  Global.System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.VisualStudio.Editors.SettingsDesigner.SettingsSingleFileGenerator", "9.0.0.0"),  _
  Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
@@ -73,6 +75,7 @@ Partial Friend NotInheritable Class MySettings
         End Get
     End Property
 End Class
+End Namespace
 
 Namespace My
     
@@ -82,9 +85,9 @@ Namespace My
     Friend Module MySettingsProperty
         
         <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
-        Friend ReadOnly Property Settings() As Global.crmDBA.MySettings
+        Friend ReadOnly Property Settings() As Global.crmDBA.My.MySettings
             Get
-                Return Global.crmDBA.MySettings.Default
+                Return Global.crmDBA.My.MySettings.Default
             End Get
         End Property
     End Module

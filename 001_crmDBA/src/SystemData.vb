@@ -175,7 +175,7 @@ Public Class SystemData
                                 ' changed. In that case nothing is uploaded and only the row is
                                 ' saved.
                                 Dim cp As New Compress
-                                data = cp.a(data)
+                                data = cp.Compress(data)
                                 cp = Nothing
 
                                 'call WS 

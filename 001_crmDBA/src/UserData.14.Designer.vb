@@ -389,7 +389,7 @@ Partial Public Class UserData
             Return ""
         End Function
         
-        Default Public Property XmlDataValue( ByVal NodeName as string ) as string
+        Public Property XmlDataValue( ByVal NodeName as string ) as string
             
             Get
                 

@@ -16,7 +16,7 @@ Partial Public Class UserData
         ''' duplicates an existing row or if UID, ActionFor or ActionType end up null.
         ''' </summary>
         <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-        Public Function AddStatusActionsRow(ByVal UID As String, ByVal ProductType As String, ByVal Status As String, ByVal ActionFor As String, ByVal Description As String, ByVal EmailText As String, ByVal Created_Date As Date, ByVal Last_Modified_By As String, ByVal Last_Modified_Date As Date, ByVal Created_By As String, ByVal DueDays As Integer, ByVal ActionType As String, ByVal DocRef As String, ByVal ActionOccurance As String, ByVal DueDaysFrom As String, ByVal TaskStatus As String, ByVal EmailAddress As String) As StatusActionsRow
+        Public Overloads Function AddStatusActionsRow(ByVal UID As String, ByVal ProductType As String, ByVal Status As String, ByVal ActionFor As String, ByVal Description As String, ByVal EmailText As String, ByVal Created_Date As Date, ByVal Last_Modified_By As String, ByVal Last_Modified_Date As Date, ByVal Created_By As String, ByVal DueDays As Integer, ByVal ActionType As String, ByVal DocRef As String, ByVal ActionOccurance As String, ByVal DueDaysFrom As String, ByVal TaskStatus As String, ByVal EmailAddress As String) As StatusActionsRow
             Dim rowStatusActionsRow As StatusActionsRow = CType(Me.NewRow, StatusActionsRow)
             ' ItemArray is positional. This order must match the order in which InitClass adds the
             ' columns, so UID goes first and EmailAddress seventeenth. Reordering either list

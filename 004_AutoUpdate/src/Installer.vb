@@ -46,6 +46,6 @@ Imports System.Configuration.Install
     ''' when SetPermission runs.
     ''' </summary>
     Private Sub Installer_AfterInstall(ByVal sender As Object, ByVal e As System.Configuration.Install.InstallEventArgs) Handles MyBase.AfterInstall
-        SetPermission()
+        Main.SetPermission()
     End Sub
 End Class

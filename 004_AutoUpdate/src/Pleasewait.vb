@@ -5,8 +5,8 @@ Public Class Pleasewait
     End Sub
 
 #Region "Constants"
-    Const URL1 As String = "http://www.updates-primary.example/updates/"
-    Const URL2 As String = "https://updates-secondary.example/Default/Updates/"
+    ReadOnly URL1 As String = My.Settings.UpdateURL1
+    ReadOnly URL2 As String = My.Settings.UpdateURL2
 #End Region
 
 #Region "Class Level Variables"

@@ -473,7 +473,7 @@ Public Class frmMain
     ''' Pumps messages until the popup form exists on its own thread, then returns that form's
     ''' browser to take the new window.
     ''' </summary>
-    Private Sub ActiveXBrowser_NewWindow(ByRef ppDisp As Object, ByRef Cancel As Boolean)
+    Private Sub ActiveXBrowser_NewWindow(ByRef ppDisp As Object, ByRef Cancel As Boolean) Handles ActiveXBrowser.NewWindow2
         'open the popup on its own STA thread and hand its browser to the new window request
         Dim tPopup As New System.Threading.Thread(AddressOf LaunchPopupWindow)
         ' A background thread so that an open popup does not keep the process alive.
@@ -509,6 +509,32 @@ Public Class frmMain
 #End Region
 
 #Region "Page scanning"
+
+    ''' <summary>
+    ''' Each page the browser finishes loading: its title is shown and, in integrated mode, the
+    ''' current integration's page variables that match the page's address and title are read from
+    ''' it, first from the markup and then from the text.
+    ''' </summary>
+    Private Sub WebBrowser_DocumentCompleted(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles WebBrowser.DocumentCompleted
+        lblPage.Text = WebBrowser.DocumentTitle
+        If Settings.LogPageData Then
+            oLog.logLine("*** Page loaded: " & e.Url.ToString & " (" & WebBrowser.DocumentTitle & ")", 0)
+            oLog.logLine(WebBrowser.Document.Body.OuterHtml, 1)
+        End If
+        If Not bIntegrated Then Return
+
+        oVMPredicate.sURL = e.Url.ToString
+        oVMPredicate.sDocTitle = WebBrowser.DocumentTitle
+        For Each eSource As claPageVar.PageSource In New claPageVar.PageSource() {claPageVar.PageSource.HTML, claPageVar.PageSource.TEXT}
+            oVMPredicate.enmSource = eSource
+            ScanDocument(WebBrowser, oCurrentIntegration.PageVars.FindAll(AddressOf oVMPredicate.Match), eSource)
+        Next
+
+        lbxRemaining.DataSource = getUnfilled(oCurrentIntegration.PageVars)
+        If oCurrentIntegration.PageVars.TrueForAll(AddressOf predPageVarValSet) Then
+            lblCollected.Text = "All the quote details have been collected. Please close this form."
+        End If
+    End Sub
 
     ''' <summary>
     ''' Returns the names of the page variables with no value, in list order.

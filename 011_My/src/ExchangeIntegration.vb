@@ -23,7 +23,7 @@ Imports mshtml
     Private WithEvents InternetExplorer As InternetExplorerClass
     Private WithEvents frm As FrmWaitFormExchange
     Private mTestMode As Boolean
-    Private Sub InternetExplorer_Closed()
+    Private Sub InternetExplorer_Closed() Handles InternetExplorer.Closed
         If Not InternetExplorer Is Nothing Then InternetExplorer.Quit() : InternetExplorer = Nothing
         If Not frm Is Nothing Then frm.CloseForm()
     End Sub
@@ -498,9 +498,9 @@ Imports mshtml
         Get
             ' Test mode posts to the preview portal; all other runs post to the live one.
             If TestMode Then
-                Return "https://ifapreview.exchange.uk.com/Portal/ClientDataSystems/launchquote.asp"
+                Return My.Settings.ExchangePreviewUrl
             Else
-                Return "https://exweb.exchange.uk.com/Portal/ClientDataSystems/launchquote.asp"
+                Return My.Settings.ExchangeUrl
             End If
         End Get
     End Property

@@ -35,15 +35,15 @@ Namespace thekeywebService
         Private useDefaultCredentialsSetExplicitly As Boolean
 
         ''' <summary>
-        ''' The endpoint is fixed here. To target another service, set Url after construction, which
-        ''' also applies the credential rule.
+        ''' The endpoint comes from the application settings. To target another service, set Url
+        ''' after construction, which also applies the credential rule.
         ''' </summary>
         Public Sub New()
             MyBase.New
-            Me.Url = "https://quotes.example/QuotePersist/test/quotepersist.asmx"
+            Me.Url = Global.My.MySettings.Default.thekeywebService_QuotePersist
             ' When Me.Url is set above, MyBase.Url is still Nothing, so the setter's condition
-            ' fails and nothing is cleared. The check here uses the configured endpoint. That
-            ' endpoint is not local, so the flag becomes True and later Url changes leave
+            ' fails and nothing is cleared. The check here uses the configured endpoint. For an
+            ' endpoint that is not local, the flag becomes True and later Url changes leave
             ' credentials alone.
             If (Me.IsLocalFileSystemWebService(Me.Url) = true) Then
                 Me.UseDefaultCredentials = true

@@ -164,9 +164,9 @@ Public Class PostData
         ' The same TestMode flag picks the preview portal here and is also passed to the quote
         ' store.
         If TestMode Then
-            Return "https://ifapreview.exchange.uk.com/Portal/ClientDataSystems/launchquote.asp"
+            Return My.Settings.ExchangePreviewUrl
         Else
-            Return "https://exweb.exchange.uk.com/Portal/ClientDataSystems/launchquote.asp"
+            Return My.Settings.ExchangeUrl
         End If
     End Function
 

@@ -110,8 +110,8 @@ Public Class ZipFunctions
 	  Return False
 	End If
 
-    ' True overwrites files that already exist at the destination.
-    _zipFile.ExtractAll(destinationPath, True)
+    ' Files that already exist at the destination are overwritten.
+    _zipFile.ExtractAll(destinationPath, ExtractExistingFileAction.OverwriteSilently)
     Return True
   End Function
 

@@ -47,10 +47,34 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("https://quotepersist.example/QuotePersist2/QuotePersist2.asmx")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/QuotePersist2/QuotePersist2.asmx")>  _
         Public ReadOnly Property GalnoRix_Integration_Exchange2_Quotepersist2_QuotePersist2() As String
             Get
                 Return CType(Me("GalnoRix_Integration_Exchange2_Quotepersist2_QuotePersist2"), String)
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' The portal page the linking message is posted to in test mode; by default on this machine.
+        ''' </summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/ifapreview/Portal/ClientDataSystems/launchquote.asp")>  _
+        Public ReadOnly Property ExchangePreviewUrl() As String
+            Get
+                Return CType(Me("ExchangePreviewUrl"), String)
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' The portal page the linking message is posted to otherwise; by default on this machine.
+        ''' </summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/exweb/Portal/ClientDataSystems/launchquote.asp")>  _
+        Public ReadOnly Property ExchangeUrl() As String
+            Get
+                Return CType(Me("ExchangeUrl"), String)
             End Get
         End Property
     End Class

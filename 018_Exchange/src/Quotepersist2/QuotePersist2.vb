@@ -53,9 +53,9 @@ Namespace Quotepersist2
         '''<remarks/>
         Public Sub New()
             MyBase.New
-            ' Every instance starts at this endpoint; assign Url afterwards to target another
-            ' server.
-            Me.Url = "https://thekey.example/QuotePersist2/QuotePersist2.asmx"
+            ' Every instance starts at the endpoint in the application settings; assign Url
+            ' afterwards to target another server.
+            Me.Url = Global.My.MySettings.Default.GalnoRix_Integration_Exchange2_Quotepersist2_QuotePersist2
             ' A localhost endpoint on port 1024 or above gets the current Windows credentials.
             ' They are marked as implicit so that a later move to a remote Url withdraws them.
             If (Me.IsLocalFileSystemWebService(Me.Url) = true) Then

@@ -1,0 +1,152 @@
+' Stand-in for the crmWS web service: its SOAP 1.1 transport, document/literal wrapped in the
+' namespace http://tempuri.org/, as crmDBA's crmWS proxy (a SoapHttpClientProtocol) sends and reads it.
+Imports System.IO
+Imports System.Net
+Imports System.Reflection
+Imports System.Text
+Imports System.Xml
+Imports System.Xml.Schema
+Imports System.Xml.Serialization
+
+''' <summary>
+''' Reads the body element of each request, calls the crmWSService method of that name with the
+''' element's children as its arguments, and answers with the method's result in a
+''' "&lt;Method&gt;Response" element, or with a SOAP fault carrying the error text.
+''' </summary>
+Public Class SoapHandler
+    Private Const SoapNamespace As String = "http://schemas.xmlsoap.org/soap/envelope/"
+    Private Const ServiceNamespace As String = "http://tempuri.org/"
+
+    Private m_Service As crmWSService
+    Private m_Serializers As New Dictionary(Of String, XmlSerializer)
+
+    Public Sub New(ByVal service As crmWSService)
+        m_Service = service
+    End Sub
+
+    Public Sub Handle(ByVal context As HttpListenerContext)
+        Dim methodName As String = ""
+        Dim body As New MemoryStream
+        Try
+            Dim doc As New XmlDocument
+            doc.Load(context.Request.InputStream)
+            Dim callElement As XmlElement = FirstElement(FirstElement(doc.DocumentElement))
+            methodName = callElement.LocalName
+            Dim method As MethodInfo = GetType(crmWSService).GetMethod(methodName, BindingFlags.Public Or BindingFlags.Instance)
+            If method Is Nothing Then Throw New Exception("Unknown web method " & methodName)
+
+            Dim result As Object
+            Try
+                result = method.Invoke(m_Service, ReadArguments(method, callElement))
+            Catch ex As TargetInvocationException
+                Throw ex.InnerException
+            End Try
+            WriteEnvelope(body, Sub(w) WriteResult(w, method, result))
+            Send(context, 200, body)
+        Catch ex As Exception
+            Console.WriteLine(Now.ToString("HH:mm:ss") & " " & methodName & ": " & ex.Message)
+            body.SetLength(0)
+            WriteEnvelope(body, Sub(w) WriteFault(w, ex))
+            Send(context, 500, body)
+        End Try
+    End Sub
+
+    Private Shared Function FirstElement(ByVal parent As XmlNode) As XmlElement
+        For Each n As XmlNode In parent.ChildNodes
+            If n.NodeType = XmlNodeType.Element Then Return CType(n, XmlElement)
+        Next
+        Throw New Exception("No SOAP body in the request")
+    End Function
+
+    ''' <summary>
+    ''' An argument is the child element named as the parameter, else the element in the
+    ''' parameter's place when no parameter has its name. A missing element is Nothing, as the
+    ''' proxy leaves out a Nothing string.
+    ''' </summary>
+    Private Function ReadArguments(ByVal method As MethodInfo, ByVal callElement As XmlElement) As Object()
+        Dim params As ParameterInfo() = method.GetParameters
+        Dim children As New List(Of XmlElement)
+        For Each n As XmlNode In callElement.ChildNodes
+            If n.NodeType = XmlNodeType.Element Then children.Add(CType(n, XmlElement))
+        Next
+        Dim named = Function(c As XmlElement) params.Any(Function(p) String.Equals(p.Name, c.LocalName, StringComparison.OrdinalIgnoreCase))
+
+        Dim args(params.Length - 1) As Object
+        For i As Integer = 0 To params.Length - 1
+            Dim name As String = params(i).Name
+            Dim element As XmlElement = children.Find(Function(c) String.Equals(c.LocalName, name, StringComparison.OrdinalIgnoreCase))
+            If element Is Nothing AndAlso i < children.Count AndAlso Not named(children(i)) Then element = children(i)
+            args(i) = ReadValue(params(i).ParameterType, element)
+        Next
+        Return args
+    End Function
+
+    Private Function ReadValue(ByVal type As Type, ByVal element As XmlElement) As Object
+        If element Is Nothing OrElse element.GetAttribute("nil", XmlSchema.InstanceNamespace) = "true" Then
+            Return If(type.IsValueType, Activator.CreateInstance(type), Nothing)
+        End If
+        If type Is GetType(String) Then Return element.InnerText
+        If type Is GetType(Integer) Then Return XmlConvert.ToInt32(element.InnerText)
+        If type Is GetType(Boolean) Then Return XmlConvert.ToBoolean(element.InnerText)
+        If type Is GetType(Byte()) Then Return Convert.FromBase64String(element.InnerText)
+        Using reader As New XmlNodeReader(element)
+            Return Serializer(type, element.LocalName, element.NamespaceURI).Deserialize(reader)
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' One serializer for each type and element, made once: the framework does not keep a
+    ''' serializer made with its own root element.
+    ''' </summary>
+    Private Function Serializer(ByVal type As Type, ByVal elementName As String, ByVal elementNamespace As String) As XmlSerializer
+        Dim key As String = type.FullName & " " & elementNamespace & " " & elementName
+        Dim result As XmlSerializer = Nothing
+        If Not m_Serializers.TryGetValue(key, result) Then
+            result = New XmlSerializer(type, New XmlRootAttribute(elementName) With {.Namespace = elementNamespace})
+            m_Serializers(key) = result
+        End If
+        Return result
+    End Function
+
+    Private Shared Sub WriteEnvelope(ByVal target As Stream, ByVal writeBody As Action(Of XmlWriter))
+        Using w As XmlWriter = XmlWriter.Create(target, New XmlWriterSettings With {.Encoding = New UTF8Encoding(False), .CloseOutput = False})
+            w.WriteStartDocument()
+            w.WriteStartElement("soap", "Envelope", SoapNamespace)
+            w.WriteAttributeString("xmlns", "xsi", Nothing, XmlSchema.InstanceNamespace)
+            w.WriteAttributeString("xmlns", "xsd", Nothing, XmlSchema.Namespace)
+            w.WriteStartElement("soap", "Body", SoapNamespace)
+            writeBody(w)
+            w.WriteEndElement()
+            w.WriteEndElement()
+            w.WriteEndDocument()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The result goes in "&lt;Method&gt;Result", written by XmlSerializer as the proxy reads it:
+    ''' a DataSet as its schema and diffgram, an Object with its xsi:type.
+    ''' </summary>
+    Private Sub WriteResult(ByVal w As XmlWriter, ByVal method As MethodInfo, ByVal result As Object)
+        w.WriteStartElement(method.Name & "Response", ServiceNamespace)
+        If result IsNot Nothing Then Serializer(method.ReturnType, method.Name & "Result", ServiceNamespace).Serialize(w, result)
+        w.WriteEndElement()
+    End Sub
+
+    Private Shared Sub WriteFault(ByVal w As XmlWriter, ByVal ex As Exception)
+        w.WriteStartElement("soap", "Fault", SoapNamespace)
+        w.WriteElementString("faultcode", "soap:Server")
+        w.WriteElementString("faultstring", "Server was unable to process request. ---> " & ex.Message)
+        w.WriteElementString("detail", "")
+        w.WriteEndElement()
+    End Sub
+
+    Private Shared Sub Send(ByVal context As HttpListenerContext, ByVal status As Integer, ByVal body As MemoryStream)
+        context.Response.StatusCode = status
+        context.Response.ContentType = "text/xml; charset=utf-8"
+        context.Response.ContentLength64 = body.Length
+        body.Position = 0
+        body.CopyTo(context.Response.OutputStream)
+        context.Response.OutputStream.Close()
+    End Sub
+
+End Class
