@@ -3,7 +3,7 @@ Imports CrystalDecisions.Shared
 Public Class ReportEventArgs
     Inherits EventArgs
 
-    Public report As crmReports.KeyReporting.Report
+    Public report As KeyReporting.Report
 
     Public Sub New(ByVal report As KeyReporting.Report)
         ' Kept as passed in; a Nothing report is not rejected.

@@ -35,13 +35,13 @@ Public Class Proxy
         Else
             ' A leading "~" marks an encrypted value. The getters decrypt only when it is
             ' present, so plain values stay readable.
-            SaveSetting(REGKEY, PROXY, USERNAME_REGKEY, "~" & Sync.EncryptionRC2.StringEncrypt(Username))
+            SaveSetting(REGKEY, PROXY, USERNAME_REGKEY, "~" & crmDBA.EncryptionRC2.StringEncrypt(Username))
         End If
 
         If password.Equals(String.Empty) Then
             SaveSetting(REGKEY, PROXY, PASS_WORD_REGKEY, String.Empty)
         Else
-            SaveSetting(REGKEY, PROXY, PASS_WORD_REGKEY, "~" & Sync.EncryptionRC2.StringEncrypt(password))
+            SaveSetting(REGKEY, PROXY, PASS_WORD_REGKEY, "~" & crmDBA.EncryptionRC2.StringEncrypt(password))
         End If
 
     End Sub
@@ -115,7 +115,7 @@ Public Class Proxy
             Dim str As String = GetSetting(REGKEY, PROXY, USERNAME_REGKEY, "")
             If str.IndexOf("~") = 0 Then
                 ' Substring(1) strips the "~" marker. Any decryption failure here returns "".
-                Return (Sync.EncryptionRC2.StringDecrypt(str.Substring(1, str.Length - 1)))
+                Return (crmDBA.EncryptionRC2.StringDecrypt(str.Substring(1, str.Length - 1)))
             Else
                 Return str
             End If
@@ -132,7 +132,7 @@ Public Class Proxy
     Public Shared Function getPassword() As String
         Dim str As String = GetSetting(REGKEY, PROXY, PASS_WORD_REGKEY, "")
         If str.IndexOf("~") = 0 Then
-            Return (Sync.EncryptionRC2.StringDecrypt(str.Substring(1, str.Length - 1)))
+            Return (crmDBA.EncryptionRC2.StringDecrypt(str.Substring(1, str.Length - 1)))
         Else
             Return str
         End If

@@ -75,9 +75,9 @@ Module SyncCom
                 Else
                     ' Both dates are cut to the minute, so an edit in the same minute as the
                     ' server copy is not sent. CDate parses the text with the current culture.
-                    If CDate(Format(r(0).Item("Last_Modified_Date"), _
+                    If CDate(Strings.Format(r(0).Item("Last_Modified_Date"), _
                         "dd/MM/yyy HH:mm")) < _
-                        CDate(Format(syncreader.field("Last_Modified_Date"), "dd/MM/yyy HH:mm")) Then
+                        CDate(Strings.Format(syncreader.field("Last_Modified_Date"), "dd/MM/yyy HH:mm")) Then
                         AddRow(TempDataSet, syncreader.field("uid"), tablename, _myconn)
                     End If
                 End If

@@ -7,6 +7,11 @@ Public Class Transfer
     Private m_tableList() As String
     Private Const LASTSYSTABLE = 16
     Public lasterror As String
+    ''' <summary>
+    ''' Raised with a sync error for the MI error log; the program that runs the sync hands its
+    ''' logger to it (the main program: GlobalApp.AddMIerror).
+    ''' </summary>
+    Public Event MIerror(ByVal notes As String, ByVal filenameToSend As String)
     Public Function syncDatabase(ByVal DBSettingClient As DataAccess.DBSetting, ByVal DBSettingServer As DataAccess.DBSetting, ByVal UserRef As String, ByVal Branch As String) As Boolean
         Dim SData As SystemData
         Dim X As Integer, uploadcount As Long, downloadCount As Long
@@ -120,14 +125,14 @@ Public Class Transfer
                                     Dim b() As Byte = DataAccess.ReadFile(FilePath)
                                     If encrypted Then
                                         Try
-                                            b = EncryptionRC2.Decrypt(b)
+                                            b = crmDBA.EncryptionRC2.Decrypt(b)
                                         Catch ex As Exception
                                             lasterror = "Error Decrypt file - " & FilePath & ", " & ex.Message
                                             GoTo syncfailed
                                         End Try
                                     End If
                                     Dim Comp As New Compress
-                                    b = Comp.a(b)
+                                    b = Comp.Compress(b)
                                     Comp = Nothing
                                     If opr.UploadFile(FileName, sName, b) = False Then
                                         If DataAccess.MsgBox("Error uploading document. " & FileName & "\" & sName, MsgBoxStyle.AbortRetryIgnore, "The Key") = MsgBoxResult.Abort Then
@@ -259,7 +264,7 @@ Public Class Transfer
                                             Comp = Nothing
                                             If DBSettingClient.DisableFileEncryption = False And m_tableList(X) = "Documents" Then
                                                 sName = sName & ".enc"
-                                                data = EncryptionRC2.Encrypt(data)
+                                                data = crmDBA.EncryptionRC2.Encrypt(data)
                                             End If
 
                                         Catch ex As Exception
@@ -441,7 +446,7 @@ syncfailed:
                     For Each p As OleDbParameter In oc.Parameters()
                         sparams = sparams & p.ParameterName & " = " & p.Value.ToString & vbCrLf
                     Next
-                    crm.GlobalApp.AddMIerror("Sync Error " & ex.ToString, "")
+                    RaiseEvent MIerror("Sync Error " & ex.ToString, "")
                     DataAccess.ShowError(ex, "Error in Function sync properUpdate UID=" & r.Item("uid") & vbCrLf & oc.CommandText & vbCrLf & sparams)
                 End Try
             End If

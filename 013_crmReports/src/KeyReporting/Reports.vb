@@ -539,7 +539,7 @@ Namespace KeyReporting
                         sb.Append(",")
                     Else
                         Select Case f.Type
-                            Case EType.Boolean
+                            Case EType.Boolean, EType.String
                                 sb.Append(dr(indx).ToString).Append(",")
                             Case EType.Date
                                 sb.Append(dr(indx).ToString).Append(",")
@@ -862,7 +862,7 @@ Namespace KeyReporting
 
         Public Shared ReadOnly Property DbSetting() As crmDBA.Client
             Get
-                Return crmReports.KeyReporting.Settings.DbSetting
+                Return KeyReporting.Settings.DbSetting
             End Get
         End Property
 
@@ -909,7 +909,7 @@ Namespace KeyReporting
         ''' <param name="group">Indicate the type of report views to be returned</param>
         ''' <value></value>
         ''' <returns>List(of reports)</returns>
-        Public ReadOnly Property GetViews(ByVal group As EReportGroup) As List(Of Report)
+        Default Public ReadOnly Property GetViews(ByVal group As EReportGroup) As List(Of Report)
             Get
                 If singleton._Views Is Nothing Then LoadViews()
 
