@@ -30,7 +30,7 @@ Public Class IntegrationsDiagnostics
 
         loadSavedData = False
 
-        IsForDebug = File.Exists(DebugOnFile)
+        IsForDebug = IO.File.Exists(DebugOnFile)
     End Function
 
     Public Shared Sub DisplayClientInfoForDebugging(ByRef _ClientInfo As GalnoRix.Intergration.ClientInformation)

@@ -8,6 +8,10 @@ Public Class LookupAddress
         None
         QAS
         AFD_Postcode_Everywhere
+        ' The names the address control uses.
+        nil = None
+        DarwinLookup = QAS
+        AFD = AFD_Postcode_Everywhere
     End Enum
 
     Private m_sysData As SystemData

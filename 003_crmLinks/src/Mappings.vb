@@ -67,7 +67,7 @@ Public Class Mappings
         Return ""
       End If
 
-      Using sr As StreamReader = File.OpenText(lookupFile)
+      Using sr As StreamReader = IO.File.OpenText(lookupFile)
         Dim oneLine As String = Nothing
         Dim parts As String()
         oneLine = sr.ReadLine()

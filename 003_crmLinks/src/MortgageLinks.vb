@@ -3,7 +3,7 @@ Option Explicit On
 Imports System.Xml
 Imports crmDBA.DataAccess
 Imports crmDBA.ClientDataSet
-Imports Links = GalnoRix.Intergration.Links
+Imports Links = crmLinks.Links
 
 ''' <summary>
 ''' Reads cases from the package's userdata database and case object into a crmDBA client, one

@@ -20,7 +20,7 @@ Public Class MortgageSourcingInfo
     ''' GetCompanySpecificData overrides it, and calculateDerivedData needs Valuation and the shared
     ''' ownership fields already set.
     ''' </summary>
-    Public Sub New(ByVal Clientdata As Client)
+    Public Sub New(ByVal Clientdata As crmDBA.Client)
         FillFromffMortgageDetail(Clientdata.MortgageFactFindRow)
         FillFromFFProperty(Clientdata.PropertyFactFindRow)
         GetCompanySpecificData(Clientdata)
@@ -31,7 +31,7 @@ Public Class MortgageSourcingInfo
     ''' FillFromMortgageDetail overwrites address, term, amounts and repayment method from the fact
     ''' find, so derived data is recalculated afterwards on the product values.
     ''' </summary>
-    Public Sub New(ByVal Clientdata As Client, ByRef ProductDetails As ClientDataSet.ClientProductsRow)
+    Public Sub New(ByVal Clientdata As crmDBA.Client, ByRef ProductDetails As ClientDataSet.ClientProductsRow)
         ' Real life sourcing is always based on a certain mortgage application product running.
         ' As a result of this the sourcing info must mirror both the session (client ) data and the client product data.
         ' To make sure we have a valid constructor, create a new Clientdata constructor first, and then apply additional product data from the ClientDataSet.ClientProductsRow.
@@ -155,7 +155,7 @@ Public Class MortgageSourcingInfo
             If Not .IsLeaseYearsNull Then LeaseYears = .LeaseYears
         End With
     End Sub
-    Protected Sub GetClientData(ByVal Clientdata As Client)
+    Protected Sub GetClientData(ByVal Clientdata As crmDBA.Client)
         ClientRef = Clientdata.ClientRef
     End Sub
     Protected Sub FillFromClientProduct(ByVal ClientProduct As ClientDataSet.ClientProductsRow)
@@ -204,7 +204,7 @@ Public Class MortgageSourcingInfo
             ' Interest only is chosen only when both attitudes are present and interest only
             ' scores strictly higher; a tie gives Repayment.
             If Not .IsAttitude_InterestOnlyNull AndAlso Not .IsAttitude_RepaymentNull AndAlso .Attitude_InterestOnly > .Attitude_Repayment Then
-                Repayment_Method = RepaymentMethods.InterestOnly
+                Repayment_Method = RepaymentMethods.Interest_only
             Else
                 Repayment_Method = RepaymentMethods.Repayment
             End If
@@ -256,34 +256,34 @@ Public Class MortgageSourcingInfo
     ''' <summary>
     ''' The accepted Pref_RiskType texts depend on the CD version.
     ''' </summary>
-    Private Sub GetCompanySpecificData(ByVal Clientdata As Client)
-        Dim CDVersion As SystemInfo.UserSettings.eCDversion
+    Private Sub GetCompanySpecificData(ByVal Clientdata As crmDBA.Client)
+        Dim CDVersion As crmDBA.SystemInfo.UserSettings.eCDversion
         CDVersion = Clientdata.SystemData.UserSettings.GetCDversion()
         Select Case CDVersion
             ' In this branch an unmatched risk type leaves the repayment method set by the fact
             ' find.
-            Case SystemInfo.UserSettings.eCDversion.eCDdiplomat
+            Case crmDBA.SystemInfo.UserSettings.eCDversion.Alranix_Ltd
                 Select Case Clientdata.GetSalesRelatedValue("Pref_RiskType") 'MortgageDetails.RiskType
                     Case "RiskGuaranteed"
                         Repayment_Method = RepaymentMethods.Repayment
                     Case "RiskPart"
-                        Repayment_Method = RepaymentMethods.PartandPart
+                        Repayment_Method = RepaymentMethods.Part_and_Part
                     Case "RiskAll"
-                        Repayment_Method = RepaymentMethods.InterestOnly
+                        Repayment_Method = RepaymentMethods.Interest_only
                 End Select
             Case Else
                 Select Case Clientdata.GetSalesRelatedValue("Pref_RiskType") 'MortgageDetails.RiskType
                     Case "Repayment"
                         Repayment_Method = RepaymentMethods.Repayment
                     Case "Part and Part"
-                        Repayment_Method = RepaymentMethods.PartandPart
+                        Repayment_Method = RepaymentMethods.Part_and_Part
                     Case "Interest only"
-                        Repayment_Method = RepaymentMethods.InterestOnly
+                        Repayment_Method = RepaymentMethods.Interest_only
                     Case "Interest only + Investment"
-                        Repayment_Method = RepaymentMethods.InterestOnlySpecial
-                    ' In this branch an unmatched risk type resets the method to Undefined.
+                        Repayment_Method = RepaymentMethods.Interest_only_plus_Investment
+                    ' In this branch an unmatched risk type resets the method to NotKnown.
                     Case Else
-                        Repayment_Method = RepaymentMethods.Undefined
+                        Repayment_Method = RepaymentMethods.NotKnown
                 End Select
         End Select
     End Sub

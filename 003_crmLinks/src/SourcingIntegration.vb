@@ -6,12 +6,19 @@ Public Enum SourcingIntegration
 	Trigold
 	AllNewGalnoRix
 	None
+	' The names the fact find uses: the scenario sourcing (MTE) and the broker application.
+	Scenario = GalnoRix
+	Broker = AllNewGalnoRix
 End Enum
 
 Public Enum SourcingApplicantOption
 	First
 	Second
 	Joint
+	' The names the fact find and the products screen use.
+	MainApplicant = First
+	PrimaryClientApplication = First
+	JointApplication = Joint
 End Enum
 
 Public Interface iMortgageSourcingIntegrationInterface

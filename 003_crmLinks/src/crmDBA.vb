@@ -215,11 +215,11 @@ Public Class Common
         Try
             Dim xmlpath As String = sourcedirectory & "schemes.xml"
             Dim mergepath As String = configfilepath & "merge.xml"
-            If Not File.Exists(xmlpath) Then
+            If Not IO.File.Exists(xmlpath) Then
                 crmDBA.DataAccess.MsgBox("The file Schemes.xml was not found." & MESSAGE, MsgBoxStyle.Information, "The Key")
                 Exit Sub
             End If
-            If Not File.Exists(mergepath) Then
+            If Not IO.File.Exists(mergepath) Then
                 crmDBA.DataAccess.MsgBox("The file Merge.xml was not found." & MESSAGE, MsgBoxStyle.Information, "The Key")
                 Exit Sub
             End If
@@ -244,7 +244,7 @@ Public Class Common
         End Try
     End Sub
     Private Shared Sub Transform(ByVal Outputfile As String, ByVal xslfile As String, ByVal inputfile As String, ByVal description As String, ByVal quote As MortgageQuote)
-        If Not File.Exists(xslfile) Then
+        If Not IO.File.Exists(xslfile) Then
             Dim sErrormsg As New Text.StringBuilder
             sErrormsg.Append("The file ").AppendLine()
             sErrormsg.Append(xslfile).AppendLine()
@@ -263,9 +263,9 @@ Public Class Common
         quote.Documents.Add(New Document(filename, description, False, False))
     End Sub
     Private Shared Sub RemoveFile(ByVal path As String)
-        If File.Exists(path) Then
+        If IO.File.Exists(path) Then
             Try
-                File.Delete(path)
+                IO.File.Delete(path)
             Catch ex As Exception
                 crmDBA.DataAccess.MsgBox(ex.ToString, MsgBoxStyle.Information, "The Key")
             End Try

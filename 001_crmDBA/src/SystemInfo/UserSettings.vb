@@ -18,6 +18,10 @@ Namespace SystemInfo
             FenvaDor = 375
             BelrodorInternational = 380
             Lanvalor = 325
+            ' Versions that only other parts name; GetCDversion returns neither, so a stored 326 or 327
+            ' reads as Standard.
+            Alranix_Ltd = 326
+            FSC = 327
         End Enum
 
 

@@ -196,14 +196,14 @@ Namespace BrokerApplication
       FilterAttributes.BTLExpectedMonthlyRentalIncomeSpecified = True
       ConnectFilter.ProductAttributes = FilterAttributes
 
-      ' Buy_To_Let and Let_To_Buy are not listed in ConvertTombEnum_PurchaseType, so they map to
+      ' Buy_To_Let_Purchase and Let_To_Buy are not listed in ConvertTombEnum_PurchaseType, so they map to
       ' NONE. Buy_To_Let_Remortgage maps to REMORTGAGE.
       ConnectFilter.PurchaseType = ConvertTombEnum_PurchaseType(MortgageDetails.LoanPurpose)
       ConnectFilter.PurchaseTypeSpecified = True
 
-      ' Buy-to-let covers plain buy-to-let, buy-to-let remortgage and let-to-buy. Only let-to-buy
+      ' Buy-to-let covers buy-to-let purchase, buy-to-let remortgage and let-to-buy. Only let-to-buy
       ' also sets the LetToBuy attribute below.
-      ConnectFilter.BuyToLet = (MortgageDetails.LoanPurpose = LoanPurpose.Buy_To_Let Or _
+      ConnectFilter.BuyToLet = (MortgageDetails.LoanPurpose = LoanPurpose.Buy_To_Let_Purchase Or _
                                 MortgageDetails.LoanPurpose = LoanPurpose.Buy_To_Let_Remortgage Or _
                                 MortgageDetails.LoanPurpose = LoanPurpose.Let_To_Buy)
 
@@ -224,16 +224,16 @@ Namespace BrokerApplication
       ConnectFilter.RepaymentBasis = ConvertTombEnum_RepaymentBasis(MortgageDetails.Repayment_Method)
       ConnectFilter.RepaymentBasisSpecified = True
 
-      ' Pension shares the INTEREST_ONLY basis with Endowment, but only Endowment sets a repayment
-      ' vehicle; Pension gets NONE.
-      If (MortgageDetails.Repayment_Method = crmDBA.MortgageTypes.RepaymentMethods.Endowment) Then
+      ' Interest only + Investment (an endowment or a pension in the fact find) sets the ENDOWMENT
+      ' vehicle; every other method gets NONE.
+      If (MortgageDetails.Repayment_Method = crmDBA.MortgageTypes.RepaymentMethods.Interest_only_plus_Investment) Then
         ConnectFilter.RepaymentVehicle = mbEnum_RepaymentVehicle.ENDOWMENT
       Else
         ConnectFilter.RepaymentVehicle = mbEnum_RepaymentVehicle.NONE
       End If
       ConnectFilter.RepaymentVehicleSpecified = True
 
-      If (MortgageDetails.Repayment_Method = crmDBA.MortgageTypes.RepaymentMethods.Split) Then
+      If (MortgageDetails.Repayment_Method = crmDBA.MortgageTypes.RepaymentMethods.Part_and_Part) Then
         ' CType to Integer rounds a fractional amount to the nearest whole number, with ties going
         ' to the even number. For example, 12500.5 becomes 12500. The interest-only term reuses
         ' the full mortgage term.
@@ -447,7 +447,7 @@ Namespace BrokerApplication
       If ClientData.Db.ClientAddress.Rows.Count > 0 Then
         Dim PreviousAddresses() As mbPreviousAddress
 
-        Dim addresses As List(Of ClientDataSet.ClientAddressRow) = ClientData.GetAddressList(AddressTypes.PreviousAddress, crmDBA.Applicant.Applicant1)
+        Dim addresses As List(Of ClientDataSet.ClientAddressRow) = ClientData.GetAddressList(AddressTypes.Previous_Address, crmDBA.Applicant.App1)
         ' An empty list gives an upper bound of -1, which creates a zero-length array. Only the
         ' first two addresses are copied into it.
         ReDim PreviousAddresses(addresses.Count - 1)
@@ -660,7 +660,7 @@ Namespace BrokerApplication
       If ClientData.Db.ClientAddress.Rows.Count > 0 Then
         Dim PreviousAddresses() As mbPreviousAddress
 
-        Dim addresses As List(Of ClientDataSet.ClientAddressRow) = ClientData.GetAddressList(AddressTypes.PreviousAddress, crmDBA.Applicant.Applicant2)
+        Dim addresses As List(Of ClientDataSet.ClientAddressRow) = ClientData.GetAddressList(AddressTypes.Previous_Address, crmDBA.Applicant.App2)
         ReDim PreviousAddresses(addresses.Count - 1)
 
         If addresses.Count > 0 Then
@@ -837,9 +837,9 @@ Namespace BrokerApplication
 
     Private Shared Function ConvertTombEnum_RepaymentBasis(ByVal value As RepaymentMethods) As mbEnum_RepaymentBasis
       Select Case value
-        Case RepaymentMethods.Endowment, RepaymentMethods.Pension
+        Case RepaymentMethods.Interest_only_plus_Investment
           Return mbEnum_RepaymentBasis.INTEREST_ONLY
-        Case RepaymentMethods.Split
+        Case RepaymentMethods.Part_and_Part
           Return mbEnum_RepaymentBasis.SPLIT
         Case RepaymentMethods.Repayment
           Return mbEnum_RepaymentBasis.REPAYMENT
@@ -915,19 +915,19 @@ Namespace BrokerApplication
     End Function
 
     ''' <summary>
-    ''' End_Terraced is grouped with houses. Any type not listed here maps to NONE.
+    ''' Terraced houses are grouped with houses. Any type not listed here maps to NONE.
     ''' </summary>
     Private Shared Function ConvertTombEnum_PropertyType(ByVal value As MortgageTypes.PropertyTypes) As crmLinks.MBIntegration.mbEnum_PropertyType
       Select Case value
-        Case MortgageTypes.PropertyTypes.Detached_House, _
-             MortgageTypes.PropertyTypes.Semi_Detached_House, _
-             MortgageTypes.PropertyTypes.End_Terraced, _
+        Case MortgageTypes.PropertyTypes.House_Detached, _
+             MortgageTypes.PropertyTypes.House_Semi_Detached, _
+             MortgageTypes.PropertyTypes.House_Terraced, _
              MortgageTypes.PropertyTypes.Bungalow
 
           Return crmLinks.MBIntegration.mbEnum_PropertyType.HOUSE_OR_BUNGALOW
 
-        Case MortgageTypes.PropertyTypes.Purpose_Built_Flat_Maisonette, _
-             MortgageTypes.PropertyTypes.Converted_Flat_Maisonette
+        Case MortgageTypes.PropertyTypes.Flat, _
+             MortgageTypes.PropertyTypes.Maisonette
           Return crmLinks.MBIntegration.mbEnum_PropertyType.FLAT_OR_MAISONETTE
 
         Case Else
@@ -937,11 +937,11 @@ Namespace BrokerApplication
 
     Private Shared Function ConvertTombEnum_PurchaseType(ByVal value As MortgageTypes.LoanPurpose) As crmLinks.MBIntegration.mbEnum_PurchaseType
       Select Case value
-        Case MortgageTypes.LoanPurpose.Home_Mover
+        Case MortgageTypes.LoanPurpose.House_Move
           Return MBIntegration.mbEnum_PurchaseType.HOME_MOVER
         Case MortgageTypes.LoanPurpose.First_Time_Buyer
           Return MBIntegration.mbEnum_PurchaseType.FIRST_TIME_BUYER
-        Case MortgageTypes.LoanPurpose.Remortgage, MortgageTypes.LoanPurpose.Buy_To_Let_Remortgage, MortgageTypes.LoanPurpose.[Switch] 'MB requested 2 => re-mortgage
+        Case MortgageTypes.LoanPurpose.Remortgage, MortgageTypes.LoanPurpose.Buy_To_Let_Remortgage 'MB requested 2 => re-mortgage
           Return MBIntegration.mbEnum_PurchaseType.REMORTGAGE
         Case MortgageTypes.LoanPurpose.Right_To_Buy
           Return MBIntegration.mbEnum_PurchaseType.RIGHT_TO_BUY

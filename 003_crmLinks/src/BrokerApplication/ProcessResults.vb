@@ -104,7 +104,7 @@ Friend NotInheritable Class ProcessResults
                     Case mbEnum_RepaymentBasis.REPAYMENT
                         MortgageQuote.Repayment_Method = MortgageTypes.RepaymentMethods.Repayment
                     Case mbEnum_RepaymentBasis.SPLIT
-                        MortgageQuote.Repayment_Method = MortgageTypes.RepaymentMethods.Split
+                        MortgageQuote.Repayment_Method = MortgageTypes.RepaymentMethods.Part_and_Part
                         MortgageQuote.InterestOnly_Amount = Product.ProductFilter.SplitLoanInterestOnlyAmount
                     ' With no repayment basis, the method is set only when the sourcing details
                     ' were already part and part; otherwise it stays at its default.

@@ -1,4 +1,4 @@
-Imports Integration
+Imports crmLinks.MBLapplication.Integration
 Imports crmDBA
 Namespace MBLapplication
     ''' <summary>
@@ -278,7 +278,7 @@ Namespace MBLapplication
             ' Previous addresses are looked up only when address rows exist. Nothing is passed
             ' otherwise, and SetApplicantData checks for that.
             If cd.DB.ClientAddress.Rows.Count > 0 Then
-                clientPreviousAddress1 = cd.GetAddressList(crmDBA.AddressTypes.Previous, crmDBA.Applicant.Applicant1)
+                clientPreviousAddress1 = cd.GetAddressList(crmDBA.AddressTypes.Previous_Address, crmDBA.Applicant.App1)
             Else
                 clientPreviousAddress1 = Nothing
             End If
@@ -344,7 +344,7 @@ Namespace MBLapplication
                 Year3Net_2 = client2row.seYear3Net_2
             End If
             If cd.DB.ClientAddress.Rows.Count > 0 Then
-                clientPreviousAddress2 = cd.GetAddressList(crmDBA.AddressTypes.Previous, crmDBA.Applicant.Applicant2)
+                clientPreviousAddress2 = cd.GetAddressList(crmDBA.AddressTypes.Previous_Address, crmDBA.Applicant.App2)
             Else
                 clientPreviousAddress2 = Nothing
             End If
@@ -354,7 +354,7 @@ Namespace MBLapplication
             ' applicant details.
             If MortgageInfo.Applicant = SourcingApplicantOption.First OrElse MortgageInfo.Applicant = SourcingApplicantOption.Joint Then
                 ' set applicant 1
-                SetApplicantData(Applicant.Applicant1, ClientRow.Salutation, _
+                SetApplicantData(Applicant.App1, ClientRow.Salutation, _
                                 ClientRow.Title_1, ClientRow.Surname_1, ClientRow.FirstName_1, _
                                 ClientRow.MiddleName_1, Date1, Income1, SexSmoke, ClientRow.Occupation_1, _
                                 ClientRow.Employment_Status_1, PresentAddress1, PresentAddress_DateMoved1, _
@@ -368,7 +368,7 @@ Namespace MBLapplication
 
                 If MortgageInfo.Applicant = SourcingApplicantOption.Joint Then
                     'set applicant 2
-                    SetApplicantData(Applicant.Applicant2, ClientRow.Salutation, _
+                    SetApplicantData(Applicant.App2, ClientRow.Salutation, _
                                      ClientRow.Title_2, ClientRow.Surname_2, ClientRow.FirstName_2, _
                                      ClientRow.MiddleName_2, Date2_2, Income2, SexSmoke, ClientRow.Occupation_2, _
                                      ClientRow.Employment_Status_2, PresentAddress_2, PresentAddress_DateMoved_2, _
@@ -382,7 +382,7 @@ Namespace MBLapplication
                 End If
             ElseIf MortgageInfo.Applicant = SourcingApplicantOption.Second Then
                 ' set applicant 2 into app1
-                SetApplicantData(Applicant.Applicant1, ClientRow.Salutation, _
+                SetApplicantData(Applicant.App1, ClientRow.Salutation, _
                                 ClientRow.Title_2, ClientRow.Surname_2, ClientRow.FirstName_2, _
                                 ClientRow.MiddleName_2, Date2_2, Income2, SexSmoke, ClientRow.Occupation_2, _
                                 ClientRow.Employment_Status_2, PresentAddress_2, PresentAddress_DateMoved_2, _
@@ -587,7 +587,7 @@ Namespace MBLapplication
                                 ByVal Year3Net As Nullable(Of Integer), ByVal clientPreviousAddress As List(Of ClientDataSet.ClientAddressRow))
 
         Select Case whichApplicant
-            Case Applicant.Applicant1
+            Case Applicant.App1
                 mblAppsTmp.SetEntry(22, Salutation)
                 mblAppsTmp.SetEntry(3, Title)
                 mblAppsTmp.SetEntry(4, Surname)
@@ -673,7 +673,7 @@ Namespace MBLapplication
                     End If
                 End If
 
-            Case Applicant.Applicant2
+            Case Applicant.App2
                 mblAppsTmp.SetEntry(12, Title)  'applicant 2
                 mblAppsTmp.SetEntry(13, Surname) 'applicant 2
                 mblAppsTmp.SetEntry(14, FirstName) 'applicant 2
@@ -770,10 +770,10 @@ Namespace MBLapplication
 
             PropertyTypeOrFilterPattern = GetPropertyFilterPattern(MortgageInfo)
 
-            ' The same pattern goes to entry 39 for apartments and maisonettes, and to entry 38
+            ' The same pattern goes to entry 39 for flats and maisonettes, and to entry 38
             ' for every other property type.
             Select Case MortgageInfo.PropertyType
-                Case MortgageTypes.PropertyTypes.Apartment, MortgageTypes.PropertyTypes.Maisonette
+                Case MortgageTypes.PropertyTypes.Flat, MortgageTypes.PropertyTypes.Maisonette
                     AppsTemp.SetEntry(39, PropertyTypeOrFilterPattern) ' PTOHOtherTypes
                 Case Else
                     AppsTemp.SetEntry(38, PropertyTypeOrFilterPattern) ' PToHHouseTypes
@@ -807,7 +807,7 @@ Namespace MBLapplication
                 AppsTemp.SetEntry(229, GetEntryAsInteger(229) + &H1) ' PTOHRemortInvestment 'buy to let | second property
             End If
             AppsTemp.SetEntry(40, Get40(.LoanPurpose)) ' Primary_Reason_1  7 control 28 discount 'Mortagepurpose
-            If .LoanPurpose = MortgageTypes.LoanPurpose.FurtherAdvance Then
+            If .LoanPurpose = MortgageTypes.LoanPurpose.Further_Advance Then
                 AppsTemp.SetEntry(229, 4 + GetEntryAsInteger(229)) 'further advance 4
             End If
             AppsTemp.SetEntry(43, Get43(.Repayment_Method))   ' 50 Repayment 'Mortagagemethod
@@ -854,16 +854,13 @@ Namespace MBLapplication
     ''' </summary>
     Private Function Get40(ByVal Value As MortgageTypes.LoanPurpose) As Integer
         Select Case Value
-            Case MortgageTypes.LoanPurpose.BTLFirstMortgage, MortgageTypes.LoanPurpose.FirstMortgage, MortgageTypes.LoanPurpose.SecondMortgage
+            Case MortgageTypes.LoanPurpose.Buy_To_Let_Purchase, MortgageTypes.LoanPurpose.First_Time_Buyer, MortgageTypes.LoanPurpose.Second_Property
                 Return 0
                 '5 Control
-            Case MortgageTypes.LoanPurpose.Remortgage, MortgageTypes.LoanPurpose.InterestOnly
+            Case MortgageTypes.LoanPurpose.Remortgage
                 Return 1
                 '6 Control
-            Case MortgageTypes.LoanPurpose.FreeStandingAdditionalBorrowing
-                Return 2
-                '6 Control
-            Case MortgageTypes.LoanPurpose.AdditionalBorrowing
+            Case MortgageTypes.LoanPurpose.Further_Advance
                 Return 4
             Case Else
                 Return 1
@@ -930,17 +927,17 @@ Namespace MBLapplication
     End Function
 
     ''' <summary>
-    ''' NotSpecified is sent as 100, and any other unlisted method falls through to 0.
+    ''' NotKnown is sent as 100, and any other unlisted method falls through to 0.
     ''' </summary>
     Private Function Get43(ByVal Value As MortgageTypes.RepaymentMethods) As Integer
         Select Case Value
-            Case MortgageTypes.RepaymentMethods.InterestOnly, MortgageTypes.RepaymentMethods.PartInterestOnly
+            Case MortgageTypes.RepaymentMethods.Interest_only
                 Return 1
-            Case MortgageTypes.RepaymentMethods.PartRepayment
+            Case MortgageTypes.RepaymentMethods.Part_and_Part
                 Return 5
             Case MortgageTypes.RepaymentMethods.Repayment
                 Return 0
-            Case MortgageTypes.RepaymentMethods.NotSpecified
+            Case MortgageTypes.RepaymentMethods.NotKnown
                 Return 100
         End Select
 

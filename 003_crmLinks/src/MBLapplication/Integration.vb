@@ -52,6 +52,8 @@ Public NotInheritable Class Integration
 		DontUseClientID
 		CreateNewClientBrokerNextNumber
 		CreateNewClientKeyNextNumber
+		' The name the products screen uses: the case keeps the client it has, no new number is made.
+		UseExisting = DontUseClientID
 	End Enum
 	Private Function NewClientNextNumerOption(ByRef cd As crmDBA.Client) As ClientIDOptions
 		Select Case cd.SystemData.UserSettings.GetCDversion
@@ -601,11 +603,11 @@ Public NotInheritable Class Integration
 			' details.
 			Select Case Val(ap.GetEntry(43))
 				Case 1
-					.Repayment_Method = crmDBA.MortgageTypes.RepaymentMethods.InterestOnly
+					.Repayment_Method = crmDBA.MortgageTypes.RepaymentMethods.Interest_only
 				Case 5
 					.Repayment_Method = crmDBA.MortgageTypes.RepaymentMethods.Repayment
 				Case 0
-					.Repayment_Method = crmDBA.MortgageTypes.RepaymentMethods.NotSet
+					.Repayment_Method = crmDBA.MortgageTypes.RepaymentMethods.NotKnown
 			End Select
 
 			' Bit tests on entry 41: either of the two bits marks the quote as self-certified.

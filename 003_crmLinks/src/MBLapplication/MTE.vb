@@ -422,7 +422,7 @@ Public Class MTE
                     Case 0
                         'GalnoRix client imported into TMP database
                         '1. Open new TMP record with client title
-                        cd.CreateClient("Mr", , "MBL " & CStr(ilsID))
+                        cd.CreateClient("Mr", "", "MBL " & CStr(ilsID), "", "", "")
                         '2. Create product with mortgage details
                         Dim prodRef As String
                         prodRef = cd.CreateProduct("Mortgage", False, , "Enquiry")
@@ -1280,7 +1280,7 @@ CloseProgress:
 
     Private Shared Function ProccesMTELINKfle(ByVal filename As String, ByVal forms As MTEforms, ByVal MBFolder_Res As String, ByVal BrokerLenderID As Integer) As MTEforms
         ' A .MST file must exist. When an .ALT file sits beside it, the .ALT is read instead.
-        If Not File.Exists(MBFolder_Res & "\" & filename & ".MST") Then Return forms
+        If Not IO.File.Exists(MBFolder_Res & "\" & filename & ".MST") Then Return forms
 
         ' Each line is fixed width with 1-based columns: columns 1-3 hold the broker lender id,
         ' columns 10-13 the form id and columns 20-69 the padded name. With BrokerLenderID 12,
@@ -1290,7 +1290,7 @@ CloseProgress:
         fn = CShort(FreeFile())
         IntS = 0
 
-        If File.Exists(MBFolder_Res & "\" & filename & ".ALT") Then
+        If IO.File.Exists(MBFolder_Res & "\" & filename & ".ALT") Then
             FileOpen(fn, MBFolder_Res & "\" & filename & ".ALT", OpenMode.Input, OpenAccess.Default, OpenShare.Shared)
 
         Else

@@ -1,0 +1,215 @@
+' Stand-ins for the host programs (not rebuilt) that 003_crmLinks reaches by CreateObject: the MBL
+' broker toolbox (mblAppsTmp, MBLCDBinterface, mblMTEData, mblMTEForms, MBarcAPI), Trigold
+' (TrigoldCR), the L&G quote engine (LegalAndGeneral.QATInterface), Protection Choices (Choices32)
+' and Internet Explorer. Each holds only the members the program calls. The MBL application record
+' and client database live in memory for the process; the programs' own data (MTE's Access
+' database, the document archive, Trigold cases, the quote engines) is not here, so those calls
+' answer "not found" or "not installed" and no window is shown.
+Imports System.Collections.Generic
+Imports System.Runtime.InteropServices
+
+Namespace mblAppsTmp
+    ''' <summary>
+    ''' The current loan application: numbered entries.
+    ''' </summary>
+    <ProgId("mblAppsTmp.mblApps")> _
+    Public Class mblApps
+        Friend Shared Current As Dictionary(Of Integer, Object)
+
+        Public Sub NewApp()
+            Current = New Dictionary(Of Integer, Object)
+        End Sub
+
+        ''' <summary>
+        ''' False when there is no application to open.
+        ''' </summary>
+        Public Function OpenFile() As Boolean
+            Return Current IsNot Nothing
+        End Function
+
+        Public Sub CloseFile()
+        End Sub
+
+        Public Sub SetEntry(ByVal entry As Integer, ByVal value As Object)
+            If Current Is Nothing Then Throw New COMException("No application is open")
+            Current(entry) = value
+        End Sub
+
+        ''' <summary>
+        ''' The entry's value, "" when it was never set.
+        ''' </summary>
+        Public Function GetEntry(ByVal entry As Integer) As Object
+            If Current IsNot Nothing AndAlso Current.ContainsKey(entry) Then Return Current(entry)
+            Return ""
+        End Function
+    End Class
+End Namespace
+
+Namespace MBLCDBinterface
+    ''' <summary>
+    ''' Moves the current application to and from the broker's client database.
+    ''' </summary>
+    <ProgId("MBLCDBinterface.CDBAppsTmp")> _
+    Public Class CDBAppsTmp
+        Private Shared ReadOnly Clients As New Dictionary(Of Integer, Dictionary(Of Integer, Object))
+        Public LastErrorDesc As String = ""
+
+        ''' <summary>
+        ''' Saves the current application as a client; a client number of 0 gets the next free one.
+        ''' </summary>
+        Public Sub AppsTmpToCDB(ByRef clientId As Integer)
+            If mblAppsTmp.mblApps.Current Is Nothing Then Throw New COMException("No application is open")
+            SyncLock Clients
+                If clientId = 0 Then clientId = Clients.Count + 1
+                Clients(clientId) = New Dictionary(Of Integer, Object)(mblAppsTmp.mblApps.Current)
+            End SyncLock
+        End Sub
+
+        ''' <summary>
+        ''' Loads the client into the current application: 0 when done, 1 when there is no such client.
+        ''' </summary>
+        Public Function CDBtoAppsTmp(ByVal clientId As Integer) As Integer
+            SyncLock Clients
+                If Not Clients.ContainsKey(clientId) Then
+                    LastErrorDesc = " - client " & clientId & " not found"
+                    Return 1
+                End If
+                mblAppsTmp.mblApps.Current = New Dictionary(Of Integer, Object)(Clients(clientId))
+            End SyncLock
+            Return 0
+        End Function
+    End Class
+End Namespace
+
+Namespace mblMTEData
+    ''' <summary>
+    ''' MTE's mailing database (an Access file, which cannot be opened here).
+    ''' </summary>
+    <ProgId("mblMTEData.Data")> _
+    Public Class Data
+        Public ReadOnly Grid As New MteGrid
+    End Class
+
+    Public Class MteGrid
+        Public ErrorDesc As String = ""
+        Public ReadOnly EOF As Boolean = True
+
+        Public Function Connect(ByVal databasePath As String) As Boolean
+            ErrorDesc = " - the MTE database " & databasePath & " cannot be opened"
+            Return False
+        End Function
+
+        Public Function Find(ByVal value As String, ByVal field As String) As Boolean
+            Return False
+        End Function
+
+        Public Sub MoveNext()
+        End Sub
+
+        Public Function GetDataFile(ByVal folder As String, ByVal pattern As String) As Boolean
+            Return False
+        End Function
+    End Class
+End Namespace
+
+Namespace mblMTEForms
+    ''' <summary>
+    ''' The lenders' MTE forms; none are installed.
+    ''' </summary>
+    <ProgId("mblMTEForms.MTEForms")> _
+    Public Class MTEForms
+        Public ReadOnly Count As Integer = 0
+    End Class
+End Namespace
+
+Namespace MBarcAPI
+    ''' <summary>
+    ''' The MBL document archive; it holds no documents here.
+    ''' </summary>
+    <ProgId("MBarcAPI.clsMBarcAPI")> _
+    Public Class clsMBarcAPI
+        Public Function MBFindDocument(ByVal request As String, ByRef result As String) As Boolean
+            result = "<DOCUMENTS />"
+            Return False
+        End Function
+
+        Public Function MBRetrieveDocument(ByVal request As String) As Boolean
+            Return False
+        End Function
+    End Class
+End Namespace
+
+Namespace TrigoldCR
+    ''' <summary>
+    ''' A Trigold case; no Trigold cases are here.
+    ''' </summary>
+    <ProgId("TrigoldCR.TrigoldCase")> _
+    Public Class TrigoldCase
+        Public Function loadLong(ByVal caseId As Integer) As Boolean
+            Return False
+        End Function
+    End Class
+End Namespace
+
+Namespace LegalAndGeneral.QATInterface
+    ''' <summary>
+    ''' The L&amp;G quote engine, which is not installed here.
+    ''' </summary>
+    <ProgId("LegalAndGeneral.QATInterface.QATInterface")> _
+    Public Class QATInterface
+        Public Sub Quote(ByVal engine As Object, ByVal inputFile As String, ByVal outputFile As String)
+            Throw New COMException("the L&G quote engine is not installed")
+        End Sub
+
+        Public Sub Apply(ByVal engine As Object, ByVal inputFile As String, ByVal outputFile As String)
+            Throw New COMException("the L&G quote engine is not installed")
+        End Sub
+
+        Public Function Transmit(ByVal engine As Object, ByVal inputFile As String) As Boolean
+            Return False
+        End Function
+    End Class
+End Namespace
+
+Namespace Choices32
+    ''' <summary>
+    ''' Protection Choices, which is not installed here: parse writes no quotes.
+    ''' </summary>
+    <ProgId("Choices32.Startup")> _
+    Public Class Startup
+        Public msfilepath As String
+        Public pcfilepath As String
+
+        Public Sub parse()
+        End Sub
+    End Class
+End Namespace
+
+Namespace InternetExplorer
+    ''' <summary>
+    ''' The browser: it keeps the page it is given; no window is shown and no form is posted.
+    ''' </summary>
+    <ProgId("InternetExplorer.Application")> _
+    Public Class Application
+        Public Visible As Boolean
+        Public ReadOnly Document As New Page
+
+        Public Sub Navigate(ByVal url As String)
+            Document.body.innerHTML = ""
+        End Sub
+    End Class
+
+    Public Class Page
+        Public ReadOnly body As New PageBody
+        Public ReadOnly AutoLogin As New PageForm
+    End Class
+
+    Public Class PageBody
+        Public innerHTML As String = ""
+    End Class
+
+    Public Class PageForm
+        Public Sub submit()
+        End Sub
+    End Class
+End Namespace
