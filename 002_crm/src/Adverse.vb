@@ -65,7 +65,7 @@ Public Class Adverse
         ' The current-arrears question is shown, loaded and saved only under CD220, and only then
         ' does it count towards AdverseCredit at close. Keep this test matched with the Closing
         ' and btnClose checks.
-        If GlobalApp.User.UserSettings().GetCDversion() = CDVERSIONS.CD220 Then
+        If GlobalApp.User.UserSettings().GetCDversion() = CDVERSIONS.Pink Then
             optCurArrears1.Visible = True
             optCurArrears2.Visible = True
             lblCurArrears.Visible = True
@@ -81,7 +81,7 @@ Public Class Adverse
 
 
         ' Under CD370 the instruction to enter details in the notes is hidden.
-        If GlobalApp.User.UserSettings().GetCDversion = CDVERSIONS.CD370 Then
+        If GlobalApp.User.UserSettings().GetCDversion = CDVERSIONS.Sesame Then
             Me.Label5.Visible = False
         End If
 
@@ -120,7 +120,7 @@ Public Class Adverse
         optArrears1.SaveValue(m_Client2, "Prev_Arrears_1")
         optArrears2.SaveValue(m_Client2, "Prev_Arrears_2")
 
-        If GlobalApp.User.UserSettings().GetCDversion() = CDVERSIONS.CD220 Then
+        If GlobalApp.User.UserSettings().GetCDversion() = CDVERSIONS.Pink Then
             m_ClientData.SetDataValue("Mtg_Arrears_1", optCurArrears1.GetValueString)
             m_ClientData.SetDataValue("Mtg_Arrears_2", optCurArrears2.GetValueString)
         End If
@@ -164,7 +164,7 @@ Public Class Adverse
         If optBank1.GetValue Or optBank2.GetValue Then AdverseCredit = True
         If optArrears1.GetValue Or optArrears2.GetValue Then AdverseCredit = True
 
-        If GlobalApp.User.UserSettings().GetCDversion() = CDVERSIONS.CD220 Then
+        If GlobalApp.User.UserSettings().GetCDversion() = CDVERSIONS.Pink Then
             If optCurArrears1.GetValue Or optCurArrears2.GetValue Then AdverseCredit = True
         End If
 

@@ -12,7 +12,7 @@ Public Class BuildingsContentsCtl
     ''' Raised whenever the selected tab changes.
     ''' </summary>
     Public Event FactFindControlValidating()
-    Dim m_ClientData As Client
+    Dim m_ClientData As crmDBA.Client
     Dim m_Loaded As Boolean
 
     ''' <summary>
@@ -48,7 +48,7 @@ Property ShowBuildings() As Boolean
                     If IsNothing(GlobalApp.User) Then
                         Exit Property
                     End If
-                    If GlobalApp.User.UserSettings().GetCDversion = CommercialDirectorVersion.CDversion220 Then
+                    If GlobalApp.User.UserSettings().GetCDversion = CommercialDirectorVersion.Pink Then
                         Label1.Visible = False
                         Label2.Visible = False
                         lblCostEvid.Visible = False
@@ -91,7 +91,7 @@ Property ShowBuildings() As Boolean
                 If TabControl1.TabPages.IndexOf(TabContents) = -1 Then
                     TabControl1.TabPages.Add(TabContents)
                     EnableDisableControls(TabContents.Controls, True)
-                    If GlobalApp.User.UserSettings().GetCDversion = CommercialDirectorVersion.CDversion220 Then
+                    If GlobalApp.User.UserSettings().GetCDversion = CommercialDirectorVersion.Pink Then
                         Label21.Visible = False
                         Label22.Visible = False
                         optCcycles.Visible = False
@@ -116,7 +116,7 @@ Property ShowBuildings() As Boolean
         End Set
     End Property
 
-    Public Sub LoadData(ByRef ClientData As Client)
+    Public Sub LoadData(ByRef ClientData As crmDBA.Client)
 
         ' Loads only once per control. A second call, even with another client, is ignored.
         If m_Loaded Then Exit Sub
@@ -127,7 +127,7 @@ Property ShowBuildings() As Boolean
         ' Under version 220 these questions are hidden, so they are neither read nor written.
         ' SaveData uses the same test, so values stored earlier under another version are kept
         ' rather than overwritten with blanks.
-        If GlobalApp.User.UserSettings().GetCDversion <> CommercialDirectorVersion.CDversion220 Then
+        If GlobalApp.User.UserSettings().GetCDversion <> CommercialDirectorVersion.Pink Then
             optBflooding.SetValue(m_ClientData.GetSalesRelatedValue("BldFlooding"))
             optBfloodinfsigns.SetValue(m_ClientData.GetSalesRelatedValue("Bldfloodinfsigns"))
             txtCostEvid.Text = m_ClientData.GetSalesRelatedValue("BldCostEvid")
@@ -191,7 +191,7 @@ Property ShowBuildings() As Boolean
             m_ClientData.SetSalesRelatedValue("BldRefused", optBrefused.GetValueString)
             ' Must match the version test in LoadData. Otherwise hidden, never-loaded controls
             ' would save blank values over stored answers.
-            If GlobalApp.User.UserSettings().GetCDversion <> CommercialDirectorVersion.CDversion220 Then
+            If GlobalApp.User.UserSettings().GetCDversion <> CommercialDirectorVersion.Pink Then
                 m_ClientData.SetSalesRelatedValue("BldFlooding", optBflooding.GetValueString)
                 m_ClientData.SetSalesRelatedValue("Bldfloodinfsigns", optBfloodinfsigns.GetValueString)
                 m_ClientData.SetSalesRelatedValue("BldCostEvid", txtCostEvid.Text)

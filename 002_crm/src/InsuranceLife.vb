@@ -68,7 +68,7 @@ Public Class InsuranceLife
         ShowTermCIFacts() 'if CI and term are both require only show additional facts
     End Sub
 
-    Public Sub LoadData(ByVal MyClientData As Client)
+    Public Sub LoadData(ByVal MyClientData As crmDBA.Client)
         With Me
             ' Recomputed on every load, so the Quote button follows this client's MBox integration
             ' setting.

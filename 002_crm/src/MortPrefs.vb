@@ -8,7 +8,7 @@ Imports crm.GlobalVariables
 Imports crmDBA
 
 Public Class MortPrefs : Inherits UserControl : Implements IFieldBinding
-    Public Event FieldChange(ByVal sender As Object, ByVal pobjFieldBinding As FieldBinding, ByVal pintApplicant As Integer, ByVal pobjValue As Object, ByVal pobjValueType As System.Type) Implements IFieldBinding.FieldChange
+    Public Event FieldChange(ByVal sender As Object, ByVal pintApplicant As Integer, ByVal pobjFieldBinding As FieldBinding, ByVal pobjValue As Object, ByVal pobjValueType As System.Type) Implements IFieldBinding.FieldChange
     Private mBindingInProgress As Boolean
     ''' <summary>
     ''' {0} is the loan formatted with N0, so 150000 shows with group separators. {1} is supplied

@@ -116,7 +116,7 @@ Partial Class MortgagePreferencesRateTypes
         '
         Me.MandatoryExtender.SetAlertStyle(Me.optFullExplanation, MandatoryExtender.AlertStyle.PicResources)
         Me.optFullExplanation.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optFullExplanation, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Version_325})
+        Me.MandatoryExtender.SetClients(Me.optFullExplanation, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor})
         Me.MandatoryExtender.SetContainer(Me.optFullExplanation, Me.PanelAlranixFullOptions)
         Me.optFullExplanation.Location = New System.Drawing.Point(585, 3)
         Me.MandatoryExtender.SetMandatory(Me.optFullExplanation, True)

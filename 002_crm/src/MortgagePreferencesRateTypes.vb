@@ -21,7 +21,7 @@ Public Class MortgagePreferencesRateTypes
         Dim Result2 As Boolean = True
 
         ' Other versions are judged only by the extender's own rules.
-        If User.UserSettings().GetCDversion = UserSettings.eCDversion.Version_325 Then
+        If User.UserSettings().GetCDversion = UserSettings.eCDversion.Lanvalor Then
             Result1 = ValidateInitialBenefitPeriod()
 
             Result2 = ValidateERCOptions()
@@ -247,7 +247,7 @@ Public Class MortgagePreferencesRateTypes
     End Sub
 
     Public Sub InitialiseControl()
-        If User.UserSettings().GetCDversion = UserSettings.eCDversion.Version_325 Then
+        If User.UserSettings().GetCDversion = UserSettings.eCDversion.Lanvalor Then
             ' Starts the panel as if the answer were No, hiding and disabling the dependent panels
             ' until Yes is chosen.
             optFullExplanation_ValueChanged(Nothing, False)

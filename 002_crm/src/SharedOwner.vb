@@ -62,7 +62,7 @@ Public Class SharedOwner
     Private Sub SharedOwner_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Only the panel is hidden; txtImprove is still written back on close.
-        If GlobalApp.User.UserSettings.GetCDversion = ClientDataSet.version.v370 Then
+        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
             PanelHomeImprove.Visible = False
         End If
 

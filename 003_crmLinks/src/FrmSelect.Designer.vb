@@ -82,5 +82,5 @@ Partial Class FrmSelect
     End Sub
     Friend WithEvents BClose As System.Windows.Forms.Button
     Friend WithEvents Bok As System.Windows.Forms.Button
-    Friend WithEvents ListBox As System.Windows.Forms.ListBox
+    Public WithEvents ListBox As System.Windows.Forms.ListBox
 End Class

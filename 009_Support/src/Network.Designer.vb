@@ -37,7 +37,7 @@ Partial Class Network
     Friend WithEvents cmdWebTest As System.Windows.Forms.Button
     Friend WithEvents DBType As System.Windows.Forms.ComboBox
     Friend WithEvents btnProxyDetails As System.Windows.Forms.Button
-    Friend WithEvents Header1 As Support.Header
+    Friend WithEvents Header1 As Header
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
@@ -60,7 +60,7 @@ Partial Class Network
         Me.DBList = New System.Windows.Forms.CheckedListBox()
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
         Me.btnProxyDetails = New System.Windows.Forms.Button()
-        Me.Header1 = New Support.Header()
+        Me.Header1 = New Header()
         Me.GroupBox1.SuspendLayout()
         Me.DocPanel.SuspendLayout()
         Me.SuspendLayout()

@@ -10,7 +10,7 @@ Partial Class Setup
         End If
         MyBase.Dispose(disposing)
     End Sub
-    Friend WithEvents Header1 As Support.Header
+    Friend WithEvents Header1 As Header
     Friend WithEvents Panel As System.Windows.Forms.Panel
 
     'Required by the Windows Form Designer
@@ -21,7 +21,7 @@ Partial Class Setup
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.Header1 = New Support.Header
+        Me.Header1 = New Header
         Me.Panel = New System.Windows.Forms.Panel
         Me.SuspendLayout()
         '

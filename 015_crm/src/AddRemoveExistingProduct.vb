@@ -28,6 +28,10 @@ Public Class AddRemoveExistingProduct
     Public Enum ExistingProductMode
         CurrentMortgage
         ExistingPlans
+        ' The names the fact finds use for the same modes.
+        Mortgage = CurrentMortgage
+        ExistingProducts = ExistingPlans
+        Arrangements = ExistingPlans
     End Enum
 
 #Region "Variables"

@@ -1,4 +1,4 @@
-Partial Class Address
+Partial Public Class Address
 
     Public Sub New()
         InitializeComponent()

@@ -305,7 +305,7 @@ Public Class AddressDetail
             If copyAdds.Length = 1 Then
                 CopyFromAddress = copyAdds(0)
             Else
-                Dim selectForm As New FrmSelect(copyAdds, "Select Applicant 1 Address to link to")
+                Dim selectForm As New crmLinks.FrmSelect(copyAdds, "Select Applicant 1 Address to link to")
                 With selectForm
                     ' The picker is widened by a quarter, so a width of 400 becomes 500.
                     .Width = CInt(.Width * 1.25)

@@ -72,7 +72,7 @@ Public Class ClientSummary
             ' The subject is "C/" followed by the client reference.
             GlobalApp.Outlook.CreateEmail(Me.Email.Text, "", "", "", "C/" & GlobalApp.ClientData.ClientRef, "", False)
         Else
-            Start("mailto:" & Me.Email.Text)
+            Process.Start("mailto:" & Me.Email.Text)
         End If
 
     End Sub
@@ -81,7 +81,7 @@ Public Class ClientSummary
         If GlobalApp.Links.OUTLOOK_enabled Then
             GlobalApp.Outlook.CreateEmail(Me.Email2.Text, "", "", "", "C/" & GlobalApp.ClientData.ClientRef, "", False)
         Else
-            Start("mailto:" & Me.Email2.Text)
+            Process.Start("mailto:" & Me.Email2.Text)
         End If
 
     End Sub

@@ -123,7 +123,7 @@ Public Class ContactDetail
     End Sub
 
     Private Sub ContactEdit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        If GlobalApp.DBsettings.Method() <> "WS" Then
+        If GlobalApp.DBsettings.Method <> "WS" Then
             TabControl1.TabPages.Remove(TabPage2)
         End If
         If GlobalApp.User.UserSettings().GetCDversion() = crmDBA.SystemInfo.UserSettings.eCDversion.Version340 Then

@@ -15,7 +15,7 @@ Public Class GlobalApp
     Private Shared _DBsettings As crmDBA.DataAccess.DBSetting
     Private Shared _User As SystemData 'is set when user logged on
     Private Shared _CurrentUser As crmDBA.UserData.UsersRow
-    Private Shared _ClientData As Client
+    Private Shared _ClientData As crmDBA.Client
     Private Shared _Links As crmLinks.Links
     Private Shared _Outlook As crmLinks.OutlookLinks
     Private Shared _Commission As CommissionAccess
@@ -42,7 +42,7 @@ Public Class GlobalApp
     Private Shared _OccupationsDataset As New DataSet
 
     Public Shared Event OpenProductWindowEvent(ByVal id As String)
-    Public Shared Event ExecuteIntegrationEvent(ByRef Client As Client, ByRef ClientInfo As ClientInformation, ByVal Type As eIntegrationType)
+    Public Shared Event ExecuteIntegrationEvent(ByRef Client As crmDBA.Client, ByRef ClientInfo As ClientInformation, ByVal Type As eIntegrationType)
     Public Shared Event KeyVersionChanged()
 
     Private Shared _secondaryInstance As Boolean
@@ -125,11 +125,11 @@ Public Class GlobalApp
         End Set
     End Property
 
-    Public Shared Property ClientData() As Client
+    Public Shared Property ClientData() As crmDBA.Client
         Get
             Return _ClientData
         End Get
-        Set(ByVal value As Client)
+        Set(ByVal value As crmDBA.Client)
             _ClientData = value
         End Set
     End Property
@@ -222,6 +222,15 @@ Public Class GlobalApp
         Set(ByVal value As String)
             _InstallID = value
         End Set
+    End Property
+
+    ''' <summary>
+    ''' The program's name, the title of its messages and of its main window.
+    ''' </summary>
+    Public Shared ReadOnly Property AppName() As String
+        Get
+            Return Application.ProductName
+        End Get
     End Property
 
     Public Shared Property LastError() As String
@@ -323,7 +332,7 @@ Public Class GlobalApp
 
         Dim ws As New sollaVik.MI
 
-        Proxy.SetWebService(ws)
+        crmDBA.Proxy.SetWebService(ws)
 
         oName = "Pre Login"
         If Not CurrentUser Is Nothing Then
@@ -401,7 +410,7 @@ Public Class GlobalApp
     ''' for an empty name or a missing file. A read-only client always gets PDF output.
     ''' CreateDoc_LastDocSaved reports whether the user saved on close.
     ''' </summary>
-    Shared Function CreateDoc(ByVal client As Client, ByVal description As String, ByVal templateFileName As String, Optional ByVal productId As String = "", Optional ByVal SaveAsPDF As Boolean = False, Optional ByVal GetPathForTemplate As Boolean = False)
+    Shared Function CreateDoc(ByVal client As crmDBA.Client, ByVal description As String, ByVal templateFileName As String, Optional ByVal productId As String = "", Optional ByVal SaveAsPDF As Boolean = False, Optional ByVal GetPathForTemplate As Boolean = False)
         Dim vars As DataSet
         Dim frmView As WordView
 
@@ -557,7 +566,7 @@ Public Class GlobalApp
 
     Shared Function SendEmailWS(ByVal address As String, ByVal subject As String, ByVal body As String) As Boolean
         Dim ws As New sollaVik.MI
-        Proxy.SetWebService(ws)
+        crmDBA.Proxy.SetWebService(ws)
         Dim res As String
 
         Try
@@ -577,7 +586,7 @@ Public Class GlobalApp
     ''' </summary>
     Shared Function SendEmailWS(ByVal address As String, ByVal subject As String, ByVal body As String, ByVal filename As String) As Boolean
         Dim ws As New sollaVik.MI
-        Proxy.SetWebService(ws)
+        crmDBA.Proxy.SetWebService(ws)
         Dim res As String
         Dim data() As Byte
 
@@ -1385,7 +1394,7 @@ Public Class GlobalApp
         RaiseEvent OpenProductWindowEvent(id)
     End Sub
 
-    Shared Sub ExecuteIntegration(ByRef Client As Client, ByRef ClientInfo As ClientInformation, ByVal Type As eIntegrationType)
+    Shared Sub ExecuteIntegration(ByRef Client As crmDBA.Client, ByRef ClientInfo As ClientInformation, ByVal Type As eIntegrationType)
 
         ' The event is raised only when validation passes, so handlers can assume the smoker
         ' answers are present.
@@ -1424,7 +1433,7 @@ Public Class GlobalApp
     ''' Integration may start only when the smoker answer is filled in for every holder the request
     ''' covers.
     ''' </summary>
-    Shared Function ValidateIntegration(ByRef Client As Client, ByRef ClientInfo As ClientInformation, ByVal Type As eIntegrationType) As Boolean
+    Shared Function ValidateIntegration(ByRef Client As crmDBA.Client, ByRef ClientInfo As ClientInformation, ByVal Type As eIntegrationType) As Boolean
         Dim which As eClientInfoHolderInfo = ClientInfo.InsuranceRequest.Holder
         Dim smoker1, smoker2, smoker1both, smoker2both As SmokerInfo
 
@@ -1528,7 +1537,7 @@ Public Class GlobalApp
             Dim aNames As String() = [Enum].GetNames(GetType(SystemInfo.UserSettings.eCDversion))
             Dim aValues As System.Array = [Enum].GetValues(GetType(SystemInfo.UserSettings.eCDversion))
 
-            Dim frm As New FrmSelect(aNames, "Select Version")
+            Dim frm As New crmLinks.FrmSelect(aNames, "Select Version")
 
             If User.GetValue("CDVersion", "") <> String.Empty Then
                 frm.ListBox.SelectedItem = CType(CInt(User.GetValue("CDVersion", "")), SystemInfo.UserSettings.eCDversion).ToString

@@ -101,6 +101,9 @@ Public Class MandatoryExtender
         BackColour
         IconRight
         IconLeft
+        ' The exclamation icon is the right-hand icon; an extended control is marked by colour.
+        Exclamation = IconRight
+        Extended = BackColour
     End Enum
 
     ''' <summary>
@@ -332,7 +335,7 @@ Public Class MandatoryExtender
         Return objInfo.Clients
     End Function
 
-    Sub SetClients(ByVal ctrl As System.Windows.Forms.Control, ByVal value() As SystemInfo.UserSettings.eCDversion)
+    Sub SetClients(ByVal ctrl As System.Windows.Forms.Control, ByVal ParamArray value() As SystemInfo.UserSettings.eCDversion)
         Dim objInfo As MandatoryInfo
         objInfo = GetMandatoryInfo(ctrl)
 

@@ -18,6 +18,13 @@ Public Class Notes
         Factfind
         ProductDetails
         PipelineProducts
+        ' The names the screens' designers use for the same contexts.
+        Sales = Factfind
+        Enquiry = Factfind
+        Insurance = Factfind
+        Pipeline = ClientNotes
+        ClientAllCases = ClientNotes
+        Portfolio = ProductDetails
     End Enum
 
     Public Property NotesContext() As NotesContextEnum

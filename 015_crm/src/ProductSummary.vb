@@ -1,4 +1,4 @@
-Partial Class ProductSummary
+Partial Public Class ProductSummary
 
     Private _CountryAdviseGivenInVisible As Boolean
 

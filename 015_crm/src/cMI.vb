@@ -29,6 +29,21 @@ Public Class cMI
         CompareFactFind = 22
         ReportRun = 30
         MailShotRun = 35
+        GenerateDocForSale = 36
+        ' The names the screens log under for the same events.
+        EventError = General_Error
+        ERRORR = General_Error
+        OpenApp = Logins
+        InstallSelfDefined = New_Installs
+        SyncComplete = Sync_
+        RwlCreated = RWL_Produced
+        BrokerSourcing = Link_Trigold
+        MB = Link_MBL
+        MTELinkLaunch = Link_MTE
+        mievKey = Advert_click
+        evLogViewer = CompareFactFind
+        ReportsRun = ReportRun
+        MailShot = MailShotRun
     End Enum
 
     Public Function AddLog(ByVal Event_Type As Integer, ByVal CDVersion As Long, ByVal License_Key As String, ByVal Install_ID As String, ByVal User_Name As String, ByVal Notes As String) As Boolean

@@ -30,6 +30,10 @@ Public Class WordView
         TemplateEdit
         NewDocument
         EditDocument
+        ' The names the mail shot, reports and letters use for a new document from a template.
+        Normal = NewDocument
+        PRINT_DOCUMENT = NewDocument
+        Document = NewDocument
     End Enum
 
     Public Sub New(ByVal data As DataSet, ByVal mode As RunMode, ByVal filepath As String, ByVal psubject As String, ByVal productID As String, ByVal taskID As String, Optional ByVal email As String = "", Optional ByVal saveasPDF As Boolean = False, Optional ByVal [readonly] As Boolean = False)

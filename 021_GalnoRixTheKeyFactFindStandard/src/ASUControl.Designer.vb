@@ -1,3 +1,4 @@
+Namespace Insurance
 Partial Class ASUControl
     Inherits System.Windows.Forms.UserControl
 
@@ -692,3 +693,4 @@ Partial Class ASUControl
     Friend WithEvents lblMonths As System.Windows.Forms.Label
 
 End Class
+End Namespace

@@ -1,5 +1,6 @@
 Imports GalnoRix.Intergration
 
+Namespace Insurance
 Public Class ASUControl
     Inherits System.Windows.Forms.UserControl
     Implements crm.FactFindNew.IFieldBinding
@@ -32,26 +33,26 @@ Public Class ASUControl
         IsBindingInProgress = True
 
         Select Case pobjFieldBinding
-            Case crm.FactFindNew.FieldBinding.Reclincex
+            Case crm.FactFindNew.FieldBinding.ReceiveIncomeIfUnableToWork
                 Select Case pintApplicant
                     Case 1 : optASUrecIncome.SetValue(pobjValue.ToString())
                     Case 2 : optASUrecIncome2.SetValue(pobjValue.ToString())
                 End Select
 
-            Case crm.FactFindNew.FieldBinding.Asuhowmuch
+            Case crm.FactFindNew.FieldBinding.HowMuchIncomeIfUnableToWork
                 Select Case pintApplicant
                     ' A Nothing value clears the box; any other value is converted to Double.
                     Case 1 : If pobjValue Is Nothing Then numASUHowMuch.Value = Nothing Else numASUHowMuch.Value = Convert.ToDouble(pobjValue)
                     Case 2 : If pobjValue Is Nothing Then numASUHowMuch2.Value = Nothing Else numASUHowMuch2.Value = Convert.ToDouble(pobjValue)
                 End Select
 
-            Case crm.FactFindNew.FieldBinding.Asuhowlong
+            Case crm.FactFindNew.FieldBinding.HowLongInMonthsIncomeReceivedIfUnableToWork
                 Select Case pintApplicant
                     Case 1 : If pobjValue Is Nothing Then numASUHowLong.Value = Nothing Else numASUHowLong.Value = Convert.ToDouble(pobjValue)
                     Case 2 : If pobjValue Is Nothing Then numASUHowLong2.Value = Nothing Else numASUHowLong2.Value = Convert.ToDouble(pobjValue)
                 End Select
 
-            Case crm.FactFindNew.FieldBinding.Asusource
+            Case crm.FactFindNew.FieldBinding.SourceOfIncomeIfUnableToWork
                 Select Case pintApplicant
                     Case 1 : txtASUSource.Text = pobjValue.ToString()
                     Case 2 : txtASUSource2.Text = pobjValue.ToString()
@@ -424,9 +425,9 @@ Public Class ASUControl
         ' the layout without echoing a FieldChange back to the caller.
         If Not IsBindingInProgress Then
             If sender Is optASUrecIncome Then
-                RaiseEvent FieldChange(Me, 1, crm.FactFindNew.FieldBinding.Reclincex, Me.optASUrecIncome.GetValueString(), Type.GetType("System.String"))
+                RaiseEvent FieldChange(Me, 1, crm.FactFindNew.FieldBinding.ReceiveIncomeIfUnableToWork, Me.optASUrecIncome.GetValueString(), Type.GetType("System.String"))
             ElseIf sender Is optASUrecIncome2 Then
-                RaiseEvent FieldChange(Me, 2, crm.FactFindNew.FieldBinding.Reclincex, Me.optASUrecIncome2.GetValueString(), Type.GetType("System.String"))
+                RaiseEvent FieldChange(Me, 2, crm.FactFindNew.FieldBinding.ReceiveIncomeIfUnableToWork, Me.optASUrecIncome2.GetValueString(), Type.GetType("System.String"))
             End If
         End If
 
@@ -439,9 +440,9 @@ Public Class ASUControl
     Private Sub numASUHowMuch_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles numASUHowMuch.Leave, numASUHowMuch2.Leave
         If Not IsBindingInProgress Then
             If sender Is numASUHowMuch Then
-                RaiseEvent FieldChange(Me, 1, crm.FactFindNew.FieldBinding.Asuhowmuch, Me.numASUHowMuch.Value, Type.GetType("System.Double"))
+                RaiseEvent FieldChange(Me, 1, crm.FactFindNew.FieldBinding.HowMuchIncomeIfUnableToWork, Me.numASUHowMuch.Value, Type.GetType("System.Double"))
             ElseIf sender Is numASUHowMuch2 Then
-                RaiseEvent FieldChange(Me, 2, crm.FactFindNew.FieldBinding.Asuhowmuch, Me.numASUHowMuch2.Value, Type.GetType("System.Double"))
+                RaiseEvent FieldChange(Me, 2, crm.FactFindNew.FieldBinding.HowMuchIncomeIfUnableToWork, Me.numASUHowMuch2.Value, Type.GetType("System.Double"))
             End If
         End If
     End Sub
@@ -449,9 +450,9 @@ Public Class ASUControl
     Private Sub numASUHowLong_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles numASUHowLong.Leave, numASUHowLong2.Leave
         If Not IsBindingInProgress Then
             If sender Is numASUHowLong Then
-                RaiseEvent FieldChange(Me, 1, crm.FactFindNew.FieldBinding.Asuhowlong, Me.numASUHowLong.Value, Type.GetType("System.Double"))
+                RaiseEvent FieldChange(Me, 1, crm.FactFindNew.FieldBinding.HowLongInMonthsIncomeReceivedIfUnableToWork, Me.numASUHowLong.Value, Type.GetType("System.Double"))
             ElseIf sender Is numASUHowLong2 Then
-                RaiseEvent FieldChange(Me, 2, crm.FactFindNew.FieldBinding.Asuhowlong, Me.numASUHowLong2.Value, Type.GetType("System.Double"))
+                RaiseEvent FieldChange(Me, 2, crm.FactFindNew.FieldBinding.HowLongInMonthsIncomeReceivedIfUnableToWork, Me.numASUHowLong2.Value, Type.GetType("System.Double"))
             End If
         End If
     End Sub
@@ -459,11 +460,12 @@ Public Class ASUControl
     Private Sub txtASUSource_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtASUSource.Leave, txtASUSource2.Leave
         If Not IsBindingInProgress Then
             If sender Is txtASUSource Then
-                RaiseEvent FieldChange(Me, 1, crm.FactFindNew.FieldBinding.Asusource, Me.txtASUSource.Text, Type.GetType("System.String"))
+                RaiseEvent FieldChange(Me, 1, crm.FactFindNew.FieldBinding.SourceOfIncomeIfUnableToWork, Me.txtASUSource.Text, Type.GetType("System.String"))
             ElseIf sender Is txtASUSource2 Then
-                RaiseEvent FieldChange(Me, 2, crm.FactFindNew.FieldBinding.Asusource, Me.txtASUSource2.Text, Type.GetType("System.String"))
+                RaiseEvent FieldChange(Me, 2, crm.FactFindNew.FieldBinding.SourceOfIncomeIfUnableToWork, Me.txtASUSource2.Text, Type.GetType("System.String"))
             End If
         End If
     End Sub
 
 End Class
+End Namespace

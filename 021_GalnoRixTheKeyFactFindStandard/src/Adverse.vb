@@ -2,7 +2,7 @@ Imports crm
 Imports crmDBA
 Public Class Adverse
     Inherits System.Windows.Forms.Form
-    Private m_ClientData As Client
+    Private m_ClientData As crmDBA.Client
     Private m_Client2 As crmDBA.ClientDataSet.Client2Row
     Private _IsScreenReadOnly As Boolean = False
 #Region " Windows Form Designer generated code "

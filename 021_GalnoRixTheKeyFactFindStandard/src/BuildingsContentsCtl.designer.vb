@@ -1,3 +1,4 @@
+Namespace Insurance
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class BuildingsContentsCtl
     Inherits System.Windows.Forms.UserControl
@@ -815,3 +816,4 @@ Partial Class BuildingsContentsCtl
     Friend WithEvents lblBexcess As Label
     Friend WithEvents lblCostEvid As Label
 End Class
+End Namespace

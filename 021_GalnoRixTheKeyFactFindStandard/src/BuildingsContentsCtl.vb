@@ -6,6 +6,7 @@ Imports crmCommon.ApplicationEvents.Eventing
 Imports GalnoRix.Intergration
 Imports crmLinks
 
+Namespace Insurance
 Partial Public Class BuildingsContentsCtl
     Inherits System.Windows.Forms.UserControl
 
@@ -16,7 +17,7 @@ Partial Public Class BuildingsContentsCtl
 #End Region
 
 #Region "Private Variables"
-    Private m_ClientData As Client
+    Private m_ClientData As crmDBA.Client
     Private m_Loaded As Boolean
 #End Region
 
@@ -79,7 +80,7 @@ Partial Public Class BuildingsContentsCtl
         End Set
     End Property
 
-    Public Sub LoadData(ByRef ClientData As Client)
+    Public Sub LoadData(ByRef ClientData As crmDBA.Client)
         ' Loads only once per control. A second call, even with a different client, is ignored and
         ' the first client's data stays bound.
         If m_Loaded Then
@@ -309,3 +310,4 @@ Partial Public Class BuildingsContentsCtl
     End Sub
 
 End Class
+End Namespace

@@ -828,25 +828,25 @@ Public Class ClientAdditionalController : Implements IDisposable, IFieldBinding
         If Not Me.Client2DataRow.IsDependants_1Null Then
           If Me.Client2DataRow.Dependants_1 = Me.Dependants1OptionYesNoControl.GetYesString Then
             If Not Me.Dependants1OptionYesNoControl.GetValue Then _
-            Me._objClientData.CreateFactFindChangeHistory(.UID, "Client Cont", "Number of dependants", Me.Client2DataRow.Dependants_1, Me.Dependants1OptionYesNoControl.GetValueString, crmDBA.Applicant.Client1.ToString)
+            Me._objClientData.CreateFactFindChangeHistory(.UID, "Client Cont", "Number of dependants", Me.Client2DataRow.Dependants_1, Me.Dependants1OptionYesNoControl.GetValueString, crmDBA.Applicant.App1.ToString)
           End If
         End If
         If Not Me.Client2DataRow.IsDependants_2Null Then
           If Me.Client2DataRow.Dependants_2 = Me.Dependants2OptionYesNoControl.GetYesString Then
             If Not Me.Dependants2OptionYesNoControl.GetValue Then _
-            Me._objClientData.CreateFactFindChangeHistory(.UID, "Client Cont", "Number of dependants", Me.Client2DataRow.Dependants_2, Me.Dependants2OptionYesNoControl.GetValueString, crmDBA.Applicant.Client2.ToString)
+            Me._objClientData.CreateFactFindChangeHistory(.UID, "Client Cont", "Number of dependants", Me.Client2DataRow.Dependants_2, Me.Dependants2OptionYesNoControl.GetValueString, crmDBA.Applicant.App2.ToString)
           End If
         End If
         If Not Me.Client1DataRow.IsSmoker_1Null Then
           If Me.Client1DataRow.Smoker_1 = Me.Smoker1OptionMoreControl.GetYesString Then
             If Not Me.Smoker1OptionMoreControl.GetValue Then _
-            Me._objClientData.CreateFactFindChangeHistory(.UID, "Client Cont", "Have you smoked in the last 12 months", Me.Client1DataRow.Smoker_1, Me.Smoker1OptionMoreControl.GetValueString, crmDBA.Applicant.Client1.ToString)
+            Me._objClientData.CreateFactFindChangeHistory(.UID, "Client Cont", "Have you smoked in the last 12 months", Me.Client1DataRow.Smoker_1, Me.Smoker1OptionMoreControl.GetValueString, crmDBA.Applicant.App1.ToString)
           End If
         End If
         If Not Me.Client1DataRow.IsSmoker_2Null Then
           If Me.Client1DataRow.Smoker_2 = Me.Smoker2OptionMoreControl.GetYesString Then
             If Not Me.Smoker2OptionMoreControl.GetValue Then _
-            Me._objClientData.CreateFactFindChangeHistory(.UID, "Client Cont", "Have you smoked in the last 12 months", Me.Client1DataRow.Smoker_2, Me.Smoker2OptionMoreControl.GetValueString, crmDBA.Applicant.Client2.ToString)
+            Me._objClientData.CreateFactFindChangeHistory(.UID, "Client Cont", "Have you smoked in the last 12 months", Me.Client1DataRow.Smoker_2, Me.Smoker2OptionMoreControl.GetValueString, crmDBA.Applicant.App2.ToString)
           End If
         End If
 
@@ -958,7 +958,7 @@ Public Class ClientAdditionalController : Implements IDisposable, IFieldBinding
 
         End If
 
-      Case FieldBinding.Smoker
+      Case FieldBinding.Smoking
 
         If pintApplicant = 1 Then
           If sender IsNot Me.Smoker1OptionMoreControl Then
@@ -1065,13 +1065,13 @@ Public Class ClientAdditionalController : Implements IDisposable, IFieldBinding
     Dim objAddressForm As crm.AddressForm
 
     If sender Is Me.PreviousAddress1Button Then
-      objAddressForm = New crm.AddressForm(crmDBA.AddressTypes.PreviousAddress, crmDBA.Applicant.Client1, False, Me.ClientData)
+      objAddressForm = New crm.AddressForm(crmDBA.AddressTypes.Previous_Address, crmDBA.Applicant.App1, False, Me.ClientData)
       ' The form is read-only if either the client record or this page is read-only.
       objAddressForm.ReadOnly = Me._objClientData.ClientReadOnly Or Me.ClientAdditional.ReadOnly
       objAddressForm.ShowDialog()
 
     ElseIf sender Is Me.PreviousAddress2Button Then
-      objAddressForm = New crm.AddressForm(crmDBA.AddressTypes.PreviousAddress, crmDBA.Applicant.Client2, False, Me.ClientData)
+      objAddressForm = New crm.AddressForm(crmDBA.AddressTypes.Previous_Address, crmDBA.Applicant.App2, False, Me.ClientData)
       objAddressForm.ReadOnly = Me._objClientData.ClientReadOnly Or Me.ClientAdditional.ReadOnly
       objAddressForm.ShowDialog()
 
@@ -1121,9 +1121,9 @@ Public Class ClientAdditionalController : Implements IDisposable, IFieldBinding
     If Not Me.Binding Then
 
       If sender Is Me.Smoker1OptionMoreControl Then
-        RaiseEvent FieldChange(Me.ClientAdditional, 1, FieldBinding.Smoker, Me.Smoker1OptionMoreControl.GetValue, System.Type.GetType("Boolean"))
+        RaiseEvent FieldChange(Me.ClientAdditional, 1, FieldBinding.Smoking, Me.Smoker1OptionMoreControl.GetValue, System.Type.GetType("Boolean"))
       ElseIf sender Is Me.Smoker2OptionMoreControl Then
-        RaiseEvent FieldChange(Me.ClientAdditional, 2, FieldBinding.Smoker, Me.Smoker2OptionMoreControl.GetValue, System.Type.GetType("Boolean"))
+        RaiseEvent FieldChange(Me.ClientAdditional, 2, FieldBinding.Smoking, Me.Smoker2OptionMoreControl.GetValue, System.Type.GetType("Boolean"))
       End If
 
     End If

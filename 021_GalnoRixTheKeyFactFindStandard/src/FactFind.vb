@@ -83,7 +83,7 @@ Public Class FactFind
         End Set
     End Property
 
-    Public Sub LoadData(ByVal pobjClientData As Client) Implements IFactFindControl.LoadData
+    Public Sub LoadData(ByVal pobjClientData As crmDBA.Client) Implements IFactFindControl.LoadData
         Controller.LoadData(pobjClientData)
     End Sub
 

@@ -113,7 +113,7 @@ Public Class FactFindController
     ''' <summary>
     ''' The type of client's fact find
     ''' </summary>
-    Protected Overridable Property FactFindType() As String
+    Protected Overridable Property FactFindType() As String Implements IFactFindController.FactFindType
         Get
             Return _strFactFindType
         End Get
@@ -134,7 +134,7 @@ Public Class FactFindController
     ''' <summary>
     ''' The client data the fact find is built from.
     ''' </summary>
-    Protected Overridable Property ClientData() As crmDBA.Client
+    Protected Overridable Property ClientData() As crmDBA.Client Implements IFactFindController.ClientData
         Get
             Return _objClientData
         End Get
@@ -548,11 +548,22 @@ Public Class FactFindController
     ''' Determines if the FactFindType is one of the mortgage types
     ''' </summary>
     ''' <remarks>Read Only</remarks>
-    Protected Overridable ReadOnly Property FactFindTypeIsMortgage() As Boolean
+    Protected Overridable ReadOnly Property FactFindTypeIsMortgage() As Boolean Implements IFactFindController.FactFindTypeIsMortgage
         Get
             'See forms validate link library
             Return crm.FormValidate.IsMortgage(FactFindType)
         End Get
+    End Property
+
+    ''' <summary>
+    ''' Whether the pages show their quote buttons. This fact find always shows them.
+    ''' </summary>
+    Protected Property ShowIntegrationButtons() As Boolean Implements IFactFindController.ShowIntegrationButtons
+        Get
+            Return True
+        End Get
+        Set(ByVal value As Boolean)
+        End Set
     End Property
 
 #End Region

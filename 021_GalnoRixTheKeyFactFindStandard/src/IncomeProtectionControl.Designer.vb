@@ -1,3 +1,4 @@
+Namespace Insurance
 Partial Class IncomeProtectionControl
     Inherits System.Windows.Forms.UserControl
 
@@ -841,3 +842,4 @@ Partial Class IncomeProtectionControl
     Friend WithEvents btnNotes As System.Windows.Forms.Button
     Friend WithEvents chkIncomeProtReq As System.Windows.Forms.CheckBox
 End Class
+End Namespace

@@ -1,5 +1,6 @@
 Imports crm.FactFindNew
 Imports crm
+Namespace Insurance
 ''' <summary>
 ''' Fact-find section for income protection for one or both applicants. Only IPRecIncome,
 ''' IPHowMuch, IPHowLong and IPSource travel through BindField and FieldChange. Every other
@@ -43,7 +44,7 @@ Public Class IncomeProtectionControl
 
         Select Case pobjFieldBinding
 
-            Case FieldBinding.IPRecIncome
+            Case FieldBinding.ReceiveIncomeIfUnableToWork
 
                 Select Case pintApplicant
                     Case 1
@@ -52,7 +53,7 @@ Public Class IncomeProtectionControl
                         Me.optIPrecIncome2.SetValue(pobjValue.ToString)
                 End Select
 
-            Case FieldBinding.IPHowMuch
+            Case FieldBinding.HowMuchIncomeIfUnableToWork
 
                 Select Case pintApplicant
                     Case 1
@@ -71,7 +72,7 @@ Public Class IncomeProtectionControl
                         End If
                 End Select
 
-            Case FieldBinding.IPHowLong
+            Case FieldBinding.HowLongInMonthsIncomeReceivedIfUnableToWork
 
                 Select Case pintApplicant
                     Case 1
@@ -88,7 +89,7 @@ Public Class IncomeProtectionControl
                         End If
                 End Select
 
-            Case FieldBinding.IPSource
+            Case FieldBinding.SourceOfIncomeIfUnableToWork
 
                 Select Case pintApplicant
                     Case 1
@@ -191,10 +192,10 @@ Public Class IncomeProtectionControl
             'we get a casting error if we try to set an int or string field to the string "" 
             'via the business object's SetSalesRelatedValue method.
             If sender Is optIPrecIncome Then
-                RaiseEvent FieldChange(Me, 1, FieldBinding.IPRecIncome, Me.optIPrecIncome.GetValueString, Type.GetType("System.String"))
+                RaiseEvent FieldChange(Me, 1, FieldBinding.ReceiveIncomeIfUnableToWork, Me.optIPrecIncome.GetValueString, Type.GetType("System.String"))
 
             ElseIf sender Is optIPrecIncome2 Then
-                RaiseEvent FieldChange(Me, 2, FieldBinding.IPRecIncome, Me.optIPrecIncome2.GetValueString, Type.GetType("System.String"))
+                RaiseEvent FieldChange(Me, 2, FieldBinding.ReceiveIncomeIfUnableToWork, Me.optIPrecIncome2.GetValueString, Type.GetType("System.String"))
             End If
         End If
 
@@ -270,9 +271,9 @@ Public Class IncomeProtectionControl
             Exit Sub
         End If
         If sender Is numIPHowMuch Then
-            RaiseEvent FieldChange(Me, 1, FieldBinding.IPHowMuch, numIPHowMuch.Value, Type.GetType("System.Double"))
+            RaiseEvent FieldChange(Me, 1, FieldBinding.HowMuchIncomeIfUnableToWork, numIPHowMuch.Value, Type.GetType("System.Double"))
         ElseIf sender Is numIPHowMuch2 Then
-            RaiseEvent FieldChange(Me, 2, FieldBinding.IPHowMuch, numIPHowMuch2.Value, Type.GetType("System.Double"))
+            RaiseEvent FieldChange(Me, 2, FieldBinding.HowMuchIncomeIfUnableToWork, numIPHowMuch2.Value, Type.GetType("System.Double"))
         End If
     End Sub
     Private Sub numIPHowLong_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles numIPHowLong.Leave, numIPHowLong2.Leave
@@ -280,9 +281,9 @@ Public Class IncomeProtectionControl
             Exit Sub
         End If
         If sender Is numIPHowLong Then
-            RaiseEvent FieldChange(Me, 1, FieldBinding.IPHowLong, numIPHowLong.Value, Type.GetType("System.Double"))
+            RaiseEvent FieldChange(Me, 1, FieldBinding.HowLongInMonthsIncomeReceivedIfUnableToWork, numIPHowLong.Value, Type.GetType("System.Double"))
         ElseIf sender Is numIPHowLong2 Then
-            RaiseEvent FieldChange(Me, 2, FieldBinding.IPHowLong, numIPHowLong2.Value, Type.GetType("System.Double"))
+            RaiseEvent FieldChange(Me, 2, FieldBinding.HowLongInMonthsIncomeReceivedIfUnableToWork, numIPHowLong2.Value, Type.GetType("System.Double"))
         End If
     End Sub
 #End Region
@@ -297,9 +298,9 @@ Public Class IncomeProtectionControl
             Exit Sub
         End If
         If sender Is txtIPSource Then
-            RaiseEvent FieldChange(Me, 1, FieldBinding.IPSource, txtIPSource.Text, Type.GetType("System.String"))
+            RaiseEvent FieldChange(Me, 1, FieldBinding.SourceOfIncomeIfUnableToWork, txtIPSource.Text, Type.GetType("System.String"))
         ElseIf sender Is txtIPSource2 Then
-            RaiseEvent FieldChange(Me, 2, FieldBinding.IPSource, txtIPSource2.Text, Type.GetType("System.String"))
+            RaiseEvent FieldChange(Me, 2, FieldBinding.SourceOfIncomeIfUnableToWork, txtIPSource2.Text, Type.GetType("System.String"))
         End If
     End Sub
 #End Region
@@ -366,10 +367,10 @@ Public Class IncomeProtectionControl
 
                     ' The migrated values are reported through FieldChange in the same way as
                     ' user edits.
-                    RaiseEvent FieldChange(Me, 2, FieldBinding.IPRecIncome, m_ClientData.GetSalesRelatedValue("IPRecIncome_2"), GetType(System.String))
-                    RaiseEvent FieldChange(Me, 2, FieldBinding.IPHowMuch, dMigratedHowMuch_2, GetType(System.Double))
-                    RaiseEvent FieldChange(Me, 2, FieldBinding.IPHowLong, dMigratedHowLong_2, GetType(System.Double))
-                    RaiseEvent FieldChange(Me, 2, FieldBinding.IPSource, m_ClientData.GetSalesRelatedValue("IPSource_2"), GetType(System.String))
+                    RaiseEvent FieldChange(Me, 2, FieldBinding.ReceiveIncomeIfUnableToWork, m_ClientData.GetSalesRelatedValue("IPRecIncome_2"), GetType(System.String))
+                    RaiseEvent FieldChange(Me, 2, FieldBinding.HowMuchIncomeIfUnableToWork, dMigratedHowMuch_2, GetType(System.Double))
+                    RaiseEvent FieldChange(Me, 2, FieldBinding.HowLongInMonthsIncomeReceivedIfUnableToWork, dMigratedHowLong_2, GetType(System.Double))
+                    RaiseEvent FieldChange(Me, 2, FieldBinding.SourceOfIncomeIfUnableToWork, m_ClientData.GetSalesRelatedValue("IPSource_2"), GetType(System.String))
 
                     'Remove the old data - we dont need it anymore
                     optIPrecIncome.Reset()
@@ -378,10 +379,10 @@ Public Class IncomeProtectionControl
                     m_ClientData.SetSalesRelatedValue("IPHowLongMonths", String.Empty)
                     m_ClientData.SetSalesRelatedValue("IPSource", String.Empty)
 
-                    RaiseEvent FieldChange(Me, 1, FieldBinding.IPRecIncome, String.Empty, GetType(System.String))
-                    RaiseEvent FieldChange(Me, 1, FieldBinding.IPHowMuch, Nothing, GetType(System.Double))
-                    RaiseEvent FieldChange(Me, 1, FieldBinding.IPHowLong, Nothing, GetType(System.Double))
-                    RaiseEvent FieldChange(Me, 1, FieldBinding.IPSource, String.Empty, GetType(System.String))
+                    RaiseEvent FieldChange(Me, 1, FieldBinding.ReceiveIncomeIfUnableToWork, String.Empty, GetType(System.String))
+                    RaiseEvent FieldChange(Me, 1, FieldBinding.HowMuchIncomeIfUnableToWork, Nothing, GetType(System.Double))
+                    RaiseEvent FieldChange(Me, 1, FieldBinding.HowLongInMonthsIncomeReceivedIfUnableToWork, Nothing, GetType(System.Double))
+                    RaiseEvent FieldChange(Me, 1, FieldBinding.SourceOfIncomeIfUnableToWork, String.Empty, GetType(System.String))
                     'End Remove the old data
                 ElseIf cboIPfor.Text.Equals("Both") Then
                     m_ClientData.SetSalesRelatedValue("IPHowMuch", iYears.ToString())
@@ -389,27 +390,27 @@ Public Class IncomeProtectionControl
 
                     Dim dMigratedHowMuch_1 As String = IIf(m_ClientData.GetSalesRelatedValue("IPHowMuch").Equals(String.Empty), Nothing, m_ClientData.GetSalesRelatedValue("IPHowMuch"))
                     Dim dMigratedHowLong_1 As String = IIf(m_ClientData.GetSalesRelatedValue("IPHowLongMonths").Equals(String.Empty), Nothing, m_ClientData.GetSalesRelatedValue("IPHowLongMonths"))
-                    RaiseEvent FieldChange(Me, 1, FieldBinding.IPRecIncome, m_ClientData.GetSalesRelatedValue("IPRecIncome"), GetType(System.String))
-                    RaiseEvent FieldChange(Me, 1, FieldBinding.IPHowMuch, dMigratedHowMuch_1, GetType(System.Double))
-                    RaiseEvent FieldChange(Me, 1, FieldBinding.IPHowLong, dMigratedHowLong_1, GetType(System.Double))
-                    RaiseEvent FieldChange(Me, 1, FieldBinding.IPSource, m_ClientData.GetSalesRelatedValue("IPSource"), GetType(System.String))
+                    RaiseEvent FieldChange(Me, 1, FieldBinding.ReceiveIncomeIfUnableToWork, m_ClientData.GetSalesRelatedValue("IPRecIncome"), GetType(System.String))
+                    RaiseEvent FieldChange(Me, 1, FieldBinding.HowMuchIncomeIfUnableToWork, dMigratedHowMuch_1, GetType(System.Double))
+                    RaiseEvent FieldChange(Me, 1, FieldBinding.HowLongInMonthsIncomeReceivedIfUnableToWork, dMigratedHowLong_1, GetType(System.Double))
+                    RaiseEvent FieldChange(Me, 1, FieldBinding.SourceOfIncomeIfUnableToWork, m_ClientData.GetSalesRelatedValue("IPSource"), GetType(System.String))
 
                     ' The applicant 1 variables are reused here to carry applicant 2's values.
                     dMigratedHowMuch_1 = IIf(m_ClientData.GetSalesRelatedValue("IPHowMuch_2").Equals(String.Empty), Nothing, m_ClientData.GetSalesRelatedValue("IPHowMuch_2"))
                     dMigratedHowLong_1 = IIf(m_ClientData.GetSalesRelatedValue("IPHowLongMonths_2").Equals(String.Empty), Nothing, m_ClientData.GetSalesRelatedValue("IPHowLongMonths_2"))
-                    RaiseEvent FieldChange(Me, 2, FieldBinding.IPRecIncome, m_ClientData.GetSalesRelatedValue("IPRecIncome_2"), GetType(System.String))
-                    RaiseEvent FieldChange(Me, 2, FieldBinding.IPHowMuch, dMigratedHowMuch_1, GetType(System.Double))
-                    RaiseEvent FieldChange(Me, 2, FieldBinding.IPHowLong, dMigratedHowLong_1, GetType(System.Double))
-                    RaiseEvent FieldChange(Me, 2, FieldBinding.IPSource, m_ClientData.GetSalesRelatedValue("IPSource_2"), GetType(System.String))
+                    RaiseEvent FieldChange(Me, 2, FieldBinding.ReceiveIncomeIfUnableToWork, m_ClientData.GetSalesRelatedValue("IPRecIncome_2"), GetType(System.String))
+                    RaiseEvent FieldChange(Me, 2, FieldBinding.HowMuchIncomeIfUnableToWork, dMigratedHowMuch_1, GetType(System.Double))
+                    RaiseEvent FieldChange(Me, 2, FieldBinding.HowLongInMonthsIncomeReceivedIfUnableToWork, dMigratedHowLong_1, GetType(System.Double))
+                    RaiseEvent FieldChange(Me, 2, FieldBinding.SourceOfIncomeIfUnableToWork, m_ClientData.GetSalesRelatedValue("IPSource_2"), GetType(System.String))
                 Else
                     m_ClientData.SetSalesRelatedValue("IPHowMuch", iYears.ToString())
                     Dim dMigratedHowMuch As String = IIf(m_ClientData.GetSalesRelatedValue("IPHowMuch").Equals(String.Empty), Nothing, m_ClientData.GetSalesRelatedValue("IPHowMuch"))
                     Dim dMigratedHowLong As String = IIf(m_ClientData.GetSalesRelatedValue("IPHowLongMonths").Equals(String.Empty), Nothing, m_ClientData.GetSalesRelatedValue("IPHowLongMonths"))
 
-                    RaiseEvent FieldChange(Me, 1, FieldBinding.IPRecIncome, m_ClientData.GetSalesRelatedValue("IPRecIncome"), GetType(System.String))
-                    RaiseEvent FieldChange(Me, 1, FieldBinding.IPHowMuch, dMigratedHowMuch, GetType(System.Double))
-                    RaiseEvent FieldChange(Me, 1, FieldBinding.IPHowLong, dMigratedHowLong, GetType(System.Double))
-                    RaiseEvent FieldChange(Me, 1, FieldBinding.IPSource, m_ClientData.GetSalesRelatedValue("IPSource"), GetType(System.String))
+                    RaiseEvent FieldChange(Me, 1, FieldBinding.ReceiveIncomeIfUnableToWork, m_ClientData.GetSalesRelatedValue("IPRecIncome"), GetType(System.String))
+                    RaiseEvent FieldChange(Me, 1, FieldBinding.HowMuchIncomeIfUnableToWork, dMigratedHowMuch, GetType(System.Double))
+                    RaiseEvent FieldChange(Me, 1, FieldBinding.HowLongInMonthsIncomeReceivedIfUnableToWork, dMigratedHowLong, GetType(System.Double))
+                    RaiseEvent FieldChange(Me, 1, FieldBinding.SourceOfIncomeIfUnableToWork, m_ClientData.GetSalesRelatedValue("IPSource"), GetType(System.String))
 
                     'Remove the old data - we dont need it anymore
                     optIPrecIncome2.Reset()
@@ -418,10 +419,10 @@ Public Class IncomeProtectionControl
                     m_ClientData.SetSalesRelatedValue("IPHowLongMonths_2", String.Empty)
                     m_ClientData.SetSalesRelatedValue("IPSource_2", String.Empty)
 
-                    RaiseEvent FieldChange(Me, 2, FieldBinding.IPRecIncome, String.Empty, GetType(System.String))
-                    RaiseEvent FieldChange(Me, 2, FieldBinding.IPHowMuch, Nothing, GetType(System.Double))
-                    RaiseEvent FieldChange(Me, 2, FieldBinding.IPHowLong, Nothing, GetType(System.Double))
-                    RaiseEvent FieldChange(Me, 2, FieldBinding.IPSource, String.Empty, GetType(System.String))
+                    RaiseEvent FieldChange(Me, 2, FieldBinding.ReceiveIncomeIfUnableToWork, String.Empty, GetType(System.String))
+                    RaiseEvent FieldChange(Me, 2, FieldBinding.HowMuchIncomeIfUnableToWork, Nothing, GetType(System.Double))
+                    RaiseEvent FieldChange(Me, 2, FieldBinding.HowLongInMonthsIncomeReceivedIfUnableToWork, Nothing, GetType(System.Double))
+                    RaiseEvent FieldChange(Me, 2, FieldBinding.SourceOfIncomeIfUnableToWork, String.Empty, GetType(System.String))
                     'End Remove the old data
                 End If
 
@@ -436,10 +437,10 @@ Public Class IncomeProtectionControl
                 ' When nothing could be parsed, the amount and duration are reported as
                 ' Nothing and only the Yes/No answer and source carry over.
                 If cboIPfor.Text.Equals("2nd App") Then
-                    RaiseEvent FieldChange(Me, 2, FieldBinding.IPRecIncome, m_ClientData.GetSalesRelatedValue("IPRecIncome_2"), GetType(System.String))
-                    RaiseEvent FieldChange(Me, 2, FieldBinding.IPHowMuch, Nothing, GetType(System.Double))
-                    RaiseEvent FieldChange(Me, 2, FieldBinding.IPHowLong, Nothing, GetType(System.Double))
-                    RaiseEvent FieldChange(Me, 2, FieldBinding.IPSource, m_ClientData.GetSalesRelatedValue("IPSource_2"), GetType(System.String))
+                    RaiseEvent FieldChange(Me, 2, FieldBinding.ReceiveIncomeIfUnableToWork, m_ClientData.GetSalesRelatedValue("IPRecIncome_2"), GetType(System.String))
+                    RaiseEvent FieldChange(Me, 2, FieldBinding.HowMuchIncomeIfUnableToWork, Nothing, GetType(System.Double))
+                    RaiseEvent FieldChange(Me, 2, FieldBinding.HowLongInMonthsIncomeReceivedIfUnableToWork, Nothing, GetType(System.Double))
+                    RaiseEvent FieldChange(Me, 2, FieldBinding.SourceOfIncomeIfUnableToWork, m_ClientData.GetSalesRelatedValue("IPSource_2"), GetType(System.String))
 
                     'Remove the old data - we dont need it anymore
                     optIPrecIncome.Reset()
@@ -448,26 +449,26 @@ Public Class IncomeProtectionControl
                     m_ClientData.SetSalesRelatedValue("IPHowLongMonths", String.Empty)
                     m_ClientData.SetSalesRelatedValue("IPSource", String.Empty)
 
-                    RaiseEvent FieldChange(Me, 1, FieldBinding.IPRecIncome, String.Empty, GetType(System.String))
-                    RaiseEvent FieldChange(Me, 1, FieldBinding.IPHowMuch, Nothing, GetType(System.Double))
-                    RaiseEvent FieldChange(Me, 1, FieldBinding.IPHowLong, Nothing, GetType(System.Double))
-                    RaiseEvent FieldChange(Me, 1, FieldBinding.IPSource, String.Empty, GetType(System.String))
+                    RaiseEvent FieldChange(Me, 1, FieldBinding.ReceiveIncomeIfUnableToWork, String.Empty, GetType(System.String))
+                    RaiseEvent FieldChange(Me, 1, FieldBinding.HowMuchIncomeIfUnableToWork, Nothing, GetType(System.Double))
+                    RaiseEvent FieldChange(Me, 1, FieldBinding.HowLongInMonthsIncomeReceivedIfUnableToWork, Nothing, GetType(System.Double))
+                    RaiseEvent FieldChange(Me, 1, FieldBinding.SourceOfIncomeIfUnableToWork, String.Empty, GetType(System.String))
                     'End Remove the old data
                 ElseIf cboIPfor.Text.Equals("Both") Then
-                    RaiseEvent FieldChange(Me, 1, FieldBinding.IPRecIncome, m_ClientData.GetSalesRelatedValue("IPRecIncome"), GetType(System.String))
-                    RaiseEvent FieldChange(Me, 1, FieldBinding.IPHowMuch, Nothing, GetType(System.Double))
-                    RaiseEvent FieldChange(Me, 1, FieldBinding.IPHowLong, Nothing, GetType(System.Double))
-                    RaiseEvent FieldChange(Me, 1, FieldBinding.IPSource, m_ClientData.GetSalesRelatedValue("IPSource"), GetType(System.String))
+                    RaiseEvent FieldChange(Me, 1, FieldBinding.ReceiveIncomeIfUnableToWork, m_ClientData.GetSalesRelatedValue("IPRecIncome"), GetType(System.String))
+                    RaiseEvent FieldChange(Me, 1, FieldBinding.HowMuchIncomeIfUnableToWork, Nothing, GetType(System.Double))
+                    RaiseEvent FieldChange(Me, 1, FieldBinding.HowLongInMonthsIncomeReceivedIfUnableToWork, Nothing, GetType(System.Double))
+                    RaiseEvent FieldChange(Me, 1, FieldBinding.SourceOfIncomeIfUnableToWork, m_ClientData.GetSalesRelatedValue("IPSource"), GetType(System.String))
 
-                    RaiseEvent FieldChange(Me, 2, FieldBinding.IPRecIncome, m_ClientData.GetSalesRelatedValue("IPRecIncome_2"), GetType(System.String))
-                    RaiseEvent FieldChange(Me, 2, FieldBinding.IPHowMuch, Nothing, GetType(System.Double))
-                    RaiseEvent FieldChange(Me, 2, FieldBinding.IPHowLong, Nothing, GetType(System.Double))
-                    RaiseEvent FieldChange(Me, 2, FieldBinding.IPSource, m_ClientData.GetSalesRelatedValue("IPSource_2"), GetType(System.String))
+                    RaiseEvent FieldChange(Me, 2, FieldBinding.ReceiveIncomeIfUnableToWork, m_ClientData.GetSalesRelatedValue("IPRecIncome_2"), GetType(System.String))
+                    RaiseEvent FieldChange(Me, 2, FieldBinding.HowMuchIncomeIfUnableToWork, Nothing, GetType(System.Double))
+                    RaiseEvent FieldChange(Me, 2, FieldBinding.HowLongInMonthsIncomeReceivedIfUnableToWork, Nothing, GetType(System.Double))
+                    RaiseEvent FieldChange(Me, 2, FieldBinding.SourceOfIncomeIfUnableToWork, m_ClientData.GetSalesRelatedValue("IPSource_2"), GetType(System.String))
                 Else
-                    RaiseEvent FieldChange(Me, 1, FieldBinding.IPRecIncome, m_ClientData.GetSalesRelatedValue("IPRecIncome"), GetType(System.String))
-                    RaiseEvent FieldChange(Me, 1, FieldBinding.IPHowMuch, Nothing, GetType(System.Double))
-                    RaiseEvent FieldChange(Me, 1, FieldBinding.IPHowLong, Nothing, GetType(System.Double))
-                    RaiseEvent FieldChange(Me, 1, FieldBinding.IPSource, m_ClientData.GetSalesRelatedValue("IPSource"), GetType(System.String))
+                    RaiseEvent FieldChange(Me, 1, FieldBinding.ReceiveIncomeIfUnableToWork, m_ClientData.GetSalesRelatedValue("IPRecIncome"), GetType(System.String))
+                    RaiseEvent FieldChange(Me, 1, FieldBinding.HowMuchIncomeIfUnableToWork, Nothing, GetType(System.Double))
+                    RaiseEvent FieldChange(Me, 1, FieldBinding.HowLongInMonthsIncomeReceivedIfUnableToWork, Nothing, GetType(System.Double))
+                    RaiseEvent FieldChange(Me, 1, FieldBinding.SourceOfIncomeIfUnableToWork, m_ClientData.GetSalesRelatedValue("IPSource"), GetType(System.String))
 
                     'Remove the old data - we dont need it anymore
                     optIPrecIncome2.Reset()
@@ -476,10 +477,10 @@ Public Class IncomeProtectionControl
                     m_ClientData.SetSalesRelatedValue("IPHowLongMonths_2", String.Empty)
                     m_ClientData.SetSalesRelatedValue("IPSource_2", String.Empty)
 
-                    RaiseEvent FieldChange(Me, 2, FieldBinding.IPRecIncome, String.Empty, GetType(System.String))
-                    RaiseEvent FieldChange(Me, 2, FieldBinding.IPHowMuch, Nothing, GetType(System.Double))
-                    RaiseEvent FieldChange(Me, 2, FieldBinding.IPHowLong, Nothing, GetType(System.Double))
-                    RaiseEvent FieldChange(Me, 2, FieldBinding.IPSource, String.Empty, GetType(System.String))
+                    RaiseEvent FieldChange(Me, 2, FieldBinding.ReceiveIncomeIfUnableToWork, String.Empty, GetType(System.String))
+                    RaiseEvent FieldChange(Me, 2, FieldBinding.HowMuchIncomeIfUnableToWork, Nothing, GetType(System.Double))
+                    RaiseEvent FieldChange(Me, 2, FieldBinding.HowLongInMonthsIncomeReceivedIfUnableToWork, Nothing, GetType(System.Double))
+                    RaiseEvent FieldChange(Me, 2, FieldBinding.SourceOfIncomeIfUnableToWork, String.Empty, GetType(System.String))
                     'End Remove the old data
                 End If
                 ' In this note the new value is always 0 or less, because this branch runs
@@ -763,3 +764,4 @@ Public Class IncomeProtectionControl
     End Sub
 
 End Class
+End Namespace

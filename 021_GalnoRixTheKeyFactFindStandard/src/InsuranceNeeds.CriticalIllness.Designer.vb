@@ -1,3 +1,4 @@
+Namespace Insurance
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class CriticalIllness
     Inherits System.Windows.Forms.UserControl
@@ -814,3 +815,4 @@ Partial Class CriticalIllness
     Friend WithEvents optExistCI As crm.OptionYesNoDontKnow
 
 End Class
+End Namespace

@@ -1,3 +1,4 @@
+Namespace Insurance
 Public Class CriticalIllness
 
     Public Sub New()
@@ -151,3 +152,4 @@ Public Class CriticalIllness
         End If
     End Sub
 End Class
+End Namespace

@@ -158,7 +158,7 @@ Partial Class MortPrefs
         'txtIncomeChange
         '
         Me.mandatoryExtenderPreferences.SetAlertStyle(Me.txtIncomeChange, crm.MandatoryExtender.AlertStyle.AlertStyle_BackColourChange)
-        Me.mandatoryExtenderPreferences.SetClients(Me.txtIncomeChange, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eCD_Standard})
+        Me.mandatoryExtenderPreferences.SetClients(Me.txtIncomeChange, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.txtIncomeChange, Nothing)
         Me.txtIncomeChange.Location = New System.Drawing.Point(211, 50)
         Me.txtIncomeChange.MaxLength = 100
@@ -170,7 +170,7 @@ Partial Class MortPrefs
         'txtExpenditureChange
         '
         Me.mandatoryExtenderPreferences.SetAlertStyle(Me.txtExpenditureChange, crm.MandatoryExtender.AlertStyle.AlertStyle_BackColourChange)
-        Me.mandatoryExtenderPreferences.SetClients(Me.txtExpenditureChange, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eCD_Standard})
+        Me.mandatoryExtenderPreferences.SetClients(Me.txtExpenditureChange, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.txtExpenditureChange, Nothing)
         Me.txtExpenditureChange.Location = New System.Drawing.Point(211, 106)
         Me.txtExpenditureChange.MaxLength = 100
@@ -217,7 +217,7 @@ Partial Class MortPrefs
         '
         Me.mandatoryExtenderPreferences.SetAlertStyle(Me.optExpenditureChange, crm.MandatoryExtender.AlertStyle.AlertStyle_Icon)
         Me.optExpenditureChange.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderPreferences.SetClients(Me.optExpenditureChange, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eCD_Standard})
+        Me.mandatoryExtenderPreferences.SetClients(Me.optExpenditureChange, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.optExpenditureChange, Me.PanelIncomeChange)
         Me.optExpenditureChange.Location = New System.Drawing.Point(75, 82)
         Me.mandatoryExtenderPreferences.SetMandatory(Me.optExpenditureChange, True)
@@ -229,7 +229,7 @@ Partial Class MortPrefs
         '
         Me.mandatoryExtenderPreferences.SetAlertStyle(Me.optIncomeChange, crm.MandatoryExtender.AlertStyle.AlertStyle_Icon)
         Me.optIncomeChange.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderPreferences.SetClients(Me.optIncomeChange, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eCD_Standard})
+        Me.mandatoryExtenderPreferences.SetClients(Me.optIncomeChange, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.optIncomeChange, Me.PanelIncomeChange)
         Me.optIncomeChange.Location = New System.Drawing.Point(75, 26)
         Me.mandatoryExtenderPreferences.SetMandatory(Me.optIncomeChange, True)
@@ -373,7 +373,7 @@ Partial Class MortPrefs
         'numRepay
         '
         Me.mandatoryExtenderPreferences.SetAlertStyle(Me.numRepay, crm.MandatoryExtender.AlertStyle.AlertStyle_Icon)
-        Me.mandatoryExtenderPreferences.SetClients(Me.numRepay, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eCD_Standard})
+        Me.mandatoryExtenderPreferences.SetClients(Me.numRepay, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.numRepay, Me.AttidudeToRisk)
         Me.numRepay.ForeColor = System.Drawing.SystemColors.WindowText
         Me.numRepay.Location = New System.Drawing.Point(517, 64)
@@ -399,7 +399,7 @@ Partial Class MortPrefs
         'numIO
         '
         Me.mandatoryExtenderPreferences.SetAlertStyle(Me.numIO, crm.MandatoryExtender.AlertStyle.AlertStyle_Icon)
-        Me.mandatoryExtenderPreferences.SetClients(Me.numIO, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eCD_Standard})
+        Me.mandatoryExtenderPreferences.SetClients(Me.numIO, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.numIO, Me.lblINONLY)
         Me.numIO.ForeColor = System.Drawing.SystemColors.WindowText
         Me.numIO.Location = New System.Drawing.Point(517, 16)
@@ -425,7 +425,7 @@ Partial Class MortPrefs
         '
         Me.mandatoryExtenderPreferences.SetAlertStyle(Me.optInvestment, crm.MandatoryExtender.AlertStyle.AlertStyle_Icon)
         Me.optInvestment.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderPreferences.SetClients(Me.optInvestment, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eCD_Standard})
+        Me.mandatoryExtenderPreferences.SetClients(Me.optInvestment, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.optInvestment, Me.AttidudeToRisk)
         Me.optInvestment.Location = New System.Drawing.Point(509, 134)
         Me.mandatoryExtenderPreferences.SetMandatory(Me.optInvestment, True)
@@ -436,7 +436,7 @@ Partial Class MortPrefs
         'txtMove
         '
         Me.mandatoryExtenderPreferences.SetAlertStyle(Me.txtMove, crm.MandatoryExtender.AlertStyle.AlertStyle_BackColourChange)
-        Me.mandatoryExtenderPreferences.SetClients(Me.txtMove, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eCD_Standard})
+        Me.mandatoryExtenderPreferences.SetClients(Me.txtMove, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.txtMove, Nothing)
         Me.txtMove.Location = New System.Drawing.Point(216, 104)
         Me.txtMove.MaxLength = 100
@@ -457,7 +457,7 @@ Partial Class MortPrefs
         'txtRateMove
         '
         Me.mandatoryExtenderPreferences.SetAlertStyle(Me.txtRateMove, crm.MandatoryExtender.AlertStyle.AlertStyle_BackColourChange)
-        Me.mandatoryExtenderPreferences.SetClients(Me.txtRateMove, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eCD_Standard})
+        Me.mandatoryExtenderPreferences.SetClients(Me.txtRateMove, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.txtRateMove, Nothing)
         Me.txtRateMove.Location = New System.Drawing.Point(216, 166)
         Me.txtRateMove.MaxLength = 100
@@ -478,7 +478,7 @@ Partial Class MortPrefs
         'txtPayOffMortgage
         '
         Me.mandatoryExtenderPreferences.SetAlertStyle(Me.txtPayOffMortgage, crm.MandatoryExtender.AlertStyle.AlertStyle_BackColourChange)
-        Me.mandatoryExtenderPreferences.SetClients(Me.txtPayOffMortgage, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eCD_Standard})
+        Me.mandatoryExtenderPreferences.SetClients(Me.txtPayOffMortgage, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.txtPayOffMortgage, Nothing)
         Me.txtPayOffMortgage.Location = New System.Drawing.Point(216, 48)
         Me.txtPayOffMortgage.MaxLength = 100
@@ -572,7 +572,7 @@ Partial Class MortPrefs
         '
         Me.mandatoryExtenderPreferences.SetAlertStyle(Me.optRateMove, crm.MandatoryExtender.AlertStyle.AlertStyle_Icon)
         Me.optRateMove.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderPreferences.SetClients(Me.optRateMove, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eCD_Standard})
+        Me.mandatoryExtenderPreferences.SetClients(Me.optRateMove, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.optRateMove, Me.TabPage2)
         Me.optRateMove.Location = New System.Drawing.Point(528, 144)
         Me.mandatoryExtenderPreferences.SetMandatory(Me.optRateMove, True)
@@ -584,7 +584,7 @@ Partial Class MortPrefs
         '
         Me.mandatoryExtenderPreferences.SetAlertStyle(Me.optMove, crm.MandatoryExtender.AlertStyle.AlertStyle_Icon)
         Me.optMove.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderPreferences.SetClients(Me.optMove, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eCD_Standard})
+        Me.mandatoryExtenderPreferences.SetClients(Me.optMove, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.optMove, Me.TabPage2)
         Me.optMove.Location = New System.Drawing.Point(528, 80)
         Me.mandatoryExtenderPreferences.SetMandatory(Me.optMove, True)
@@ -596,7 +596,7 @@ Partial Class MortPrefs
         '
         Me.mandatoryExtenderPreferences.SetAlertStyle(Me.optPayOffMortgage, crm.MandatoryExtender.AlertStyle.AlertStyle_Icon)
         Me.optPayOffMortgage.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderPreferences.SetClients(Me.optPayOffMortgage, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eCD_Standard})
+        Me.mandatoryExtenderPreferences.SetClients(Me.optPayOffMortgage, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.optPayOffMortgage, Me.TabPage2)
         Me.optPayOffMortgage.Location = New System.Drawing.Point(528, 24)
         Me.mandatoryExtenderPreferences.SetMandatory(Me.optPayOffMortgage, True)

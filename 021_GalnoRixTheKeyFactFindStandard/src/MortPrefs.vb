@@ -1,7 +1,7 @@
 Public Class MortPrefs
     Inherits System.Windows.Forms.UserControl
     Implements crm.FactFindNew.IFieldBinding
-    Public Event FieldChange(ByVal sender As Object, ByVal pbytFieldBinding As crm.FactFindNew.FieldBinding, ByVal pintApplicant As Integer, ByVal pobjValue As Object, ByVal pobjValueType As System.Type) Implements crm.FactFindNew.IFieldBinding.FieldChange
+    Public Event FieldChange(ByVal sender As Object, ByVal pintApplicant As Integer, ByVal pbytFieldBinding As crm.FactFindNew.FieldBinding, ByVal pobjValue As Object, ByVal pobjValueType As System.Type) Implements crm.FactFindNew.IFieldBinding.FieldChange
     Private mBindingInProgress As Boolean
     ''' <summary>
     ''' Ignores a call that arrives while another binding is being handled. The flag is cleared at
@@ -11,7 +11,7 @@ Public Class MortPrefs
         If mBindingInProgress = False Then
             mBindingInProgress = True
             Select Case pobjFieldBinding
-                Case crm.FactFindNew.FieldBinding.Mortgage_Cost
+                Case crm.FactFindNew.FieldBinding.LoanAmount
                     ' Only a numeric loan amount above zero is taken. Zero, negative or
                     ' non-numeric values leave _LoanAmount and mbLoanAmountChanged as they were,
                     ' but the tab labels are still refreshed.
@@ -330,7 +330,7 @@ Public Class MortPrefs
         ByVal pobjContainer As Control, ByVal pblnMandatory As Boolean)
 
         mandatoryExtenderPreferences.SetAlertStyle(pobjControl, crm.MandatoryExtender.AlertStyle.AlertStyle_Icon)
-        mandatoryExtenderPreferences.SetClients(pobjControl, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eCD_Standard})
+        mandatoryExtenderPreferences.SetClients(pobjControl, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         mandatoryExtenderPreferences.SetContainer(pobjControl, pobjContainer)
         mandatoryExtenderPreferences.SetMandatory(pobjControl, pblnMandatory)
 

@@ -81,6 +81,62 @@ Public Class AllocationDetail
     AddHandler Me.Load, AddressOf AllocationDetail_Load
   End Sub
 
+#Region " Load "
+  ''' <summary>
+  ''' Both constructors attach this to Load. It ties the number handlers to their boxes, then shows
+  ''' the allocation being edited or, for a new one, the commission's client, payees and their
+  ''' shares from the product, and works out the totals.
+  ''' </summary>
+  Private Sub AllocationDetail_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    numIntroducerSplit = New NumericHandler(txtIntroducerSplit, "0.00")
+    numAdvisorSplit = New NumericHandler(txtAdvisorSplit, "0.00")
+    num2ndAdvisorSplit = New NumericHandler(txt2ndAdvisorSplit, "0.00")
+    numIntroducerTotal = New NumericHandler(TxtIntroducerTotal, "0.00")
+    numAdvisorTotal = New NumericHandler(txtAdvisorTotal, "0.00")
+    num2ndAdvisorTotal = New NumericHandler(txt2ndAdvisorTotal, "0.00")
+    numRemainingTotal = New NumericHandler(txtRemainingTotal, "0.00")
+    m_Splits(0) = New SplitInfo(numIntroducerTotal, numIntroducerSplit, "Introducer")
+    m_Splits(1) = New SplitInfo(numAdvisorTotal, numAdvisorSplit, "Advisor")
+    m_Splits(2) = New SplitInfo(num2ndAdvisorTotal, num2ndAdvisorSplit, "Advisor2")
+    ResetFields()
+
+    If Not m_Product Is Nothing Then
+      If Not m_Client Is Nothing Then txtClientName.Text = m_Client.Salutation
+      Dim _User As crmDBA.UserData.UsersRow = GlobalApp.User.db.Users.FindByUserRef(m_Product.Advisor)
+      If Not IsNothing(_User) Then txtAdvisor.Text = _User.User_Name
+      _User = GlobalApp.User.db.Users.FindByUserRef(crmDBA.DataAccess.dbnonull(m_Product("Advisor2")))
+      If Not IsNothing(_User) Then txt2ndAdvisor.Text = _User.User_Name
+      Dim _Introducer As crmDBA.ClientDataSet.ContactsRow = GlobalApp.ClientData.GetContactRow(crmDBA.DataAccess.dbnonull(m_Product("Introducer")))
+      If Not IsNothing(_Introducer) Then txtIntroducer.Text = crmDBA.DataAccess.dbnonull(_Introducer("Contact_Name"))
+
+      numIntroducerSplit.Value = Val(crmDBA.DataAccess.dbnonull(m_Product("Introducer_Split")))
+      numAdvisorSplit.Value = Val(crmDBA.DataAccess.dbnonull(m_Product("Advisor_Split")))
+      num2ndAdvisorSplit.Value = Val(crmDBA.DataAccess.dbnonull(m_Product("Advisor2_Split")))
+      txtIntroAmount.Text = crmDBA.DataAccess.dbnonull(m_Product("Introducer_Payment"))
+      txtAdvisor1Payment.Text = crmDBA.DataAccess.dbnonull(m_Product("Advisor1_Payment"))
+      txtAdvisor2Payment.Text = crmDBA.DataAccess.dbnonull(m_Product("Advisor2_Payment"))
+      If Not IsNothing(m_CommissionRow) AndAlso Not IsDBNull(m_CommissionRow("Due_Amount")) Then txtAmount.Value = m_CommissionRow.Due_Amount
+    End If
+
+    ' An allocation already made shows what was stored for it; its splits are matched to the
+    ' payees by type so SaveData_Click updates them rather than adding new ones.
+    If Not IsNothing(m_AllocatedRow) Then
+      txtClientName.Text = crmDBA.DataAccess.dbnonull(m_AllocatedRow("Client"))
+      If Not IsDBNull(m_AllocatedRow("Amount")) Then txtAmount.Value = CDbl(m_AllocatedRow.Amount)
+      If Not IsDBNull(m_AllocatedRow("UpdateDueAmount")) Then CheckBoxUpdateAmountDue.Checked = m_AllocatedRow.UpdateDueAmount
+      For Each _Split As crmDBA.CommissionsData.Allocated_SplitsRow In GlobalApp.Commission.GetAllocatedSplitsbyAllocatedRef(m_AllocatedRow.AllocatedRef)
+        For _ID As Integer = 0 To 2
+          If String.Compare(crmDBA.DataAccess.dbnonull(_Split("Type")), m_Splits(_ID).Type, True) = 0 Then
+            m_Splits(_ID).SplitRef = _Split.SplitRef
+          End If
+        Next
+      Next
+    End If
+
+    CalculateTotals()
+  End Sub
+#End Region
+
 #Region " needs implementing in methods "
   Private Sub SaveData_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveData.Click
     Dim _Inserting As Boolean = m_AllocatedRow Is Nothing
@@ -273,7 +329,7 @@ Public Class AllocationDetail
       _Detail.TextBoxGrossAmount.Value = txtAmount.Value
       _Detail.UpdateSplitControlsGrossAmount()
     Else
-      _Detail.NewAmountReceivedIsDifferentRecalulateGrossAndStore(New Decimal(txtAmount.Value))
+      _Detail.NewAmountReceivedIsDifferentRecalulateGrossAndStore(txtAmount.GetDecimal())
     End If
 
     With Me.m_Product

@@ -180,7 +180,7 @@ Public Class ClientContactAH
         Me.ClientDetails2.Validate()
     End Sub
 
-    Private Sub SaveData()
+    Protected Overridable Sub SaveData()
         ' --- save client details
         ' Client 1
         crmDBA.DataAccess.updateString(_ClientRow, "Title_1", ClientDetails1.Title.Text)

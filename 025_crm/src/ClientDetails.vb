@@ -30,7 +30,7 @@ Public Class ClientDetails
             If GlobalApp.Links.OUTLOOK_enabled Then
                 Dim subject As String = "C/" & GlobalApp.ClientData.ClientRef
 
-                GlobalApp.Outlook.CreateEmail(Email.Text, , , , subject)
+                GlobalApp.Outlook.CreateEmail(Email.Text, "", "", "", subject)
             Else
                 System.Diagnostics.Process.Start("mailto:" & Email.Text & "?subject= [trackerID C/" & GlobalApp.ClientData.ClientRef & " *Please do not delete] ")
             End If

@@ -589,7 +589,7 @@ Public Class ClientList2
                     ' name passed in.
                     If email Then
                         If Links.OUTLOOK_enabled Then
-                            Outlook.CreateEmail("", "Client Record - " & Surname, "Client Record Attached", SaveFileDialog1.FileName, "", "", False)
+                            GlobalApp.Outlook.CreateEmail("", "Client Record - " & Surname, "Client Record Attached", SaveFileDialog1.FileName, "", "", False)
                         Else
                             MsgBox("Export complete, outlook link not enabled", MsgBoxStyle.Information, "The Key", False)
                         End If

@@ -68,7 +68,7 @@ Public Class Complaint
                     ExtraWhere += " and Client.advisor = " & dbS(CurrentUser.UserRef)
                 End If
 
-                Dim ds As DataSet = ClientData.GetSQLData(SQL & ExtraWhere, "")
+                Dim ds As DataSet = GlobalApp.ClientData.GetSQLData(SQL & ExtraWhere, "")
 
                 ' Nothing here means the query failed, and the grid keeps its previous rows.
                 If ds Is Nothing Then
@@ -83,10 +83,10 @@ Public Class Complaint
                 NewItem.Visible = True
                 If FilterComplaint.SelectedIndex > 0 Then
                     ' This filters the loaded client's table in memory, not the database.
-                    Dim rows As ComplaintRow() = ClientData.DB.Complaint.Select("Status='" & FilterComplaint.Text & "'")
+                    Dim rows As ComplaintRow() = GlobalApp.ClientData.DB.Complaint.Select("Status='" & FilterComplaint.Text & "'")
                     ComGrid1.DataSource = New BindingSource(rows, Nothing)
                 Else
-                    ComGrid1.DataSource = New BindingSource(ClientData.DB.Complaint, Nothing)
+                    ComGrid1.DataSource = New BindingSource(GlobalApp.ClientData.DB.Complaint, Nothing)
                 End If
             End If
 
@@ -97,14 +97,14 @@ Public Class Complaint
 
 
     Private Sub NewItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewItem.Click
-        Dim UID As String = ClientData.CreateComplaint
-        openCom(ClientData.ClientRef, UID)
+        Dim UID As String = GlobalApp.ClientData.CreateComplaint
+        openCom(GlobalApp.ClientData.ClientRef, UID)
     End Sub
 
     Private Sub openCom(ByVal clientRef As String, ByVal UID As String)
         ' The detail form and the lookups below work on the loaded client, so a row from another
         ' client loads that client first.
-        If clientRef <> ClientData.ClientRef Then
+        If clientRef <> GlobalApp.ClientData.ClientRef Then
             If Not LoadClient(clientRef) Then
                 LogError("Load client failed, Please check error log for more details", False, True)
                 Exit Sub
@@ -159,14 +159,14 @@ Public Class Complaint
     End Sub
 
     Private Sub DeleteCom(ByVal clientRef As String, ByVal UID As String)
-        If clientRef <> ClientData.ClientRef Then
+        If clientRef <> GlobalApp.ClientData.ClientRef Then
             If Not LoadClient(clientRef) Then
                 LogError("Load client failed, Please check error log for more details", False, True)
                 Exit Sub
             End If
         End If
         ' The row is marked deleted, and only the save below writes the delete.
-        Dim r As ComplaintRow = ClientData.DB.Complaint.FindByClientRefUID(clientRef, UID)
+        Dim r As ComplaintRow = GlobalApp.ClientData.DB.Complaint.FindByClientRefUID(clientRef, UID)
         If Not r Is Nothing Then
             r.Delete()
         End If

@@ -84,8 +84,8 @@ Public Class FrmAdvert
         Dim g As RegistryKey = Registry.CurrentUser.CreateSubKey(regKeySub)
 
         Dim x As Adverts = Adverts.LoadFromFile(localPath)
-        If Not x.Adverts Is Nothing Then
-            AdvertCount = x.Adverts.Length - 1
+        If Not x.a Is Nothing Then
+            AdvertCount = x.a.Length - 1
             g.SetValue("MaxAdvertCounter", AdvertCount)
             g.SetValue("Counter", CurrentCounter)
         End If
@@ -143,12 +143,12 @@ Public Class FrmAdvert
 
         Dim x As Adverts = Adverts.LoadFromFile(localPath)
 
-        If Not x.Adverts Is Nothing Then
+        If Not x.a Is Nothing Then
 
             x.DeCompressAdverts()
 
             CurrentCounter = g.GetValue("Counter", 0)
-            AdvertCount = x.Adverts.Length - 1
+            AdvertCount = x.a.Length - 1
 
             ' Have we reached the end of the file
             If CurrentCounter > AdvertCount Then
@@ -161,7 +161,7 @@ Public Class FrmAdvert
                 End If
             End If
 
-            CurrentAdvert = x.Adverts(CurrentCounter)
+            CurrentAdvert = x.a(CurrentCounter)
             Call Me.CreateImage()
 
             ' Increment counter

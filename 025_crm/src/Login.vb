@@ -50,9 +50,9 @@ Public Class Login
         UserName.Text = GetSetting("thekey", "Login", "Username", "")
 
         'Show proxy button if applicable
-        If Proxy.ProxyExist() Then
+        If crmDBA.Proxy.ProxyExist() Then
             btnProxy.Visible = True
-            _ProxyOn = Proxy.ProxyEnabled()
+            _ProxyOn = crmDBA.Proxy.ProxyEnabled()
             UpdateProxyButton()
         End If
 
@@ -78,7 +78,7 @@ Public Class Login
         SaveSetting("thekey", "Login", "Username", UserName.Text)
 
         'Set Proxy to On or Off
-        Proxy.SetProxyEnabled(_ProxyOn)
+        crmDBA.Proxy.SetProxyEnabled(_ProxyOn)
     End Sub
 
     ''' <summary>

@@ -143,7 +143,7 @@ Module Main
             End If
         End If
 
-        If File.Exists(FileLocations.TempFilePath & "T3Support.txt") Then
+        If IO.File.Exists(FileLocations.TempFilePath & "T3Support.txt") Then
             Dim eFileObserver As New ErrorFileObserver.Core(FileLocations.TempFilePath)
         End If
 
@@ -256,7 +256,7 @@ Module Main
                             GlobalApp.Connections.RemovePassword(False)
                         End If
                     End If
-                    If Not Proxy.IsNetworkConnected() Then
+                    If Not crmDBA.Proxy.IsNetworkConnected() Then
                         If GlobalApp.DBsettings.Method = "WS" Then
                             If GlobalFunctions.MsgBox("No network conection detected for working online, do you wish to continue", MsgBoxStyle.RetryCancel, "The Key", True) = MsgBoxResult.Cancel Then GoTo MorePlease
                         End If
@@ -288,7 +288,7 @@ Module Main
                     End If
 
 
-                    If Not checkUser AndAlso Proxy.IsNetworkConnected() Then
+                    If Not checkUser AndAlso crmDBA.Proxy.IsNetworkConnected() Then
                         If GlobalApp.DBsettings.SyncDirection > 0 And Not GlobalApp.DBsettings.Method = "WS" And GlobalApp.DBsettings.SyncRun Then
                             If GlobalFunctions.MsgBox("A network connection is available, do you want to work online?", MsgBoxStyle.YesNo, "The Key", False) = MsgBoxResult.Yes Then GoTo MorePlease
                         End If
@@ -338,10 +338,10 @@ ConitnueLogin:
 
                     Dim dr As UserData.DocTemplatesRow = GlobalApp.User.db.DocTemplates.FindByDocRef(local.Name.Replace(local.Extension, ""))
                     If dr Is Nothing Then
-                        File.Delete(sFile)
+                        IO.File.Delete(sFile)
                     Else
                         If dr.Branch <> String.Empty AndAlso dr.Branch <> GlobalApp.CurrentUser.Branch Then
-                            File.Delete(sFile)
+                            IO.File.Delete(sFile)
                         End If
                     End If
                 Next
@@ -394,7 +394,7 @@ ConitnueLogin:
         loginThread.Join()
         GlobalApp.LogAction("Background setup complete")
 
-        GlobalApp.AddMI(crmDBA.cMI.MiEventTypes.OpenApp, Application.ProductVersion)
+        GlobalApp.AddMI(cMI.MiEventTypes.OpenApp, Application.ProductVersion)
 
         If LastDBsub Then
             Try
@@ -1012,7 +1012,7 @@ startChecks:
         ReDim g_MandatoryQ(0)
         If Not Dir(FileLocations.ConfigFilePath & "mandatory.xml") = "" Then DataAccess.LoadClass(FileLocations.ConfigFilePath & "mandatory.xml", g_MandatoryQ)
 
-        If File.Exists(FileLocations.ConfigFilePath & "occupations.mdb") Then
+        If IO.File.Exists(FileLocations.ConfigFilePath & "occupations.mdb") Then
             Try
                 Dim cnString As String = "Provider=Microsoft.JET.OLEDB.4.0;" & "data source=" & FileLocations.ConfigFilePath & "occupations.mdb"
                 Dim sql As String = "SELECT * FROM occupations"
@@ -1039,7 +1039,7 @@ startChecks:
         Dim licenceFile As String = FileLocations.DataFilePath & "License.xml"
         Dim zipFile As String = IO.Path.GetTempPath & LicenseKey & ".zip"
         Dim tmppath As String = FileLocations.DataFilePath & "LicTemp.xml"
-        If Not Proxy.DownloadFile("http://www.licensing.example/keys/" & LicenseKey & ".xml", tmppath, "https://secure.licensing.example/Default/Keys/" & LicenseKey & ".xml") Then
+        If Not crmDBA.Proxy.DownloadFile("http://www.licensing.example/keys/" & LicenseKey & ".xml", tmppath, "https://secure.licensing.example/Default/Keys/" & LicenseKey & ".xml") Then
             MsgBox("Invalid license key entered or internet connection failed", vbInformation, "The Key", False)
             Return False
         Else
@@ -1048,7 +1048,7 @@ startChecks:
             Kill(tmppath)
             If LoadLicenseFile() Then
                 ' download zip file 
-                If Not Proxy.DownloadFile("http://setups.licensing.example/Setups/" & LicenseKey & ".zip", zipFile, "https://secure.licensing.example/Default/Setups/" & LicenseKey & ".zip") Then
+                If Not crmDBA.Proxy.DownloadFile("http://setups.licensing.example/Setups/" & LicenseKey & ".zip", zipFile, "https://secure.licensing.example/Default/Setups/" & LicenseKey & ".zip") Then
                     MsgBox("Failed to download setup files, please try and validate again", vbInformation, "The Key", False)
                 End If
 
@@ -1215,7 +1215,7 @@ startChecks:
 
 
         End If
-        GlobalApp.AddMI(MiEventTypes.SyncComplete, CStr(DateDiff(DateInterval.Minute, SyncStartTime, Now)) & " Minutes")
+        GlobalApp.AddMI(cMI.MiEventTypes.SyncComplete, CStr(DateDiff(DateInterval.Minute, SyncStartTime, Now)) & " Minutes")
         GlobalApp.HasMadeChangesOffline = False
         GlobalApp.LogAction("Sync Completed " & Now().ToString)
         Return True

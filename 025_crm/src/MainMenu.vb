@@ -49,7 +49,7 @@ Public Class MainMenu
         Main.MoveToScreen(m_startscreen, "")
 
         Me.Text = Application.ProductName & " v" & Application.ProductVersion
-        If Not License.SiteRef = "" Then Me.Text &= " (" & License.SiteRef & ")"
+        If Not GlobalApp.License.SiteRef = "" Then Me.Text &= " (" & GlobalApp.License.SiteRef & ")"
 
         ' Update form title if this is a secondary instance
         If SecondaryInstance Then MenuForm.Text &= " (read-only)"

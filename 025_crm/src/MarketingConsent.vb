@@ -26,7 +26,7 @@ Public Class MarketingConsent
         End Get
     End Property
 
-    Public Sub RefreshData() Implements IDetailInterface(Of crmDBA.ClientDataSet.ClientRow).RefreshData
+    Public Sub RefreshData()
         ' Does nothing until a row has been given through LoadData.
         If Not _Data Is Nothing Then
             LoadData()

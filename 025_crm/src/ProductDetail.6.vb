@@ -398,6 +398,25 @@ Friend Module ProductDetail_Func
 
 #End Region
 
+#Region " GetComplianceCheckField "
+
+    ''' <summary>
+    ''' The ClientProducts date column that places earlier cases in the sampling window, following
+    ''' the ComplianceCheckWhen setting ("Application", "Completion" or empty).
+    ''' </summary>
+    Private Function GetComplianceCheckField() As String
+        Select Case GlobalApp.User.GetValue("ComplianceCheckWhen", "")
+            Case "Application"
+                Return "Application_Date"
+            Case "Completion"
+                Return "NewBusinessComplete"
+            Case Else
+                Return "Created_Date"
+        End Select
+    End Function
+
+#End Region
+
 #Region " isBCavailable "
 
     Public Function isBCavailable() As Boolean

@@ -38,11 +38,11 @@ Partial Public Class ProductDetail
     Private m_ProductRec As crmDBA.ClientDataSet.ClientProductsRow
     Private _ProductCountWhenFormLoaded As Integer
     'Mortgages OB
-    Private m_MortgageRec As crmDBA.ClientDataSet.MortgagesRow
+    Private m_MortgageRec As crmDBA.ClientDataSet.MortgageDetailsRow
     Private m_clientRec As crmDBA.ClientDataSet.ClientRow
     Private m_clientRec2 As crmDBA.ClientDataSet.Client2Row
     'environment
-    Private RenameProvidersList As collSPI
+    Private RenameProvidersList As Hashtable
     'Quoteing part
     Private m_QuoteDocRef As String
     'End of quoting part
@@ -53,7 +53,7 @@ Partial Public Class ProductDetail
     Private isProductLockingEnabled As Boolean
     Private m_Quitnosave As Boolean = False
 
-    Private _CorporateSpecificControl As crm.CorporateProductDetail.ProductInfoControl
+    Private _CorporateSpecificControl As crm.CorporateProductDetail.ICorporateSpecificControl
 
     Public Sub New(ByVal ID As String)
         MyBase.New()

@@ -1,5 +1,6 @@
 Imports crmReports
 Imports crmDBA
+Imports crmReports.crmReports
 
 Public Class ReportsSection
     Inherits BaseScreen

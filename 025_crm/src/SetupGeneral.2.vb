@@ -106,9 +106,9 @@ Partial Public Class SetupGeneral
         ' The stored value defaults to "0" when absent. Any value other than the two cases below
         ' leaves both radio buttons as the designer set them.
         Select Case CType(GlobalApp.User.GetValue("FirmFSAtype", "0"), crmDBA.SystemInfo.UserSettings.eFirmFSAtype)
-            Case crmDBA.SystemInfo.UserSettings.eFirmFSAtype.AppropriateReview
+            Case crmDBA.SystemInfo.UserSettings.eFirmFSAtype.ARnetwork
                 optARNetwork.Checked = True
-            Case crmDBA.SystemInfo.UserSettings.eFirmFSAtype.AppropriateReviewNA
+            Case crmDBA.SystemInfo.UserSettings.eFirmFSAtype.AR
                 optAR.Checked = True
         End Select
 

@@ -115,13 +115,13 @@ Partial Public Class SetupGeneral
         GlobalApp.User.SetValue("MainMenuLinkURL2", txtURL2.Text)
 
         ' The firm type is exactly one of three values. With neither option ticked it is stored as
-        ' None.
+        ' DA.
         If optARNetwork.Checked Then
-            GlobalApp.User.SetValue("FirmFSAtype", crmCommon.DirectSalesChecks.AR_Network)
+            GlobalApp.User.SetValue("FirmFSAtype", crmDBA.SystemInfo.UserSettings.eFirmFSAtype.ARnetwork)
         ElseIf optAR.Checked Then
-            GlobalApp.User.SetValue("FirmFSAtype", crmCommon.DirectSalesChecks.AR)
+            GlobalApp.User.SetValue("FirmFSAtype", crmDBA.SystemInfo.UserSettings.eFirmFSAtype.AR)
         Else
-            GlobalApp.User.SetValue("FirmFSAtype", crmCommon.DirectSalesChecks.None)
+            GlobalApp.User.SetValue("FirmFSAtype", crmDBA.SystemInfo.UserSettings.eFirmFSAtype.DA)
         End If
 
         ' Saved as RTF so the formatting of the DPA text is kept along with the words.

@@ -8,11 +8,11 @@ Public Class SetupProxy
     ''' Stored settings load first, so ProxyDetails only fills fields still blank.
     ''' </summary>
     Private Sub SetupProxy_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        pAddress.Text = Proxy.getAddress()
-        pUsername.Text = Proxy.getUserName()
-        pPassword.Text = Proxy.getPassword()
-        chkProxyOn.Checked = Proxy.ProxyEnabled()
-        pDomain.Text = Proxy.getDomain()
+        pAddress.Text = crmDBA.Proxy.getAddress()
+        pUsername.Text = crmDBA.Proxy.getUserName()
+        pPassword.Text = crmDBA.Proxy.getPassword()
+        chkProxyOn.Checked = crmDBA.Proxy.ProxyEnabled()
+        pDomain.Text = crmDBA.Proxy.getDomain()
         ' The system proxy is consulted only when address, password or user name is blank; a blank
         ' domain alone does not trigger it.
         If pAddress.Text = String.Empty Or pPassword.Text = String.Empty Or pUsername.Text = String.Empty Then
@@ -46,7 +46,7 @@ Public Class SetupProxy
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         ' The values are saved as shown, including any filled from the system proxy.
-        Proxy.SaveSettings(pAddress.Text, pUsername.Text, pPassword.Text, chkProxyOn.Checked, pDomain.Text)
+        crmDBA.Proxy.SaveSettings(pAddress.Text, pUsername.Text, pPassword.Text, chkProxyOn.Checked, pDomain.Text)
         Me.Close()
     End Sub
 

@@ -164,7 +164,7 @@ Partial Public Class TaskDetail
     Private Function ScreenToReadOnly() As Boolean
         'check if h/o and change screen to readonly if so
 
-        If GlobalApp.ClientData.ClientReadOnly And (m_TaskRec.IsProductIDNull Or Not Client.isProductLockingEnabled(User)) Then
+        If GlobalApp.ClientData.ClientReadOnly And (m_TaskRec.IsProductIDNull Or Not crmDBA.Client.isProductLockingEnabled(User)) Then
             SetReadOnly(True, Me, CancelCmd)
         End If
     End Function

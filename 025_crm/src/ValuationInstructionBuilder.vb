@@ -162,9 +162,9 @@ Public Class ValuationInstructionBuilder
                         End With
                     End With
 
-                .New = New NewProperty
-                    With .New
-                        .Address = New Address
+                .[New] = New NewProperty
+                    With .[New]
+                        .Address = New crmDBA.VEx.Address
                         With .Address
                             .HouseName = ""
                             .HouseNumber = "" 
@@ -197,7 +197,7 @@ Public Class ValuationInstructionBuilder
                             .Name = "Harbourview Systems"
                             ' we only have a firm name not an id we send the return address 
                             .ID = "HARBOURVIEW" ' we supply a unique ID
-                            .Address = New Address
+                            .Address = New crmDBA.VEx.Address
                             With .Address
                                 .HouseName = ""
                                 .HouseNumber = ""
@@ -300,7 +300,7 @@ Public Class ValuationInstructionBuilder
                             If Not Data.ClientRec.Email_2 = String.Empty Then .AddEmail(Data.ClientRec.Email_2)
                         End With
 
-                        .Address = New Address
+                        .Address = New crmDBA.VEx.Address
                         With .Address
                             .HouseName = ""
                             .HouseNumber = ""
@@ -347,7 +347,7 @@ Public Class ValuationInstructionBuilder
         Catch ex As Exception
             ' Serialization errors are shown and then swallowed. Build returns normally, and the
             ' file may be left partly written.
-            GlobalFunctions.MsgBox(ex.ToString, MsgBoxStyle.Information, Common.msg)
+            GlobalFunctions.MsgBox(ex.ToString, MsgBoxStyle.Information, "The Key")
         Finally
             writer.Close()
         End Try

@@ -256,8 +256,8 @@ Public Class ViewConfigurableListValuesList
         End If
     End Sub
     ''' <summary>
-    ''' Present only to satisfy IViewList; it does nothing.
+    ''' Present only to satisfy IViewListAction; it does nothing.
     ''' </summary>
-    Public Sub FindDialogue(ByVal Show As Boolean) Implements IViewList(Of ListsDataTable, ListsRow).FindDialogue
+    Public Sub FindDialogue(ByVal Show As Boolean) Implements IViewListAction.FindDialogue
     End Sub
 End Class

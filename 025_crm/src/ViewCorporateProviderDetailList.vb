@@ -27,7 +27,7 @@ Public Class ViewCorporateProviderDetailList
     End Property
 
     <Browsable(False)> _
-    Public Property Filter() As String Implements IViewList(Of crmDBA.dsCorporate.CorporateProviderDataTable, crmDBA.dsCorporate.CorporateProviderRow).Filter
+    Public Property Filter() As String
         Get
             Return Me.dv.RowFilter
         End Get

@@ -193,7 +193,7 @@ Public Class ViewCorporateProviderList
             For Each c As DataGridViewColumn In dgv.Columns
                 cs = c.HeaderCell.InheritedStyle.Clone()
                 ' The bold header marks the column the search runs against.
-                cs.Font = New System.Drawing.Font(cs.Font.FontFamily, cs.Font.Size, IIf(c.Index = Params.ColumnIndex, System.Drawing.FontStyle.Bold, System.Drawing.FontStyle.Regular))
+                cs.Font = New System.Drawing.Font(cs.Font.FontFamily, cs.Font.Size, If(c.Index = Params.ColumnIndex, System.Drawing.FontStyle.Bold, System.Drawing.FontStyle.Regular))
                 c.HeaderCell.Style.ApplyStyle(cs)
             Next
         End If
@@ -242,7 +242,7 @@ Public Class ViewCorporateProviderList
 
     End Sub
 
-    Public Sub FindDialogue(ByVal Show As Boolean)
+    Public Sub FindDialogue(ByVal Show As Boolean) Implements IViewListAction.FindDialogue
         If Show Then
             FindInDGV.ShowDialog(mFindInDGVParams, Me.FindForm)
         Else

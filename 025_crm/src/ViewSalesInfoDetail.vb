@@ -75,7 +75,7 @@ Public Class ViewSalesInfoDetail
     End Sub
 
     <System.ComponentModel.DefaultValue(True)> _
-    Public Property [ReadOnly]() As Boolean Implements IViewDetailEdit(Of crmDBA.ClientDataSet.SalesInfoRow).ReadOnly
+    Public Property [ReadOnly]() As Boolean
         Get
             Return mReadOnly
         End Get

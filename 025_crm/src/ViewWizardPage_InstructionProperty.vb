@@ -37,7 +37,7 @@ Public Class ViewWizardPage_InstructionProperty
             If LicenseManager.UsageMode = LicenseUsageMode.Runtime Then
                 If mData Is Nothing = False Then
                     With mData.KeyInstruction.Instruction.InsertInstruction
-                        With .New.Address
+                        With .[New].Address
                             Me.lblStreet.Text = .Street
                             Me.lblArea.Text = .District
                             Me.lblDistrict.Text = .Area

@@ -38,12 +38,10 @@ Public Class AutoUpdate
 
     Public Function UpdateRequired(ByVal CurrentVersion As String, ByVal NetworkVersion As Long) As Boolean
 
-        Dim d As Download = New Download()
-
         ' Requests "version" plus the network version plus ".xml" (12 gives "version12.xml")
         ' and saves it as version.xml in the temp folder; the same name under a second base
         ' address is passed too.
-        If d.DownloadFile(URL1 & "version" & NetworkVersion & ".xml", Path.GetTempPath & "version.xml", URL2 & "version" & NetworkVersion & ".xml") Then
+        If crmDBA.Proxy.DownloadFile(URL1 & "version" & NetworkVersion & ".xml", Path.GetTempPath & "version.xml", URL2 & "version" & NetworkVersion & ".xml") Then
 
             Dim r As ReleaseData = New ReleaseData()
             LoadClass(Path.GetTempPath & "version.xml", r)
@@ -104,7 +102,7 @@ Public Class AutoUpdate
                 For Each fTemp As String In DataFilesNotToReplace
                     ' File names match regardless of case.
                     If Path.GetFileName(sSourceFile).ToLower = fTemp.ToLower Then
-                        If File.Exists(FileLocations.DataFilePath & Path.GetFileName(sSourceFile)) Then
+                        If IO.File.Exists(FileLocations.DataFilePath & Path.GetFileName(sSourceFile)) Then
                             CopyFile = False
                         End If
                     End If

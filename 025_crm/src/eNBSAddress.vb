@@ -62,7 +62,7 @@ Partial Public Class eNBSAddress
 
     End Sub
 
-    Public Property [ReadOnly]() As Boolean
+    Public Property [ReadOnly]() As Boolean Implements crm.IDetailInterface(Of crmDBA.ClientDataSet.ClientProductsRow).ReadOnly
         Get
             Return Me._readOnly
         End Get
@@ -124,7 +124,7 @@ Partial Public Class eNBSAddress
         RaiseEvent DataChanged()
     End Sub
 
-    Public Function isValid() As Boolean Implements crm.IDetailInterface(Of crmDBA.ClientDataSet.ClientProductsRow).isValid
+    Public Function isValid() As Boolean
 
         Dim valid As Boolean = True
 

@@ -1,6 +1,16 @@
 Public Class eNBSClientsNameAndDOB
     Implements IDetailInterface(Of crmDBA.ClientDataSet.ClientRow)
 
+    ''' <summary>
+    ''' The entries of ComboBoxApplicant by index ("App1", "App2", "Both"), which is also the Holder
+    ''' stored on the eNBS rows.
+    ''' </summary>
+    Public Enum enumApplicant
+        Client_1 = 0
+        Client_2 = 1
+        Joint = 2
+    End Enum
+
     Private _isDirty As Boolean
     Private _readonly As Boolean
     Public Event DataChanged()
@@ -168,7 +178,7 @@ Public Class eNBSClientsNameAndDOB
         Me.ComboBoxApplicant.Enabled = False
     End Sub
 
-    Public Function isValid() As Boolean Implements IDetailInterface(Of crmDBA.ClientDataSet.ClientRow).isValid
+    Public Function isValid() As Boolean
         Dim _isValid As Boolean = True
 
         ErrorProvider.Clear()

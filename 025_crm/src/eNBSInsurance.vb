@@ -20,8 +20,8 @@ Public Class eNBSInsurance
     Public Sub LoadData(ByVal Data As crmDBA.ClientDataSet.ClientProductsRow) Implements IDetailInterface(Of ClientDataSet.ClientProductsRow).LoadData
         If Not Data Is Nothing Then
             ' Both amounts are read from commission records by basis, not from the product row.
-            Me.NumberBoxProcfeeAmount.Text = GlobalApp.ClientData.GetCommissionGrossAmount(Data.ID, crmDBA.Client.CommissionBasis.Procuration_Fee).ToString
-            Me.NumberBoxClientFee.Text = GlobalApp.ClientData.GetCommissionGrossAmount(Data.ID, crmDBA.Client.CommissionBasis.Administration_Fee).ToString
+            Me.NumberBoxProcfeeAmount.Text = GlobalApp.ClientData.GetCommissionGrossAmount(Data.ID, crmDBA.Client.CommissionBasis.Proc_Fee).ToString
+            Me.NumberBoxClientFee.Text = GlobalApp.ClientData.GetCommissionGrossAmount(Data.ID, crmDBA.Client.CommissionBasis.Client_Fee).ToString
 
 
             If Not Data.IsPaymentNull Then Me.NumberBoxPremium.Text = Data.Payment.ToString
@@ -68,7 +68,7 @@ Public Class eNBSInsurance
     End Sub
 
     Private _ReadOnly As Boolean
-    Public Property [ReadOnly]() As Boolean
+    Public Property [ReadOnly]() As Boolean Implements IDetailInterface(Of ClientDataSet.ClientProductsRow).ReadOnly
         Get
             Return _ReadOnly
 
@@ -116,7 +116,7 @@ Public Class eNBSInsurance
         RaiseEvent DataChanged()
     End Sub
 
-    Public Function isValid() As Boolean Implements IDetailInterface(Of ClientDataSet.ClientProductsRow).isValid
+    Public Function isValid() As Boolean
         Dim ReturnBack As Boolean = True
         ' Clears the icons from the previous run before the checks set new ones.
         Me.ErrorProvider.Clear()
@@ -190,4 +190,17 @@ Public Class eNBSInsurance
     Private Sub NumberBoxPremium_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumberBoxPremium.Validated
         WarnUserIfPremiumIsAboveWarningAmount()
     End Sub
+    ''' <summary>
+    ''' The number of digits in an amount as typed, without the separators, currency sign or decimal
+    ''' point: "12,345.67" gives 7. The eNBS amount fields allow 8 digits and 2 decimal places.
+    ''' </summary>
+    Private Shared Function DeTokenedLength(ByVal text As String) As Integer
+        If text Is Nothing Then Return 0
+        Dim count As Integer = 0
+        For Each c As Char In text
+            If Char.IsDigit(c) Then count += 1
+        Next
+        Return count
+    End Function
+
 End Class

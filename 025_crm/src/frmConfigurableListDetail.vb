@@ -315,7 +315,7 @@ Public Class frmConfigurableListDetail
         RemoveAllControlHandlers()
         If Not Me.mListDetail Is Nothing Then
             If Not Me.mListDetail.ConfigurableListDetailDisposeDelegate Is Nothing Then
-                Me.mListDetail.ConfigurableListDetailDisposeDelegate()
+                Me.mListDetail.ConfigurableListDetailDisposeDelegate.Invoke()
             End If
         End If
         ConfigurableListFactory.ConfigurableListDetailBeingEdited = Nothing

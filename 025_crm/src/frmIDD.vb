@@ -80,6 +80,41 @@ Public Class frmIDD
     Private docGen As IDDdoc
 
     ''' <summary>
+    ''' Writes the IDD described by the form to the Word document chosen in the save dialog.
+    ''' </summary>
+    Private Sub butGenerate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Not ValidateForm() Then Exit Sub
+        If cdSave.ShowDialog <> DialogResult.OK Then Exit Sub
+
+        Dim data As New IDDdata
+        With data
+            .CompanyLogo = txtLogo.Text
+            .CompanyName = txtCName.Text
+            .CompanyAddress = txtCAddress.Text
+            .FSAnumber = txtFSA.Text
+            .FirmName = txtFName.Text
+            .FirmAddress = txtFAddress.Text
+            .Ownership = txtOwner.Text
+            .ComplaintAddress = txtCtAddress.Text
+            .ComplaintPhone = txtCtPhone.Text
+            .PermittedCaption = txtTypes.Text
+            For Each bType As BusinessType In lstTypes.Items
+                .BusinessTypes.Add(bType)
+            Next
+        End With
+
+        Cursor = Cursors.WaitCursor
+        Try
+            If Not docGen Is Nothing Then docGen.Dispose()
+            docGen = New IDDdoc(data, cdSave.FileName)
+            docGen.GenerateIDD()
+        Finally
+            Cursor = Cursors.Default
+        End Try
+        GlobalFunctions.MsgBox("IDD saved as " & docGen.Filename, MsgBoxStyle.Information, "The Key", False)
+    End Sub
+
+    ''' <summary>
     ''' docGen stays Nothing until assigned, so it is only disposed when set.
     ''' </summary>
     Private Sub frmIDD_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing

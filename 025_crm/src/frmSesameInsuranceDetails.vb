@@ -3,7 +3,7 @@ Imports crmDBA.SesameData
 Imports crmLinks
 
 Public Class frmSesameInsuranceDetails
-    Implements ISubmiteNBS
+    Implements Controller.ISubmiteNBS
     Implements IDetailInterface(Of crmDBA.ClientDataSet.ClientProductsRow)
 
     Private WithEvents mController As ControllerDetailEdit(Of dsSesame.InsuranceDetailsRow)
@@ -16,7 +16,7 @@ Public Class frmSesameInsuranceDetails
     Private _readonly As Boolean
     Private _isSaving As Boolean = False
 
-    Public Sub ReadOnlyLoad(ByVal drProduct As crmDBA.ClientDataSet.ClientProductsRow) Implements crm.ISubmiteNBS.ReadOnlyLoad
+    Public Sub ReadOnlyLoad(ByVal drProduct As crmDBA.ClientDataSet.ClientProductsRow) Implements Controller.ISubmiteNBS.ReadOnlyLoad
         ' While _isLoading is True, DataChanged events raised by the loads below do not mark the
         ' form dirty or re-validate.
         _isLoading = True
@@ -476,7 +476,7 @@ Public Class frmSesameInsuranceDetails
 #End Region
 
 
-    Public Function Submit(ByRef drProduct As crmDBA.ClientDataSet.ClientProductsRow) As Boolean Implements crm.ISubmiteNBS.Submit
+    Public Function Submit(ByRef drProduct As crmDBA.ClientDataSet.ClientProductsRow) As Boolean Implements Controller.ISubmiteNBS.Submit
 
         Return False
 

@@ -27,7 +27,7 @@ Public Class frmSesameMortgageDetails
         Return drMortgage
     End Function
 
-    Public Sub ReadOnlyLoad(ByVal drProduct As crmDBA.ClientDataSet.ClientProductsRow) Implements IDetailInterface(Of crmDBA.ClientDataSet.ClientProductsRow).ReadOnlyLoad
+    Public Sub ReadOnlyLoad(ByVal drProduct As crmDBA.ClientDataSet.ClientProductsRow) Implements Controller.ISubmiteNBS.ReadOnlyLoad
         ' _isLoading stops Controls_AreValid from marking the form dirty while child controls are
         ' filled.
         _isLoading = True
@@ -61,7 +61,7 @@ Public Class frmSesameMortgageDetails
     ''' All four child controls must be valid. AndAlso stops at the first invalid one, so the later
     ''' ones are not checked.
     ''' </summary>
-    Public Function isValid() As Boolean Implements Controller.ISubmitKey.isValid
+    Public Function isValid() As Boolean
         If ClientsNameAndDOB1.isValid AndAlso ENbsMortgage1.isValid AndAlso MortgageDetailEdit.IsValid AndAlso ENBSAddress1.isValid Then
             Return True
         Else
@@ -69,13 +69,13 @@ Public Class frmSesameMortgageDetails
         End If
     End Function
 
-    Public ReadOnly Property isDirty() As Boolean Implements Controller.ISubmitKey.isDirty
+    Public ReadOnly Property isDirty() As Boolean Implements IDetailInterface(Of crmDBA.ClientDataSet.ClientProductsRow).isDirty
         Get
             Return _isDirty
         End Get
     End Property
 
-    Public Sub LoadData(ByVal Data As crmDBA.ClientDataSet.ClientProductsRow) Implements Controller.ISubmitKey.LoadData
+    Public Sub LoadData(ByVal Data As crmDBA.ClientDataSet.ClientProductsRow) Implements IDetailInterface(Of crmDBA.ClientDataSet.ClientProductsRow).LoadData
         CorporateData.DBSetting = GlobalApp.DBsettings
         SesameData.DBSetting = GlobalApp.DBsettings
 
@@ -122,7 +122,7 @@ Public Class frmSesameMortgageDetails
     End Sub
 
     Private _readOnly As Boolean
-    Public Property [ReadOnly]() As Boolean Implements Controller.ISubmiteNBS.ReadOnly
+    Public Property [ReadOnly]() As Boolean Implements IDetailInterface(Of crmDBA.ClientDataSet.ClientProductsRow).ReadOnly
         Get
             Return _readOnly
         End Get
@@ -144,7 +144,7 @@ Public Class frmSesameMortgageDetails
         ClientsNameAndDOB1.ReadOnly = Not isEnabled
     End Sub
 
-    Public Sub SaveData(ByVal Data As crmDBA.ClientDataSet.ClientProductsRow) Implements Controller.ISubmitKey.SaveData
+    Public Sub SaveData(ByVal Data As crmDBA.ClientDataSet.ClientProductsRow) Implements IDetailInterface(Of crmDBA.ClientDataSet.ClientProductsRow).SaveData
         SaveToeNBS(Data)
     End Sub
 

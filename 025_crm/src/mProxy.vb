@@ -7,13 +7,13 @@ Imports crmCommon
 Imports crmCommon.crmCommon
 
 Public Class mProxy
-    Inherits crmLinks.Proxy
+    Inherits crmDBA.Proxy
 
     ''' <summary>
     ''' Returns the base class proxy unchanged; no setting is added here.
     ''' </summary>
     Public Shared Function GetMyProxy() As System.Net.WebProxy
-        Return crmLinks.Proxy.GetProxy()
+        Return crmDBA.Proxy.GetProxy()
     End Function
 
 

@@ -227,7 +227,7 @@ Public Class ViewSourcingSystemProviderList
         End If
     End Sub
 
-    Public Sub FindDialogue(ByVal Show As Boolean)
+    Public Sub FindDialogue(ByVal Show As Boolean) Implements IViewListAction.FindDialogue
         If Show Then
             FindInDGV.ShowDialog(mFindInDGVParams, Me.FindForm)
         Else

@@ -62,6 +62,13 @@ Namespace Infragistics.Win.UltraWinSchedule
             Add(day, day)
         End Sub
 
+        ''' <summary>
+        ''' Selects startDate and the given number of days after it.
+        ''' </summary>
+        Public Sub Add(ByVal startDate As Date, ByVal additionalDays As Integer)
+            Add(startDate, startDate.AddDays(additionalDays))
+        End Sub
+
         Public Sub Add(ByVal startDate As Date, ByVal endDate As Date)
             If endDate < startDate Then
                 Dim swap As Date = startDate

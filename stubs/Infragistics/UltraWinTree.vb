@@ -127,8 +127,12 @@ Namespace Infragistics.Win.UltraWinTree
             End Set
         End Property
 
-        Public Sub BringIntoView()
+        ''' <summary>
+        ''' Scrolls the node into view; with scrollToTop it becomes the tree's top node.
+        ''' </summary>
+        Public Sub BringIntoView(Optional ByVal scrollToTop As Boolean = False)
             EnsureVisible()
+            If scrollToTop AndAlso Not TreeView Is Nothing Then TreeView.TopNode = Me
         End Sub
 
         ''' <summary>

@@ -217,28 +217,28 @@ Public Class Affordability
 
         ' The original value is read before the current value is recorded by
         ' MonitorIncomeExpenditure below.
-        mintOriginalValue = crm.GlobalApp.GetOriginalIncomeExpenditureValue(crmDBA.IncomeExpenditureTypes.TotalExpenditure, crmDBA.Applicant.Both)
+        mintOriginalValue = crm.GlobalApp.GetOriginalIncomeExpenditureValue(crmDBA.IncomeExpenditureTypes.Total_Expenditure, crmDBA.Applicant.Joint)
         mintCurrentValue = 0
         If mClient2Row.IsBudget_TotalOutgoingsNull = False Then
             mintCurrentValue = mClient2Row.Budget_TotalOutgoings
         End If
 
         If mintCurrentValue >= 0 Then
-            crm.GlobalApp.MonitorIncomeExpenditure(crmDBA.IncomeExpenditureTypes.TotalExpenditure, crmDBA.Applicant.Both, mintCurrentValue)
+            crm.GlobalApp.MonitorIncomeExpenditure(crmDBA.IncomeExpenditureTypes.Total_Expenditure, crmDBA.Applicant.Joint, mintCurrentValue)
         End If
 
-        mintNewValue = crm.GlobalApp.GetClientIncomeExpenditureValueToReport(crmDBA.IncomeExpenditureTypes.TotalExpenditure, crmDBA.Applicant.Both)
+        mintNewValue = crm.GlobalApp.GetClientIncomeExpenditureValueToReport(crmDBA.IncomeExpenditureTypes.Total_Expenditure, crmDBA.Applicant.Joint)
         ' A history entry is written only when a value is pending and the original was above zero.
         ' It is then reset so the same change is not logged again.
         If mintNewValue.HasValue AndAlso mintOriginalValue > 0 Then
             ' Joint clients are logged under Both, and single clients under Applicant1.
             If mClientData.isJoint = True Then
-                mstrClientCode = crmDBA.Applicant.Both.ToString
+                mstrClientCode = crmDBA.Applicant.Joint.ToString
             Else
-                mstrClientCode = crmDBA.Applicant.Applicant1.ToString
+                mstrClientCode = crmDBA.Applicant.App1.ToString
             End If
             mClientData.CreateFactFindChangeHistory(ldrSalesInfo.UID, "Financials", gbxTotalExpenditure.Text, mintOriginalValue.ToString, mintNewValue.Value.ToString, mstrClientCode)
-            crm.GlobalApp.ResetClientIncomeExpenditureValueToReport(crmDBA.IncomeExpenditureTypes.TotalExpenditure, crmDBA.Applicant.Both, mClientData)
+            crm.GlobalApp.ResetClientIncomeExpenditureValueToReport(crmDBA.IncomeExpenditureTypes.Total_Expenditure, crmDBA.Applicant.Joint, mClientData)
         End If
 
     End Sub

@@ -25,7 +25,7 @@ Namespace FactFindNew
             If mBindingInProgress Then Exit Sub
             With mAffordabilityControl
                 Select Case pobjFieldBinding
-                    Case FieldBinding.AffordabilityNetIncome
+                    Case FieldBinding.NetMonthlyIncome
                         Select Case pintApplicant
                             Case 1
                                 If IsNumeric(pobjValue) Then
@@ -41,7 +41,7 @@ Namespace FactFindNew
                                 End If
                         End Select
 
-                    Case FieldBinding.AffordabilityLoanAmount
+                    Case FieldBinding.LoanAmount
                         If IsNumeric(pobjValue) Then
                             .txtLoanAmount.Value = CDbl(pobjValue)
                             ' Setting Value does not fire Leave, so the calculator would keep the
@@ -51,19 +51,19 @@ Namespace FactFindNew
                             .txtLoanAmount.Value = Nothing
                         End If
 
-                    Case FieldBinding.AffordabilityLoanTerm
+                    Case FieldBinding.LoanTerm
                         If IsNumeric(pobjValue) Then
                             .txtLoanTerm.Value = CDbl(pobjValue)
                         Else
                             .txtLoanTerm.Value = Nothing
                         End If
                         Exit Sub
-                    Case FieldBinding.AffordabilityExistingProtection
+                    Case FieldBinding.ExistingProtection
 
                         ' The incoming value is ignored; existing protection is always
                         ' recalculated by the calculator.
                         .txtExistingProtection.Value = mAffordabilityCalculator.CalculateExistingProtection
-                    Case FieldBinding.AffordabilityOtherCommitments
+                    Case FieldBinding.ExistingCommitments
                         If IsNumeric(pobjValue) Then
                             .txtExistingCommitments.Value = CDbl(pobjValue)
                         Else
@@ -197,7 +197,7 @@ Namespace FactFindNew
                         ' FieldChange is raised only while the loan amount field is visible; the
                         ' calculator is updated either way.
                         If .txtLoanAmount.Visible Then
-                            RaiseEvent FieldChange(mAffordabilityControl, 1, FieldBinding.AffordabilityLoanAmount, .txtLoanAmount.Text, Type.GetType("Double"))
+                            RaiseEvent FieldChange(mAffordabilityControl, 1, FieldBinding.LoanAmount, .txtLoanAmount.Text, Type.GetType("Double"))
                         End If
 
                 End Select
@@ -215,14 +215,14 @@ Namespace FactFindNew
                 Select Case True
                     Case sender Is .txtNetIncome1
                         mAffordabilityCalculator.Client1NetIncome = Coalesce(.txtNetIncome1.Value, 0)
-                        RaiseEvent FieldChange(mAffordabilityControl, 1, FieldBinding.AffordabilityNetIncome, .txtNetIncome1.Text, Type.GetType("Double"))
+                        RaiseEvent FieldChange(mAffordabilityControl, 1, FieldBinding.NetMonthlyIncome, .txtNetIncome1.Text, Type.GetType("Double"))
                     Case sender Is .txtNetIncome2
                         mAffordabilityCalculator.Client2NetIncome = Coalesce(.txtNetIncome2.Value, 0)
-                        RaiseEvent FieldChange(mAffordabilityControl, 2, FieldBinding.AffordabilityNetIncome, .txtNetIncome2.Text, Type.GetType("Double"))
+                        RaiseEvent FieldChange(mAffordabilityControl, 2, FieldBinding.NetMonthlyIncome, .txtNetIncome2.Text, Type.GetType("Double"))
                     Case sender Is .txtLoanTerm
                         mAffordabilityCalculator.Term = Coalesce(.txtLoanTerm.Value, 0)
                         ' The term is reported as an integer field, unlike the other amounts.
-                        RaiseEvent FieldChange(mAffordabilityControl, 1, FieldBinding.AffordabilityLoanTerm, .txtLoanTerm.Text, Type.GetType("Integer"))
+                        RaiseEvent FieldChange(mAffordabilityControl, 1, FieldBinding.LoanTerm, .txtLoanTerm.Text, Type.GetType("Integer"))
                     Case sender Is .txtExistingProtection
                         ' Protection, commitments and expenditure items only feed the calculator;
                         ' no FieldChange is raised for them.

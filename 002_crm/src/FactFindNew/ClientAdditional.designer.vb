@@ -756,26 +756,26 @@ Partial Class ClientAdditional
 
     End Sub
     Friend WithEvents TaxRateApp1 As System.Windows.Forms.Panel
-    Friend WithEvents RentingApp1 As System.Windows.Forms.Panel
-    Friend WithEvents RentingApp2 As System.Windows.Forms.Panel
+    Public WithEvents RentingApp1 As System.Windows.Forms.Panel
+    Public WithEvents RentingApp2 As System.Windows.Forms.Panel
     Friend WithEvents TaxRateApp2 As System.Windows.Forms.Panel
-    Friend WithEvents ElectoralRoleApp1 As System.Windows.Forms.Panel
-    Friend WithEvents ElectoralRoleApp2 As System.Windows.Forms.Panel
-    Friend WithEvents Smokers As System.Windows.Forms.Panel
-    Friend WithEvents optElecRoll1 As crm.OptionYesNo
-    Friend WithEvents Nationality As System.Windows.Forms.Panel
+    Public WithEvents ElectoralRoleApp1 As System.Windows.Forms.Panel
+    Public WithEvents ElectoralRoleApp2 As System.Windows.Forms.Panel
+    Public WithEvents Smokers As System.Windows.Forms.Panel
+    Public WithEvents optElecRoll1 As crm.OptionYesNo
+    Public WithEvents Nationality As System.Windows.Forms.Panel
     Friend WithEvents Label14 As System.Windows.Forms.Label
     Private WithEvents Label15 As System.Windows.Forms.Label
-    Friend WithEvents cboResidentStatus1 As System.Windows.Forms.ComboBox
+    Public WithEvents cboResidentStatus1 As System.Windows.Forms.ComboBox
     Friend WithEvents Label6 As System.Windows.Forms.Label
-    Friend WithEvents cboRentFeq1 As System.Windows.Forms.ComboBox
-    Friend WithEvents optDependants1 As crm.OptionYesNo
-    Friend WithEvents cboTax1 As System.Windows.Forms.ComboBox
-    Friend WithEvents MortPanel As System.Windows.Forms.Panel
-    Friend WithEvents txtDepend1 As System.Windows.Forms.TextBox
-    Friend WithEvents cboRelas1 As System.Windows.Forms.ComboBox
-    Friend WithEvents PanelApp2 As System.Windows.Forms.Panel
-    Friend WithEvents PanelApp2Mort As System.Windows.Forms.Panel
+    Public WithEvents cboRentFeq1 As System.Windows.Forms.ComboBox
+    Public WithEvents optDependants1 As crm.OptionYesNo
+    Public WithEvents cboTax1 As System.Windows.Forms.ComboBox
+    Public WithEvents MortPanel As System.Windows.Forms.Panel
+    Public WithEvents txtDepend1 As System.Windows.Forms.TextBox
+    Public WithEvents cboRelas1 As System.Windows.Forms.ComboBox
+    Public WithEvents PanelApp2 As System.Windows.Forms.Panel
+    Public WithEvents PanelApp2Mort As System.Windows.Forms.Panel
     Private WithEvents Label1 As System.Windows.Forms.Label
     Private WithEvents Label2 As System.Windows.Forms.Label
     Private WithEvents Label3 As System.Windows.Forms.Label
@@ -784,33 +784,33 @@ Partial Class ClientAdditional
     Private WithEvents Label7 As System.Windows.Forms.Label
     Private WithEvents Label9 As System.Windows.Forms.Label
     Private WithEvents Label10 As System.Windows.Forms.Label
-    Friend WithEvents btnPrevAddr1 As System.Windows.Forms.Button
+    Public WithEvents btnPrevAddr1 As System.Windows.Forms.Button
     Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents Label12 As System.Windows.Forms.Label
-    Friend WithEvents cboResidentStatus2 As System.Windows.Forms.ComboBox
-    Friend WithEvents cboRentFeq2 As System.Windows.Forms.ComboBox
-    Friend WithEvents optElecRoll2 As crm.OptionYesNo
-    Friend WithEvents btnPrevAddr2 As System.Windows.Forms.Button
-    Friend WithEvents txtDepend2 As System.Windows.Forms.TextBox
-    Friend WithEvents cboTax2 As System.Windows.Forms.ComboBox
-    Friend WithEvents cboRelas2 As System.Windows.Forms.ComboBox
-    Friend WithEvents optDependants2 As crm.OptionYesNo
-    Friend WithEvents PanelGI As System.Windows.Forms.Panel
+    Public WithEvents cboResidentStatus2 As System.Windows.Forms.ComboBox
+    Public WithEvents cboRentFeq2 As System.Windows.Forms.ComboBox
+    Public WithEvents optElecRoll2 As crm.OptionYesNo
+    Public WithEvents btnPrevAddr2 As System.Windows.Forms.Button
+    Public WithEvents txtDepend2 As System.Windows.Forms.TextBox
+    Public WithEvents cboTax2 As System.Windows.Forms.ComboBox
+    Public WithEvents cboRelas2 As System.Windows.Forms.ComboBox
+    Public WithEvents optDependants2 As crm.OptionYesNo
+    Public WithEvents PanelGI As System.Windows.Forms.Panel
     Friend WithEvents Label13 As System.Windows.Forms.Label
-    Friend WithEvents dteMoved1 As crm.DateLookup
-    Friend WithEvents dteMoved2 As crm.DateLookup
+    Public WithEvents dteMoved1 As crm.DateLookup
+    Public WithEvents dteMoved2 As crm.DateLookup
     Friend WithEvents lblNationality1 As System.Windows.Forms.Label
-    Friend WithEvents lblDepends As System.Windows.Forms.Label
-    Friend WithEvents optMoreHealth1 As crm.OptMore
-    Friend WithEvents optMoreReligious1 As crm.OptMore
-    Friend WithEvents optMoreSmoking1 As crm.OptMore
-    Friend WithEvents optMoreHealth2 As crm.OptMore
-    Friend WithEvents optMoreReligious2 As crm.OptMore
-    Friend WithEvents optMoreSmoking2 As crm.OptMore
-    Friend WithEvents cboNationality2 As System.Windows.Forms.ComboBox
-    Friend WithEvents cboNationality1 As System.Windows.Forms.ComboBox
-    Friend WithEvents mandatoryExtenderClientAdditional As crm.MandatoryExtender
-    Friend WithEvents txtRentAmount1 As crm.NumberBox
-    Friend WithEvents txtRentAmount2 As crm.NumberBox
+    Public WithEvents lblDepends As System.Windows.Forms.Label
+    Public WithEvents optMoreHealth1 As crm.OptMore
+    Public WithEvents optMoreReligious1 As crm.OptMore
+    Public WithEvents optMoreSmoking1 As crm.OptMore
+    Public WithEvents optMoreHealth2 As crm.OptMore
+    Public WithEvents optMoreReligious2 As crm.OptMore
+    Public WithEvents optMoreSmoking2 As crm.OptMore
+    Public WithEvents cboNationality2 As System.Windows.Forms.ComboBox
+    Public WithEvents cboNationality1 As System.Windows.Forms.ComboBox
+    Public WithEvents mandatoryExtenderClientAdditional As crm.MandatoryExtender
+    Public WithEvents txtRentAmount1 As crm.NumberBox
+    Public WithEvents txtRentAmount2 As crm.NumberBox
 End Class
 End Namespace

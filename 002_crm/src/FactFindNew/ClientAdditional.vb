@@ -51,7 +51,7 @@ Public Class ClientAdditional
         End Set
     End Property
 
-    Friend ReadOnly Property IsComplete() As Boolean
+    Public ReadOnly Property IsComplete() As Boolean
         Get
             Return Controller.IsComplete
         End Get

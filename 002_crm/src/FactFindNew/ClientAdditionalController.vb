@@ -709,14 +709,14 @@ Namespace FactFindNew
         Private Sub InitializeGenericMandatoryStatus()
 
             'Dependants   1
-            If crm.GlobalApp.User.UserSettings().GetCDversion <> crmDBA.SystemInfo.UserSettings.eCDversion.V370 Then
+            If crm.GlobalApp.User.UserSettings().GetCDversion <> crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
 
                 Me.SetGenericMandatoryStatus(Me.Dependants1OptionYesNoControl, Me.ClientAdditional, True)
                 Me.SetGenericMandatoryStatus(Me.Dependants1Textbox, Me.ClientAdditional, True)
             End If
 
 
-            If ClientData.isJoint AndAlso crm.GlobalApp.User.UserSettings().GetCDversion <> crmDBA.SystemInfo.UserSettings.eCDversion.V370 Then
+            If ClientData.isJoint AndAlso crm.GlobalApp.User.UserSettings().GetCDversion <> crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
 
                 Me.SetGenericMandatoryStatus(Me.Relationship1ComboBox, Me.ClientAdditional, True)
                 Me.SetGenericMandatoryStatus(Me.Relationship2ComboBox, Me.App2Panel, True)
@@ -729,7 +729,7 @@ Namespace FactFindNew
             ' Residential status and electoral roll are mandatory only for mortgage or secured
             ' loan. Protection still shows MortPanel, but it leaves these two optional.
             If crm.FormValidate.IsMortgage(Me.FactFindType) Or crm.FormValidate.IsSecuredLoan(Me.FactFindType) Then
-                If crm.GlobalApp.User.UserSettings().GetCDversion <> crmDBA.SystemInfo.UserSettings.eCDversion.V370 Then
+                If crm.GlobalApp.User.UserSettings().GetCDversion <> crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
                     Me.SetGenericMandatoryStatus(Me.ResidentialStatus1ComboBox, Me.MortPanel, True)
                     Me.SetGenericMandatoryStatus(Me.ElectoralRoll1OptionYesNoControl, Me.ElectoralRoll1Panel, True)
                     If ClientData.isJoint Then
@@ -741,7 +741,7 @@ Namespace FactFindNew
                 ' These are cleared explicitly rather than just left alone, so a change of
                 ' FactFindType from mortgage to another type turns off flags an earlier call set
                 ' to True.
-                If crm.GlobalApp.User.UserSettings().GetCDversion <> crmDBA.SystemInfo.UserSettings.eCDversion.V370 Then
+                If crm.GlobalApp.User.UserSettings().GetCDversion <> crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
                     Me.SetGenericMandatoryStatus(Me.ResidentialStatus1ComboBox, Me.MortPanel, False)
                     Me.SetGenericMandatoryStatus(Me.ElectoralRoll1OptionYesNoControl, Me.ElectoralRoll1Panel, False)
                     If ClientData.isJoint Then
@@ -792,11 +792,11 @@ Namespace FactFindNew
                 ' column, writes no history. The stored text is compared with the control's yes
                 ' string ignoring case: a stored "YES" with the control now No gives one entry
                 ' holding "YES" and the control's current value string.
-                If (Not Me.Client2DataRow.IsDependants_1Null AndAlso String.Compare(Me.Client2DataRow.Dependants_1, Me.Dependants1OptionYesNoControl.GetYesString, True) = 0) AndAlso (Me.Dependants1OptionYesNoControl.GetValue = False) Then Me._objClientData.CreateFactFindChangeHistory(objSalesInfoRow.UID, "Client Cont", "Number of dependants", Me.Client2DataRow.Dependants_1, Me.Dependants1OptionYesNoControl.GetValueString(), crmDBA.Applicant.MainApplicant.ToString)
-                If (Not Me.Client2DataRow.IsDependants_2Null AndAlso String.Compare(Me.Client2DataRow.Dependants_2, Me.Dependants2OptionYesNoControl.GetYesString, True) = 0) AndAlso (Me.Dependants2OptionYesNoControl.GetValue = False) Then Me._objClientData.CreateFactFindChangeHistory(objSalesInfoRow.UID, "Client Cont", "Number of dependants", Me.Client2DataRow.Dependants_2, Me.Dependants2OptionYesNoControl.GetValueString(), crmDBA.Applicant.Client2.ToString)
+                If (Not Me.Client2DataRow.IsDependants_1Null AndAlso String.Compare(Me.Client2DataRow.Dependants_1, Me.Dependants1OptionYesNoControl.GetYesString, True) = 0) AndAlso (Me.Dependants1OptionYesNoControl.GetValue = False) Then Me._objClientData.CreateFactFindChangeHistory(objSalesInfoRow.UID, "Client Cont", "Number of dependants", Me.Client2DataRow.Dependants_1, Me.Dependants1OptionYesNoControl.GetValueString(), crmDBA.Applicant.App1.ToString)
+                If (Not Me.Client2DataRow.IsDependants_2Null AndAlso String.Compare(Me.Client2DataRow.Dependants_2, Me.Dependants2OptionYesNoControl.GetYesString, True) = 0) AndAlso (Me.Dependants2OptionYesNoControl.GetValue = False) Then Me._objClientData.CreateFactFindChangeHistory(objSalesInfoRow.UID, "Client Cont", "Number of dependants", Me.Client2DataRow.Dependants_2, Me.Dependants2OptionYesNoControl.GetValueString(), crmDBA.Applicant.App2.ToString)
 
-                If (Not Me.Client1DataRow.IsSmoker_1Null AndAlso String.Compare(Me.Client1DataRow.Smoker_1, Me.Smoker1OptionMoreControl.GetYesString, True) = 0) AndAlso (Me.Smoker1OptionMoreControl.GetValue = False) Then Me._objClientData.CreateFactFindChangeHistory(objSalesInfoRow.UID, "Client Cont", "Have you smoked in the last 12 months", Me.Client1DataRow.Smoker_1, Me.Smoker1OptionMoreControl.GetValueString(), crmDBA.Applicant.MainApplicant.ToString)
-                If (Not Me.Client1DataRow.IsSmoker_2Null AndAlso String.Compare(Me.Client1DataRow.Smoker_2, Me.Smoker2OptionMoreControl.GetYesString, True) = 0) AndAlso (Me.Smoker2OptionMoreControl.GetValue = False) Then Me._objClientData.CreateFactFindChangeHistory(objSalesInfoRow.UID, "Client Cont", "Have you smoked in the last 12 months", Me.Client1DataRow.Smoker_2, Me.Smoker2OptionMoreControl.GetValueString(), crmDBA.Applicant.Client2.ToString)
+                If (Not Me.Client1DataRow.IsSmoker_1Null AndAlso String.Compare(Me.Client1DataRow.Smoker_1, Me.Smoker1OptionMoreControl.GetYesString, True) = 0) AndAlso (Me.Smoker1OptionMoreControl.GetValue = False) Then Me._objClientData.CreateFactFindChangeHistory(objSalesInfoRow.UID, "Client Cont", "Have you smoked in the last 12 months", Me.Client1DataRow.Smoker_1, Me.Smoker1OptionMoreControl.GetValueString(), crmDBA.Applicant.App1.ToString)
+                If (Not Me.Client1DataRow.IsSmoker_2Null AndAlso String.Compare(Me.Client1DataRow.Smoker_2, Me.Smoker2OptionMoreControl.GetYesString, True) = 0) AndAlso (Me.Smoker2OptionMoreControl.GetValue = False) Then Me._objClientData.CreateFactFindChangeHistory(objSalesInfoRow.UID, "Client Cont", "Have you smoked in the last 12 months", Me.Client1DataRow.Smoker_2, Me.Smoker2OptionMoreControl.GetValueString(), crmDBA.Applicant.App2.ToString)
             End If
 
             ' Text that IsDate rejects, including empty text, is passed to updateDate as an empty
@@ -878,7 +878,7 @@ Namespace FactFindNew
         ''' other than GoodHealth and Smoker are ignored. pobjValue must convert with CBool, or the
         ''' call throws.
         ''' </summary>
-        Public Overridable Sub BindField(ByVal sender As Object, ByVal pobjFieldBinding As FieldBinding, ByVal pintApplicant As Integer, ByVal pobjValue As Object, ByVal pobjValueType As System.Type)
+        Public Overridable Sub BindField(ByVal sender As Object, ByVal pobjFieldBinding As FieldBinding, ByVal pintApplicant As Integer, ByVal pobjValue As Object, ByVal pobjValueType As System.Type) Implements IFieldBinding.BindField
             Me.Binding = True
             Select Case pobjFieldBinding
                 Case FieldBinding.GoodHealth
@@ -893,7 +893,7 @@ Namespace FactFindNew
                         End If
                     End If
 
-                Case FieldBinding.Smoker
+                Case FieldBinding.Smoking
                     If pintApplicant = 1 Then
                         If Not sender Is Me.Smoker1OptionMoreControl Then Me.Smoker1OptionMoreControl.SetValue(CBool(pobjValue))
                     ElseIf pintApplicant = 2 Then
@@ -917,7 +917,7 @@ Namespace FactFindNew
         ''' </summary>
         Protected Overridable Sub ClientAdditionalLoadHandler(ByVal sender As Object, ByVal e As System.EventArgs)
             If crm.GlobalApp.User Is Nothing Then Exit Sub
-            If crm.GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.V340 Then
+            If crm.GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Cobalt Then
                 Me.Renting1Panel.Visible = False
                 Me.Renting2Panel.Visible = False
                 Me.ElectoralRoll1Panel.Visible = False
@@ -925,7 +925,7 @@ Namespace FactFindNew
                 Me.ElectoralRoll1Panel.Enabled = False
                 Me.ElectoralRoll2Panel.Enabled = False
             End If
-            If crm.GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.V380 Then
+            If crm.GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.BelrodorInternational Then
                 Me.ElectoralRoll1Panel.Visible = False
                 Me.ElectoralRoll2Panel.Visible = False
                 Me.ElectoralRoll1Panel.Enabled = False
@@ -992,11 +992,11 @@ Namespace FactFindNew
         Protected Overridable Sub PreviousAddressButtonClickHandler(ByVal sender As Object, ByVal e As System.EventArgs)
             Dim objAddressForm As crm.AddressForm
             If sender Is Me.PreviousAddress1Button Then
-                objAddressForm = New crm.AddressForm(crmDBA.AddressTypes.Previous, crmDBA.Applicant.MainApplicant, False, Me.ClientData)
+                objAddressForm = New crm.AddressForm(crmDBA.AddressTypes.Previous_Address, crmDBA.Applicant.App1, False, Me.ClientData)
                 objAddressForm.ReadOnly = Me._objClientData.ClientReadOnly Or Me.ClientAdditional.ReadOnly
                 objAddressForm.ShowDialog()
             ElseIf sender Is Me.PreviousAddress2Button Then
-                objAddressForm = New crm.AddressForm(crmDBA.AddressTypes.Previous, crmDBA.Applicant.Client2, False, Me.ClientData)
+                objAddressForm = New crm.AddressForm(crmDBA.AddressTypes.Previous_Address, crmDBA.Applicant.App2, False, Me.ClientData)
                 objAddressForm.ReadOnly = Me._objClientData.ClientReadOnly Or Me.ClientAdditional.ReadOnly
                 objAddressForm.ShowDialog()
             End If
@@ -1009,9 +1009,9 @@ Namespace FactFindNew
         Protected Sub RentAmountValueChangedHandler(ByVal sender As Object, ByVal e As System.EventArgs)
             If Me.Binding Or Me._IsLoading Then Exit Sub
             If sender Is Me.RentAmount1Textbox Or sender Is Me.RentFrequency1ComboBox Then
-                RaiseEvent FieldChange(Me.ClientAdditional, 1, FieldBinding.Rent, Me.RentAmount1Textbox.ValueAsDouble, System.Type.GetType("Double"))
+                RaiseEvent FieldChange(Me.ClientAdditional, 1, FieldBinding.RentAmount, Me.RentAmount1Textbox.ValueAsDouble, System.Type.GetType("Double"))
             ElseIf sender Is Me.RentAmount2Textbox Or sender Is Me.RentFrequency2ComboBox Then
-                RaiseEvent FieldChange(Me.ClientAdditional, 2, FieldBinding.Rent, Me.RentAmount2Textbox.ValueAsDouble, System.Type.GetType("Double"))
+                RaiseEvent FieldChange(Me.ClientAdditional, 2, FieldBinding.RentAmount, Me.RentAmount2Textbox.ValueAsDouble, System.Type.GetType("Double"))
             End If
         End Sub
         ''' <summary>
@@ -1028,9 +1028,9 @@ Namespace FactFindNew
         Protected Overridable Sub SmokerOptionMoreControlValueChangedHandler(ByVal sender As Object, ByVal pblnValue As Boolean)
             If Me.Binding Then Exit Sub
             If sender Is Me.Smoker1OptionMoreControl Then
-                RaiseEvent FieldChange(Me.ClientAdditional, 1, FieldBinding.Smoker, Me.Smoker1OptionMoreControl.GetValue, System.Type.GetType("Boolean"))
+                RaiseEvent FieldChange(Me.ClientAdditional, 1, FieldBinding.Smoking, Me.Smoker1OptionMoreControl.GetValue, System.Type.GetType("Boolean"))
             ElseIf sender Is Me.Smoker2OptionMoreControl Then
-                RaiseEvent FieldChange(Me.ClientAdditional, 2, FieldBinding.Smoker, Me.Smoker2OptionMoreControl.GetValue, System.Type.GetType("Boolean"))
+                RaiseEvent FieldChange(Me.ClientAdditional, 2, FieldBinding.Smoking, Me.Smoker2OptionMoreControl.GetValue, System.Type.GetType("Boolean"))
             End If
         End Sub
 

@@ -74,7 +74,7 @@ Partial Class Commitment
         'cboComHolder
         '
         Me.MandatoryExtender1.SetAlertStyle(Me.cboComHolder, crm.MandatoryExtender.AlertStyle.implicitMandatory)
-        Me.MandatoryExtender1.SetClients(Me.cboComHolder, crmDBA.SystemInfo.UserSettings.eCDversion.eCDAll)
+        Me.MandatoryExtender1.SetClients(Me.cboComHolder, crmDBA.SystemInfo.UserSettings.eCDversion.All)
         Me.MandatoryExtender1.SetContainer(Me.cboComHolder, Me.GroupBox1)
         Me.cboComHolder.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboComHolder.Location = New System.Drawing.Point(228, 87)
@@ -87,7 +87,7 @@ Partial Class Commitment
         'txtCompany
         '
         Me.MandatoryExtender1.SetAlertStyle(Me.txtCompany, crm.MandatoryExtender.AlertStyle.explicitMandatory)
-        Me.MandatoryExtender1.SetClients(Me.txtCompany, crmDBA.SystemInfo.UserSettings.eCDversion.eCDLanvalor)
+        Me.MandatoryExtender1.SetClients(Me.txtCompany, crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor)
         Me.MandatoryExtender1.SetContainer(Me.txtCompany, Nothing)
         Me.txtCompany.Location = New System.Drawing.Point(228, 9)
         Me.txtCompany.MaxLength = 50
@@ -98,7 +98,7 @@ Partial Class Commitment
         'cboComType
         '
         Me.MandatoryExtender1.SetAlertStyle(Me.cboComType, crm.MandatoryExtender.AlertStyle.implicitMandatory)
-        Me.MandatoryExtender1.SetClients(Me.cboComType, crmDBA.SystemInfo.UserSettings.eCDversion.eCDAll)
+        Me.MandatoryExtender1.SetClients(Me.cboComType, crmDBA.SystemInfo.UserSettings.eCDversion.All)
         Me.MandatoryExtender1.SetContainer(Me.cboComType, Me.GroupBox1)
         Me.cboComType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboComType.Items.AddRange(New Object() {"Child Maintenance", "Credit/Store Card", "HP Agreement", "Loan Agreement", "Rental Agreement"})
@@ -125,7 +125,7 @@ Partial Class Commitment
         '
         Me.MandatoryExtender1.SetAlertStyle(Me.optComClearBalance, crm.MandatoryExtender.AlertStyle.explicitMandatory)
         Me.optComClearBalance.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender1.SetClients(Me.optComClearBalance, crmDBA.SystemInfo.UserSettings.eCDversion.eCDLanvalor)
+        Me.MandatoryExtender1.SetClients(Me.optComClearBalance, crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor)
         Me.MandatoryExtender1.SetContainer(Me.optComClearBalance, Nothing)
         Me.optComClearBalance.Location = New System.Drawing.Point(228, 170)
         Me.optComClearBalance.Name = "optComClearBalance"
@@ -136,7 +136,7 @@ Partial Class Commitment
         '
         Me.MandatoryExtender1.SetAlertStyle(Me.optComToBeRepaid, crm.MandatoryExtender.AlertStyle.explicitMandatory)
         Me.optComToBeRepaid.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender1.SetClients(Me.optComToBeRepaid, crmDBA.SystemInfo.UserSettings.eCDversion.eCDLanvalor)
+        Me.MandatoryExtender1.SetClients(Me.optComToBeRepaid, crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor)
         Me.MandatoryExtender1.SetContainer(Me.optComToBeRepaid, Nothing)
         Me.optComToBeRepaid.Location = New System.Drawing.Point(228, 146)
         Me.optComToBeRepaid.Name = "optComToBeRepaid"
@@ -147,7 +147,7 @@ Partial Class Commitment
         '
         Me.MandatoryExtender1.SetAlertStyle(Me.optRepayBeforeCompletion, crm.MandatoryExtender.AlertStyle.explicitMandatory)
         Me.optRepayBeforeCompletion.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender1.SetClients(Me.optRepayBeforeCompletion, crmDBA.SystemInfo.UserSettings.eCDversion.eCDLanvalor)
+        Me.MandatoryExtender1.SetClients(Me.optRepayBeforeCompletion, crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor)
         Me.MandatoryExtender1.SetContainer(Me.optRepayBeforeCompletion, Nothing)
         Me.optRepayBeforeCompletion.Location = New System.Drawing.Point(228, 122)
         Me.optRepayBeforeCompletion.Name = "optRepayBeforeCompletion"
@@ -158,7 +158,7 @@ Partial Class Commitment
         'numMonthsLeft
         '
         Me.MandatoryExtender1.SetAlertStyle(Me.numMonthsLeft, crm.MandatoryExtender.AlertStyle.explicitMandatory)
-        Me.MandatoryExtender1.SetClients(Me.numMonthsLeft, crmDBA.SystemInfo.UserSettings.eCDversion.eCDLanvalor)
+        Me.MandatoryExtender1.SetClients(Me.numMonthsLeft, crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor)
         Me.MandatoryExtender1.SetContainer(Me.numMonthsLeft, Nothing)
         Me.numMonthsLeft.ForeColor = System.Drawing.Color.Black
         Me.numMonthsLeft.Location = New System.Drawing.Point(228, 197)
@@ -174,7 +174,7 @@ Partial Class Commitment
         'numBalance
         '
         Me.MandatoryExtender1.SetAlertStyle(Me.numBalance, crm.MandatoryExtender.AlertStyle.explicitMandatory)
-        Me.MandatoryExtender1.SetClients(Me.numBalance, crmDBA.SystemInfo.UserSettings.eCDversion.eCDLanvalor)
+        Me.MandatoryExtender1.SetClients(Me.numBalance, crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor)
         Me.MandatoryExtender1.SetContainer(Me.numBalance, Nothing)
         Me.numBalance.ForeColor = System.Drawing.Color.Black
         Me.numBalance.Location = New System.Drawing.Point(228, 61)
@@ -190,7 +190,7 @@ Partial Class Commitment
         'numPayment
         '
         Me.MandatoryExtender1.SetAlertStyle(Me.numPayment, crm.MandatoryExtender.AlertStyle.implicitMandatory)
-        Me.MandatoryExtender1.SetClients(Me.numPayment, crmDBA.SystemInfo.UserSettings.eCDversion.eCDAll)
+        Me.MandatoryExtender1.SetClients(Me.numPayment, crmDBA.SystemInfo.UserSettings.eCDversion.All)
         Me.MandatoryExtender1.SetContainer(Me.numPayment, Me.GroupBox1)
         Me.numPayment.ForeColor = System.Drawing.Color.Black
         Me.numPayment.Location = New System.Drawing.Point(228, 35)

@@ -17,7 +17,7 @@ Public Class Commitment
         cboComHolder.Items.AddRange(ClientData.GetHolders(False))
 
         'Version specific: this code can be removed when this version is phased out.
-        If GlobalApp.User.UserSettings.GetCDversion = eCDversion.eCDLanvalor Then
+        If GlobalApp.User.UserSettings.GetCDversion = eCDversion.Lanvalor Then
             ' This runs before BindData. A stored "Rental Agreement" description then matches no
             ' item in the list, and the type combo is left with nothing selected.
             cboComType.Items.Remove("Rental Agreement")
@@ -66,7 +66,7 @@ Public Class Commitment
         Dim oVersion As eCDversion = GlobalApp.User.UserSettings.GetCDversion
 
         Select Case oVersion
-            Case eCDversion.eCDLanvalor
+            Case eCDversion.Lanvalor
                 If Me.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.OriginalFactFind Or _
                    Me.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.InCompleteFactFind Then
                     SetMandatoryStatus(cboComType, GroupBox1, True, oVersion)
@@ -180,7 +180,7 @@ Public Class Commitment
 
         If Not _objCommitRow.IsToBeRepaidWithMortgageNull AndAlso Not blnBlank Then optComToBeRepaid.SetValue(_objCommitRow.ToBeRepaidWithMortgage)
         If Not _objCommitRow.IsCC_Repaid_Each_MonthNull AndAlso Not blnBlank Then optComClearBalance.SetValue(_objCommitRow.CC_Repaid_Each_Month)
-        If GlobalApp.User.UserSettings.GetCDversion = eCDversion.eCDLanvalor AndAlso Not _objCommitRow.IsToBeRepaidBeforeCompletionNull AndAlso Not blnBlank Then optRepayBeforeCompletion.SetValue(_objCommitRow.ToBeRepaidBeforeCompletion)
+        If GlobalApp.User.UserSettings.GetCDversion = eCDversion.Lanvalor AndAlso Not _objCommitRow.IsToBeRepaidBeforeCompletionNull AndAlso Not blnBlank Then optRepayBeforeCompletion.SetValue(_objCommitRow.ToBeRepaidBeforeCompletion)
 
     End Sub
 
@@ -246,7 +246,7 @@ Public Class Commitment
         End If
 
         'Version specific: this code can be removed when this version is phased out.
-        If GlobalApp.User.UserSettings.GetCDversion = eCDversion.eCDLanvalor Then
+        If GlobalApp.User.UserSettings.GetCDversion = eCDversion.Lanvalor Then
             Select Case cboComType.Text
                 Case "Credit/Store Card", "HP Agreement", "Loan Agreement"
                     lblRepayBeforeCompletion.Visible = True
@@ -337,7 +337,7 @@ Public Class Commitment
         End If
 
         'Version specific: this code can be removed when this version is phased out.
-        If GlobalApp.User.UserSettings.GetCDversion = eCDversion.eCDLanvalor AndAlso cboComType.Text.ToLower <> "child maintenance" Then
+        If GlobalApp.User.UserSettings.GetCDversion = eCDversion.Lanvalor AndAlso cboComType.Text.ToLower <> "child maintenance" Then
             If optRepayBeforeCompletion.GetValueString <> String.Empty Then
                 crmDBA.DataAccess.updateBoolean(objRow, "ToBeRepaidBeforeCompletion", optRepayBeforeCompletion.GetValue, True)
             Else
@@ -353,7 +353,7 @@ Public Class Commitment
     ''' </summary>
     Private Sub btnOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOK.Click
         'Version specific: this code can be removed when this version is phased out.
-        If GlobalApp.User.UserSettings.GetCDversion = eCDversion.eCDLanvalor Then
+        If GlobalApp.User.UserSettings.GetCDversion = eCDversion.Lanvalor Then
             ' The exact string "Yes" from GetValueString triggers the warning.
             If optComToBeRepaid.GetValueString = "Yes" And Not cboComType.Text.ToLower = "child maintenance" Then
                 MessageBox.Show("Please ensure that you have advised your client(s) that this will become a secured debt and may cost more to repay overall", "Commitment", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

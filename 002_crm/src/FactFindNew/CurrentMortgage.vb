@@ -132,7 +132,7 @@ Public Class CurrentMortgage
         End Function
     End Class
 
-    Friend Sub PopulateCurrentMortgageList()
+    Public Sub PopulateCurrentMortgageList()
         ' Re-entry guard. Items.Clear below raises SelectedIndexChanged, and that handler returns
         ' early while this flag is set.
         If Me.mUpdatingCurrentMortgageInList Then Return
@@ -319,7 +319,7 @@ Public Class CurrentMortgage
 
         'Lender field for these users has DropDownStyle set as DropDownList. 
         If GlobalApp.User.UserSettings.isSesame() Then
-            crmDBA.CorporateData.FillProvider(cboLender, dbnonull(m_cProductRec.Provider))
+            crmDBA.CorporateData.FillProvider(cboLender, dbnonull(m_cProductRec.Provider), crmDBA.ProviderType.Mortgage)
             cboLender.DropDownStyle = ComboBoxStyle.DropDownList
         Else
             GlobalApp.Commission.FillProviderCombo(cboLender)
@@ -484,9 +484,9 @@ Public Class CurrentMortgage
                     Dim strOwner As String
 
                     If m_ClientData.isJoint() Then
-                        strOwner = crmDBA.Applicant.JOINT.ToString
+                        strOwner = crmDBA.Applicant.Joint.ToString
                     Else
-                        strOwner = crmDBA.Applicant.MAIN.ToString
+                        strOwner = crmDBA.Applicant.App1.ToString
                     End If
                     m_ClientData.CreateFactFindChangeHistory(objSalesInfo.UID, "Current Mortgage", Me.Label20.Text, m_cMortgageRec.ERP_Applicable, optPenalties.GetValueString, strOwner)
                 End If
@@ -495,9 +495,9 @@ Public Class CurrentMortgage
                     Dim strOwner As String
 
                     If m_ClientData.isJoint() Then
-                        strOwner = crmDBA.Applicant.JOINT.ToString
+                        strOwner = crmDBA.Applicant.Joint.ToString
                     Else
-                        strOwner = crmDBA.Applicant.MAIN.ToString
+                        strOwner = crmDBA.Applicant.App1.ToString
                     End If
                     m_ClientData.CreateFactFindChangeHistory(objSalesInfo.UID, "Current Mortgage", Me.Label21.Text, m_cMortgageRec.ERP_Details, txtPenaltiesAmount.Text, strOwner)
 
@@ -666,9 +666,9 @@ Public Class CurrentMortgage
     Protected Overridable Sub txtMonthlyPay_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMonthlyPay.ValueChanged
 
         If IsCurrentMortgageLoading = False And IsFieldBeingReset = False Then
-            ' Applicant 1 and FieldBinding.CurrentPayment let other screens bound to that field
+            ' Applicant 1 and FieldBinding.CurrentMortgageAmount let other screens bound to that field
             ' pick up the new payment.
-            RaiseEvent FieldChange(Me, 1, FieldBinding.CurrentPayment, txtMonthlyPay.ValueAsDouble, Type.GetType("Double"))
+            RaiseEvent FieldChange(Me, 1, FieldBinding.CurrentMortgageAmount, txtMonthlyPay.ValueAsDouble, Type.GetType("Double"))
         End If
 
     End Sub

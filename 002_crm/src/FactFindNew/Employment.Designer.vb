@@ -100,7 +100,7 @@ Partial Class Employment
         '
         Me.mandatoryExtenderEmployment.SetAlertStyle(Me.lstEmploy2, crm.MandatoryExtender.AlertStyle.Red)
         Me.lstEmploy2.CheckOnClick = True
-        Me.mandatoryExtenderEmployment.SetClients(Me.lstEmploy2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eC100})
+        Me.mandatoryExtenderEmployment.SetClients(Me.lstEmploy2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.lstEmploy2, Nothing)
         Me.lstEmploy2.Items.AddRange(New Object() {"Employed", "Self Employed", "Retired", "Not Employed"})
         Me.lstEmploy2.Location = New System.Drawing.Point(19, 27)
@@ -111,7 +111,7 @@ Partial Class Employment
         'txtOcc2
         '
         Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtOcc2, crm.MandatoryExtender.AlertStyle.Red)
-        Me.mandatoryExtenderEmployment.SetClients(Me.txtOcc2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eC100})
+        Me.mandatoryExtenderEmployment.SetClients(Me.txtOcc2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.txtOcc2, Nothing)
         Me.txtOcc2.Location = New System.Drawing.Point(19, 120)
         Me.txtOcc2.MaxLength = 100
@@ -138,7 +138,7 @@ Partial Class Employment
         'txtProb2
         '
         Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtProb2, crm.MandatoryExtender.AlertStyle.Red)
-        Me.mandatoryExtenderEmployment.SetClients(Me.txtProb2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eC100})
+        Me.mandatoryExtenderEmployment.SetClients(Me.txtProb2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.txtProb2, Nothing)
         Me.txtProb2.Location = New System.Drawing.Point(19, 257)
         Me.txtProb2.MaxLength = 50
@@ -178,7 +178,7 @@ Partial Class Employment
         '
         Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtRetire2, crm.MandatoryExtender.AlertStyle.Red)
         Me.txtRetire2.AllowZero = False
-        Me.mandatoryExtenderEmployment.SetClients(Me.txtRetire2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eC100})
+        Me.mandatoryExtenderEmployment.SetClients(Me.txtRetire2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.txtRetire2, Nothing)
         Me.txtRetire2.ForeColor = System.Drawing.SystemColors.WindowText
         Me.txtRetire2.Location = New System.Drawing.Point(19, 282)
@@ -194,7 +194,7 @@ Partial Class Employment
         'txtHours2
         '
         Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtHours2, crm.MandatoryExtender.AlertStyle.Red)
-        Me.mandatoryExtenderEmployment.SetClients(Me.txtHours2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eC100})
+        Me.mandatoryExtenderEmployment.SetClients(Me.txtHours2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.txtHours2, Nothing)
         Me.txtHours2.Enabled = False
         Me.txtHours2.ForeColor = System.Drawing.SystemColors.WindowText
@@ -212,7 +212,7 @@ Partial Class Employment
         '
         Me.mandatoryExtenderEmployment.SetAlertStyle(Me.optInProbation2, crm.MandatoryExtender.AlertStyle.Red)
         Me.optInProbation2.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderEmployment.SetClients(Me.optInProbation2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eC100})
+        Me.mandatoryExtenderEmployment.SetClients(Me.optInProbation2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.optInProbation2, Nothing)
         Me.optInProbation2.Location = New System.Drawing.Point(19, 257)
         Me.optInProbation2.Name = "optInProbation2"
@@ -223,7 +223,7 @@ Partial Class Employment
         '
         Me.mandatoryExtenderEmployment.SetAlertStyle(Me.dteContractEnd2, crm.MandatoryExtender.AlertStyle.Red)
         Me.dteContractEnd2.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderEmployment.SetClients(Me.dteContractEnd2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eC100})
+        Me.mandatoryExtenderEmployment.SetClients(Me.dteContractEnd2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.dteContractEnd2, Nothing)
         Me.dteContractEnd2.DateString = ""
         Me.dteContractEnd2.DisplayTime = False
@@ -241,7 +241,7 @@ Partial Class Employment
         '
         Me.mandatoryExtenderEmployment.SetAlertStyle(Me.dteStarted2, crm.MandatoryExtender.AlertStyle.Red)
         Me.dteStarted2.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderEmployment.SetClients(Me.dteStarted2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eC100})
+        Me.mandatoryExtenderEmployment.SetClients(Me.dteStarted2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.dteStarted2, Nothing)
         Me.dteStarted2.DateString = ""
         Me.dteStarted2.DisplayTime = False
@@ -256,7 +256,7 @@ Partial Class Employment
         'txtEmploy2
         '
         Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtEmploy2, crm.MandatoryExtender.AlertStyle.Red)
-        Me.mandatoryExtenderEmployment.SetClients(Me.txtEmploy2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eC100})
+        Me.mandatoryExtenderEmployment.SetClients(Me.txtEmploy2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.txtEmploy2, Nothing)
         Me.txtEmploy2.Location = New System.Drawing.Point(19, 94)
         Me.txtEmploy2.MaxLength = 50
@@ -267,7 +267,7 @@ Partial Class Employment
         'cboEmpBasis2
         '
         Me.mandatoryExtenderEmployment.SetAlertStyle(Me.cboEmpBasis2, crm.MandatoryExtender.AlertStyle.Red)
-        Me.mandatoryExtenderEmployment.SetClients(Me.cboEmpBasis2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eC100})
+        Me.mandatoryExtenderEmployment.SetClients(Me.cboEmpBasis2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.cboEmpBasis2, Nothing)
         Me.cboEmpBasis2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboEmpBasis2.Items.AddRange(New Object() {"", "Permanent", "Temp", "Contract"})
@@ -299,7 +299,7 @@ Partial Class Employment
         '
         Me.mandatoryExtenderEmployment.SetAlertStyle(Me.lstEmploy1, crm.MandatoryExtender.AlertStyle.Red)
         Me.lstEmploy1.CheckOnClick = True
-        Me.mandatoryExtenderEmployment.SetClients(Me.lstEmploy1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eC100})
+        Me.mandatoryExtenderEmployment.SetClients(Me.lstEmploy1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.lstEmploy1, Nothing)
         Me.lstEmploy1.Items.AddRange(New Object() {"Employed", "Self Employed", "Retired", "Not Employed"})
         Me.lstEmploy1.Location = New System.Drawing.Point(209, 28)
@@ -318,7 +318,7 @@ Partial Class Employment
         'txtOcc1
         '
         Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtOcc1, crm.MandatoryExtender.AlertStyle.Red)
-        Me.mandatoryExtenderEmployment.SetClients(Me.txtOcc1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eC100})
+        Me.mandatoryExtenderEmployment.SetClients(Me.txtOcc1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.txtOcc1, Nothing)
         Me.txtOcc1.Location = New System.Drawing.Point(209, 121)
         Me.txtOcc1.MaxLength = 100
@@ -378,7 +378,7 @@ Partial Class Employment
         'txtPreEmp2
         '
         Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtPreEmp2, crm.MandatoryExtender.AlertStyle.Red)
-        Me.mandatoryExtenderEmployment.SetClients(Me.txtPreEmp2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eC100})
+        Me.mandatoryExtenderEmployment.SetClients(Me.txtPreEmp2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.txtPreEmp2, Nothing)
         Me.txtPreEmp2.Location = New System.Drawing.Point(0, 24)
         Me.txtPreEmp2.MaxLength = 50
@@ -461,7 +461,7 @@ Partial Class Employment
         '
         Me.mandatoryExtenderEmployment.SetAlertStyle(Me.dtePrevEmpLeft1, crm.MandatoryExtender.AlertStyle.Red)
         Me.dtePrevEmpLeft1.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderEmployment.SetClients(Me.dtePrevEmpLeft1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eC100})
+        Me.mandatoryExtenderEmployment.SetClients(Me.dtePrevEmpLeft1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.dtePrevEmpLeft1, Nothing)
         Me.dtePrevEmpLeft1.DateString = ""
         Me.dtePrevEmpLeft1.DisplayTime = False
@@ -477,7 +477,7 @@ Partial Class Employment
         '
         Me.mandatoryExtenderEmployment.SetAlertStyle(Me.dtePrevEmpStart1, crm.MandatoryExtender.AlertStyle.Red)
         Me.dtePrevEmpStart1.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderEmployment.SetClients(Me.dtePrevEmpStart1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eC100})
+        Me.mandatoryExtenderEmployment.SetClients(Me.dtePrevEmpStart1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.dtePrevEmpStart1, Nothing)
         Me.dtePrevEmpStart1.DateString = ""
         Me.dtePrevEmpStart1.DisplayTime = False
@@ -492,7 +492,7 @@ Partial Class Employment
         'txtPreEmp1
         '
         Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtPreEmp1, crm.MandatoryExtender.AlertStyle.Red)
-        Me.mandatoryExtenderEmployment.SetClients(Me.txtPreEmp1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eC100})
+        Me.mandatoryExtenderEmployment.SetClients(Me.txtPreEmp1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.txtPreEmp1, Nothing)
         Me.txtPreEmp1.Location = New System.Drawing.Point(0, 24)
         Me.txtPreEmp1.MaxLength = 50
@@ -503,7 +503,7 @@ Partial Class Employment
         'txtPrevOcc1
         '
         Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtPrevOcc1, crm.MandatoryExtender.AlertStyle.Red)
-        Me.mandatoryExtenderEmployment.SetClients(Me.txtPrevOcc1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eC100})
+        Me.mandatoryExtenderEmployment.SetClients(Me.txtPrevOcc1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.txtPrevOcc1, Nothing)
         Me.txtPrevOcc1.Location = New System.Drawing.Point(0, 0)
         Me.txtPrevOcc1.MaxLength = 50
@@ -514,7 +514,7 @@ Partial Class Employment
         'cboEmpBasis1
         '
         Me.mandatoryExtenderEmployment.SetAlertStyle(Me.cboEmpBasis1, crm.MandatoryExtender.AlertStyle.Red)
-        Me.mandatoryExtenderEmployment.SetClients(Me.cboEmpBasis1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eC100})
+        Me.mandatoryExtenderEmployment.SetClients(Me.cboEmpBasis1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.cboEmpBasis1, Nothing)
         Me.cboEmpBasis1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboEmpBasis1.Items.AddRange(New Object() {"", "Permanent", "Temp", "Contract"})
@@ -571,7 +571,7 @@ Partial Class Employment
         '
         Me.mandatoryExtenderEmployment.SetAlertStyle(Me.dtePrevEmpLeft2, crm.MandatoryExtender.AlertStyle.Red)
         Me.dtePrevEmpLeft2.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderEmployment.SetClients(Me.dtePrevEmpLeft2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eC100})
+        Me.mandatoryExtenderEmployment.SetClients(Me.dtePrevEmpLeft2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.dtePrevEmpLeft2, Nothing)
         Me.dtePrevEmpLeft2.DateString = ""
         Me.dtePrevEmpLeft2.DisplayTime = False
@@ -587,7 +587,7 @@ Partial Class Employment
         '
         Me.mandatoryExtenderEmployment.SetAlertStyle(Me.dtePrevEmpStart2, crm.MandatoryExtender.AlertStyle.Red)
         Me.dtePrevEmpStart2.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderEmployment.SetClients(Me.dtePrevEmpStart2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eC100})
+        Me.mandatoryExtenderEmployment.SetClients(Me.dtePrevEmpStart2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.dtePrevEmpStart2, Nothing)
         Me.dtePrevEmpStart2.DateString = ""
         Me.dtePrevEmpStart2.DisplayTime = False
@@ -602,7 +602,7 @@ Partial Class Employment
         'txtPrevOcc2
         '
         Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtPrevOcc2, crm.MandatoryExtender.AlertStyle.Red)
-        Me.mandatoryExtenderEmployment.SetClients(Me.txtPrevOcc2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eC100})
+        Me.mandatoryExtenderEmployment.SetClients(Me.txtPrevOcc2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.txtPrevOcc2, Nothing)
         Me.txtPrevOcc2.Location = New System.Drawing.Point(0, 0)
         Me.txtPrevOcc2.MaxLength = 50
@@ -613,7 +613,7 @@ Partial Class Employment
         'txtProb1
         '
         Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtProb1, crm.MandatoryExtender.AlertStyle.Red)
-        Me.mandatoryExtenderEmployment.SetClients(Me.txtProb1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eC100})
+        Me.mandatoryExtenderEmployment.SetClients(Me.txtProb1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.txtProb1, Nothing)
         Me.txtProb1.Location = New System.Drawing.Point(209, 258)
         Me.txtProb1.MaxLength = 50
@@ -632,7 +632,7 @@ Partial Class Employment
         'txtEmploy1
         '
         Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtEmploy1, crm.MandatoryExtender.AlertStyle.Red)
-        Me.mandatoryExtenderEmployment.SetClients(Me.txtEmploy1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eC100})
+        Me.mandatoryExtenderEmployment.SetClients(Me.txtEmploy1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.txtEmploy1, Nothing)
         Me.txtEmploy1.Location = New System.Drawing.Point(209, 95)
         Me.txtEmploy1.MaxLength = 50
@@ -644,7 +644,7 @@ Partial Class Employment
         '
         Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtRetire1, crm.MandatoryExtender.AlertStyle.Red)
         Me.txtRetire1.AllowZero = False
-        Me.mandatoryExtenderEmployment.SetClients(Me.txtRetire1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eC100})
+        Me.mandatoryExtenderEmployment.SetClients(Me.txtRetire1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.txtRetire1, Nothing)
         Me.txtRetire1.ForeColor = System.Drawing.SystemColors.WindowText
         Me.txtRetire1.Location = New System.Drawing.Point(209, 283)
@@ -660,7 +660,7 @@ Partial Class Employment
         'txtHours1
         '
         Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtHours1, crm.MandatoryExtender.AlertStyle.Red)
-        Me.mandatoryExtenderEmployment.SetClients(Me.txtHours1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eC100})
+        Me.mandatoryExtenderEmployment.SetClients(Me.txtHours1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.txtHours1, Nothing)
         Me.txtHours1.Enabled = False
         Me.txtHours1.ForeColor = System.Drawing.SystemColors.WindowText
@@ -688,7 +688,7 @@ Partial Class Employment
         '
         Me.mandatoryExtenderEmployment.SetAlertStyle(Me.optInProbation1, crm.MandatoryExtender.AlertStyle.Red)
         Me.optInProbation1.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderEmployment.SetClients(Me.optInProbation1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eC100})
+        Me.mandatoryExtenderEmployment.SetClients(Me.optInProbation1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.optInProbation1, Nothing)
         Me.optInProbation1.Location = New System.Drawing.Point(209, 258)
         Me.optInProbation1.Name = "optInProbation1"
@@ -699,7 +699,7 @@ Partial Class Employment
         '
         Me.mandatoryExtenderEmployment.SetAlertStyle(Me.dteContractEnd1, crm.MandatoryExtender.AlertStyle.Red)
         Me.dteContractEnd1.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderEmployment.SetClients(Me.dteContractEnd1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eC100})
+        Me.mandatoryExtenderEmployment.SetClients(Me.dteContractEnd1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.dteContractEnd1, Nothing)
         Me.dteContractEnd1.DateString = ""
         Me.dteContractEnd1.DisplayTime = False
@@ -717,7 +717,7 @@ Partial Class Employment
         '
         Me.mandatoryExtenderEmployment.SetAlertStyle(Me.dteStarted1, crm.MandatoryExtender.AlertStyle.Red)
         Me.dteStarted1.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderEmployment.SetClients(Me.dteStarted1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.eC100})
+        Me.mandatoryExtenderEmployment.SetClients(Me.dteStarted1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.dteStarted1, Nothing)
         Me.dteStarted1.DateString = ""
         Me.dteStarted1.DisplayTime = False

@@ -83,7 +83,7 @@ Namespace FactFindNew
         ''' Returns if the screen is complete and all information has been entered.
         ''' </summary>
         ''' -----------------------------------------------------------------------------
-        Friend Overridable ReadOnly Property IsComplete() As Boolean
+        Public Overridable ReadOnly Property IsComplete() As Boolean
             Get
                 ' Validation runs on every read of this property, so reading it also refreshes the
                 ' mandatory highlights before the controller's answer is returned.
@@ -193,7 +193,7 @@ Namespace FactFindNew
                 ' its mandatory setting is left as it was.
                 Me.SetMandatoryStatus(Me.dteStarted1, Me, False)
             Else
-                If Not GlobalApp.User.UserSettings.isSesame() AndAlso GlobalApp.User.UserSettings.GetCDversion() <> eCDversion.eC220 Then
+                If Not GlobalApp.User.UserSettings.isSesame() AndAlso GlobalApp.User.UserSettings.GetCDversion() <> eCDversion.Pink Then
                     Me.SetMandatoryStatus(Me.dteStarted1, Me, True)
                 End If
             End If
@@ -234,7 +234,7 @@ Namespace FactFindNew
             Me.dteStarted2.Visible = blnShowApp2Occupation
 
             ' ---------------- CODE CAMPAIGN MORTGAGES----------------
-            If GlobalApp.User.UserSettings.GetCDversion() = eCDversion.eC370 Then
+            If GlobalApp.User.UserSettings.GetCDversion() = eCDversion.Sesame Then
                 Me.txtHours1.Visible = blnShowApp1Occupation
                 Me.txtHours1.Enabled = blnShowApp1Occupation
                 Me.txtHours2.Visible = blnShowApp2Occupation
@@ -248,7 +248,7 @@ Namespace FactFindNew
                 ' Applicant 2 controls use PanelJoint as their container, not the whole control.
                 Me.SetMandatoryStatus(Me.dteStarted2, Me.PanelJoint, False)
             Else
-                If Not GlobalApp.User.UserSettings.isSesame() AndAlso GlobalApp.User.UserSettings.GetCDversion() <> eCDversion.eC220 Then
+                If Not GlobalApp.User.UserSettings.isSesame() AndAlso GlobalApp.User.UserSettings.GetCDversion() <> eCDversion.Pink Then
                     Me.SetMandatoryStatus(Me.dteStarted2, Me.PanelJoint, True)
                 End If
             End If
@@ -327,7 +327,7 @@ Namespace FactFindNew
             End If
 
             ' ************************ CODE CAMPAIGN MORTGAGES ***************************************
-            If GlobalApp.User.UserSettings().GetCDversion() = eCDversion.eC370 Then
+            If GlobalApp.User.UserSettings().GetCDversion() = eCDversion.Sesame Then
                 ' For eC370 only the two status lists are marked; the remaining fields are left
                 ' unmarked.
                 Return
@@ -347,7 +347,7 @@ Namespace FactFindNew
                 SetMandatoryStatus(Me.txtRetire2, Me.PanelJoint, True)
             End If
             ' The probation answer is mandatory only for eC340.
-            If GlobalApp.User.UserSettings().GetCDversion() = eCDversion.eC340 Then
+            If GlobalApp.User.UserSettings().GetCDversion() = eCDversion.Cobalt Then
                 ' ___ Probation - 'If... probationary period, if any details'
                 SetMandatoryStatus(Me.optInProbation1, Me, True)
                 If blnClientIsJoint Then

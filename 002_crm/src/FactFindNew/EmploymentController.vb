@@ -1135,7 +1135,7 @@ Public Class EmploymentController
     ''' Cancel the row is untouched. The mandatory checks rerun either way.
     ''' </summary>
     Protected Overridable Sub App1EmploymentAddressBtnClickHandler(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim EmploymentAddress As New crm.EmploymentAddress(crmDBA.Applicant.Applicant1, Me.Client1DataRow.EmployerAddress_Line1_1, Me.Client1DataRow.EmployerAddress_Line2_1, Me.Client1DataRow.EmployerAddress_Line3_1, Me.Client1DataRow.EmployerAddress_Line4_1, Me.Client1DataRow.EmployerAddress_PostCode_1)
+        Dim EmploymentAddress As New crm.EmploymentAddress(crmDBA.Applicant.App1, Me.Client1DataRow.EmployerAddress_Line1_1, Me.Client1DataRow.EmployerAddress_Line2_1, Me.Client1DataRow.EmployerAddress_Line3_1, Me.Client1DataRow.EmployerAddress_Line4_1, Me.Client1DataRow.EmployerAddress_PostCode_1)
         ' The dialog takes the page's ReadOnly state.
         EmploymentAddress.ReadOnly = Me.Employment.ReadOnly
         If EmploymentAddress.ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -1150,7 +1150,7 @@ Public Class EmploymentController
 
     Protected Overridable Sub App2EmploymentAddressBtnClickHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Applicant 2's address columns are on the Client row too, with the _2 suffix.
-        Dim EmploymentAddress As New crm.EmploymentAddress(crmDBA.Applicant.Applicant2, Me.Client1DataRow.EmployerAddress_Line1_2, Me.Client1DataRow.EmployerAddress_Line2_2, Me.Client1DataRow.EmployerAddress_Line3_2, Me.Client1DataRow.EmployerAddress_Line4_2, Me.Client1DataRow.EmployerAddress_PostCode_2)
+        Dim EmploymentAddress As New crm.EmploymentAddress(crmDBA.Applicant.App2, Me.Client1DataRow.EmployerAddress_Line1_2, Me.Client1DataRow.EmployerAddress_Line2_2, Me.Client1DataRow.EmployerAddress_Line3_2, Me.Client1DataRow.EmployerAddress_Line4_2, Me.Client1DataRow.EmployerAddress_PostCode_2)
         EmploymentAddress.ReadOnly = Me.Employment.ReadOnly
         If EmploymentAddress.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Me.Client1DataRow.EmployerAddress_Line1_2 = EmploymentAddress.AddressLine1

@@ -77,7 +77,7 @@ Public Class FactFind
 			Select Case crm.GlobalApp.User.UserSettings.GetCDversion
 				' The user's CD version picks which controller drives the screen. Only eLanvalor
 				' gets the Lanvalor controller; every other value gets the standard one.
-				Case crmDBA.SystemInfo.UserSettings.eCDversion.eLanvalor
+				Case crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor
 					Controller = New crm.FactFindNew.Lanvalor.FactFindController(Me)
                 Case Else
                     Controller = New crm.FactFindNew.FactFindController(Me)

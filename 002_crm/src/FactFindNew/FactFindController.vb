@@ -110,7 +110,7 @@ Namespace FactFindNew
             End Set
         End Property
 
-        Protected Overridable Property FactFindType() As String
+        Protected Overridable Property FactFindType() As String Implements IFactFindController.FactFindType
             Get
                 Return Me._strFactFindType
             End Get
@@ -128,7 +128,7 @@ Namespace FactFindNew
             End Set
         End Property
 
-        Protected Overridable Property ClientData() As crmDBA.Client
+        Protected Overridable Property ClientData() As crmDBA.Client Implements IFactFindController.ClientData
             Get
                 Return Me._objClientData
             End Get
@@ -171,13 +171,13 @@ Namespace FactFindNew
 
 #Region "Properties"
 
-        Protected Overridable ReadOnly Property FactFindTypeIsMortgage() As Boolean
+        Protected Overridable ReadOnly Property FactFindTypeIsMortgage() As Boolean Implements IFactFindController.FactFindTypeIsMortgage
             Get
                 Return IsMortgage(Me.FactFindType)
             End Get
         End Property
 
-        Protected Friend Property ShowIntegrationButtons() As Boolean
+        Protected Friend Property ShowIntegrationButtons() As Boolean Implements IFactFindController.ShowIntegrationButtons
             Get
                 Return Me._ShowIntegrationButtons
             End Get

@@ -11,6 +11,11 @@ Public Interface IFactFindController
 
     Sub NextTabPage()
 
+    ReadOnly Property ClientData() As crmDBA.Client
+    ReadOnly Property FactFindType() As String
+    ReadOnly Property FactFindTypeIsMortgage() As Boolean
+    Property ShowIntegrationButtons() As Boolean
+
     Event OnAllCompleteChanged(ByVal IsComplete As Boolean)
     Event OnNewMortgageCompleteChanged(ByVal IsComplete As Boolean)
     Event OnFactFindTypeChanged(ByVal FactFindType As String)

@@ -38,7 +38,7 @@ Partial Class NewMortgage
 	Friend WithEvents optSharedOwner As OptMore
     Friend WithEvents OptPropNonStd As OptMore
 	Friend WithEvents MortProperty As PropertyDetails
-	Friend WithEvents cboLoanType As System.Windows.Forms.ComboBox
+	Public WithEvents cboLoanType As System.Windows.Forms.ComboBox
 	Friend WithEvents Label15 As System.Windows.Forms.Label
 	Friend WithEvents Label21 As System.Windows.Forms.Label
 	Friend WithEvents txtSecLoanReason As System.Windows.Forms.TextBox

@@ -70,7 +70,7 @@ Partial Public Class NewMortgage
 
 
         ' aditional stuff for pink cd
-        If crm.GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.cdPink Then
+        If crm.GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Pink Then
             If Not m_ffMort.IsBTL_ExpectedRentalIncomeNull Then txtExpectedIncome.Value = m_ffMort.BTL_ExpectedRentalIncome
             If Not m_ffMort.IsBTL_TenantTypeNull Then txtTenant.Text = m_ffMort.BTL_TenantType
 
@@ -160,7 +160,7 @@ Partial Public Class NewMortgage
 
         'Loan Purpose dropdown hidden for fearless
         If CDbl(crm.GlobalApp.User.UserSettings().GetCDversion()) = 100 Then
-            lblLoanPurpose.Visible = False
+            Label12.Visible = False
             cboLoanType.Visible = False
         End If
 
@@ -218,7 +218,7 @@ Partial Public Class NewMortgage
                             If m_ClientData.isJoint() Then
                                 AppStr = crmDBA.Applicant.Joint.ToString
                             Else
-                                AppStr = crmDBA.Applicant.Main.ToString
+                                AppStr = crmDBA.Applicant.App1.ToString
                             End If
 
                             m_ClientData.CreateFactFindChangeHistory(SaleRow.UID, "New Mortgage", lbl40PercentQuestion.Text, m_ffProp.FortyPercentOccupationBTL, opt40PercentQuestion.GetValueString, AppStr)
@@ -307,7 +307,7 @@ Partial Public Class NewMortgage
 
         ' Only the Pink edition writes the secured loan reason, tenant type and flat details,
         ' although the reason is loaded for every edition.
-        If crm.GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.cdPink Then
+        If crm.GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Pink Then
             m_ClientData.SetSalesRelatedValue("Sec_Loan_Reason", txtSecLoanReason.Text)
             updateString(m_ffMort, "BTL_TenantType", txtTenant.Text)
 
@@ -325,7 +325,7 @@ Partial Public Class NewMortgage
         End If
 
         ' Expected rental income is saved for the same editions that load it.
-        If crm.GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.cdPink _
+        If crm.GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Pink _
         OrElse crm.GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.cdBlack _
         OrElse crm.GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.cdGold _
         OrElse crm.GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.cdAqua _
@@ -432,7 +432,7 @@ Partial Public Class NewMortgage
                 cboLoanType.Items.Add("Right To Buy")
                 cboLoanType.Items.Add("Further Advance")
 
-                If CType(crm.GlobalApp.User.UserSettings().GetCDversion, crmDBA.SystemInfo.UserSettings.eCDversion) = crmDBA.SystemInfo.UserSettings.eCDversion.cdPink Then
+                If CType(crm.GlobalApp.User.UserSettings().GetCDversion, crmDBA.SystemInfo.UserSettings.eCDversion) = crmDBA.SystemInfo.UserSettings.eCDversion.Pink Then
                     ' screens are different here write the Black CD code so full data is loaded
                     pnlPink.Visible = True
                     pnlPink.Enabled = True
@@ -463,7 +463,7 @@ Partial Public Class NewMortgage
                 cboLoanType.Items.Add("Home Improvement")
 
 
-                If CType(crm.GlobalApp.User.UserSettings().GetCDversion, crmDBA.SystemInfo.UserSettings.eCDversion) = crmDBA.SystemInfo.UserSettings.eCDversion.cdPink Then
+                If CType(crm.GlobalApp.User.UserSettings().GetCDversion, crmDBA.SystemInfo.UserSettings.eCDversion) = crmDBA.SystemInfo.UserSettings.eCDversion.Pink Then
                     ' screens are different here write the Black CD code so full data is loaded
 
                     pnlSecuredLoan.Visible = True
@@ -487,7 +487,7 @@ Partial Public Class NewMortgage
             ' For a protection-only Pink fact find, the whole panel is made optional and disabled,
             ' then revalidated so the dropped requirements stop showing errors. Otherwise all
             ' eight Pink fields become mandatory.
-            If CType(crm.GlobalApp.User.UserSettings().GetCDversion, crmDBA.SystemInfo.UserSettings.eCDversion) = crmDBA.SystemInfo.UserSettings.eCDversion.cdPink Then
+            If CType(crm.GlobalApp.User.UserSettings().GetCDversion, crmDBA.SystemInfo.UserSettings.eCDversion) = crmDBA.SystemInfo.UserSettings.eCDversion.Pink Then
                 If crm.FormValidate.IsProtectionOnly(m_FactFindType) Then
                     mandatoryExtenderNewMortgage.SetAllControls(pnlPink, False)
                     pnlPink.Enabled = False
@@ -520,7 +520,7 @@ Partial Public Class NewMortgage
     ''' The property section is always validated, even when the mortgage tab is removed. The
     ''' mortgage fields only count while their tab is present.
     ''' </summary>
-    Friend Overridable ReadOnly Property IsComplete() As Boolean
+    Public Overridable ReadOnly Property IsComplete() As Boolean
         Get
             Dim blnIsComplete As Boolean = True
 
@@ -720,7 +720,7 @@ Partial Public Class NewMortgage
     Private Sub MortProperty_TypeChanged(ByVal newType As String) Handles MortProperty.TypeChanged
         ' The flat questions can only be edited in the Pink edition when the property type is
         ' exactly "Flat".
-        If CType(crm.GlobalApp.User.UserSettings().GetCDversion, crmDBA.SystemInfo.UserSettings.eCDversion) = crmDBA.SystemInfo.UserSettings.eCDversion.cdPink AndAlso _
+        If CType(crm.GlobalApp.User.UserSettings().GetCDversion, crmDBA.SystemInfo.UserSettings.eCDversion) = crmDBA.SystemInfo.UserSettings.eCDversion.Pink AndAlso _
            newType = "Flat" Then
 
             Me.optAboveCP.Enabled = True
@@ -802,7 +802,7 @@ Partial Public Class NewMortgage
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Protected Overridable Sub numTerm_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numTerm.Leave
-        RaiseEvent FieldChange(Me, FFControl.Mortgage, FieldBinding.Term, numTerm.Text, System.Type.GetType("Integer"))
+        RaiseEvent FieldChange(Me, FFControl.Mortgage, FieldBinding.LoanTerm, numTerm.Text, System.Type.GetType("Integer"))
     End Sub
 
     Protected Overridable Sub opt40PercentQuestion_ValueChanged(ByVal sender As System.Object, ByVal value As Boolean) Handles opt40PercentQuestion.ValueChanged

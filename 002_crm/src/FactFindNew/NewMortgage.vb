@@ -78,7 +78,6 @@ Partial Public Class NewMortgage
     Protected m_Client2 As ClientDataSet.Client2Row
 
     ' Events
-    Public Event FieldChange As IFieldBinding.FieldChangeEventHandler Implements IFieldBinding.FieldChange
     ''' <summary>
     ''' Unlike FieldChange, this event is not part of IFieldBinding, so callers that only hold the
     ''' control through that interface cannot subscribe to it.

@@ -35,12 +35,12 @@ Namespace Insurance
 
 #End Region 'IDisposable Support
 #Region "Client Data"
-    Private _objClientData As Client
-    Protected Property ClientData() As Client
+    Private _objClientData As crmDBA.Client
+    Protected Property ClientData() As crmDBA.Client Implements IInsuranceNeedsController.ClientData
       Get
         Return _objClientData
       End Get
-      Set(ByVal value As Client)
+      Set(ByVal value As crmDBA.Client)
         _objClientData = value
         ' Assigning ClientData requires both the Client and Client2 tables to hold at least one
         ' row, because Rows(0) throws on an empty table. The cached rows are refreshed on every
@@ -860,9 +860,9 @@ Namespace Insurance
         If sender Is CIGoodHealth1OptionMoreControl Then
           ' Reported under the same Insurance_Good_Health binding and applicant as the Life
           ' handler, so a BindField for it updates the matching Life control.
-          ForceFieldChange(CIGoodHealth1OptionMoreControl, 1, FieldBinding.Insurance_Good_Health, CIGoodHealth1OptionMoreControl.GetValue, Type.GetType("Boolean"))
+          ForceFieldChange(CIGoodHealth1OptionMoreControl, 1, FieldBinding.GoodHealth, CIGoodHealth1OptionMoreControl.GetValue, Type.GetType("Boolean"))
         ElseIf sender Is CIGoodHealth2OptionMoreControl Then
-          ForceFieldChange(CIGoodHealth2OptionMoreControl, 2, FieldBinding.Insurance_Good_Health, CIGoodHealth2OptionMoreControl.GetValue, Type.GetType("Boolean"))
+          ForceFieldChange(CIGoodHealth2OptionMoreControl, 2, FieldBinding.GoodHealth, CIGoodHealth2OptionMoreControl.GetValue, Type.GetType("Boolean"))
 
         End If
       End If
@@ -873,9 +873,9 @@ Namespace Insurance
       ' number comes from which control sent the event.
       If Not Binding Then
         If sender Is CISmoker1OptionMoreControl Then
-          ForceFieldChange(CISmoker1OptionMoreControl, 1, FieldBinding.Insurance_Smoker, CISmoker1OptionMoreControl.GetValue, Type.GetType("Boolean"))
+          ForceFieldChange(CISmoker1OptionMoreControl, 1, FieldBinding.Smoking, CISmoker1OptionMoreControl.GetValue, Type.GetType("Boolean"))
         ElseIf sender Is CISmoker2OptionMoreControl Then
-          ForceFieldChange(CISmoker2OptionMoreControl, 2, FieldBinding.Insurance_Smoker, CISmoker2OptionMoreControl.GetValue, Type.GetType("Boolean"))
+          ForceFieldChange(CISmoker2OptionMoreControl, 2, FieldBinding.Smoking, CISmoker2OptionMoreControl.GetValue, Type.GetType("Boolean"))
 
         End If
       End If
@@ -976,9 +976,9 @@ Namespace Insurance
     Private Sub LifeGoodHealthOptionMoreControlValueChangedHandler(ByVal sender As Object, ByVal pblnValue As Boolean)
       If Not Binding Then
         If sender Is LifeGoodHealth1OptionMoreControl Then
-          ForceFieldChange(LifeGoodHealth1OptionMoreControl, 1, FieldBinding.Insurance_Good_Health, LifeGoodHealth1OptionMoreControl.GetValue, Type.GetType("Boolean"))
+          ForceFieldChange(LifeGoodHealth1OptionMoreControl, 1, FieldBinding.GoodHealth, LifeGoodHealth1OptionMoreControl.GetValue, Type.GetType("Boolean"))
         ElseIf sender Is LifeGoodHealth2OptionMoreControl Then
-          ForceFieldChange(LifeGoodHealth2OptionMoreControl, 2, FieldBinding.Insurance_Good_Health, LifeGoodHealth2OptionMoreControl.GetValue, Type.GetType("Boolean"))
+          ForceFieldChange(LifeGoodHealth2OptionMoreControl, 2, FieldBinding.GoodHealth, LifeGoodHealth2OptionMoreControl.GetValue, Type.GetType("Boolean"))
 
         End If
       End If
@@ -987,16 +987,16 @@ Namespace Insurance
     Private Sub LifeSmokerOptionMoreControlValueChangedHandler(ByVal sender As Object, ByVal pblnValue As Boolean)
       If Not Binding Then
         If sender Is LifeSmoker1OptionMoreControl Then
-          ForceFieldChange(LifeSmoker1OptionMoreControl, 1, FieldBinding.Insurance_Smoker, LifeSmoker1OptionMoreControl.GetValue, Type.GetType("Boolean"))
+          ForceFieldChange(LifeSmoker1OptionMoreControl, 1, FieldBinding.Smoking, LifeSmoker1OptionMoreControl.GetValue, Type.GetType("Boolean"))
         ElseIf sender Is LifeSmoker2OptionMoreControl Then
-          ForceFieldChange(LifeSmoker2OptionMoreControl, 2, FieldBinding.Insurance_Smoker, LifeSmoker2OptionMoreControl.GetValue, Type.GetType("Boolean"))
+          ForceFieldChange(LifeSmoker2OptionMoreControl, 2, FieldBinding.Smoking, LifeSmoker2OptionMoreControl.GetValue, Type.GetType("Boolean"))
 
         End If
       End If
     End Sub
 
 
-    Public Overridable Sub InitilizeScreen()
+    Public Overridable Sub InitilizeScreen() Implements IInsuranceNeedsController.InitilizeScreen
 
       ' All tabs are removed and only the Needs page is put back; this method adds no other page.
       InsuranceTabControl.TabPages.Clear()
@@ -1022,7 +1022,7 @@ Namespace Insurance
       Binding = True
       Select Case pobjFieldBinding
 
-        Case FieldBinding.Insurance_Good_Health
+        Case FieldBinding.GoodHealth
 
           ' Only applicants 1 and 2 are handled; any other number updates no control.
           If pintApplicant = 1 Then
@@ -1046,7 +1046,7 @@ Namespace Insurance
 
           End If
 
-        Case FieldBinding.Insurance_Smoker
+        Case FieldBinding.Smoking
 
           ' Smoker answers follow the same rule as good health: each applicant is kept separate
           ' and the sending control is never written back to.
@@ -1067,7 +1067,7 @@ Namespace Insurance
 
           End If
         ' Stored for GetNewMortgageTerm; until this binding arrives the stored term is Nothing.
-        Case FieldBinding.New_Mortgage_Term
+        Case FieldBinding.LoanTerm
           mNewMortgageTerm = CStr(pobjValue)
         ' These ASU fields are kept in step between the ASU control and the IP control. The value
         ' goes only to the control that did not send it.
@@ -1088,7 +1088,7 @@ Namespace Insurance
 
     Public Sub ForceFieldChange(ByVal sender As Object, ByVal pintApplicant As Integer,
                                 ByVal pobjFieldBinding As FieldBinding, ByVal pobjValue As Object,
-                                ByVal pobjValueType As Type) Implements IFieldBinding.ForceFieldChange
+                                ByVal pobjValueType As Type)
 
       ' The sender is passed through unchanged because BindField uses it to tell which control
       ' already holds the value.

@@ -214,7 +214,7 @@ Partial Public Class MarketingMailShotReportSelector
         Me.LabelReportTitle.Visible = False
         Me.ButtonRun.Enabled = False
 
-        Dim report As Reports = Reports.GetInstance()
+        Dim report As crmReports.KeyReporting.Reports = crmReports.KeyReporting.Reports.GetInstance()
 
 
         ' Index 0 is "Marketing (consent filtered)" and 1 is "General (non-consent filtered)", in
@@ -244,7 +244,7 @@ Partial Public Class MarketingMailShotReportSelector
 
     End Sub
 
-    Private Function GetGeneralReportsAvaliableAsMarketingReports(ByVal reports As Reports) As List(Of Report)
+    Private Function GetGeneralReportsAvaliableAsMarketingReports(ByVal reports As crmReports.KeyReporting.Reports) As List(Of Report)
         Dim result As New List(Of Report)
 
         For Each item As Report In reports.GetSavedGeneralReports

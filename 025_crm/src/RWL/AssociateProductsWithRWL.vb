@@ -1,4 +1,4 @@
-Imports crm.Processing
+Imports crm.RWL.Processing
 Imports crm.DataForm.Common
 Imports crm.Data
 Imports crmDBA

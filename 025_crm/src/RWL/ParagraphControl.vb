@@ -64,7 +64,7 @@ Friend Class ParagraphControl
             ScreenUtils.SetReadOnly(_ReadOnly, Me)
         End Set
     End Property
-    Public Function IsValid() As Boolean Implements IDetailInterface(Of System.Data.DataRow).IsValid
+    Public Function IsValid() As Boolean
         ErrorProvider1.Clear()
         Dim ret As Boolean = True
         Dim cnt As Integer = 0

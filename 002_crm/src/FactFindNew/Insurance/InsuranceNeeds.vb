@@ -103,10 +103,5 @@ Partial Public Class InsuranceNeeds
   ''' </summary>
   Public Event FieldChange As IFieldBinding.FieldChangeEventHandler Implements IFieldBinding.FieldChange
   Public Event GetNewMortgageTerm As GetNewMortgageTermEventHandler
-  ''' <summary>
-  ''' Dispose sets this property to Nothing after disposing the controller, so the setter must
-  ''' accept Nothing.
-  ''' </summary>
-  Public Property Controller() As IInsuranceNeedsController
 End Class
 End Namespace

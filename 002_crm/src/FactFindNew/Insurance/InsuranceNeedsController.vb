@@ -87,7 +87,7 @@ Partial Public Class InsuranceNeedsController
 
     Private _blnDisposedValue As Boolean
 
-    Private _objClientData As Client
+    Private _objClientData As crmDBA.Client
     Private _objClient1DataRow As crmDBA.ClientDataSet.ClientRow
     Private _objClient2DataRow As crmDBA.ClientDataSet.Client2Row
     Private _objInsuranceNeeds As InsuranceNeeds
@@ -153,11 +153,11 @@ Partial Public Class InsuranceNeedsController
     ''' must hold at least one row, or Rows(0) throws. Set this before InsuranceNeeds, because the
     ''' cover controls take the client at the moment they are assigned.
     ''' </summary>
-    Protected Property ClientData() As Client Implements IInsuranceNeedsController.ClientData
+    Protected Property ClientData() As crmDBA.Client Implements IInsuranceNeedsController.ClientData
         Get
             Return _objClientData
         End Get
-        Set(ByVal Value As Client)
+        Set(ByVal Value As crmDBA.Client)
             _objClientData = Value
             Me.Client1DataRow = CType(_objClientData.DB.Client.Rows(0), crmDBA.ClientDataSet.ClientRow)
             Me.Client2DataRow = CType(_objClientData.DB.Client2.Rows(0), crmDBA.ClientDataSet.Client2Row)
@@ -187,7 +187,7 @@ Partial Public Class InsuranceNeedsController
     ''' event handlers. Assigning this property twice therefore subscribes twice, and each handler
     ''' then runs twice per change.
     ''' </summary>
-    Private Property InsuranceNeeds() As InsuranceNeeds Implements IInsuranceNeedsController.InsuranceNeeds
+    Protected Overridable Property InsuranceNeedsControl() As InsuranceNeeds Implements IInsuranceNeedsController.InsuranceNeeds
         Get
             Return _objInsuranceNeeds
         End Get
@@ -655,7 +655,7 @@ Partial Public Class InsuranceNeedsController
     ''' The event takes the applicant before the binding, which is the reverse of BindField's
     ''' parameter order.
     ''' </summary>
-    Public Sub ForceFieldChange(ByVal sender As System.Object, ByVal pintApplicant As Integer, ByVal pobjFieldBinding As crm.FactFindNew.Insurance.Binding.FieldBinding, ByVal pobjValue As Object, ByVal pobjValueType As System.Type)
+    Public Sub ForceFieldChange(ByVal sender As System.Object, ByVal pintApplicant As Integer, ByVal pobjFieldBinding As crm.FactFindNew.FieldBinding, ByVal pobjValue As Object, ByVal pobjValueType As System.Type)
         RaiseEvent FieldChange(sender, pintApplicant, pobjFieldBinding, pobjValue, pobjValueType)
     End Sub
 

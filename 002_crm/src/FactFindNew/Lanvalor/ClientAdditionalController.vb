@@ -102,7 +102,7 @@ Public Class ClientAdditionalController : Inherits crm.FactFindNew.ClientAdditio
 
 				If PreviousAddress1Button.Enabled Then
 					App1PrevAddressListComplete = False
-					Dim alAddresses As List(Of ClientAddressRow) = ClientData.GetAddressList(AddressTypes.Previous, Applicant.One)
+					Dim alAddresses As List(Of ClientAddressRow) = ClientData.GetAddressList(AddressTypes.Previous_Address, Applicant.App1)
 					For Each drAddress As ClientAddressRow In alAddresses
 						If drAddress.IsDateMovedInNull Then
 						ElseIf DateDiff(DateInterval.Day, drAddress.DateMovedIn, ThreeYrsAgo) >= 0 Then
@@ -114,7 +114,7 @@ Public Class ClientAdditionalController : Inherits crm.FactFindNew.ClientAdditio
 
 				If PreviousAddress2Button.Enabled Then
 					App2PrevAddressListComplete = False
-					Dim alAddresses As List(Of ClientAddressRow) = ClientData.GetAddressList(AddressTypes.Previous, Applicant.Two)
+					Dim alAddresses As List(Of ClientAddressRow) = ClientData.GetAddressList(AddressTypes.Previous_Address, Applicant.App2)
 					For Each drAddress As ClientAddressRow In alAddresses
 						If drAddress.IsDateMovedInNull Then
 						ElseIf DateDiff(DateInterval.Day, drAddress.DateMovedIn, ThreeYrsAgo) >= 0 Then
@@ -442,7 +442,7 @@ Public Class ClientAdditionalController : Inherits crm.FactFindNew.ClientAdditio
 				ClientData.CreateFactFindChangeHistory(drCurrentSalesInfo.UID, _
 				 "Client Cont", "Number of dependants", _
 				 Client2DataRow.NumberOfDependants_1.ToString, _
-				 Dependants1NumberBoxControl.ValueAsInteger.ToString, Applicant.One.ToString)
+				 Dependants1NumberBoxControl.ValueAsInteger.ToString, Applicant.App1.ToString)
 
 			End If
 
@@ -452,7 +452,7 @@ Public Class ClientAdditionalController : Inherits crm.FactFindNew.ClientAdditio
 				ClientData.CreateFactFindChangeHistory(drCurrentSalesInfo.UID, _
 				"Client Cont", "Number of dependants", _
 				Client2DataRow.NumberOfDependants_2.ToString, _
-				Dependants2NumberBoxControl.ValueAsInteger.ToString, Applicant.Two.ToString)
+				Dependants2NumberBoxControl.ValueAsInteger.ToString, Applicant.App2.ToString)
 			End If
 		End If
 
@@ -669,14 +669,14 @@ Public Class ClientAdditionalController : Inherits crm.FactFindNew.ClientAdditio
 
 		If sender Is PreviousAddress1Button Then
 
-			objAddressForm = New AddressForm(AddressTypes.Previous, Applicant.One, False, ClientData)
+			objAddressForm = New AddressForm(AddressTypes.Previous_Address, Applicant.App1, False, ClientData)
 
 			objAddressForm.ReadOnly = ClientData.ClientReadOnly
 			' The dialog is modal. Validation re-runs after it closes so that IsComplete sees any
 			' added or edited previous addresses.
 			objAddressForm.ShowDialog()
 		ElseIf sender Is PreviousAddress2Button Then
-			objAddressForm = New AddressForm(AddressTypes.Previous, Applicant.Two, False, ClientData)
+			objAddressForm = New AddressForm(AddressTypes.Previous_Address, Applicant.App2, False, ClientData)
 
 			objAddressForm.ReadOnly = ClientData.ClientReadOnly
 			objAddressForm.ShowDialog()
@@ -754,7 +754,7 @@ Public Class ClientAdditionalController : Inherits crm.FactFindNew.ClientAdditio
 	Protected Overridable Sub CopyPreviousAddressButtonClickHandler(ByVal sender As Object, ByVal e As EventArgs)
 
 		Dim alAddresses As New List(Of ClientAddressRow)
-		alAddresses = ClientData.GetAddressList(AddressTypes.Previous, Applicant.One)
+		alAddresses = ClientData.GetAddressList(AddressTypes.Previous_Address, Applicant.App1)
 
 		Dim blnOneOrMoreCopied As Boolean = False
 		Dim strPreviousAddressCopyStatus As String = String.Empty
@@ -785,7 +785,7 @@ Public Class ClientAdditionalController : Inherits crm.FactFindNew.ClientAdditio
 					.ClientAddressUID = drAddress.UID
 					.ClientRef = ClientData.ClientRef
 					.UID = DataAccess.uniqueKey
-					.Address_Type = AddressTypes.Previous.ToString()
+					.Address_Type = AddressTypes.Previous_Address.ToString()
 					' When no user reference is set, the creator is recorded as "Client".
 					If GlobalApp.User.CurrentUserRef IsNot Nothing Then
 						.Created_By = GlobalApp.User.GetUser(GlobalApp.User.CurrentUserRef).User_Name

@@ -73,14 +73,14 @@ Partial Public Class CurrentMortgage
 
         ' Both penalty questions store into ERP_Applicable. Only the one shown for the current
         ' fact-find type is required.
-        If Me.LanvalorFactFindType = FactFindType.LanvalorFound Then
+        If Me.LanvalorFactFindType = FactFindType.MortgageFound Then
             If mandatoryExtenderCurrentMortgage.GetMandatory(optPenalties) Then
                 If oRow.IsERP_ApplicableNull Then Return ret
                 If oRow.ERP_Applicable.Trim = String.Empty Then Return ret
             End If
         End If
 
-        If Me.LanvalorFactFindType = FactFindType.LanvalorLooking Then
+        If Me.LanvalorFactFindType = FactFindType.MortgageLooking Then
             If mandatoryExtenderCurrentMortgage.GetMandatory(optPenaltiesLanvalor) Then
                 If oRow.IsERP_ApplicableNull Then Return ret
                 If oRow.ERP_Applicable.Trim = String.Empty Then Return ret
@@ -175,13 +175,13 @@ Partial Public Class CurrentMortgage
         Label22.Text = "Would you consider paying these if you transfer / repay your current mortgage?"
         Label9.Text = "When does rate end"
 
-        If Me.LanvalorFactFindType = FactFindType.LanvalorMortgageProtection _
+        If Me.LanvalorFactFindType = FactFindType.ProtectionOnly _
             Then SetLanvalorMortgageProtectionOnly()
 
         ' Looking and Found each show their own pair of penalty option controls and hide the other
         ' pair.
-        If Me.LanvalorFactFindType = FactFindType.LanvalorLooking Then SetLanvalorMortgageLooking() _
-            Else If Me.LanvalorFactFindType = FactFindType.LanvalorFound Then SetLanvalorMortgageFound()
+        If Me.LanvalorFactFindType = FactFindType.MortgageLooking Then SetLanvalorMortgageLooking() _
+            Else If Me.LanvalorFactFindType = FactFindType.MortgageFound Then SetLanvalorMortgageFound()
 
         AddressDetailsButton.Visible = False
     End Sub
@@ -190,7 +190,7 @@ Partial Public Class CurrentMortgage
         If Not m_ClientData Is Nothing Then
             ' Protection-only fact-finds get no mandatory fields. Looking ones get only lender,
             ' holders and the penalty question, and Found ones get the full set below.
-            If Not Me.LanvalorFactFindType = FactFindType.LanvalorMortgageProtection Then
+            If Not Me.LanvalorFactFindType = FactFindType.ProtectionOnly Then
                 SetMandatoryStatus(cboLender, ExistMortPanel, True)
                 SetMandatoryStatus(Holders, ExistMortPanel, True)
                 ' Both penalty controls are marked mandatory, but CurrentMortgagesIsComplete
@@ -199,7 +199,7 @@ Partial Public Class CurrentMortgage
                 SetMandatoryStatus(optPenalties, ExistMortPanel, True)
             End If
 
-            If Me.LanvalorFactFindType = FactFindType.LanvalorFound Then
+            If Me.LanvalorFactFindType = FactFindType.MortgageFound Then
                 SetMandatoryStatus(optPayPenalties, pnlPenalties, True)
                 SetMandatoryStatus(txtOutstandLoan, ExistMortPanel, True)
                 SetMandatoryStatus(txtTerm, ExistMortPanel, True)
@@ -235,7 +235,7 @@ Partial Public Class CurrentMortgage
         ' run.
         If m_CurrMortgageID Is Nothing Then Return
 
-        If Me.LanvalorFactFindType = FactFindType.LanvalorLooking Then
+        If Me.LanvalorFactFindType = FactFindType.MortgageLooking Then
             ' The stored answer is compared before SaveValue below overwrites it. A change is
             ' logged only when a stored Yes becomes No.
             If (Not salesRow Is Nothing) AndAlso _
@@ -243,19 +243,19 @@ Partial Public Class CurrentMortgage
                 Dim Borrower As String
                 ' Joint clients are logged against both applicants, single clients against the
                 ' main applicant.
-                If m_ClientData.isJoint() Then : Borrower = crmDBA.Applicant.Both.ToString
-                Else : Borrower = crmDBA.Applicant.Main.ToString
+                If m_ClientData.isJoint() Then : Borrower = crmDBA.Applicant.Joint.ToString
+                Else : Borrower = crmDBA.Applicant.App1.ToString
                 End If
                 m_ClientData.CreateFactFindChangeHistory(salesRow.UID, "Current Mortgage", Label20.Text, m_cMortgageRec.ERP_Applicable, optPenaltiesLanvalor.GetValueString, Borrower)
             End If
             optPenaltiesLanvalor.SaveValue(m_cMortgageRec, "ERP_Applicable")
             optPayPenaltiesLanvalor.SaveValue(m_cMortgageRec, "ERP_Prepared_To_Pay")
-        ElseIf Me.LanvalorFactFindType = FactFindType.LanvalorFound Then
+        ElseIf Me.LanvalorFactFindType = FactFindType.MortgageFound Then
             If (Not salesRow Is Nothing) AndAlso _
                 (Not m_cMortgageRec.IsERP_ApplicableNull AndAlso String.Compare(m_cMortgageRec.ERP_Applicable, optPenalties.GetYesString, True) = 0 AndAlso optPenalties.GetValue = False) Then
                 Dim Borrower As String
-                If m_ClientData.isJoint() Then : Borrower = crmDBA.Applicant.Both.ToString
-                Else : Borrower = crmDBA.Applicant.Main.ToString
+                If m_ClientData.isJoint() Then : Borrower = crmDBA.Applicant.Joint.ToString
+                Else : Borrower = crmDBA.Applicant.App1.ToString
                 End If
                 m_ClientData.CreateFactFindChangeHistory(salesRow.UID, "Current Mortgage", Label20.Text, m_cMortgageRec.ERP_Applicable, optPenalties.GetValueString, Borrower)
             End If
@@ -268,8 +268,8 @@ Partial Public Class CurrentMortgage
         If (Not salesRow Is Nothing) AndAlso (Not m_cMortgageRec.IsERP_DetailsNull AndAlso m_cMortgageRec.ERP_Details.Length > 0) Then
             If String.Compare(txtPenaltiesAmountLanvalor.Value.ToString, m_cMortgageRec.ERP_Details, True) <> 0 Then
                 Dim Borrower As String
-                If m_ClientData.isJoint() Then : Borrower = crmDBA.Applicant.Both.ToString
-                Else : Borrower = crmDBA.Applicant.Main.ToString
+                If m_ClientData.isJoint() Then : Borrower = crmDBA.Applicant.Joint.ToString
+                Else : Borrower = crmDBA.Applicant.App1.ToString
                 End If
                 m_ClientData.CreateFactFindChangeHistory(salesRow.UID, "Current Mortgage", Label21.Text, m_cMortgageRec.ERP_Details, txtPenaltiesAmountLanvalor.Value.ToString, Borrower)
             End If
@@ -291,7 +291,7 @@ Partial Public Class CurrentMortgage
 
     Private Sub ShowNotificationMessage()
 
-        If Me.LanvalorFactFindType = FactFindType.LanvalorFound Then
+        If Me.LanvalorFactFindType = FactFindType.MortgageFound Then
             ' The penalty warning is shown only for Found fact-finds.
             MessageBox.Show("Please advise your client that they may not recoup all of the penalties from any savings they make on their new mortgage", "Advisory Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End If
@@ -366,13 +366,13 @@ Partial Public Class CurrentMortgage
         m_CurrMortgageID = DirectCast(cboCurrentMortgage.SelectedItem, KeyTextItem).Key
 
         LoadCurrMortgage()
-        If Me.LanvalorFactFindType = FactFindType.LanvalorLooking Then
+        If Me.LanvalorFactFindType = FactFindType.MortgageLooking Then
             optPenaltiesLanvalor.Reset()
             optPayPenaltiesLanvalor.Reset()
             optPenaltiesLanvalor.SetValue(m_cMortgageRec.ERP_Applicable)
             optPayPenaltiesLanvalor.SetValue(m_cMortgageRec.ERP_Prepared_To_Pay)
         Else
-            If Me.LanvalorFactFindType = FactFindType.LanvalorFound Then
+            If Me.LanvalorFactFindType = FactFindType.MortgageFound Then
                 optPenalties.Reset()
                 optPayPenalties.Reset()
                 ' For a Found fact-find, a stored VB6_DATA_NO leaves both options in their reset
@@ -408,13 +408,13 @@ Partial Public Class CurrentMortgage
     End Sub
 
     Protected Overrides Sub optPenaltiesLanvalor_ValueStringChanged(ByVal sender As System.Object, ByVal sValue As String)
-        If Not Me.LanvalorFactFindType = FactFindType.LanvalorMortgageProtection Then
+        If Not Me.LanvalorFactFindType = FactFindType.ProtectionOnly Then
             ' This compares against "Yes" exactly, so the case matters.
             If sValue = "Yes" Then
                 pnlPenalties.Visible = True
                 pnlPenalties.Enabled = True
 
-                If Me.LanvalorFactFindType = FactFindType.LanvalorLooking Then
+                If Me.LanvalorFactFindType = FactFindType.MortgageLooking Then
                     optPayPenaltiesLanvalor.Visible = True
                     optPayPenaltiesLanvalor.Enabled = True
                 Else
@@ -429,7 +429,7 @@ Partial Public Class CurrentMortgage
                 pnlPenalties.Visible = False
                 pnlPenalties.Enabled = False
 
-                If Me.LanvalorFactFindType = FactFindType.LanvalorLooking Then
+                If Me.LanvalorFactFindType = FactFindType.MortgageLooking Then
                     optPayPenaltiesLanvalor.Visible = False
                     optPayPenaltiesLanvalor.Enabled = False
                 Else
@@ -461,7 +461,7 @@ Partial Public Class CurrentMortgage
         ' The mortgage currently shown is saved before the new product is created and selected.
         SaveMortgage()
 
-        Dim pProductRow As crmDBA.ClientDataSet.ClientProductsRow
+        Dim pProductRow As crmDBA.ClientDataSet.ffExistingProductsRow
         Dim strClientProductID As String
         strClientProductID = m_ClientData.CreateProduct("Mortgage", True, True, "Enquiry")
         pProductRow = m_ClientData.CreateffExistingProductsRow(strClientProductID)
@@ -471,7 +471,7 @@ Partial Public Class CurrentMortgage
         ' Changing the selection raises SelectedIndexChanged, which loads the new record.
         cboCurrentMortgage.SelectedIndex = cboCurrentMortgage.Items.Count - 1
 
-        If Me.LanvalorFactFindType = FactFindType.LanvalorLooking Then
+        If Me.LanvalorFactFindType = FactFindType.MortgageLooking Then
             optPayPenaltiesLanvalor.Reset()
             optPenaltiesLanvalor.Reset()
         End If

@@ -19,7 +19,7 @@ Public Class Employment
     ''' Redemption counts only the mandatory extender's result. Otherwise employer address validity
     ''' for each applicant is ANDed in, and its alert is added or removed to match.
     ''' </summary>
-    Friend Overrides ReadOnly Property IsComplete() As Boolean
+    Public Overrides ReadOnly Property IsComplete() As Boolean
         Get
 
             If Controller.ClientData Is Nothing Then Return False
@@ -43,7 +43,7 @@ Public Class Employment
 
             ' ReferralAgent never needs an employer address, so both flags drop to the Else
             ' branches, which clear the alerts.
-            If Me.LanvalorFactFindType = FactFindType.ReferralAgent Then
+            If Me.LanvalorFactFindType = Lanvalor.FactFindType.ReferralAgent Then
                 blnFullAddressRequired = False
                 If blnIsJoint Then
                     blnJointFullAddressRequired = False
@@ -52,7 +52,7 @@ Public Class Employment
 
             ' Redemption returns before the address checks, so existing address alerts are left as
             ' they are for that type.
-            If Me.LanvalorFactFindType = FactFindType.Redemption Then Return blnIsComplete
+            If Me.LanvalorFactFindType = Lanvalor.FactFindType.Redemption Then Return blnIsComplete
 
             Dim blnApp1EmploymentAddressHasValue As Boolean? = MandatoryExtenderEmployment.GetMandatoryStatusFromSetupValues(Me.btnEmploymentAddress1.Name, Me.Name)
             If blnFullAddressRequired Then
@@ -120,7 +120,7 @@ Public Class Employment
 
         ' The status handler rewrites Enabled on txtEmploy and cboEmpBasis later. For Redemption
         ' it forces those to False, so this lock holds.
-        If Me.LanvalorFactFindType = FactFindType.Redemption Then
+        If Me.LanvalorFactFindType = Lanvalor.FactFindType.Redemption Then
 
             '... set other employment controls to readonly
             Me.lstEmploy1.Enabled = False
@@ -175,7 +175,7 @@ Public Class Employment
         AddHandler Me.lstEmploy2.Leave, AddressOf Me.App2EmploymentStatusLeaveHandler
 
         ' Redemption has no mortgage section.
-        Me.PanelMort.Visible = Not (LanvalorFactFindType = FactFindType.Redemption)
+        Me.PanelMort.Visible = Not (LanvalorFactFindType = Lanvalor.FactFindType.Redemption)
 
     End Sub
 
@@ -192,12 +192,12 @@ Public Class Employment
             SetMandatoryStatus(txtOcc2, Me.PanelJoint, True)
         End If
 
-        If Not Me.LanvalorFactFindType = FactFindType.Redemption Then
+        If Not Me.LanvalorFactFindType = Lanvalor.FactFindType.Redemption Then
 
             SetMandatoryStatus(lstEmploy1, Me, True)
             SetMandatoryStatus(txtEmploy1, Me, True)
             ' Mirrors IsComplete: ReferralAgent never gets an employer address alert.
-            If Not Controller.IsApp1EmploymentAddressValid AndAlso Me.LanvalorFactFindType <> FactFindType.ReferralAgent Then
+            If Not Controller.IsApp1EmploymentAddressValid AndAlso Me.LanvalorFactFindType <> Lanvalor.FactFindType.ReferralAgent Then
                 MandatoryExtenderEmployment.AddExternalAlert(btnEmploymentAddress1, Me, MandatoryExtender.AlertStyle.ValidationAlert)
             End If
             SetMandatoryStatus(txtOcc1, Me, True)
@@ -205,7 +205,7 @@ Public Class Employment
             SetMandatoryStatus(dteContractEnd1, Me, True)
             ' Start date, retirement and previous employment are only mandatory for
             ' ReferralNotSet.
-            If Me.LanvalorFactFindType = FactFindType.ReferralNotSet Then
+            If Me.LanvalorFactFindType = Lanvalor.FactFindType.ReferralNotSet Then
                 SetMandatoryStatus(dteStarted1, Me, True)
                 SetMandatoryStatus(txtRetire1, Me, True)
                 ' Previous employment fields are registered against their own panel, not the page.
@@ -219,13 +219,13 @@ Public Class Employment
 
                 SetMandatoryStatus(lstEmploy2, Me.PanelJoint, True)
                 SetMandatoryStatus(txtEmploy2, Me.PanelJoint, True)
-                If Not Controller.IsApp2EmploymentAddressValid AndAlso Me.LanvalorFactFindType <> FactFindType.ReferralAgent Then
+                If Not Controller.IsApp2EmploymentAddressValid AndAlso Me.LanvalorFactFindType <> Lanvalor.FactFindType.ReferralAgent Then
                     MandatoryExtenderEmployment.AddExternalAlert(btnEmploymentAddress2, Me.PanelJoint, MandatoryExtender.AlertStyle.ValidationAlert)
                 End If
                 SetMandatoryStatus(txtOcc2, Me.PanelJoint, True)
                 SetMandatoryStatus(cboEmpBasis2, Me.PanelJoint, True)
                 SetMandatoryStatus(dteContractEnd2, Me.PanelJoint, True)
-                If LanvalorFactFindType = FactFindType.ReferralNotSet Then
+                If LanvalorFactFindType = Lanvalor.FactFindType.ReferralNotSet Then
                     SetMandatoryStatus(dteStarted2, Me.PanelJoint, True)
                     SetMandatoryStatus(txtRetire2, Me.PanelJoint, True)
                     SetMandatoryStatus(txtPreEmp2, Me.PanelPrevEmp2, True)
@@ -302,7 +302,7 @@ Public Class Employment
         _blnRankVisible1 = _blnEmployVisible1
 
         '//Reset visibility for some controls on the page, date and employed address for redemption
-        If LanvalorFactFindType = FactFindType.Redemption Then
+        If LanvalorFactFindType = Lanvalor.FactFindType.Redemption Then
             _blnEmployVisible1 = False
             _blnEmployBasisVisible1 = False
             ' Occupation stays mandatory for Redemption, so it is kept visible even when no status
@@ -321,7 +321,7 @@ Public Class Employment
             MandatoryExtenderEmployment.RemoveExternalAlert(btnEmploymentAddress1, Me, MandatoryExtender.AlertStyle.ValidationAlert)
             SetMandatoryStatus(dteStarted1, Me, False)
         Else
-            If Not Controller.IsApp1EmploymentAddressValid AndAlso Me.LanvalorFactFindType <> FactFindType.ReferralAgent Then
+            If Not Controller.IsApp1EmploymentAddressValid AndAlso Me.LanvalorFactFindType <> Lanvalor.FactFindType.ReferralAgent Then
                 MandatoryExtenderEmployment.AddExternalAlert(btnEmploymentAddress1, Me, MandatoryExtender.AlertStyle.ValidationAlert)
             End If
             ' This applies whenever the employer fields show, for any type, and overrides the
@@ -357,7 +357,7 @@ Public Class Employment
         _blnRankVisible2 = _blnEmployVisible2
 
         '//Reset visibility for some controls on the page, date and employed address for redemption
-        If LanvalorFactFindType = FactFindType.Redemption Then
+        If LanvalorFactFindType = Lanvalor.FactFindType.Redemption Then
             _blnEmployVisible2 = False
             _blnEmployBasisVisible2 = False
             _blnRankVisible2 = _blnRankVisible2 Or Me.lstEmploy2.CheckedIndices.Count = 0
@@ -372,7 +372,7 @@ Public Class Employment
             MandatoryExtenderEmployment.RemoveExternalAlert(btnEmploymentAddress2, PanelJoint, MandatoryExtender.AlertStyle.ValidationAlert)
             SetMandatoryStatus(dteStarted2, PanelJoint, False)
         Else
-            If Not Controller.IsApp2EmploymentAddressValid AndAlso Me.LanvalorFactFindType <> FactFindType.ReferralAgent Then
+            If Not Controller.IsApp2EmploymentAddressValid AndAlso Me.LanvalorFactFindType <> Lanvalor.FactFindType.ReferralAgent Then
                 MandatoryExtenderEmployment.AddExternalAlert(btnEmploymentAddress2, PanelJoint, MandatoryExtender.AlertStyle.ValidationAlert)
             End If
             SetMandatoryStatus(dteStarted2, PanelJoint, True)

@@ -31,6 +31,7 @@ Public Class FactFindController
     Private _objAffordabilityTabPage As Windows.Forms.TabPage
 
     Private _objAffordabilityController As FactFindNew.AffordabilityController
+    Private _objInsuranceNeedsController As Insurance.Lanvalor.InsuranceNeedsController
 
     Public Property InsuranceNeedsController() As Insurance.Lanvalor.InsuranceNeedsController
         Get
@@ -169,20 +170,20 @@ Public Class FactFindController
             Select Case Me.InitialClientPosition.ToLower()
                 Case "first time buyer", "homemover", "btl - purchase"
                     If Me.InitialPropertyStatus.ToLower = "looking" Then
-                        LanvalorFactFindType = Lanvalor.FactFindType.FindingProperty
+                        LanvalorFactFindType = Lanvalor.FactFindType.MortgageLooking
                         ClientData.FactFindTypeDescription = "Mortgage (looking) " & Me.InitialClientPosition
                     ElseIf Me.InitialPropertyStatus.ToLower = "found" Then
-                        LanvalorFactFindType = Lanvalor.FactFindType.HaveFoundProperty
+                        LanvalorFactFindType = Lanvalor.FactFindType.MortgageFound
                         ClientData.FactFindTypeDescription = "Mortgage (found) " & Me.InitialClientPosition
                     End If
                 Case "remortgage"
-                    LanvalorFactFindType = Lanvalor.FactFindType.HaveFoundProperty
+                    LanvalorFactFindType = Lanvalor.FactFindType.MortgageFound
                     ClientData.FactFindTypeDescription = "Remortgage"
                 Case "btl - remortgage"
-                    LanvalorFactFindType = Lanvalor.FactFindType.HaveFoundProperty
+                    LanvalorFactFindType = Lanvalor.FactFindType.MortgageFound
                     ClientData.FactFindTypeDescription = "Remortgage BTL"
                 Case "protection only"
-                    LanvalorFactFindType = Lanvalor.FactFindType.Protection
+                    LanvalorFactFindType = Lanvalor.FactFindType.ProtectionOnly
                     'Set the description to appear in Fact find drop down and on screen.
                     ClientData.FactFindTypeDescription = Me.InitialClientPosition
             End Select
@@ -378,7 +379,7 @@ Public Class FactFindController
     Protected Overrides ReadOnly Property FactFindTypeIsMortgage() As Boolean
         Get
             Select Case LanvalorFactFindType
-                Case Lanvalor.FactFindType.FindingProperty, Lanvalor.FactFindType.HaveFoundProperty
+                Case Lanvalor.FactFindType.MortgageLooking, Lanvalor.FactFindType.MortgageFound
                     Return True
                 Case Else
                     Return False
@@ -490,7 +491,7 @@ Public Class FactFindController
         ' Client and employment details are always required. Financials, affordability and
         ' mortgage preferences are added for every type except Protection.
         Dim blnComplete As Boolean = (Me.ClientAdditionalLanvalorControl.IsComplete AndAlso Me.EmploymentLanvalorControl.IsComplete)
-        If Me.LanvalorFactFindType <> Lanvalor.FactFindType.Protection Then
+        If Me.LanvalorFactFindType <> Lanvalor.FactFindType.ProtectionOnly Then
             blnComplete = (blnComplete AndAlso Me.FinancialsLanvalorControl.IsComplete AndAlso Me.AffordabilityController.AffordabilityControl.IsComplete AndAlso Me.MortPrefControl.isComplete)
         End If
         ' The current-mortgage tab counts towards completeness only when the last validation gave

@@ -18,7 +18,7 @@ Namespace FactFindNew.Lanvalor
 		''' <summary>
 		''' False while no client data is loaded.
 		''' </summary>
-		Friend Overrides ReadOnly Property IsComplete() As Boolean
+		Public Overrides ReadOnly Property IsComplete() As Boolean
 			Get
 				Dim blnReply As Boolean = False
 
@@ -160,8 +160,8 @@ Namespace FactFindNew.Lanvalor
 			Dim lngUserVersion As crmDBA.SystemInfo.UserSettings.eCDversion = 325
 
 			'---set the mandatory status specific to this app type
-			If Me.LanvalorFactFindType = FactFindType.LanvalorAssisted Or _
-			Me.LanvalorFactFindType = FactFindType.LanvalorSelfAssessment Then
+			If Me.LanvalorFactFindType = Lanvalor.FactFindType.LanvalorAssisted Or _
+			Me.LanvalorFactFindType = Lanvalor.FactFindType.LanvalorSelfAssessment Then
 
 				'---App1
 				SetMandatoryStatus(Me.numGrossIncome1, Me, True, lngUserVersion)

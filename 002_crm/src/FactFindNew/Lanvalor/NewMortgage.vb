@@ -25,7 +25,7 @@ Namespace FactFindNew.Lanvalor
 			End Set
 		End Property
 
-		Friend Overrides ReadOnly Property IsComplete() As Boolean
+		Public Overrides ReadOnly Property IsComplete() As Boolean
 			Get
 				Return MyBase.IsComplete()
 			End Get
@@ -76,7 +76,7 @@ Namespace FactFindNew.Lanvalor
 			Me.optNewBuild.Visible = False
 
 			'---remortgage specific stuff
-			If Me.LanvalorFactFindType = FactFindType.LanvalorRemortgage Then
+			If Me.LanvalorFactFindType = Lanvalor.FactFindType.LanvalorRemortgage Then
 				Me.cboLoanType.Enabled = False
 				Me.Label20.Enabled = False
 				Me.optAddBorrow.Enabled = False
@@ -115,12 +115,12 @@ Namespace FactFindNew.Lanvalor
 
 			'---mortgage
 			'---- Equity Available
-			If Me.LanvalorFactFindType <> FactFindType.LanvalorRemortgage Then
+			If Me.LanvalorFactFindType <> Lanvalor.FactFindType.LanvalorRemortgage Then
 				Me.SetMandatoryStatus(Me.txtEquitySavingsAvailable, Me.TabPage1, True)
 			End If
 
 			'---property
-			If Me.LanvalorFactFindType = FactFindType.LanvalorAssisted Then
+			If Me.LanvalorFactFindType = Lanvalor.FactFindType.LanvalorAssisted Then
 				'---do some RE-Mortgage fields also
 				Me.SetMandatoryStatus(Me.numTerm, Me.TabPage1, True)
 
@@ -161,7 +161,7 @@ Namespace FactFindNew.Lanvalor
 			End If
 
 			'---new mortgage
-			If Me.LanvalorFactFindType <> FactFindType.LanvalorRemortgage Then
+			If Me.LanvalorFactFindType <> Lanvalor.FactFindType.LanvalorRemortgage Then
 				'---- Borrowing Requirement
 				Me.SetMandatoryStatus(Me.cboLoanType, Me.TabPage1, True)
 				Me.SetMandatoryStatus(Me.numHouseAmount, Me.TabPage1, True)
@@ -175,7 +175,7 @@ Namespace FactFindNew.Lanvalor
 
 				'--- Deposit / Equity source
 				Me.SetMandatoryStatus(Me.txtDepsitSource, Me.TabPage1, True)
-				If Me.LanvalorFactFindType = FactFindType.LanvalorSelfAssessment Then
+				If Me.LanvalorFactFindType = Lanvalor.FactFindType.LanvalorSelfAssessment Then
 					Select Case m_Client2.InitialClientPosition.ToLower
 						Case "first time buyer", "homemover", "remortgage"
 							Me.SetMandatoryStatus(Me.optSharedOwner, Me.TabProperty, True)
@@ -323,12 +323,12 @@ Namespace FactFindNew.Lanvalor
 
 			MyBase.optOnlyProp_ValueChanged(sender, value)
 
-			If Not value AndAlso Me.LanvalorFactFindType = FactFindType.LanvalorAssisted Then
+			If Not value AndAlso Me.LanvalorFactFindType = Lanvalor.FactFindType.LanvalorAssisted Then
 				'---all are mandatory here
 				Me.SetMandatoryStatus(Me.optMainRes, Me.PanelMoreProp, True)
 				Me.SetMandatoryStatus(Me.optOthMort, Me.PanelMoreProp, True)
 				Me.SetMandatoryStatus(Me.optClearOthMort, Me.PanelMoreProp, True)
-			ElseIf Not value AndAlso Me.LanvalorFactFindType = FactFindType.LanvalorSelfAssessment Then
+			ElseIf Not value AndAlso Me.LanvalorFactFindType = Lanvalor.FactFindType.LanvalorSelfAssessment Then
 				'---only optOthMort is mandatory here
 				Me.SetMandatoryStatus(Me.optMainRes, Me.PanelMoreProp, False)
 				Me.SetMandatoryStatus(Me.optOthMort, Me.PanelMoreProp, True)

@@ -8,6 +8,7 @@ Namespace FactFindNew.Lanvalor
         ProtectionOnly
         MortgageLooking
         MortgageFound
+        OwnerOccupied
     End Enum
 
 End Namespace

@@ -18,7 +18,7 @@ Partial Public Class UserControl
     ''' _data is assigned after binding so the SelectedIndexChanged events raised by DataSource and
     ''' SelectedValue skip Assert.
     ''' </summary>
-    Public Sub LoadData(ByVal Data As ProductInfo)
+    Public Sub LoadData(ByVal Data As ProductInfo) Implements ICorporateSpecificControl.LoadData
         ComboBoxCorporateProductCode.DataSource = crmDBA.CorporateData.DataSet.CorporateProduct
         ComboBoxCorporateProductCode.DisplayMember = "Description"
         ComboBoxCorporateProductCode.ValueMember = "Code"
@@ -38,7 +38,7 @@ Partial Public Class UserControl
         End Set
     End Property
 
-    Public Sub SaveData(ByVal Data As ProductInfo)
+    Public Sub SaveData(ByVal Data As ProductInfo) Implements ICorporateSpecificControl.SaveData
         ' With no selection the stored code is left unchanged rather than cleared.
         If Not ComboBoxCorporateProductCode.SelectedValue Is Nothing Then
             Data.ProductRecord.CorporateProductCode = ComboBoxCorporateProductCode.SelectedValue.ToString

@@ -1006,7 +1006,7 @@ Namespace FactFindNew.Insurance.Sesame
 
                 ' The mortgage term is only stored here. CI controls read it later through the
                 ' GetNewMortgageTerm event.
-                Case FieldBinding.MortgageTerm
+                Case FieldBinding.LoanTerm
                     ' CStr turns Nothing into an empty string, so a missing term reads back as
                     ' empty.
                     mNewMortgageTerm = CStr(pobjValue)

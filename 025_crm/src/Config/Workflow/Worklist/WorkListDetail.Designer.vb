@@ -22,7 +22,7 @@ Partial Class WorkListDetail
     Friend WithEvents TaskFor As DataGridViewTextBoxColumn
     Friend WithEvents ErrorProviderTask As ErrorProvider
     Friend WithEvents labelType As Label
-    Friend WithEvents TaskItem As crm.Config.Workflow.TaskWorkflow.WorkListTaskDetail
+    Friend WithEvents TaskItem As crm.Config.Workflow.Worklist.WorkListTaskDetail
 
 #End Region
 
@@ -72,7 +72,7 @@ Partial Class WorkListDetail
         Me.Priority = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.TaskFor = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.ErrorProviderTask = New System.Windows.Forms.ErrorProvider(Me.components)
-        Me.TaskItem = New crm.Config.Workflow.TaskWorkflow.WorkListTaskDetail
+        Me.TaskItem = New crm.Config.Workflow.Worklist.WorkListTaskDetail
         Me.GroupBox2.SuspendLayout()
         CType(Me.DataGridViewTasks, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ErrorProviderTask, System.ComponentModel.ISupportInitialize).BeginInit()

@@ -41,7 +41,7 @@ Public Class WorkListTaskDetail
         End Set
     End Property
 
-    Public Sub SaveData(ByVal task As AdminTemplateItemsRow)
+    Public Sub SaveData(ByVal task As AdminTemplateItemsRow) Implements IDetailInterface(Of AdminTemplateItemsRow).SaveData
         task.Seq = Convert.ToInt32(NumericUpDownSeq.Value)
         task.Description = TextBoxDescription.Text
 
