@@ -169,8 +169,8 @@ Partial Class MortPrefs
         '
         'txtIncomeChange
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.txtIncomeChange, crm.MandatoryExtender.AlertStyle.Colour)
-        Me.mandatoryExtenderPreferences.SetClients(Me.txtIncomeChange, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.NotSet})
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.txtIncomeChange, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderPreferences.SetClients(Me.txtIncomeChange, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.txtIncomeChange, Nothing)
         Me.txtIncomeChange.Location = New System.Drawing.Point(211, 50)
         Me.txtIncomeChange.MaxLength = 100
@@ -181,8 +181,8 @@ Partial Class MortPrefs
         '
         'txtExpenditureChange
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.txtExpenditureChange, crm.MandatoryExtender.AlertStyle.Colour)
-        Me.mandatoryExtenderPreferences.SetClients(Me.txtExpenditureChange, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.NotSet})
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.txtExpenditureChange, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderPreferences.SetClients(Me.txtExpenditureChange, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.txtExpenditureChange, Nothing)
         Me.txtExpenditureChange.Location = New System.Drawing.Point(211, 106)
         Me.txtExpenditureChange.MaxLength = 100
@@ -226,7 +226,7 @@ Partial Class MortPrefs
         '
         'optExpenditureChange
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.optExpenditureChange, crm.MandatoryExtender.AlertStyle.Image)
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.optExpenditureChange, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.optExpenditureChange.BackColor = System.Drawing.Color.Transparent
         Me.mandatoryExtenderPreferences.SetClients(Me.optExpenditureChange, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.mandatoryExtenderPreferences.SetContainer(Me.optExpenditureChange, Me.PanelIncomeChange)
@@ -238,7 +238,7 @@ Partial Class MortPrefs
         '
         'optIncomeChange
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.optIncomeChange, crm.MandatoryExtender.AlertStyle.Image)
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.optIncomeChange, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.optIncomeChange.BackColor = System.Drawing.Color.Transparent
         Me.mandatoryExtenderPreferences.SetClients(Me.optIncomeChange, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.mandatoryExtenderPreferences.SetContainer(Me.optIncomeChange, Me.PanelIncomeChange)
@@ -380,7 +380,7 @@ Partial Class MortPrefs
         '
         'numRepay
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.numRepay, crm.MandatoryExtender.AlertStyle.Image)
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.numRepay, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.mandatoryExtenderPreferences.SetClients(Me.numRepay, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Generic})
         Me.mandatoryExtenderPreferences.SetContainer(Me.numRepay, Me.AttidudeToRisk)
         Me.numRepay.ForeColor = System.Drawing.SystemColors.WindowText
@@ -405,7 +405,7 @@ Partial Class MortPrefs
         '
         'numIO
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.numIO, crm.MandatoryExtender.AlertStyle.Image)
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.numIO, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.mandatoryExtenderPreferences.SetClients(Me.numIO, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Generic})
         Me.mandatoryExtenderPreferences.SetContainer(Me.numIO, Me.lblINONLY)
         Me.numIO.ForeColor = System.Drawing.SystemColors.WindowText
@@ -431,7 +431,7 @@ Partial Class MortPrefs
         '
         'optInvestment
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.optInvestment, crm.MandatoryExtender.AlertStyle.Image)
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.optInvestment, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.optInvestment.BackColor = System.Drawing.Color.Transparent
         Me.mandatoryExtenderPreferences.SetClients(Me.optInvestment, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Generic})
         Me.mandatoryExtenderPreferences.SetContainer(Me.optInvestment, Me.AttidudeToRisk)
@@ -443,8 +443,8 @@ Partial Class MortPrefs
         '
         'txtMove
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.txtMove, crm.MandatoryExtender.AlertStyle.Colour)
-        Me.mandatoryExtenderPreferences.SetClients(Me.txtMove, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.NotSet})
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.txtMove, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderPreferences.SetClients(Me.txtMove, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.txtMove, Nothing)
         Me.txtMove.Location = New System.Drawing.Point(216, 104)
         Me.txtMove.MaxLength = 100
@@ -464,8 +464,8 @@ Partial Class MortPrefs
         '
         'txtRateMove
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.txtRateMove, crm.MandatoryExtender.AlertStyle.Colour)
-        Me.mandatoryExtenderPreferences.SetClients(Me.txtRateMove, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.NotSet})
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.txtRateMove, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderPreferences.SetClients(Me.txtRateMove, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.txtRateMove, Nothing)
         Me.txtRateMove.Location = New System.Drawing.Point(216, 166)
         Me.txtRateMove.MaxLength = 100
@@ -485,8 +485,8 @@ Partial Class MortPrefs
         '
         'txtPayOffMortgage
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.txtPayOffMortgage, crm.MandatoryExtender.AlertStyle.Colour)
-        Me.mandatoryExtenderPreferences.SetClients(Me.txtPayOffMortgage, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.NotSet})
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.txtPayOffMortgage, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderPreferences.SetClients(Me.txtPayOffMortgage, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.txtPayOffMortgage, Nothing)
         Me.txtPayOffMortgage.Location = New System.Drawing.Point(216, 48)
         Me.txtPayOffMortgage.MaxLength = 100
@@ -565,9 +565,9 @@ Partial Class MortPrefs
         '
         'chkNoCobaltReview
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.chkNoCobaltReview, crm.MandatoryExtender.AlertStyle.Colour)
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.chkNoCobaltReview, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.chkNoCobaltReview.AutoSize = True
-        Me.mandatoryExtenderPreferences.SetClients(Me.chkNoCobaltReview, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.NotSet})
+        Me.mandatoryExtenderPreferences.SetClients(Me.chkNoCobaltReview, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.chkNoCobaltReview, Nothing)
         Me.chkNoCobaltReview.Location = New System.Drawing.Point(190, 132)
         Me.chkNoCobaltReview.Name = "chkNoCobaltReview"
@@ -577,9 +577,9 @@ Partial Class MortPrefs
         '
         'chkUseCobaltAdvisor
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.chkUseCobaltAdvisor, crm.MandatoryExtender.AlertStyle.Colour)
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.chkUseCobaltAdvisor, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.chkUseCobaltAdvisor.AutoSize = True
-        Me.mandatoryExtenderPreferences.SetClients(Me.chkUseCobaltAdvisor, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.NotSet})
+        Me.mandatoryExtenderPreferences.SetClients(Me.chkUseCobaltAdvisor, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.chkUseCobaltAdvisor, Nothing)
         Me.chkUseCobaltAdvisor.Location = New System.Drawing.Point(116, 61)
         Me.chkUseCobaltAdvisor.Name = "chkUseCobaltAdvisor"
@@ -633,7 +633,7 @@ Partial Class MortPrefs
         '
         'optRateMove
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.optRateMove, crm.MandatoryExtender.AlertStyle.Image)
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.optRateMove, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.optRateMove.BackColor = System.Drawing.Color.Transparent
         Me.mandatoryExtenderPreferences.SetClients(Me.optRateMove, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.mandatoryExtenderPreferences.SetContainer(Me.optRateMove, Me.TabPage2)
@@ -645,7 +645,7 @@ Partial Class MortPrefs
         '
         'optMove
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.optMove, crm.MandatoryExtender.AlertStyle.Image)
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.optMove, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.optMove.BackColor = System.Drawing.Color.Transparent
         Me.mandatoryExtenderPreferences.SetClients(Me.optMove, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.mandatoryExtenderPreferences.SetContainer(Me.optMove, Me.TabPage2)
@@ -657,7 +657,7 @@ Partial Class MortPrefs
         '
         'optPayOffMortgage
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.optPayOffMortgage, crm.MandatoryExtender.AlertStyle.Image)
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.optPayOffMortgage, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.optPayOffMortgage.BackColor = System.Drawing.Color.Transparent
         Me.mandatoryExtenderPreferences.SetClients(Me.optPayOffMortgage, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.mandatoryExtenderPreferences.SetContainer(Me.optPayOffMortgage, Me.TabPage2)
@@ -944,9 +944,9 @@ Partial Class MortPrefs
         '
         'NumTotal3
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.NumTotal3, crm.MandatoryExtender.AlertStyle.Colour)
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.NumTotal3, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.NumTotal3.BackColor = System.Drawing.SystemColors.Control
-        Me.mandatoryExtenderPreferences.SetClients(Me.NumTotal3, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.NotSet})
+        Me.mandatoryExtenderPreferences.SetClients(Me.NumTotal3, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.NumTotal3, Nothing)
         Me.NumTotal3.ForeColor = System.Drawing.SystemColors.GrayText
         Me.NumTotal3.Location = New System.Drawing.Point(655, 171)
@@ -962,9 +962,9 @@ Partial Class MortPrefs
         '
         'NumTotal1
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.NumTotal1, crm.MandatoryExtender.AlertStyle.Colour)
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.NumTotal1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.NumTotal1.BackColor = System.Drawing.SystemColors.Control
-        Me.mandatoryExtenderPreferences.SetClients(Me.NumTotal1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.NotSet})
+        Me.mandatoryExtenderPreferences.SetClients(Me.NumTotal1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.NumTotal1, Nothing)
         Me.NumTotal1.ForeColor = System.Drawing.SystemColors.GrayText
         Me.NumTotal1.Location = New System.Drawing.Point(655, 100)
@@ -980,9 +980,9 @@ Partial Class MortPrefs
         '
         'NumTotal2
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.NumTotal2, crm.MandatoryExtender.AlertStyle.Colour)
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.NumTotal2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.NumTotal2.BackColor = System.Drawing.SystemColors.Control
-        Me.mandatoryExtenderPreferences.SetClients(Me.NumTotal2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.NotSet})
+        Me.mandatoryExtenderPreferences.SetClients(Me.NumTotal2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.NumTotal2, Nothing)
         Me.NumTotal2.ForeColor = System.Drawing.SystemColors.GrayText
         Me.NumTotal2.Location = New System.Drawing.Point(655, 136)
@@ -998,9 +998,9 @@ Partial Class MortPrefs
         '
         'NumTotal4
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.NumTotal4, crm.MandatoryExtender.AlertStyle.Colour)
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.NumTotal4, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.NumTotal4.BackColor = System.Drawing.SystemColors.Control
-        Me.mandatoryExtenderPreferences.SetClients(Me.NumTotal4, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.NotSet})
+        Me.mandatoryExtenderPreferences.SetClients(Me.NumTotal4, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.NumTotal4, Nothing)
         Me.NumTotal4.ForeColor = System.Drawing.SystemColors.GrayText
         Me.NumTotal4.Location = New System.Drawing.Point(519, 171)
@@ -1015,8 +1015,8 @@ Partial Class MortPrefs
         '
         'numIOPart
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.numIOPart, crm.MandatoryExtender.AlertStyle.Colour)
-        Me.mandatoryExtenderPreferences.SetClients(Me.numIOPart, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.NotSet})
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.numIOPart, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderPreferences.SetClients(Me.numIOPart, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.numIOPart, Nothing)
         Me.numIOPart.ForeColor = System.Drawing.SystemColors.WindowText
         Me.numIOPart.Location = New System.Drawing.Point(519, 136)
@@ -1031,8 +1031,8 @@ Partial Class MortPrefs
         '
         'NumRepayPart
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.NumRepayPart, crm.MandatoryExtender.AlertStyle.Colour)
-        Me.mandatoryExtenderPreferences.SetClients(Me.NumRepayPart, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.NotSet})
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.NumRepayPart, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderPreferences.SetClients(Me.NumRepayPart, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.NumRepayPart, Nothing)
         Me.NumRepayPart.ForeColor = System.Drawing.SystemColors.WindowText
         Me.NumRepayPart.Location = New System.Drawing.Point(389, 136)
@@ -1047,9 +1047,9 @@ Partial Class MortPrefs
         '
         'numRepaymentLoan
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.numRepaymentLoan, crm.MandatoryExtender.AlertStyle.Colour)
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.numRepaymentLoan, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.numRepaymentLoan.BackColor = System.Drawing.SystemColors.Control
-        Me.mandatoryExtenderPreferences.SetClients(Me.numRepaymentLoan, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.NotSet})
+        Me.mandatoryExtenderPreferences.SetClients(Me.numRepaymentLoan, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.numRepaymentLoan, Nothing)
         Me.numRepaymentLoan.ForeColor = System.Drawing.SystemColors.GrayText
         Me.numRepaymentLoan.Location = New System.Drawing.Point(389, 100)

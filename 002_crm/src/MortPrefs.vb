@@ -552,9 +552,9 @@ Public Class MortPrefs : Inherits UserControl : Implements IFieldBinding
             '#397 - TAFF article : Information displayed as a block with the border set to Red
             If blnIncomplete Then
 
-                mandatoryExtenderPreferences.AddExternalAlert(lblRepayingYourMortgage, GroupBoxAttitude, MandatoryExtender.AlertStyle.Image)
+                mandatoryExtenderPreferences.AddExternalAlert(lblRepayingYourMortgage, GroupBoxAttitude, MandatoryExtender.AlertStyle.IconRight)
             Else
-                mandatoryExtenderPreferences.RemoveExternalAlert(lblRepayingYourMortgage, GroupBoxAttitude, MandatoryExtender.AlertStyle.Image)
+                mandatoryExtenderPreferences.RemoveExternalAlert(lblRepayingYourMortgage, GroupBoxAttitude, MandatoryExtender.AlertStyle.IconRight)
             End If
 
             mandatoryExtenderPreferences.ValidateAll()
@@ -625,7 +625,7 @@ Public Class MortPrefs : Inherits UserControl : Implements IFieldBinding
     Private Sub SetMandatoryStatus(ByVal pobjControl As Control,
     ByVal pobjContainer As Control,
     ByVal pblnMandatory As Boolean)
-        mandatoryExtenderPreferences.SetAlertStyle(pobjControl, MandatoryExtender.AlertStyle.Image)
+        mandatoryExtenderPreferences.SetAlertStyle(pobjControl, MandatoryExtender.AlertStyle.IconRight)
         mandatoryExtenderPreferences.SetClients(pobjControl, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         mandatoryExtenderPreferences.SetContainer(pobjControl, pobjContainer)
         mandatoryExtenderPreferences.SetMandatory(pobjControl, pblnMandatory)
@@ -914,7 +914,7 @@ Public Class MortPrefs : Inherits UserControl : Implements IFieldBinding
             If lblnAddTab Then
                 mandatoryExtenderPreferences.RemoveExternalAlert(lblRepayingYourMortgage, _
                                                                  GroupBoxAttitude, _
-                                                                 MandatoryExtender.AlertStyle.Image)
+                                                                 MandatoryExtender.AlertStyle.IconRight)
             End If
         End If
         mandatoryExtenderPreferences_ControlValidating()

@@ -114,7 +114,7 @@ Partial Class MortgagePreferencesRateTypes
         '
         'optFullExplanation
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optFullExplanation, MandatoryExtender.AlertStyle.PicResources)
+        Me.MandatoryExtender.SetAlertStyle(Me.optFullExplanation, MandatoryExtender.AlertStyle.IconRight)
         Me.optFullExplanation.BackColor = System.Drawing.Color.Transparent
         Me.MandatoryExtender.SetClients(Me.optFullExplanation, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor})
         Me.MandatoryExtender.SetContainer(Me.optFullExplanation, Me.PanelAlranixFullOptions)
@@ -156,7 +156,7 @@ Partial Class MortgagePreferencesRateTypes
         '
         'optMinPayment
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optMinPayment, MandatoryExtender.AlertStyle.PicResources)
+        Me.MandatoryExtender.SetAlertStyle(Me.optMinPayment, MandatoryExtender.AlertStyle.IconRight)
         Me.optMinPayment.BackColor = System.Drawing.Color.Transparent
         Me.MandatoryExtender.SetClients(Me.optMinPayment, New crmDBA.SystemInfo.UserSettings.eCDversion() {CType(-1, crmDBA.SystemInfo.UserSettings.eCDversion)})
         Me.MandatoryExtender.SetContainer(Me.optMinPayment, Me.Panel2)
@@ -168,7 +168,7 @@ Partial Class MortgagePreferencesRateTypes
         '
         'txtMinPayment
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtMinPayment, MandatoryExtender.AlertStyle.None)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtMinPayment, MandatoryExtender.AlertStyle.BackColour)
         Me.MandatoryExtender.SetClients(Me.txtMinPayment, New crmDBA.SystemInfo.UserSettings.eCDversion() {CType(100, crmDBA.SystemInfo.UserSettings.eCDversion)})
         Me.MandatoryExtender.SetContainer(Me.txtMinPayment, Nothing)
         Me.txtMinPayment.Location = New System.Drawing.Point(417, 66)
@@ -188,7 +188,7 @@ Partial Class MortgagePreferencesRateTypes
         '
         'txtPrefs3
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs3, MandatoryExtender.AlertStyle.None)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs3, MandatoryExtender.AlertStyle.BackColour)
         Me.MandatoryExtender.SetClients(Me.txtPrefs3, New crmDBA.SystemInfo.UserSettings.eCDversion() {CType(100, crmDBA.SystemInfo.UserSettings.eCDversion)})
         Me.MandatoryExtender.SetContainer(Me.txtPrefs3, Nothing)
         Me.txtPrefs3.Location = New System.Drawing.Point(417, 90)
@@ -200,7 +200,7 @@ Partial Class MortgagePreferencesRateTypes
         '
         'txtPrefs2
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs2, MandatoryExtender.AlertStyle.None)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs2, MandatoryExtender.AlertStyle.BackColour)
         Me.MandatoryExtender.SetClients(Me.txtPrefs2, New crmDBA.SystemInfo.UserSettings.eCDversion() {CType(100, crmDBA.SystemInfo.UserSettings.eCDversion)})
         Me.MandatoryExtender.SetContainer(Me.txtPrefs2, Nothing)
         Me.txtPrefs2.Location = New System.Drawing.Point(417, 42)
@@ -212,7 +212,7 @@ Partial Class MortgagePreferencesRateTypes
         '
         'txtPrefs1
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs1, MandatoryExtender.AlertStyle.None)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs1, MandatoryExtender.AlertStyle.BackColour)
         Me.MandatoryExtender.SetClients(Me.txtPrefs1, New crmDBA.SystemInfo.UserSettings.eCDversion() {CType(100, crmDBA.SystemInfo.UserSettings.eCDversion)})
         Me.MandatoryExtender.SetContainer(Me.txtPrefs1, Nothing)
         Me.txtPrefs1.Location = New System.Drawing.Point(417, 18)
@@ -224,7 +224,7 @@ Partial Class MortgagePreferencesRateTypes
         '
         'optPrefs3
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs3, MandatoryExtender.AlertStyle.PicResources)
+        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs3, MandatoryExtender.AlertStyle.IconRight)
         Me.optPrefs3.BackColor = System.Drawing.Color.Transparent
         Me.MandatoryExtender.SetClients(Me.optPrefs3, New crmDBA.SystemInfo.UserSettings.eCDversion() {CType(-1, crmDBA.SystemInfo.UserSettings.eCDversion)})
         Me.MandatoryExtender.SetContainer(Me.optPrefs3, Me.Panel2)
@@ -236,7 +236,7 @@ Partial Class MortgagePreferencesRateTypes
         '
         'optPrefs2
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs2, MandatoryExtender.AlertStyle.PicResources)
+        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs2, MandatoryExtender.AlertStyle.IconRight)
         Me.optPrefs2.BackColor = System.Drawing.Color.Transparent
         Me.MandatoryExtender.SetClients(Me.optPrefs2, New crmDBA.SystemInfo.UserSettings.eCDversion() {CType(-1, crmDBA.SystemInfo.UserSettings.eCDversion)})
         Me.MandatoryExtender.SetContainer(Me.optPrefs2, Me.Panel2)
@@ -248,7 +248,7 @@ Partial Class MortgagePreferencesRateTypes
         '
         'optPrefs1
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs1, MandatoryExtender.AlertStyle.PicResources)
+        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs1, MandatoryExtender.AlertStyle.IconRight)
         Me.optPrefs1.BackColor = System.Drawing.Color.Transparent
         Me.MandatoryExtender.SetClients(Me.optPrefs1, New crmDBA.SystemInfo.UserSettings.eCDversion() {CType(-1, crmDBA.SystemInfo.UserSettings.eCDversion)})
         Me.MandatoryExtender.SetContainer(Me.optPrefs1, Me.Panel2)
@@ -322,7 +322,7 @@ Partial Class MortgagePreferencesRateTypes
         '
         'txtPrefs11
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs11, MandatoryExtender.AlertStyle.None)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs11, MandatoryExtender.AlertStyle.BackColour)
         Me.MandatoryExtender.SetClients(Me.txtPrefs11, New crmDBA.SystemInfo.UserSettings.eCDversion() {CType(100, crmDBA.SystemInfo.UserSettings.eCDversion)})
         Me.MandatoryExtender.SetContainer(Me.txtPrefs11, Nothing)
         Me.txtPrefs11.Location = New System.Drawing.Point(417, 27)
@@ -334,7 +334,7 @@ Partial Class MortgagePreferencesRateTypes
         '
         'optPrefs11
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs11, MandatoryExtender.AlertStyle.PicResources)
+        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs11, MandatoryExtender.AlertStyle.IconRight)
         Me.optPrefs11.BackColor = System.Drawing.Color.Transparent
         Me.MandatoryExtender.SetClients(Me.optPrefs11, New crmDBA.SystemInfo.UserSettings.eCDversion() {CType(-1, crmDBA.SystemInfo.UserSettings.eCDversion)})
         Me.MandatoryExtender.SetContainer(Me.optPrefs11, Me.Panel3)
@@ -354,7 +354,7 @@ Partial Class MortgagePreferencesRateTypes
         '
         'txtPrefs9
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs9, MandatoryExtender.AlertStyle.None)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs9, MandatoryExtender.AlertStyle.BackColour)
         Me.MandatoryExtender.SetClients(Me.txtPrefs9, New crmDBA.SystemInfo.UserSettings.eCDversion() {CType(100, crmDBA.SystemInfo.UserSettings.eCDversion)})
         Me.MandatoryExtender.SetContainer(Me.txtPrefs9, Nothing)
         Me.txtPrefs9.Location = New System.Drawing.Point(417, 149)
@@ -366,7 +366,7 @@ Partial Class MortgagePreferencesRateTypes
         '
         'txtPrefs8
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs8, MandatoryExtender.AlertStyle.None)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs8, MandatoryExtender.AlertStyle.BackColour)
         Me.MandatoryExtender.SetClients(Me.txtPrefs8, New crmDBA.SystemInfo.UserSettings.eCDversion() {CType(100, crmDBA.SystemInfo.UserSettings.eCDversion)})
         Me.MandatoryExtender.SetContainer(Me.txtPrefs8, Nothing)
         Me.txtPrefs8.Location = New System.Drawing.Point(417, 125)
@@ -378,7 +378,7 @@ Partial Class MortgagePreferencesRateTypes
         '
         'txtPrefs7
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs7, MandatoryExtender.AlertStyle.None)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs7, MandatoryExtender.AlertStyle.BackColour)
         Me.MandatoryExtender.SetClients(Me.txtPrefs7, New crmDBA.SystemInfo.UserSettings.eCDversion() {CType(100, crmDBA.SystemInfo.UserSettings.eCDversion)})
         Me.MandatoryExtender.SetContainer(Me.txtPrefs7, Nothing)
         Me.txtPrefs7.Location = New System.Drawing.Point(417, 101)
@@ -390,7 +390,7 @@ Partial Class MortgagePreferencesRateTypes
         '
         'txtPrefs6
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs6, MandatoryExtender.AlertStyle.None)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs6, MandatoryExtender.AlertStyle.BackColour)
         Me.MandatoryExtender.SetClients(Me.txtPrefs6, New crmDBA.SystemInfo.UserSettings.eCDversion() {CType(100, crmDBA.SystemInfo.UserSettings.eCDversion)})
         Me.MandatoryExtender.SetContainer(Me.txtPrefs6, Nothing)
         Me.txtPrefs6.Location = New System.Drawing.Point(417, 77)
@@ -402,7 +402,7 @@ Partial Class MortgagePreferencesRateTypes
         '
         'txtPrefs5
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs5, MandatoryExtender.AlertStyle.None)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs5, MandatoryExtender.AlertStyle.BackColour)
         Me.MandatoryExtender.SetClients(Me.txtPrefs5, New crmDBA.SystemInfo.UserSettings.eCDversion() {CType(100, crmDBA.SystemInfo.UserSettings.eCDversion)})
         Me.MandatoryExtender.SetContainer(Me.txtPrefs5, Nothing)
         Me.txtPrefs5.Location = New System.Drawing.Point(417, 53)
@@ -414,7 +414,7 @@ Partial Class MortgagePreferencesRateTypes
         '
         'txtPrefs4
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs4, MandatoryExtender.AlertStyle.None)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs4, MandatoryExtender.AlertStyle.BackColour)
         Me.MandatoryExtender.SetClients(Me.txtPrefs4, New crmDBA.SystemInfo.UserSettings.eCDversion() {CType(100, crmDBA.SystemInfo.UserSettings.eCDversion)})
         Me.MandatoryExtender.SetContainer(Me.txtPrefs4, Nothing)
         Me.txtPrefs4.Location = New System.Drawing.Point(417, 3)
@@ -426,7 +426,7 @@ Partial Class MortgagePreferencesRateTypes
         '
         'optPrefs9
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs9, MandatoryExtender.AlertStyle.PicResources)
+        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs9, MandatoryExtender.AlertStyle.IconRight)
         Me.optPrefs9.BackColor = System.Drawing.Color.Transparent
         Me.MandatoryExtender.SetClients(Me.optPrefs9, New crmDBA.SystemInfo.UserSettings.eCDversion() {CType(-1, crmDBA.SystemInfo.UserSettings.eCDversion)})
         Me.MandatoryExtender.SetContainer(Me.optPrefs9, Me.Panel3)
@@ -438,7 +438,7 @@ Partial Class MortgagePreferencesRateTypes
         '
         'optPrefs8
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs8, MandatoryExtender.AlertStyle.PicResources)
+        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs8, MandatoryExtender.AlertStyle.IconRight)
         Me.optPrefs8.BackColor = System.Drawing.Color.Transparent
         Me.MandatoryExtender.SetClients(Me.optPrefs8, New crmDBA.SystemInfo.UserSettings.eCDversion() {CType(-1, crmDBA.SystemInfo.UserSettings.eCDversion)})
         Me.MandatoryExtender.SetContainer(Me.optPrefs8, Me.Panel3)
@@ -450,7 +450,7 @@ Partial Class MortgagePreferencesRateTypes
         '
         'optPrefs7
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs7, MandatoryExtender.AlertStyle.PicResources)
+        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs7, MandatoryExtender.AlertStyle.IconRight)
         Me.optPrefs7.BackColor = System.Drawing.Color.Transparent
         Me.MandatoryExtender.SetClients(Me.optPrefs7, New crmDBA.SystemInfo.UserSettings.eCDversion() {CType(-1, crmDBA.SystemInfo.UserSettings.eCDversion)})
         Me.MandatoryExtender.SetContainer(Me.optPrefs7, Me.Panel3)
@@ -462,7 +462,7 @@ Partial Class MortgagePreferencesRateTypes
         '
         'optPrefs6
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs6, MandatoryExtender.AlertStyle.PicResources)
+        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs6, MandatoryExtender.AlertStyle.IconRight)
         Me.optPrefs6.BackColor = System.Drawing.Color.Transparent
         Me.MandatoryExtender.SetClients(Me.optPrefs6, New crmDBA.SystemInfo.UserSettings.eCDversion() {CType(-1, crmDBA.SystemInfo.UserSettings.eCDversion)})
         Me.MandatoryExtender.SetContainer(Me.optPrefs6, Me.Panel3)
@@ -474,7 +474,7 @@ Partial Class MortgagePreferencesRateTypes
         '
         'optPrefs5
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs5, MandatoryExtender.AlertStyle.PicResources)
+        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs5, MandatoryExtender.AlertStyle.IconRight)
         Me.optPrefs5.BackColor = System.Drawing.Color.Transparent
         Me.MandatoryExtender.SetClients(Me.optPrefs5, New crmDBA.SystemInfo.UserSettings.eCDversion() {CType(-1, crmDBA.SystemInfo.UserSettings.eCDversion)})
         Me.MandatoryExtender.SetContainer(Me.optPrefs5, Me.Panel3)
@@ -486,7 +486,7 @@ Partial Class MortgagePreferencesRateTypes
         '
         'optPrefs4
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs4, MandatoryExtender.AlertStyle.PicResources)
+        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs4, MandatoryExtender.AlertStyle.IconRight)
         Me.optPrefs4.BackColor = System.Drawing.Color.Transparent
         Me.MandatoryExtender.SetClients(Me.optPrefs4, New crmDBA.SystemInfo.UserSettings.eCDversion() {CType(-1, crmDBA.SystemInfo.UserSettings.eCDversion)})
         Me.MandatoryExtender.SetContainer(Me.optPrefs4, Me.Panel3)
@@ -557,7 +557,7 @@ Partial Class MortgagePreferencesRateTypes
         '
         'txtPrefs10
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs10, MandatoryExtender.AlertStyle.None)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs10, MandatoryExtender.AlertStyle.BackColour)
         Me.MandatoryExtender.SetClients(Me.txtPrefs10, New crmDBA.SystemInfo.UserSettings.eCDversion() {CType(100, crmDBA.SystemInfo.UserSettings.eCDversion)})
         Me.MandatoryExtender.SetContainer(Me.txtPrefs10, Nothing)
         Me.txtPrefs10.Location = New System.Drawing.Point(417, 0)
@@ -569,7 +569,7 @@ Partial Class MortgagePreferencesRateTypes
         '
         'optPrefs10
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs10, MandatoryExtender.AlertStyle.PicResources)
+        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs10, MandatoryExtender.AlertStyle.IconRight)
         Me.optPrefs10.BackColor = System.Drawing.Color.Transparent
         Me.MandatoryExtender.SetClients(Me.optPrefs10, New crmDBA.SystemInfo.UserSettings.eCDversion() {CType(-1, crmDBA.SystemInfo.UserSettings.eCDversion)})
         Me.MandatoryExtender.SetContainer(Me.optPrefs10, Me.PanelLinkSavings)

@@ -60,9 +60,9 @@ Public Class MortgagePreferencesRateTypes
         ' the check and returns True.
         If ERCValidatedOK Is Nothing Or ERCValidatedOK = True Then
             If ERCstring = "" Then
-                Me.MandatoryExtender.AddExternalAlert(Me.LabelHowLong, Me.Panellanvalor2, MandatoryExtender.AlertStyle.PicResources)
+                Me.MandatoryExtender.AddExternalAlert(Me.LabelHowLong, Me.Panellanvalor2, MandatoryExtender.AlertStyle.IconRight)
             Else
-                Me.MandatoryExtender.RemoveExternalAlert(Me.LabelHowLong, Me.Panellanvalor2, MandatoryExtender.AlertStyle.PicResources)
+                Me.MandatoryExtender.RemoveExternalAlert(Me.LabelHowLong, Me.Panellanvalor2, MandatoryExtender.AlertStyle.IconRight)
             End If
 
             ' The alert is updated before this return, so the label shows whether the answer is
@@ -82,9 +82,9 @@ Public Class MortgagePreferencesRateTypes
         ' Uses the same rule as the ERC check: an unset mandatory status counts as required.
         If IBPValidatedOK Is Nothing Or IBPValidatedOK = True Then
             If Me.InitailBenefitPeriod = "" Then
-                Me.MandatoryExtender.AddExternalAlert(Me.LabelIntialBenefit, Me.Panellanvalor2, MandatoryExtender.AlertStyle.PicResources)
+                Me.MandatoryExtender.AddExternalAlert(Me.LabelIntialBenefit, Me.Panellanvalor2, MandatoryExtender.AlertStyle.IconRight)
             Else
-                Me.MandatoryExtender.RemoveExternalAlert(Me.LabelIntialBenefit, Me.Panellanvalor2, MandatoryExtender.AlertStyle.PicResources)
+                Me.MandatoryExtender.RemoveExternalAlert(Me.LabelIntialBenefit, Me.Panellanvalor2, MandatoryExtender.AlertStyle.IconRight)
             End If
 
             Return IBPstring <> String.Empty

@@ -68,7 +68,7 @@ Partial Class Address
         Me.mandatoryExtenderAddress.SetAlertStyle(Me.chkNonUK, MandatoryExtender.AlertStyle.BackColour)
         Me.chkNonUK.AutoSize = True
         Me.chkNonUK.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderAddress.SetClients(Me.chkNonUK, crmDBA.SystemInfo.UserSettings.eCDversion.CDcrm)
+        Me.mandatoryExtenderAddress.SetClients(Me.chkNonUK, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.mandatoryExtenderAddress.SetContainer(Me.chkNonUK, Nothing)
         Me.chkNonUK.Location = New System.Drawing.Point(136, 120)
         Me.chkNonUK.Name = "chkNonUK"
@@ -91,7 +91,7 @@ Partial Class Address
         '
         Me.mandatoryExtenderAddress.SetAlertStyle(Me.TxtPostCode, MandatoryExtender.AlertStyle.BackColour)
         Me.TxtPostCode.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.mandatoryExtenderAddress.SetClients(Me.TxtPostCode, crmDBA.SystemInfo.UserSettings.eCDversion.CDcrm)
+        Me.mandatoryExtenderAddress.SetClients(Me.TxtPostCode, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.mandatoryExtenderAddress.SetContainer(Me.TxtPostCode, Nothing)
         Me.TxtPostCode.Location = New System.Drawing.Point(8, 120)
         Me.TxtPostCode.MaxLength = 10
@@ -102,7 +102,7 @@ Partial Class Address
         'Line4
         '
         Me.mandatoryExtenderAddress.SetAlertStyle(Me.Line4, MandatoryExtender.AlertStyle.BackColour)
-        Me.mandatoryExtenderAddress.SetClients(Me.Line4, crmDBA.SystemInfo.UserSettings.eCDversion.CDcrm)
+        Me.mandatoryExtenderAddress.SetClients(Me.Line4, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.mandatoryExtenderAddress.SetContainer(Me.Line4, Nothing)
         Me.Line4.Location = New System.Drawing.Point(8, 96)
         Me.Line4.MaxLength = 50
@@ -113,7 +113,7 @@ Partial Class Address
         'Line3
         '
         Me.mandatoryExtenderAddress.SetAlertStyle(Me.Line3, MandatoryExtender.AlertStyle.BackColour)
-        Me.mandatoryExtenderAddress.SetClients(Me.Line3, crmDBA.SystemInfo.UserSettings.eCDversion.CDcrm)
+        Me.mandatoryExtenderAddress.SetClients(Me.Line3, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.mandatoryExtenderAddress.SetContainer(Me.Line3, Nothing)
         Me.Line3.Location = New System.Drawing.Point(8, 70)
         Me.Line3.MaxLength = 50
@@ -124,7 +124,7 @@ Partial Class Address
         'Line2
         '
         Me.mandatoryExtenderAddress.SetAlertStyle(Me.Line2, MandatoryExtender.AlertStyle.BackColour)
-        Me.mandatoryExtenderAddress.SetClients(Me.Line2, crmDBA.SystemInfo.UserSettings.eCDversion.CDcrm)
+        Me.mandatoryExtenderAddress.SetClients(Me.Line2, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.mandatoryExtenderAddress.SetContainer(Me.Line2, Nothing)
         Me.Line2.Location = New System.Drawing.Point(8, 45)
         Me.Line2.MaxLength = 50
@@ -135,7 +135,7 @@ Partial Class Address
         'Line1
         '
         Me.mandatoryExtenderAddress.SetAlertStyle(Me.Line1, MandatoryExtender.AlertStyle.BackColour)
-        Me.mandatoryExtenderAddress.SetClients(Me.Line1, crmDBA.SystemInfo.UserSettings.eCDversion.CDcrm)
+        Me.mandatoryExtenderAddress.SetClients(Me.Line1, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.mandatoryExtenderAddress.SetContainer(Me.Line1, Nothing)
         Me.Line1.Location = New System.Drawing.Point(8, 19)
         Me.Line1.MaxLength = 50
@@ -146,7 +146,7 @@ Partial Class Address
         'addr
         '
         Me.mandatoryExtenderAddress.SetAlertStyle(Me.addr, MandatoryExtender.AlertStyle.BackColour)
-        Me.mandatoryExtenderAddress.SetClients(Me.addr, crmDBA.SystemInfo.UserSettings.eCDversion.CDcrm)
+        Me.mandatoryExtenderAddress.SetClients(Me.addr, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.mandatoryExtenderAddress.SetContainer(Me.addr, Nothing)
         Me.addr.Location = New System.Drawing.Point(174, 28)
         Me.addr.Multiline = True

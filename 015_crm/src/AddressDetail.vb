@@ -63,7 +63,7 @@ Public Class AddressDetail
         ' link entry is actually added.
         _hasCopyAddressOption = AddressAdded
         ' Only applicant 2 is offered the option to link to applicant 1's address.
-        _includeCopyFrom = (forClient = crmDBA.Applicant.Client2)
+        _includeCopyFrom = (forClient = crmDBA.Applicant.App2)
         DataBindAddresses()
         SelectDefaultAddressOption()
 
@@ -77,7 +77,7 @@ Public Class AddressDetail
         Dim CurrentAddress As Object = Addresses.SelectedItem
         Addresses.Items.Clear()
         Addresses.Items.Add(NEW_ADDRESS)
-        If _forClient <> crmDBA.Applicant.Client1 AndAlso _includeCopyFrom Then
+        If _forClient <> crmDBA.Applicant.App1 AndAlso _includeCopyFrom Then
             _hasCopyAddressOption = CopyAddressOption()
         End If
         Dim addressRows() As crmDBA.ClientDataSet.ClientAddressRow = MyClientData.GetAddressList(_AddressType, _forClient).ToArray()
@@ -112,7 +112,7 @@ Public Class AddressDetail
     ''' </summary>
     Private Function CopyAddressOption() As Boolean
         Dim copyAdds() As crmDBA.ClientDataSet.ClientAddressRow
-        copyAdds = MyClientData.GetAddressList(_AddressType, crmDBA.Applicant.Client1).ToArray()
+        copyAdds = MyClientData.GetAddressList(_AddressType, crmDBA.Applicant.App1).ToArray()
         If copyAdds.Length > 0 Then
             Addresses.Items.Add(COPY_ADDRESS)
             Return True
@@ -159,7 +159,7 @@ Public Class AddressDetail
         Dim IsSaved As Boolean = False
         Dim ClientAddress As crmDBA.ClientDataSet.ClientAddressRow
         Select Case oAddressType
-            Case crmDBA.AddressTypes.Previous
+            Case crmDBA.AddressTypes.Previous_Address
                 ' Linking adds only a link row, so both applicants share applicant 1's address
                 ' row.
                 If _isCopied Then
@@ -296,7 +296,7 @@ Public Class AddressDetail
     Private Function CopyAddressOfApp1() As Boolean
         If Addresses.Text = COPY_ADDRESS Then
             Dim copyAdds() As crmDBA.ClientDataSet.ClientAddressRow
-            copyAdds = MyClientData.GetAddressList(_AddressType, crmDBA.Applicant.Client1).ToArray()
+            copyAdds = MyClientData.GetAddressList(_AddressType, crmDBA.Applicant.App1).ToArray()
             If copyAdds Is Nothing Then
                 Return False
             End If

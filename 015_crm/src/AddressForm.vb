@@ -17,11 +17,11 @@ Public Class AddressForm
         ' A postcode of "Non UK" marks an address as outside the UK.
         PrevAddrDetail1.isNonUkAddress = (PrevAddrDetail1.Address.PostCode = "Non UK")
         Select Case mode
-            Case AddressTypes.CurrentProperty
+            Case AddressTypes.Current_Property_PostalAddress
                 Me.Text = "Current Property PostalAddress " & app.ToString()
-            Case AddressTypes.MortgageProperty
+            Case AddressTypes.Mortgage_Property_PostalAddress
                 Me.Text = "Mortgage Property PostalAddress " & app.ToString()
-            Case AddressTypes.PreviousAddr
+            Case AddressTypes.Previous_Address
                 Me.Text = "Previous Address " & app.ToString()
         End Select
     End Sub
@@ -67,7 +67,7 @@ Public Class AddressForm
         If isNonUkAddress Then
             PrevAddrDetail1.isNonUkAddress = True
         End If
-        If AddressType = crmDBA.AddressTypes.CurrentProperty Then
+        If AddressType = crmDBA.AddressTypes.Current_Property_PostalAddress Then
             PrevAddrDetail1.HideDateMoved()
         End If
         If GlobalApp.WorkingOffline Then

@@ -17,7 +17,7 @@ Public Class AddressList
         ' When the client has no address rows, only the prompt is listed.
         If addressRows.Length = 0 Then Exit Sub
 
-        _clientAddresses = GlobalApp.ClientData.GetAddressList(crmDBA.AddressTypes.Previous, CType(forClient, crmDBA.Applicant))
+        _clientAddresses = GlobalApp.ClientData.GetAddressList(crmDBA.AddressTypes.Previous_Address, CType(forClient, crmDBA.Applicant))
         
         For Each address As crmDBA.ClientDataSet.ClientAddressRow In _clientAddresses
             Dim flatHouseNumber As String

@@ -58,7 +58,7 @@ Public Class ContactDetail
                 TypeList.Items.Remove("Introducer")
             End If
         End If
-        If GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Version370 Then
+        If GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
             CompName.MaxLength = 100
         End If
         Contact_Name.Text = ContactRow.Contact_Name
@@ -99,13 +99,13 @@ Public Class ContactDetail
             End If
         End If
 
-        If GlobalApp.User.UserSettings().GetCDversion() = crmDBA.SystemInfo.UserSettings.eCDversion.Version340 AndAlso GlobalApp.CurrentUser.CanAssignIntroducer = False Then
+        If GlobalApp.User.UserSettings().GetCDversion() = crmDBA.SystemInfo.UserSettings.eCDversion.Cobalt AndAlso GlobalApp.CurrentUser.CanAssignIntroducer = False Then
             Intro.Enabled = False
             IntroducerFields.Enabled = False
             DisableAllControls = Intro.Checked
         End If
 
-        If GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Version340 Then
+        If GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Cobalt Then
             If Not GlobalApp.CurrentUser.IsCanEditContactsAfterCreationNull AndAlso Not GlobalApp.CurrentUser.CanEditContactsAfterCreation Then
                 ScreenUtils.SetReadOnly(True, Me, OKButton)
             Else
@@ -126,7 +126,7 @@ Public Class ContactDetail
         If GlobalApp.DBsettings.Method <> "WS" Then
             TabControl1.TabPages.Remove(TabPage2)
         End If
-        If GlobalApp.User.UserSettings().GetCDversion() = crmDBA.SystemInfo.UserSettings.eCDversion.Version340 Then
+        If GlobalApp.User.UserSettings().GetCDversion() = crmDBA.SystemInfo.UserSettings.eCDversion.Cobalt Then
             If GlobalApp.CurrentUser.CanAssignIntroducer = False Then
                 Intro.Enabled = False
                 IntroducerFields.Enabled = False

@@ -33,9 +33,9 @@ Public Class ContactSelection
 
 
     Private Sub NewContact_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewContact.Click
-        ' Only the trigger version checks introducer permission, and only when this screen is
+        ' Only the Cobalt version checks introducer permission, and only when this screen is
         ' filtering on the "Introducer" type.
-        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.eCDtrigger AndAlso (GlobalApp.CurrentUser.CanAssignIntroducer = False And m_contactType = "Introducer") Then
+        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Cobalt AndAlso (GlobalApp.CurrentUser.CanAssignIntroducer = False And m_contactType = "Introducer") Then
             crmDBA.DataAccess.MsgBox("you do do not have permission to create introducers", MsgBoxStyle.Information, "The Key")
             Exit Sub
         End If

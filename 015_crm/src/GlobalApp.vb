@@ -827,8 +827,8 @@ Public Class GlobalApp
             
 
         Else
-            ' New contacts at cCASCADE firms are fixed to the current user's branch.
-            If User.UserSettings.GetFirmFSAtype = SystemInfo.UserSettings.eFirmFSAtype.cCASCADE Then
+            ' New contacts at AR network firms are fixed to the current user's branch.
+            If User.UserSettings.GetFirmFSAtype = SystemInfo.UserSettings.eFirmFSAtype.ARnetwork Then
                 DetailCtrl.Branch.Text = CurrentUser.Branch
                 DetailCtrl.Branch.Enabled = False
             End If
@@ -1014,7 +1014,7 @@ Public Class GlobalApp
                     Dim accessDenied As Boolean = False
 
                     'Branch record access
-                    If User.UserSettings.GetFirmFSAtype = SystemInfo.UserSettings.eFirmFSAtype.cCASCADE Then
+                    If User.UserSettings.GetFirmFSAtype = SystemInfo.UserSettings.eFirmFSAtype.ARnetwork Then
                         If CurrentUser.View_BranchWorkOnly Then
                             Dim advisorUser As UsersRow = User.db.Users.FindByUserRef(ClientData.DB.Client(0).Advisor)
                             If Not IsNothing(advisorUser) Then
@@ -1306,7 +1306,7 @@ Public Class GlobalApp
     Shared Sub LoadProductSummary(ByRef ProductRec As crmDBA.ClientDataSet.ClientProductsRow, ByRef Control As ProductSummary)
         If Not ProductRec.IsApplication_DateNull Then
             Control.AppDate.Text = ProductRec.Application_Date
-            If User.UserSettings.GetCDversion = SystemInfo.UserSettings.eCDversion.AppDateLocked Then Control.AppDate.Enabled = False
+            If User.UserSettings.GetCDversion = SystemInfo.UserSettings.eCDversion.SELNOVAN Then Control.AppDate.Enabled = False
         End If
         If User.GetValue("AdminCanOnlySetAppDate", "") = "True" And CurrentUser.Advisor Then Control.AppDate.Enabled = False
         If Not ProductRec.IsEffective_DateNull Then Control.Effective.Text = ProductRec.Effective_Date
@@ -1578,7 +1578,7 @@ Public Class GlobalApp
     ''' every address field match exactly. Quotes are doubled for the filter syntax.
     ''' </summary>
     Shared Function ClientPreviousAddressExists(ByVal Client As Integer, ByVal FlatNumber As String, ByVal HouseNumber As String, ByVal HouseName As String, ByVal Street As String, ByVal District As String, ByVal Town As String, ByVal County As String, ByVal Postcode As String) As Boolean
-        Dim RowFilter As String = String.Format("Client = {0} And Address_type = '{1}'", Client, AddressTypes.Previous)
+        Dim RowFilter As String = String.Format("Client = {0} And Address_type = '{1}'", Client, AddressTypes.Previous_Address)
 
         Dim clientUID As String = String.Empty
 

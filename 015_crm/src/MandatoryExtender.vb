@@ -101,9 +101,6 @@ Public Class MandatoryExtender
         BackColour
         IconRight
         IconLeft
-        ' The exclamation icon is the right-hand icon; an extended control is marked by colour.
-        Exclamation = IconRight
-        Extended = BackColour
     End Enum
 
     ''' <summary>

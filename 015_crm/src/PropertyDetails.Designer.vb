@@ -76,7 +76,7 @@ Partial Class PropertyDetails
         '
         'pAddress
         '
-        Me.pAddress.Applicant = crmDBA.Applicant.Applicant1
+        Me.pAddress.Applicant = crmDBA.Applicant.App1
         Me.pAddress.Location = New System.Drawing.Point(0, 27)
         Me.pAddress.Name = "pAddress"
         Me.pAddress.PostCode = ""

@@ -802,8 +802,8 @@ Public Class ClientAdditionalController : Implements IDisposable, IFieldBinding
   ''' </summary>
   Private Sub SetGenericMandatoryStatus(ByVal pobjControl As Control, ByVal pobjContainer As Control, ByVal pblnMandatory As Boolean)
 
-    Me.GenericMandatoryExtenderControl.SetAlertStyle(pobjControl, MandatoryExtender.AlertStyle.BackColor)
-    Me.GenericMandatoryExtenderControl.SetClients(pobjControl, SystemInfo.UserSettings.eCDversion.CDC)
+    Me.GenericMandatoryExtenderControl.SetAlertStyle(pobjControl, MandatoryExtender.AlertStyle.BackColour)
+    Me.GenericMandatoryExtenderControl.SetClients(pobjControl, SystemInfo.UserSettings.eCDversion.All)
     Me.GenericMandatoryExtenderControl.SetContainer(pobjControl, pobjContainer)
     Me.GenericMandatoryExtenderControl.SetMandatory(pobjControl, pblnMandatory)
 

@@ -157,7 +157,7 @@ Partial Class MortPrefs
         '
         'txtIncomeChange
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.txtIncomeChange, crm.MandatoryExtender.AlertStyle.AlertStyle_BackColourChange)
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.txtIncomeChange, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderPreferences.SetClients(Me.txtIncomeChange, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.txtIncomeChange, Nothing)
         Me.txtIncomeChange.Location = New System.Drawing.Point(211, 50)
@@ -169,7 +169,7 @@ Partial Class MortPrefs
         '
         'txtExpenditureChange
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.txtExpenditureChange, crm.MandatoryExtender.AlertStyle.AlertStyle_BackColourChange)
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.txtExpenditureChange, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderPreferences.SetClients(Me.txtExpenditureChange, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.txtExpenditureChange, Nothing)
         Me.txtExpenditureChange.Location = New System.Drawing.Point(211, 106)
@@ -215,7 +215,7 @@ Partial Class MortPrefs
         '
         'optExpenditureChange
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.optExpenditureChange, crm.MandatoryExtender.AlertStyle.AlertStyle_Icon)
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.optExpenditureChange, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.optExpenditureChange.BackColor = System.Drawing.Color.Transparent
         Me.mandatoryExtenderPreferences.SetClients(Me.optExpenditureChange, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.optExpenditureChange, Me.PanelIncomeChange)
@@ -227,7 +227,7 @@ Partial Class MortPrefs
         '
         'optIncomeChange
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.optIncomeChange, crm.MandatoryExtender.AlertStyle.AlertStyle_Icon)
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.optIncomeChange, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.optIncomeChange.BackColor = System.Drawing.Color.Transparent
         Me.mandatoryExtenderPreferences.SetClients(Me.optIncomeChange, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.optIncomeChange, Me.PanelIncomeChange)
@@ -372,7 +372,7 @@ Partial Class MortPrefs
         '
         'numRepay
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.numRepay, crm.MandatoryExtender.AlertStyle.AlertStyle_Icon)
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.numRepay, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.mandatoryExtenderPreferences.SetClients(Me.numRepay, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.numRepay, Me.AttidudeToRisk)
         Me.numRepay.ForeColor = System.Drawing.SystemColors.WindowText
@@ -398,7 +398,7 @@ Partial Class MortPrefs
         '
         'numIO
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.numIO, crm.MandatoryExtender.AlertStyle.AlertStyle_Icon)
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.numIO, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.mandatoryExtenderPreferences.SetClients(Me.numIO, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.numIO, Me.lblINONLY)
         Me.numIO.ForeColor = System.Drawing.SystemColors.WindowText
@@ -423,7 +423,7 @@ Partial Class MortPrefs
         '
         'optInvestment
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.optInvestment, crm.MandatoryExtender.AlertStyle.AlertStyle_Icon)
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.optInvestment, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.optInvestment.BackColor = System.Drawing.Color.Transparent
         Me.mandatoryExtenderPreferences.SetClients(Me.optInvestment, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.optInvestment, Me.AttidudeToRisk)
@@ -435,7 +435,7 @@ Partial Class MortPrefs
         '
         'txtMove
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.txtMove, crm.MandatoryExtender.AlertStyle.AlertStyle_BackColourChange)
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.txtMove, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderPreferences.SetClients(Me.txtMove, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.txtMove, Nothing)
         Me.txtMove.Location = New System.Drawing.Point(216, 104)
@@ -456,7 +456,7 @@ Partial Class MortPrefs
         '
         'txtRateMove
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.txtRateMove, crm.MandatoryExtender.AlertStyle.AlertStyle_BackColourChange)
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.txtRateMove, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderPreferences.SetClients(Me.txtRateMove, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.txtRateMove, Nothing)
         Me.txtRateMove.Location = New System.Drawing.Point(216, 166)
@@ -477,7 +477,7 @@ Partial Class MortPrefs
         '
         'txtPayOffMortgage
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.txtPayOffMortgage, crm.MandatoryExtender.AlertStyle.AlertStyle_BackColourChange)
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.txtPayOffMortgage, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderPreferences.SetClients(Me.txtPayOffMortgage, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.txtPayOffMortgage, Nothing)
         Me.txtPayOffMortgage.Location = New System.Drawing.Point(216, 48)
@@ -570,7 +570,7 @@ Partial Class MortPrefs
         '
         'optRateMove
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.optRateMove, crm.MandatoryExtender.AlertStyle.AlertStyle_Icon)
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.optRateMove, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.optRateMove.BackColor = System.Drawing.Color.Transparent
         Me.mandatoryExtenderPreferences.SetClients(Me.optRateMove, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.optRateMove, Me.TabPage2)
@@ -582,7 +582,7 @@ Partial Class MortPrefs
         '
         'optMove
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.optMove, crm.MandatoryExtender.AlertStyle.AlertStyle_Icon)
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.optMove, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.optMove.BackColor = System.Drawing.Color.Transparent
         Me.mandatoryExtenderPreferences.SetClients(Me.optMove, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.optMove, Me.TabPage2)
@@ -594,7 +594,7 @@ Partial Class MortPrefs
         '
         'optPayOffMortgage
         '
-        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.optPayOffMortgage, crm.MandatoryExtender.AlertStyle.AlertStyle_Icon)
+        Me.mandatoryExtenderPreferences.SetAlertStyle(Me.optPayOffMortgage, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.optPayOffMortgage.BackColor = System.Drawing.Color.Transparent
         Me.mandatoryExtenderPreferences.SetClients(Me.optPayOffMortgage, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderPreferences.SetContainer(Me.optPayOffMortgage, Me.TabPage2)

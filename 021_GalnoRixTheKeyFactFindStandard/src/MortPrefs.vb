@@ -329,7 +329,7 @@ Public Class MortPrefs
     Private Sub SetMandatoryStatus(ByVal pobjControl As Control, _
         ByVal pobjContainer As Control, ByVal pblnMandatory As Boolean)
 
-        mandatoryExtenderPreferences.SetAlertStyle(pobjControl, crm.MandatoryExtender.AlertStyle.AlertStyle_Icon)
+        mandatoryExtenderPreferences.SetAlertStyle(pobjControl, crm.MandatoryExtender.AlertStyle.IconRight)
         mandatoryExtenderPreferences.SetClients(pobjControl, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         mandatoryExtenderPreferences.SetContainer(pobjControl, pobjContainer)
         mandatoryExtenderPreferences.SetMandatory(pobjControl, pblnMandatory)

@@ -119,9 +119,9 @@ Partial Class MortgagePreferencesRateTypes
         '
         'optMinPayment
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optMinPayment, crm.MandatoryExtender.AlertStyle.AlertIndicator)
+        Me.MandatoryExtender.SetAlertStyle(Me.optMinPayment, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.optMinPayment.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optMinPayment, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmFactFindV2004})
+        Me.MandatoryExtender.SetClients(Me.optMinPayment, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.optMinPayment, Me.Panel2)
         Me.optMinPayment.Location = New System.Drawing.Point(321, 66)
         Me.MandatoryExtender.SetMandatory(Me.optMinPayment, True)
@@ -131,8 +131,8 @@ Partial Class MortgagePreferencesRateTypes
         '
         'txtMinPayment
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtMinPayment, crm.MandatoryExtender.AlertStyle.BackColor)
-        Me.MandatoryExtender.SetClients(Me.txtMinPayment, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmFactFindV2004})
+        Me.MandatoryExtender.SetAlertStyle(Me.txtMinPayment, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.txtMinPayment, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.txtMinPayment, Nothing)
         Me.txtMinPayment.Location = New System.Drawing.Point(417, 66)
         Me.txtMinPayment.MaxLength = 100
@@ -151,8 +151,8 @@ Partial Class MortgagePreferencesRateTypes
         '
         'txtPrefs3
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs3, crm.MandatoryExtender.AlertStyle.BackColor)
-        Me.MandatoryExtender.SetClients(Me.txtPrefs3, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmFactFindV2004})
+        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs3, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.txtPrefs3, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.txtPrefs3, Nothing)
         Me.txtPrefs3.Location = New System.Drawing.Point(417, 90)
         Me.txtPrefs3.MaxLength = 100
@@ -163,8 +163,8 @@ Partial Class MortgagePreferencesRateTypes
         '
         'txtPrefs2
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs2, crm.MandatoryExtender.AlertStyle.BackColor)
-        Me.MandatoryExtender.SetClients(Me.txtPrefs2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmFactFindV2004})
+        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs2, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.txtPrefs2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.txtPrefs2, Nothing)
         Me.txtPrefs2.Location = New System.Drawing.Point(417, 42)
         Me.txtPrefs2.MaxLength = 100
@@ -175,8 +175,8 @@ Partial Class MortgagePreferencesRateTypes
         '
         'txtPrefs1
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs1, crm.MandatoryExtender.AlertStyle.BackColor)
-        Me.MandatoryExtender.SetClients(Me.txtPrefs1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmFactFindV2004})
+        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs1, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.txtPrefs1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.txtPrefs1, Nothing)
         Me.txtPrefs1.Location = New System.Drawing.Point(417, 18)
         Me.txtPrefs1.MaxLength = 100
@@ -187,9 +187,9 @@ Partial Class MortgagePreferencesRateTypes
         '
         'optPrefs3
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs3, crm.MandatoryExtender.AlertStyle.AlertIndicator)
+        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs3, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.optPrefs3.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optPrefs3, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmFactFindV2004})
+        Me.MandatoryExtender.SetClients(Me.optPrefs3, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.optPrefs3, Me.Panel2)
         Me.optPrefs3.Location = New System.Drawing.Point(321, 90)
         Me.MandatoryExtender.SetMandatory(Me.optPrefs3, True)
@@ -199,9 +199,9 @@ Partial Class MortgagePreferencesRateTypes
         '
         'optPrefs2
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs2, crm.MandatoryExtender.AlertStyle.AlertIndicator)
+        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs2, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.optPrefs2.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optPrefs2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmFactFindV2004})
+        Me.MandatoryExtender.SetClients(Me.optPrefs2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.optPrefs2, Me.Panel2)
         Me.optPrefs2.Location = New System.Drawing.Point(321, 42)
         Me.MandatoryExtender.SetMandatory(Me.optPrefs2, True)
@@ -211,9 +211,9 @@ Partial Class MortgagePreferencesRateTypes
         '
         'optPrefs1
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs1, crm.MandatoryExtender.AlertStyle.AlertIndicator)
+        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs1, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.optPrefs1.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optPrefs1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmFactFindV2004})
+        Me.MandatoryExtender.SetClients(Me.optPrefs1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.optPrefs1, Me.Panel2)
         Me.optPrefs1.Location = New System.Drawing.Point(321, 18)
         Me.MandatoryExtender.SetMandatory(Me.optPrefs1, True)
@@ -285,8 +285,8 @@ Partial Class MortgagePreferencesRateTypes
         '
         'txtPrefs11
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs11, crm.MandatoryExtender.AlertStyle.BackColor)
-        Me.MandatoryExtender.SetClients(Me.txtPrefs11, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmFactFindV2004})
+        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs11, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.txtPrefs11, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.txtPrefs11, Nothing)
         Me.txtPrefs11.Location = New System.Drawing.Point(417, 27)
         Me.txtPrefs11.MaxLength = 100
@@ -297,9 +297,9 @@ Partial Class MortgagePreferencesRateTypes
         '
         'optPrefs11
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs11, crm.MandatoryExtender.AlertStyle.AlertIndicator)
+        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs11, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.optPrefs11.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optPrefs11, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmFactFindV2004})
+        Me.MandatoryExtender.SetClients(Me.optPrefs11, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.optPrefs11, Me.Panel3)
         Me.optPrefs11.Location = New System.Drawing.Point(321, 28)
         Me.MandatoryExtender.SetMandatory(Me.optPrefs11, True)
@@ -317,8 +317,8 @@ Partial Class MortgagePreferencesRateTypes
         '
         'txtPrefs9
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs9, crm.MandatoryExtender.AlertStyle.BackColor)
-        Me.MandatoryExtender.SetClients(Me.txtPrefs9, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmFactFindV2004})
+        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs9, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.txtPrefs9, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.txtPrefs9, Nothing)
         Me.txtPrefs9.Location = New System.Drawing.Point(417, 149)
         Me.txtPrefs9.MaxLength = 100
@@ -329,8 +329,8 @@ Partial Class MortgagePreferencesRateTypes
         '
         'txtPrefs8
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs8, crm.MandatoryExtender.AlertStyle.BackColor)
-        Me.MandatoryExtender.SetClients(Me.txtPrefs8, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmFactFindV2004})
+        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs8, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.txtPrefs8, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.txtPrefs8, Nothing)
         Me.txtPrefs8.Location = New System.Drawing.Point(417, 125)
         Me.txtPrefs8.MaxLength = 100
@@ -341,8 +341,8 @@ Partial Class MortgagePreferencesRateTypes
         '
         'txtPrefs7
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs7, crm.MandatoryExtender.AlertStyle.BackColor)
-        Me.MandatoryExtender.SetClients(Me.txtPrefs7, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmFactFindV2004})
+        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs7, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.txtPrefs7, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.txtPrefs7, Nothing)
         Me.txtPrefs7.Location = New System.Drawing.Point(417, 101)
         Me.txtPrefs7.MaxLength = 100
@@ -353,8 +353,8 @@ Partial Class MortgagePreferencesRateTypes
         '
         'txtPrefs6
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs6, crm.MandatoryExtender.AlertStyle.BackColor)
-        Me.MandatoryExtender.SetClients(Me.txtPrefs6, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmFactFindV2004})
+        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs6, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.txtPrefs6, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.txtPrefs6, Nothing)
         Me.txtPrefs6.Location = New System.Drawing.Point(417, 77)
         Me.txtPrefs6.MaxLength = 100
@@ -365,8 +365,8 @@ Partial Class MortgagePreferencesRateTypes
         '
         'txtPrefs5
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs5, crm.MandatoryExtender.AlertStyle.BackColor)
-        Me.MandatoryExtender.SetClients(Me.txtPrefs5, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmFactFindV2004})
+        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs5, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.txtPrefs5, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.txtPrefs5, Nothing)
         Me.txtPrefs5.Location = New System.Drawing.Point(417, 53)
         Me.txtPrefs5.MaxLength = 100
@@ -377,8 +377,8 @@ Partial Class MortgagePreferencesRateTypes
         '
         'txtPrefs4
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs4, crm.MandatoryExtender.AlertStyle.BackColor)
-        Me.MandatoryExtender.SetClients(Me.txtPrefs4, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmFactFindV2004})
+        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs4, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.txtPrefs4, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.txtPrefs4, Nothing)
         Me.txtPrefs4.Location = New System.Drawing.Point(417, 3)
         Me.txtPrefs4.MaxLength = 100
@@ -389,9 +389,9 @@ Partial Class MortgagePreferencesRateTypes
         '
         'optPrefs9
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs9, crm.MandatoryExtender.AlertStyle.AlertIndicator)
+        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs9, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.optPrefs9.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optPrefs9, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmFactFindV2004})
+        Me.MandatoryExtender.SetClients(Me.optPrefs9, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.optPrefs9, Me.Panel3)
         Me.optPrefs9.Location = New System.Drawing.Point(321, 149)
         Me.MandatoryExtender.SetMandatory(Me.optPrefs9, True)
@@ -401,9 +401,9 @@ Partial Class MortgagePreferencesRateTypes
         '
         'optPrefs8
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs8, crm.MandatoryExtender.AlertStyle.AlertIndicator)
+        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs8, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.optPrefs8.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optPrefs8, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmFactFindV2004})
+        Me.MandatoryExtender.SetClients(Me.optPrefs8, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.optPrefs8, Me.Panel3)
         Me.optPrefs8.Location = New System.Drawing.Point(321, 125)
         Me.MandatoryExtender.SetMandatory(Me.optPrefs8, True)
@@ -413,9 +413,9 @@ Partial Class MortgagePreferencesRateTypes
         '
         'optPrefs7
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs7, crm.MandatoryExtender.AlertStyle.AlertIndicator)
+        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs7, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.optPrefs7.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optPrefs7, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmFactFindV2004})
+        Me.MandatoryExtender.SetClients(Me.optPrefs7, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.optPrefs7, Me.Panel3)
         Me.optPrefs7.Location = New System.Drawing.Point(321, 101)
         Me.MandatoryExtender.SetMandatory(Me.optPrefs7, True)
@@ -425,9 +425,9 @@ Partial Class MortgagePreferencesRateTypes
         '
         'optPrefs6
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs6, crm.MandatoryExtender.AlertStyle.AlertIndicator)
+        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs6, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.optPrefs6.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optPrefs6, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmFactFindV2004})
+        Me.MandatoryExtender.SetClients(Me.optPrefs6, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.optPrefs6, Me.Panel3)
         Me.optPrefs6.Location = New System.Drawing.Point(321, 77)
         Me.MandatoryExtender.SetMandatory(Me.optPrefs6, True)
@@ -437,9 +437,9 @@ Partial Class MortgagePreferencesRateTypes
         '
         'optPrefs5
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs5, crm.MandatoryExtender.AlertStyle.AlertIndicator)
+        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs5, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.optPrefs5.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optPrefs5, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmFactFindV2004})
+        Me.MandatoryExtender.SetClients(Me.optPrefs5, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.optPrefs5, Me.Panel3)
         Me.optPrefs5.Location = New System.Drawing.Point(321, 53)
         Me.MandatoryExtender.SetMandatory(Me.optPrefs5, True)
@@ -449,9 +449,9 @@ Partial Class MortgagePreferencesRateTypes
         '
         'optPrefs4
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs4, crm.MandatoryExtender.AlertStyle.AlertIndicator)
+        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs4, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.optPrefs4.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optPrefs4, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmFactFindV2004})
+        Me.MandatoryExtender.SetClients(Me.optPrefs4, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.optPrefs4, Me.Panel3)
         Me.optPrefs4.Location = New System.Drawing.Point(321, 3)
         Me.MandatoryExtender.SetMandatory(Me.optPrefs4, True)
@@ -520,8 +520,8 @@ Partial Class MortgagePreferencesRateTypes
         '
         'txtPrefs10
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs10, crm.MandatoryExtender.AlertStyle.BackColor)
-        Me.MandatoryExtender.SetClients(Me.txtPrefs10, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmFactFindV2004})
+        Me.MandatoryExtender.SetAlertStyle(Me.txtPrefs10, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.txtPrefs10, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.txtPrefs10, Nothing)
         Me.txtPrefs10.Location = New System.Drawing.Point(417, 0)
         Me.txtPrefs10.MaxLength = 100
@@ -532,9 +532,9 @@ Partial Class MortgagePreferencesRateTypes
         '
         'optPrefs10
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs10, crm.MandatoryExtender.AlertStyle.AlertIndicator)
+        Me.MandatoryExtender.SetAlertStyle(Me.optPrefs10, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.optPrefs10.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optPrefs10, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmFactFindV2004})
+        Me.MandatoryExtender.SetClients(Me.optPrefs10, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.optPrefs10, Me.PanelLinkSavings)
         Me.optPrefs10.Location = New System.Drawing.Point(321, 0)
         Me.MandatoryExtender.SetMandatory(Me.optPrefs10, True)

@@ -21,9 +21,9 @@ Public Class MortgagePreferencesRateTypes
         ' returns False.
         If (Not mandatory.HasValue Or mandatory.GetValueOrDefault()) Then
             If (s = "") Then
-                MandatoryExtender.AddExternalAlert(Me.LabelHowLong, Me.Panellanvalor2, crm.MandatoryExtender.AlertStyle.AlertIndicator)
+                MandatoryExtender.AddExternalAlert(Me.LabelHowLong, Me.Panellanvalor2, crm.MandatoryExtender.AlertStyle.IconRight)
             Else
-                MandatoryExtender.RemoveExternalAlert(Me.LabelHowLong, Me.Panellanvalor2, crm.MandatoryExtender.AlertStyle.AlertIndicator)
+                MandatoryExtender.RemoveExternalAlert(Me.LabelHowLong, Me.Panellanvalor2, crm.MandatoryExtender.AlertStyle.IconRight)
             End If
             ' Only an empty selection fails. The alert indicator sits on LabelHowLong within
             ' Panellanvalor2, so it is added or removed here rather than through ValidateAll.
@@ -37,9 +37,9 @@ Public Class MortgagePreferencesRateTypes
         ' Same rule as the ERC check: a missing setup value means mandatory.
         If (Not mandatory.HasValue Or mandatory.GetValueOrDefault()) Then
             If (InitailBenefitPeriod = "") Then
-                MandatoryExtender.AddExternalAlert(Me.LabelIntialBenefit, Me.Panellanvalor2, crm.MandatoryExtender.AlertStyle.AlertIndicator)
+                MandatoryExtender.AddExternalAlert(Me.LabelIntialBenefit, Me.Panellanvalor2, crm.MandatoryExtender.AlertStyle.IconRight)
             Else
-                MandatoryExtender.RemoveExternalAlert(Me.LabelIntialBenefit, Me.Panellanvalor2, crm.MandatoryExtender.AlertStyle.AlertIndicator)
+                MandatoryExtender.RemoveExternalAlert(Me.LabelIntialBenefit, Me.Panellanvalor2, crm.MandatoryExtender.AlertStyle.IconRight)
             End If
             Return s <> String.Empty
         End If

@@ -91,8 +91,8 @@ Partial Class PreviousEmployment
         '
         'txtMorePreEmp1
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.txtMorePreEmp1, crm.MandatoryExtender.AlertStyle.MarkWithGraphic)
-        Me.MandatoryExtender1.SetClients(Me.txtMorePreEmp1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.CDEliteOz})
+        Me.MandatoryExtender1.SetAlertStyle(Me.txtMorePreEmp1, crm.MandatoryExtender.AlertStyle.IconRight)
+        Me.MandatoryExtender1.SetClients(Me.txtMorePreEmp1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender1.SetContainer(Me.txtMorePreEmp1, Me)
         Me.txtMorePreEmp1.Location = New System.Drawing.Point(117, 35)
         Me.MandatoryExtender1.SetMandatory(Me.txtMorePreEmp1, True)
@@ -111,8 +111,8 @@ Partial Class PreviousEmployment
         '
         'txtMorePrevOcc1
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.txtMorePrevOcc1, crm.MandatoryExtender.AlertStyle.MarkWithGraphic)
-        Me.MandatoryExtender1.SetClients(Me.txtMorePrevOcc1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.CDEliteOz})
+        Me.MandatoryExtender1.SetAlertStyle(Me.txtMorePrevOcc1, crm.MandatoryExtender.AlertStyle.IconRight)
+        Me.MandatoryExtender1.SetClients(Me.txtMorePrevOcc1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender1.SetContainer(Me.txtMorePrevOcc1, Me)
         Me.txtMorePrevOcc1.Location = New System.Drawing.Point(117, 12)
         Me.MandatoryExtender1.SetMandatory(Me.txtMorePrevOcc1, True)
@@ -171,8 +171,8 @@ Partial Class PreviousEmployment
         '
         'txtMorePreEmp2
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.txtMorePreEmp2, crm.MandatoryExtender.AlertStyle.MarkWithGraphic)
-        Me.MandatoryExtender1.SetClients(Me.txtMorePreEmp2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.CDEliteOz})
+        Me.MandatoryExtender1.SetAlertStyle(Me.txtMorePreEmp2, crm.MandatoryExtender.AlertStyle.IconRight)
+        Me.MandatoryExtender1.SetClients(Me.txtMorePreEmp2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender1.SetContainer(Me.txtMorePreEmp2, Me)
         Me.txtMorePreEmp2.Location = New System.Drawing.Point(117, 154)
         Me.MandatoryExtender1.SetMandatory(Me.txtMorePreEmp2, True)
@@ -191,8 +191,8 @@ Partial Class PreviousEmployment
         '
         'txtMorePrevOcc2
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.txtMorePrevOcc2, crm.MandatoryExtender.AlertStyle.MarkWithGraphic)
-        Me.MandatoryExtender1.SetClients(Me.txtMorePrevOcc2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.CDEliteOz})
+        Me.MandatoryExtender1.SetAlertStyle(Me.txtMorePrevOcc2, crm.MandatoryExtender.AlertStyle.IconRight)
+        Me.MandatoryExtender1.SetClients(Me.txtMorePrevOcc2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender1.SetContainer(Me.txtMorePrevOcc2, Me)
         Me.txtMorePrevOcc2.Location = New System.Drawing.Point(117, 131)
         Me.MandatoryExtender1.SetMandatory(Me.txtMorePrevOcc2, True)
@@ -235,8 +235,8 @@ Partial Class PreviousEmployment
         '
         'txtMorePreEmp3
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.txtMorePreEmp3, crm.MandatoryExtender.AlertStyle.MarkWithGraphic)
-        Me.MandatoryExtender1.SetClients(Me.txtMorePreEmp3, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.CDEliteOz})
+        Me.MandatoryExtender1.SetAlertStyle(Me.txtMorePreEmp3, crm.MandatoryExtender.AlertStyle.IconRight)
+        Me.MandatoryExtender1.SetClients(Me.txtMorePreEmp3, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender1.SetContainer(Me.txtMorePreEmp3, Me)
         Me.txtMorePreEmp3.Location = New System.Drawing.Point(117, 273)
         Me.MandatoryExtender1.SetMandatory(Me.txtMorePreEmp3, True)
@@ -255,8 +255,8 @@ Partial Class PreviousEmployment
         '
         'txtMorePrevOcc3
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.txtMorePrevOcc3, crm.MandatoryExtender.AlertStyle.MarkWithGraphic)
-        Me.MandatoryExtender1.SetClients(Me.txtMorePrevOcc3, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.CDEliteOz})
+        Me.MandatoryExtender1.SetAlertStyle(Me.txtMorePrevOcc3, crm.MandatoryExtender.AlertStyle.IconRight)
+        Me.MandatoryExtender1.SetClients(Me.txtMorePrevOcc3, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender1.SetContainer(Me.txtMorePrevOcc3, Me)
         Me.txtMorePrevOcc3.Location = New System.Drawing.Point(117, 250)
         Me.MandatoryExtender1.SetMandatory(Me.txtMorePrevOcc3, True)
@@ -287,8 +287,8 @@ Partial Class PreviousEmployment
         '
         'dteMorePrevEmpStart3
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.dteMorePrevEmpStart3, crm.MandatoryExtender.AlertStyle.MarkWithGraphic)
-        Me.MandatoryExtender1.SetClients(Me.dteMorePrevEmpStart3, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.CDEliteOz})
+        Me.MandatoryExtender1.SetAlertStyle(Me.dteMorePrevEmpStart3, crm.MandatoryExtender.AlertStyle.IconRight)
+        Me.MandatoryExtender1.SetClients(Me.dteMorePrevEmpStart3, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender1.SetContainer(Me.dteMorePrevEmpStart3, Me)
         Me.dteMorePrevEmpStart3.DateString = ""
         Me.dteMorePrevEmpStart3.DisplayTime = False
@@ -302,8 +302,8 @@ Partial Class PreviousEmployment
         '
         'dteMorePrevEmpLeft3
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.dteMorePrevEmpLeft3, crm.MandatoryExtender.AlertStyle.MarkWithGraphic)
-        Me.MandatoryExtender1.SetClients(Me.dteMorePrevEmpLeft3, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.CDEliteOz})
+        Me.MandatoryExtender1.SetAlertStyle(Me.dteMorePrevEmpLeft3, crm.MandatoryExtender.AlertStyle.IconRight)
+        Me.MandatoryExtender1.SetClients(Me.dteMorePrevEmpLeft3, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender1.SetContainer(Me.dteMorePrevEmpLeft3, Me)
         Me.dteMorePrevEmpLeft3.DateString = ""
         Me.dteMorePrevEmpLeft3.DisplayTime = False
@@ -317,8 +317,8 @@ Partial Class PreviousEmployment
         '
         'dteMorePrevEmpStart2
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.dteMorePrevEmpStart2, crm.MandatoryExtender.AlertStyle.MarkWithGraphic)
-        Me.MandatoryExtender1.SetClients(Me.dteMorePrevEmpStart2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.CDEliteOz})
+        Me.MandatoryExtender1.SetAlertStyle(Me.dteMorePrevEmpStart2, crm.MandatoryExtender.AlertStyle.IconRight)
+        Me.MandatoryExtender1.SetClients(Me.dteMorePrevEmpStart2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender1.SetContainer(Me.dteMorePrevEmpStart2, Me)
         Me.dteMorePrevEmpStart2.DateString = ""
         Me.dteMorePrevEmpStart2.DisplayTime = False
@@ -332,8 +332,8 @@ Partial Class PreviousEmployment
         '
         'dteMorePrevEmpLeft2
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.dteMorePrevEmpLeft2, crm.MandatoryExtender.AlertStyle.MarkWithGraphic)
-        Me.MandatoryExtender1.SetClients(Me.dteMorePrevEmpLeft2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.CDEliteOz})
+        Me.MandatoryExtender1.SetAlertStyle(Me.dteMorePrevEmpLeft2, crm.MandatoryExtender.AlertStyle.IconRight)
+        Me.MandatoryExtender1.SetClients(Me.dteMorePrevEmpLeft2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender1.SetContainer(Me.dteMorePrevEmpLeft2, Me)
         Me.dteMorePrevEmpLeft2.DateString = ""
         Me.dteMorePrevEmpLeft2.DisplayTime = False
@@ -347,8 +347,8 @@ Partial Class PreviousEmployment
         '
         'dteMorePrevEmpStart1
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.dteMorePrevEmpStart1, crm.MandatoryExtender.AlertStyle.MarkWithGraphic)
-        Me.MandatoryExtender1.SetClients(Me.dteMorePrevEmpStart1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.CDEliteOz})
+        Me.MandatoryExtender1.SetAlertStyle(Me.dteMorePrevEmpStart1, crm.MandatoryExtender.AlertStyle.IconRight)
+        Me.MandatoryExtender1.SetClients(Me.dteMorePrevEmpStart1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender1.SetContainer(Me.dteMorePrevEmpStart1, Me)
         Me.dteMorePrevEmpStart1.DateString = ""
         Me.dteMorePrevEmpStart1.DisplayTime = False
@@ -362,8 +362,8 @@ Partial Class PreviousEmployment
         '
         'dteMorePrevEmpLeft1
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.dteMorePrevEmpLeft1, crm.MandatoryExtender.AlertStyle.MarkWithGraphic)
-        Me.MandatoryExtender1.SetClients(Me.dteMorePrevEmpLeft1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.CDEliteOz})
+        Me.MandatoryExtender1.SetAlertStyle(Me.dteMorePrevEmpLeft1, crm.MandatoryExtender.AlertStyle.IconRight)
+        Me.MandatoryExtender1.SetClients(Me.dteMorePrevEmpLeft1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender1.SetContainer(Me.dteMorePrevEmpLeft1, Me)
         Me.dteMorePrevEmpLeft1.DateString = ""
         Me.dteMorePrevEmpLeft1.DisplayTime = False

@@ -49,12 +49,12 @@ Public Class AdminDetail
             End If
         End If
 
-        '-- Check to see if client is read only or in the case of product locking 'LockStatusLockedReadOnly' --
+        '-- Check to see if client is read only or in the case of product locking 'Locked' --
         Dim ClientIsReadOnly As Boolean
         ClientIsReadOnly = GlobalApp.ClientData.ClientReadOnly
         ' A read-only product lock makes the form read-only even when the client itself is
         ' editable.
-        If crmDBA.Client.isProductLockingEnabled(GlobalApp.User) AndAlso GlobalApp.ClientData.isProductLocked(Me.m_ProductID, GlobalApp.CurrentUser.UserRef) = crmDBA.Client.LockedState.LockStatusLockedReadOnly Then
+        If crmDBA.Client.isProductLockingEnabled(GlobalApp.User) AndAlso GlobalApp.ClientData.isProductLocked(Me.m_ProductID, GlobalApp.CurrentUser.UserRef) = crmDBA.Client.LockedState.Locked Then
             ClientIsReadOnly = True
         End If
         If ClientIsReadOnly Then

@@ -218,7 +218,7 @@ Public Class ClientAppointment
     ' On this version the product is the first one found with status Tracking Lead, then
     ' Cancelled, then No Show; with none, the appointment is saved with no product after a
     ' warning.
-    If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemData.CDVersion._375 Then
+    If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.FenvaDor Then
 
       Dim clientProduct As crmDBA.ClientDataSet.ClientProductsRow
 

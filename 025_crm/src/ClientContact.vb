@@ -1,5 +1,5 @@
 ''' <summary>
-''' The first client screen of every version except VRegMB_375 (which has ClientContactAH alone):
+''' The first client screen of every version except FenvaDor (which has ClientContactAH alone):
 ''' the same contact details, checks and saving as ClientContactAH, with the applicants' marketing
 ''' consent (contact by e-mail and by post) below them.
 ''' </summary>

@@ -290,7 +290,7 @@ Partial Class ClientContactAH
         '
         'ClientDetails1
         '
-        Me.ClientDetails1.Applicant = crmDBA.Applicant.Client1
+        Me.ClientDetails1.Applicant = crmDBA.Applicant.App1
         Me.ClientDetails1.Location = New System.Drawing.Point(17, 10)
         Me.ClientDetails1.Name = "ClientDetails1"
         Me.ClientDetails1.Size = New System.Drawing.Size(360, 497)
@@ -299,7 +299,7 @@ Partial Class ClientContactAH
         '
         'ClientDetails2
         '
-        Me.ClientDetails2.Applicant = crmDBA.Applicant.Client2
+        Me.ClientDetails2.Applicant = crmDBA.Applicant.App2
         Me.ClientDetails2.Location = New System.Drawing.Point(385, 10)
         Me.ClientDetails2.Name = "ClientDetails2"
         Me.ClientDetails2.Size = New System.Drawing.Size(360, 497)

@@ -78,7 +78,7 @@ Public Class ClientContactAH
         ' notes.
         _client2row = GlobalApp.ClientData.DB.Client2.Item(0)
 
-        ClientDetails1.Address.Applicant = crmDBA.Applicant.Client1
+        ClientDetails1.Address.Applicant = crmDBA.Applicant.App1
         ClientDetails1.Title.Text = _ClientRow.Title_1
         ClientDetails1.Surname.Text = _ClientRow.Surname_1
         ClientDetails1.Firstname.Text = _ClientRow.FirstName_1
@@ -100,7 +100,7 @@ Public Class ClientContactAH
         ClientDetails1.Address.PostCode = GlobalApp.ClientData.DB.Client(0).PresentAddress_PostCode_1
 
 
-        ClientDetails2.Address.Applicant = crmDBA.Applicant.Client2
+        ClientDetails2.Address.Applicant = crmDBA.Applicant.App2
         ClientDetails2.Title.Text = _ClientRow.Title_2
         ClientDetails2.Surname.Text = _ClientRow.Surname_2
         ClientDetails2.Firstname.Text = _ClientRow.FirstName_2
@@ -152,7 +152,7 @@ Public Class ClientContactAH
             DPAform = Nothing
         End If
 
-        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.AH Then
+        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.FenvaDor Then
             MakeAppointment.Visible = True
         End If
 
@@ -335,9 +335,9 @@ Public Class ClientContactAH
             End If
         End If
 
-        ' RF installations go on to OurServices, and all others go to ClientFactfind.
+        ' Lanvalor installations go on to OurServices, and all others go to ClientFactfind.
         Select Case GlobalApp.User.UserSettings.GetCDversion
-            Case crmDBA.SystemInfo.UserSettings.eCDversion.RF
+            Case crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor
                 Main.MoveToScreen("OurServices", "")
             Case Else
                 Main.MoveToScreen("ClientFactfind", "")

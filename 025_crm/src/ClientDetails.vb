@@ -189,13 +189,13 @@ Public Class ClientDetails
             If GlobalApp.ClientData.ClientReadOnly Then
                 Return True
             End If
-            ' Any Applicant value other than Primary or JointParty leaves the Get without a
+            ' Any Applicant value other than App1 or App2 leaves the Get without a
             ' Return, so it yields False.
             Select Case Applicant
-                Case crmDBA.Applicant.Primary : Return TitleIsSpecified
+                Case crmDBA.Applicant.App1 : Return TitleIsSpecified
                 ' For a joint party, a blank title passes when all three name fields are blank,
                 ' because no second client has been entered.
-                Case crmDBA.Applicant.JointParty : Return (TitleIsSpecified OrElse AllOrNothingTitleAndFirstNameAndSurnameIsSpecified)
+                Case crmDBA.Applicant.App2 : Return (TitleIsSpecified OrElse AllOrNothingTitleAndFirstNameAndSurnameIsSpecified)
             End Select
 
         End Get
@@ -218,8 +218,8 @@ Public Class ClientDetails
                 Return True
             End If
             Select Case Applicant
-                Case crmDBA.Applicant.Primary : Return FirstnameIsSpecified
-                Case crmDBA.Applicant.JointParty : Return (FirstnameIsSpecified OrElse AllOrNothingTitleAndFirstNameAndSurnameIsSpecified)
+                Case crmDBA.Applicant.App1 : Return FirstnameIsSpecified
+                Case crmDBA.Applicant.App2 : Return (FirstnameIsSpecified OrElse AllOrNothingTitleAndFirstNameAndSurnameIsSpecified)
             End Select
         End Get
     End Property
@@ -241,8 +241,8 @@ Public Class ClientDetails
                 Return True
             End If
             Select Case Applicant
-                Case crmDBA.Applicant.Primary : Return SurnameIsSpecified
-                Case crmDBA.Applicant.JointParty : Return (SurnameIsSpecified OrElse AllOrNothingTitleAndFirstNameAndSurnameIsSpecified)
+                Case crmDBA.Applicant.App1 : Return SurnameIsSpecified
+                Case crmDBA.Applicant.App2 : Return (SurnameIsSpecified OrElse AllOrNothingTitleAndFirstNameAndSurnameIsSpecified)
             End Select
         End Get
     End Property
@@ -260,11 +260,11 @@ Public Class ClientDetails
 
     Private Sub ValidateAddress()
         Select Case (Applicant)
-            Case crmDBA.Applicant.Primary
+            Case crmDBA.Applicant.App1
                 Address.IsRequired = True
                 Address.Validate()
 
-            Case crmDBA.Applicant.JointParty
+            Case crmDBA.Applicant.App2
                 Address.IsRequired = TitleOrFirstNameOrSurnameIsSpecified()
                 Address.Validate()
 
@@ -274,10 +274,10 @@ Public Class ClientDetails
     Private ReadOnly Property AddressIsValid() As Boolean
         Get
             Select Case (Applicant)
-                Case crmDBA.Applicant.Primary
+                Case crmDBA.Applicant.App1
                     Return Address.IsValid
 
-                Case crmDBA.Applicant.JointParty
+                Case crmDBA.Applicant.App2
                     Return True
 
             End Select
@@ -351,7 +351,7 @@ Public Class ClientDetails
         End If
         ' A primary client always needs a number when the flag is set. A joint party needs one
         ' only once a name part is entered.
-        If (True = AtLeastOneTelContactReqd) AndAlso (Me.Applicant = crmDBA.Applicant.Primary OrElse TitleOrFirstNameOrSurnameIsSpecified) Then
+        If (True = AtLeastOneTelContactReqd) AndAlso (Me.Applicant = crmDBA.Applicant.App1 OrElse TitleOrFirstNameOrSurnameIsSpecified) Then
             Return AtLeastOneTelIsSpecified()
         End If
         Return True

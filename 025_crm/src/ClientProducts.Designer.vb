@@ -99,7 +99,7 @@ Partial Class ClientProducts
         Me.ProductList1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.ProductList1.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.OwnerOccupied
+        Me.ProductList1.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.NotKnown
         Me.ProductList1.InsuranceMode = False
         Me.ProductList1.Location = New System.Drawing.Point(12, 14)
         Me.ProductList1.Name = "ProductList1"

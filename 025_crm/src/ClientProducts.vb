@@ -38,8 +38,8 @@ Public Class ClientProducts
 
         ProductList1.LoadData(ClientData)
 
-        ' The monthly costs button is only offered for CD version V325.
-        MonthlyCosts.Visible = User.UserSettings.GetCDversion = crmDBA.EnumCDversion.V325
+        ' The monthly costs button is only offered for CD version Lanvalor (325).
+        MonthlyCosts.Visible = User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor
 
         ' The sale picker is only shown when multiple fact finds are enabled and there are at
         ' least two sales.

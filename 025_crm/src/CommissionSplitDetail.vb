@@ -47,11 +47,11 @@ Public Class CommissionSplitDetail
                 Dim d As Decimal = TextboxPercentage.GetDecimal / 100
 
                 Select Case PercentageOf
-                    Case crmDBA.ClientDataSet.CommissionSplitRow.eSplitPercentageOf.grossFee
+                    Case crmDBA.ClientDataSet.CommissionSplitRow.eSplitPercentageOf.Gross
                         Return d * GrossAmount
                     Case crmDBA.ClientDataSet.CommissionSplitRow.eSplitPercentageOf.loanAmount
                         Return d * LoanAmount
-                    Case crmDBA.ClientDataSet.CommissionSplitRow.eSplitPercentageOf.afterAboveDeduction
+                    Case crmDBA.ClientDataSet.CommissionSplitRow.eSplitPercentageOf.AboveValue
                         Return d * LastAmount
                 End Select
             Else
@@ -68,20 +68,20 @@ Public Class CommissionSplitDetail
                 Case "Loan Amount"
                     Return crmDBA.ClientDataSet.CommissionSplitRow.eSplitPercentageOf.loanAmount
                 Case "Gross Fee"
-                    Return crmDBA.ClientDataSet.CommissionSplitRow.eSplitPercentageOf.grossFee
+                    Return crmDBA.ClientDataSet.CommissionSplitRow.eSplitPercentageOf.Gross
                 Case ""
                     Return -1
                 Case "After above deduction"
-                    Return crmDBA.ClientDataSet.CommissionSplitRow.eSplitPercentageOf.afterAboveDeduction
+                    Return crmDBA.ClientDataSet.CommissionSplitRow.eSplitPercentageOf.AboveValue
             End Select
         End Get
         Set(ByVal value As crmDBA.ClientDataSet.CommissionSplitRow.eSplitPercentageOf)
             Select Case value
                 Case crmDBA.ClientDataSet.CommissionSplitRow.eSplitPercentageOf.loanAmount
                     ComboBoxSplitType.Text = "Loan Amount"
-                Case crmDBA.ClientDataSet.CommissionSplitRow.eSplitPercentageOf.afterAboveDeduction
+                Case crmDBA.ClientDataSet.CommissionSplitRow.eSplitPercentageOf.AboveValue
                     ComboBoxSplitType.Text = "After above deduction"
-                Case crmDBA.ClientDataSet.CommissionSplitRow.eSplitPercentageOf.grossFee
+                Case crmDBA.ClientDataSet.CommissionSplitRow.eSplitPercentageOf.Gross
                     ComboBoxSplitType.Text = "Gross Fee"
             End Select
         End Set

@@ -411,7 +411,7 @@ Public Class ControllerFactFindSelector
         CDversion = GlobalApp.User.UserSettings.GetCDversion
         ' The CID is required only for this CD version. The IDD is required only when the user
         ' setting is exactly "True".
-        If CDversion = crmDBA.SystemInfo.UserSettings.eCDversion.ccCD_326ONWARDS Then
+        If CDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor Then
             If Not GlobalApp.ClientData.CIDProduced.HasValue Then
                 Msg = "> Client Interview Document (CID) not created/issued"
             End If

@@ -73,7 +73,7 @@ Partial Class FirmDetail
         '
         'txtBranch
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.txtBranch, crm.MandatoryExtender.AlertStyle.Extended)
+        Me.MandatoryExtender1.SetAlertStyle(Me.txtBranch, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.MandatoryExtender1.SetClients(Me.txtBranch, New crmDBA.SystemInfo.UserSettings.eCDversion() {CType(100, crmDBA.SystemInfo.UserSettings.eCDversion), CType(140, crmDBA.SystemInfo.UserSettings.eCDversion), CType(220, crmDBA.SystemInfo.UserSettings.eCDversion), CType(330, crmDBA.SystemInfo.UserSettings.eCDversion), CType(340, crmDBA.SystemInfo.UserSettings.eCDversion), CType(375, crmDBA.SystemInfo.UserSettings.eCDversion), CType(380, crmDBA.SystemInfo.UserSettings.eCDversion)})
         Me.MandatoryExtender1.SetContainer(Me.txtBranch, Me.TabMain)
         Me.txtBranch.Location = New System.Drawing.Point(144, 48)
@@ -115,7 +115,7 @@ Partial Class FirmDetail
         '
         'txtCompanyName
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.txtCompanyName, crm.MandatoryExtender.AlertStyle.Extended)
+        Me.MandatoryExtender1.SetAlertStyle(Me.txtCompanyName, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.MandatoryExtender1.SetClients(Me.txtCompanyName, New crmDBA.SystemInfo.UserSettings.eCDversion() {CType(100, crmDBA.SystemInfo.UserSettings.eCDversion), CType(140, crmDBA.SystemInfo.UserSettings.eCDversion), CType(220, crmDBA.SystemInfo.UserSettings.eCDversion), CType(330, crmDBA.SystemInfo.UserSettings.eCDversion), CType(340, crmDBA.SystemInfo.UserSettings.eCDversion), CType(370, crmDBA.SystemInfo.UserSettings.eCDversion), CType(375, crmDBA.SystemInfo.UserSettings.eCDversion), CType(380, crmDBA.SystemInfo.UserSettings.eCDversion)})
         Me.MandatoryExtender1.SetContainer(Me.txtCompanyName, Me.TabMain)
         Me.txtCompanyName.Location = New System.Drawing.Point(144, 16)
@@ -135,7 +135,7 @@ Partial Class FirmDetail
         '
         'txtReference
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.txtReference, crm.MandatoryExtender.AlertStyle.Extended)
+        Me.MandatoryExtender1.SetAlertStyle(Me.txtReference, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.MandatoryExtender1.SetClients(Me.txtReference, New crmDBA.SystemInfo.UserSettings.eCDversion() {CType(370, crmDBA.SystemInfo.UserSettings.eCDversion)})
         Me.MandatoryExtender1.SetContainer(Me.txtReference, Me.TabMain)
         Me.txtReference.Location = New System.Drawing.Point(144, 80)
@@ -172,7 +172,7 @@ Partial Class FirmDetail
         '
         'txtContactName
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.txtContactName, crm.MandatoryExtender.AlertStyle.Exclamation)
+        Me.MandatoryExtender1.SetAlertStyle(Me.txtContactName, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.MandatoryExtender1.SetClients(Me.txtContactName, New crmDBA.SystemInfo.UserSettings.eCDversion() {CType(100, crmDBA.SystemInfo.UserSettings.eCDversion)})
         Me.MandatoryExtender1.SetContainer(Me.txtContactName, Nothing)
         Me.txtContactName.Location = New System.Drawing.Point(144, 178)
@@ -191,7 +191,7 @@ Partial Class FirmDetail
         '
         'txtTel
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.txtTel, crm.MandatoryExtender.AlertStyle.Exclamation)
+        Me.MandatoryExtender1.SetAlertStyle(Me.txtTel, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.MandatoryExtender1.SetClients(Me.txtTel, New crmDBA.SystemInfo.UserSettings.eCDversion() {CType(100, crmDBA.SystemInfo.UserSettings.eCDversion)})
         Me.MandatoryExtender1.SetContainer(Me.txtTel, Nothing)
         Me.txtTel.Location = New System.Drawing.Point(144, 210)
@@ -253,7 +253,7 @@ Partial Class FirmDetail
         '
         'TextGrossSplit
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.TextGrossSplit, crm.MandatoryExtender.AlertStyle.Exclamation)
+        Me.MandatoryExtender1.SetAlertStyle(Me.TextGrossSplit, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.MandatoryExtender1.SetClients(Me.TextGrossSplit, New crmDBA.SystemInfo.UserSettings.eCDversion() {CType(100, crmDBA.SystemInfo.UserSettings.eCDversion)})
         Me.MandatoryExtender1.SetContainer(Me.TextGrossSplit, Nothing)
         Me.TextGrossSplit.DecimalPlaces = 2
@@ -277,7 +277,7 @@ Partial Class FirmDetail
         '
         'txtFSA
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.txtFSA, crm.MandatoryExtender.AlertStyle.Exclamation)
+        Me.MandatoryExtender1.SetAlertStyle(Me.txtFSA, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.MandatoryExtender1.SetClients(Me.txtFSA, New crmDBA.SystemInfo.UserSettings.eCDversion() {CType(100, crmDBA.SystemInfo.UserSettings.eCDversion)})
         Me.MandatoryExtender1.SetContainer(Me.txtFSA, Nothing)
         Me.txtFSA.Location = New System.Drawing.Point(144, 112)

@@ -332,7 +332,7 @@ ConitnueLogin:
         If GlobalApp.SecondaryInstance Then GlobalApp.SyncAvailable = False
 
         If GlobalApp.WorkingOffline Then
-            If GlobalApp.User.UserSettings.GetCDversion = UserSettings.eCDversion.VRegMB_370 Then
+            If GlobalApp.User.UserSettings.GetCDversion = UserSettings.eCDversion.Sesame Then
                 For Each sFile As String In System.IO.Directory.GetFiles(GlobalApp.DBsettings.DocumentsFilePath & "Templates\")
                     Dim local As System.IO.FileInfo = New System.IO.FileInfo(sFile)
 
@@ -600,7 +600,7 @@ openMoveToScreen:
                 Case "ClientContact"
                     If GlobalApp.ClientData.DB.Client.Rows.Count = 0 Then name = "ClientList" : GoTo openMoveToScreen
 
-                    If GlobalApp.User.UserSettings.GetCDversion = UserSettings.eCDversion.VRegMB_375 Then
+                    If GlobalApp.User.UserSettings.GetCDversion = UserSettings.eCDversion.FenvaDor Then
                         Screen = New ClientContactAH
                     Else
                         Screen = New ClientContact
@@ -653,7 +653,7 @@ openMoveToScreen:
                             'Persona Check for CDV-325
                             Dim factFindScreen As Boolean = True
 
-                            If GlobalApp.User.UserSettings.GetCDversion = UserSettings.eCDversion.VRegMB_325 Then
+                            If GlobalApp.User.UserSettings.GetCDversion = UserSettings.eCDversion.Lanvalor Then
 
                                 Dim initialClientPosition As String = String.Empty
                                 Dim initialClientPurchaseType As String = String.Empty
@@ -724,7 +724,7 @@ openMoveToScreen:
                     If prospectsEnabled AndAlso Not GlobalApp.ClientData.DB.Client(0).IsIsProspectNull AndAlso GlobalApp.ClientData.DB.Client(0).IsProspect Then
                         LogError("The products screen is unavailable to prospects", False, True)
                     Else
-                        If GlobalApp.User.UserSettings.GetCDversion = UserSettings.eCDversion.VRegMB_325 Then
+                        If GlobalApp.User.UserSettings.GetCDversion = UserSettings.eCDversion.Lanvalor Then
                             If GlobalApp.ClientData.FactFindCompleted Then
                                 Screen = New ClientProducts()
                             Else
@@ -1268,7 +1268,7 @@ startChecks:
 
     Private Function IsClientContactComplete() As Boolean
         Dim goodToGo As Boolean = True
-        If GlobalApp.User.UserSettings.GetCDversion() = UserSettings.eCDversion.VRegMB_375 Then
+        If GlobalApp.User.UserSettings.GetCDversion() = UserSettings.eCDversion.FenvaDor Then
             Using cc As New ClientContactAH()
                 goodToGo = Not cc.IsClientContactScreenInvalid(False)
             End Using

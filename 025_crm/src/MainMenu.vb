@@ -107,7 +107,7 @@ Public Class MainMenu
             Select Case True
                 Case CurrentUser.Primary_Role = "Sesame Employee"
                     RemoveNode = False
-                Case User.UserSettings.GetCDversion = crmDBA.Configuration.CDversion.Cheshire
+                Case User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Cheshire
                     RemoveNode = Not CurrentUser.Edit_Settings
             End Select
         End If

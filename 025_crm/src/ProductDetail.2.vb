@@ -128,7 +128,7 @@ Partial Public Class ProductDetail
 
         ' This runs whether or not the lock applies, and every call adds another prefix to the
         ' label text.
-        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.IXDEFEN_340_2011_PipeLine Then
+        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Cobalt Then
             lblMortAppDate.Text = "(Screened) " + lblMortAppDate.Text
         End If
 
@@ -145,12 +145,12 @@ Partial Public Class ProductDetail
         ignoredRows.Add(OpenCom) 'So you can see commissions
 
         Select Case GlobalApp.User.UserSettings.GetCDversion()
-            Case crmDBA.SystemInfo.UserSettings.eCDversion.IXDEFEN_340_2011_PipeLine
+            Case crmDBA.SystemInfo.UserSettings.eCDversion.Cobalt
                 ignoredRows.Add(HouseAmount)
                 ignoredRows.Add(LoanAmount)
                 ignoredRows.Add(LTV)
                 ignoredRows.Add(Notes1)
-            Case crmDBA.SystemInfo.UserSettings.eCDversion.HEART_325
+            Case crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor
                 ignoredRows.Add(ERC)
         End Select
 
@@ -284,7 +284,7 @@ Partial Public Class ProductDetail
                     If m_MortgageRec.IsLoan_AmountNull And m_MortgageRec.IsTermNull Then
                         If isProductLockingEnabled = True Then
                             Dim checkedOutByUser As String = ""
-                            If GlobalApp.ClientData.isProductLocked(m_ProductID, checkedOutByUser) = crmDBA.Client.LockedState.isNotLocked Then
+                            If GlobalApp.ClientData.isProductLocked(m_ProductID, checkedOutByUser) = crmDBA.Client.LockedState.UnLocked Then
                                 GetFFmortgage(m_MortgageRec)
                             End If
                         Else
@@ -366,15 +366,15 @@ Partial Public Class ProductDetail
 
 
                 ' A stored date marks the application as set. With no date, the pipeline list is
-                ' disabled for every version, but only HEART_140 users see a message.
+                ' disabled for every version, but only SELNOVAN users see a message.
                 If Not m_ProductRec.IsApplication_DateNull Then
                     Me.AppDate.Text = m_ProductRec.Application_Date
-                    If GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.HEART_140_2007_PipeLine Then
+                    If GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.SELNOVAN Then
                         AppDate.Enabled = False
                     End If
                     _ApplicationDateSet = True
                 Else
-                    If GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.HEART_140_2007_PipeLine Then
+                    If GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.SELNOVAN Then
                         GlobalFunctions.MsgBox("Pipeline option not available, no application date entered", MsgBoxStyle.Information, "The Key", False)
                     End If
                     Me.cboPipeline.Enabled = False
@@ -459,7 +459,7 @@ Partial Public Class ProductDetail
                 LoadProductSummary(m_ProductRec, InsSum)
 
                 If Not m_InsuranceRec.IsAccepted_DateNull Then Me.dteINSAccepted_Date.Text = m_InsuranceRec.Accepted_Date
-                If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.HEART_140_2007_PipeLine And Me.m_ProductRec.IsEffective_DateNull = False Then
+                If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.SELNOVAN And Me.m_ProductRec.IsEffective_DateNull = False Then
                     cboPipeline.Enabled = False
                 End If
 

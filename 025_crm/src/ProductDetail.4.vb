@@ -247,7 +247,7 @@ Partial Public Class ProductDetail
         lblIntroTot.Text = "%  (" & i.ToString("c") & ")"
 
         'lock down the intro side for p1
-        If GlobalApp.User.UserSettings.GetCDversion = CDversion.version340 Then
+        If GlobalApp.User.UserSettings.GetCDversion = CDversion.Cobalt Then
             ' These boxes are disabled on every recalculation for this version and are never
             ' enabled again here.
             txtIntroAmount.Enabled = False 'p1 fix 

@@ -43,7 +43,7 @@ Partial Public Class ProductDetail
 #Region " Dead Stuff "
 
     Private Sub MakeERCReadOnly()
-        If GlobalApp.User.UserSettings.GetCDversion <> crmDBA.UserSettings.CDversion.CD_CUSTOM Then
+        If GlobalApp.User.UserSettings.GetCDversion <> crmDBA.SystemInfo.UserSettings.eCDversion.CD_CUSTOM Then
             ' ERC is read-only only for a non-new-business product whose status is "Current".
             Me.ERC.ReadOnly = Not (NewBusiness.Checked Or StatusList.Text <> "Current")
 
@@ -54,7 +54,7 @@ Partial Public Class ProductDetail
             ElseIf Me.isProductLockingEnabled Then
                 Dim owner As String = String.Empty
 
-                If GlobalApp.ClientData.isProductLocked(Me.m_ProductID, owner) = crmDBA.Client.LockedState.OWNED_BY_AN_OTHER Then
+                If GlobalApp.ClientData.isProductLocked(Me.m_ProductID, owner) = crmDBA.Client.LockedState.Locked Then
                     Me.ERC.ReadOnly = True
                 End If
             End If

@@ -143,7 +143,7 @@ Partial Public Class ProductDetail
         BMortgageSourcing.Enabled = Not (GlobalApp.Links.MBL_datapath = "" And GlobalApp.Links.TRIGOLD_datapath = "")
         If GlobalApp.GlobalVars Is Nothing Then Exit Sub
 
-        If GlobalApp.User.UserSettings.FactFindMortgageSourcingAvailable = crmDBA.SystemInfo.UserSettings.eFFsourcingOption.FFMortgageSourcingCompleteMandatory Then
+        If GlobalApp.User.UserSettings.FactFindMortgageSourcingAvailable = crmDBA.SystemInfo.UserSettings.eFFsourcingOption.FullFactFindComplete Then
             If Not GlobalApp.ClientData.FactFindCompleted Then
                 GroupMortSourcing.Text = "Please complete fact find"
             End If
@@ -299,14 +299,14 @@ Partial Public Class ProductDetail
 
         'New fields
         Select Case GlobalApp.User.UserSettings.GetCDversion
-            Case crmDBA.SystemInfo.UserSettings.eCDversion.oTheKeyDotNet
+            Case crmDBA.SystemInfo.UserSettings.eCDversion.Standard
                 Me.txtExchange.FutureDate = True
                 Me.CompletDate.FutureDate = True
                 Me.AppDate.FutureDate = True
                 Me.InsSum.AppDate.FutureDate = True
-            Case crmDBA.SystemInfo.UserSettings.eCDversion.oCobalt
+            Case crmDBA.SystemInfo.UserSettings.eCDversion.Cobalt
                 Me.txtCaseRef.Enabled = False
-            Case crmDBA.SystemInfo.UserSettings.eCDversion.oSesame
+            Case crmDBA.SystemInfo.UserSettings.eCDversion.Sesame
                 Me.AppDate.DontAllowFutureDates = True
                 Me.InsSum.AppDate.DontAllowFutureDates = True
                 Me.AppDate.NotMoreThan12MonthsAgo = True
@@ -371,9 +371,9 @@ Partial Public Class ProductDetail
         If GlobalApp.CurrentUser.Delete_Data Then btnDeleteCaseFee.Visible = False
 
         Select Case GlobalApp.User.UserSettings.GetCDversion
-            Case crmDBA.SystemInfo.UserSettings.eCDversion.oSesame
+            Case crmDBA.SystemInfo.UserSettings.eCDversion.Sesame
                 Sesame()
-            Case crmDBA.SystemInfo.UserSettings.eCDversion.oCobalt
+            Case crmDBA.SystemInfo.UserSettings.eCDversion.Cobalt
                 Cobalt()
         End Select
 
@@ -384,7 +384,7 @@ Partial Public Class ProductDetail
 
         GlobalApp.User.HideControls(Me)
 
-        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.oCobalt Then
+        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Cobalt Then
             If GlobalApp.WorkingOffline Then
                 EnterValuation.Visible = False
             End If

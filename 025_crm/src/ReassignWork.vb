@@ -69,7 +69,7 @@ Public Class ReassignWork
         End If
 
         ' Product-level transfers are only allowed from an Advisor.
-        If GetItemType = ItemsToTransfer.tProducts And Not m_sysData.GetUser(GetFromUserRef).Advisor Then
+        If GetItemType = ItemsToTransfer.Products And Not m_sysData.GetUser(GetFromUserRef).Advisor Then
             GlobalFunctions.MsgBox("Administrator work can only be transfered at Client or Task level", MsgBoxStyle.Information, "The Key", False)
             Exit Sub
         End If
@@ -97,11 +97,11 @@ Public Class ReassignWork
             ' Must use the same column as the ValueMember set in UpdateItemsToReassign, or the IDs
             ' sent to Start won't match.
             Select Case GetItemType()
-                Case ItemsToTransfer.tClients
+                Case ItemsToTransfer.Clients
                     col = "ClientRef"
-                Case ItemsToTransfer.tProducts
+                Case ItemsToTransfer.Products
                     col = "ID"
-                Case ItemsToTransfer.tTasks
+                Case ItemsToTransfer.Tasks
                     col = "TaskID"
                 Case Else
                     col = "ClientRef"
@@ -148,12 +148,12 @@ Public Class ReassignWork
 
     Private Function GetItemType() As ItemsToTransfer
         Select Case cboItemType.Text
-            Case ItemsToTransfer.tClients.ToString
-                Return ItemsToTransfer.tClients
-            Case ItemsToTransfer.tProducts.ToString
-                Return ItemsToTransfer.tProducts
-            Case ItemsToTransfer.tTasks.ToString
-                Return ItemsToTransfer.tTasks
+            Case ItemsToTransfer.Clients.ToString
+                Return ItemsToTransfer.Clients
+            Case ItemsToTransfer.Products.ToString
+                Return ItemsToTransfer.Products
+            Case ItemsToTransfer.Tasks.ToString
+                Return ItemsToTransfer.Tasks
         End Select
     End Function
 
@@ -225,14 +225,14 @@ Public Class ReassignWork
         ItemsToReassign.Items.Clear()
 
         Select Case GetItemType()
-            Case ItemsToTransfer.tClients
+            Case ItemsToTransfer.Clients
                 ItemsToReassign.DataSource = m_client.Search.GetClientList(GetStatus, GetFromUserRef).Tables(0)
                 ItemsToReassign.DisplayMember = "FullName"
                 ItemsToReassign.ValueMember = "ClientRef"
 
                 cboToUser.Items.Clear()
                 m_sysData.FillCombo(cboToUser, False, "", False, False, False, False, False)
-            Case ItemsToTransfer.tProducts
+            Case ItemsToTransfer.Products
                 Dim ds As New crmDBA.ClientDataSet.ClientProductsDataTable
 
                 ds.Merge(m_client.Search.GetProductList(GetStatus, GetFromUserRef).Tables(0))
@@ -243,7 +243,7 @@ Public Class ReassignWork
 
                 cboToUser.Items.Clear()
                 m_sysData.FillCombo(cboToUser, False, "", False, False, False, False, False)
-            Case ItemsToTransfer.tTasks
+            Case ItemsToTransfer.Tasks
                 ItemsToReassign.DataSource = m_client.Search.GetTaskList(GetStatus, GetFromUserRef).Tables(0)
                 ItemsToReassign.DisplayMember = "Description"
                 ItemsToReassign.ValueMember = "TaskID"

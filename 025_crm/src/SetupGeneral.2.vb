@@ -257,9 +257,9 @@ Partial Public Class SetupGeneral
         txtHSCardLinkURL.Text = GlobalApp.User.GetValue("HeadStartCardLinkURL")
         txtLenderAffordabilityCalculatorLinkURL.Text = GlobalApp.User.GetValue("LenderAffordabilityCalculatorLinkURL")
 
-        ' The valuation scales tab exists only for the MITANO version; for every other version it
+        ' The valuation scales tab exists only for the Cobalt version; for every other version it
         ' is removed.
-        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.MITANO Then
+        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Cobalt Then
             GridStyles.SetGridStyle(ValuationTypeProperties, True, True)
             ' Column auto-generation is turned off, so only the designer-defined columns appear
             ' when data is bound.
@@ -277,8 +277,8 @@ Partial Public Class SetupGeneral
         End If
         ' The setting keys are the enum member names, so renaming a SetUpValues member changes
         ' which stored key is read.
-        setCheckbox(CkPasswordNotSimilarTousername, crmDBA.PassWord.SetUpValues.PasswordMustNotBeSimilarToUsername.ToString)
-        setCheckbox(Ckpasswordcontains1Didgitand1char, crmDBA.PassWord.SetUpValues.PassWordMustContainAtLeastOneNumberAndOneChar.ToString)
+        setCheckbox(CkPasswordNotSimilarTousername, crmDBA.PassWord.SetUpValues.PassWordDosentContainUserName.ToString)
+        setCheckbox(Ckpasswordcontains1Didgitand1char, crmDBA.PassWord.SetUpValues.PassWordHasNumberAndDidget.ToString)
 
         ' The stored value must convert to an integer within the control's Minimum and Maximum.
         ' Otherwise this line throws, because it is not guarded.
@@ -292,7 +292,7 @@ Partial Public Class SetupGeneral
 
         ' With no stored value the login-attempts limit loads as 0. It is unguarded, like the
         ' maximum length.
-        NumericUpDownLogginAttempts.Value = CType(GlobalApp.User.GetValue(crmDBA.PassWord.SetUpValues.MaxLogginAttempts.ToString, "0"), Integer)
+        NumericUpDownLogginAttempts.Value = CType(GlobalApp.User.GetValue(crmDBA.PassWord.SetUpValues.maxLoginAttempts.ToString, "0"), Integer)
 
         ' NumericUpDown.Value is Decimal, hence CDec. With no stored values the review window runs
         ' from month 0 to month 3.

@@ -207,13 +207,13 @@ Partial Public Class SetupGeneral
         If Not Single.TryParse(Me.ValuationVAT.Text, dblVAT) Then dblVAT = 17.5
         GlobalApp.User.SetValue("ValuationVAT", dblVAT.ToString)
 
-        GlobalApp.User.SetValue(crmDBA.PassWord.SetUpValues.DontAllowUserNameAsPassword.ToString, CkPasswordNotSimilarTousername.Checked)
-        GlobalApp.User.SetValue(crmDBA.PassWord.SetUpValues.Force1Number1Char.ToString, Ckpasswordcontains1Didgitand1char.Checked)
+        GlobalApp.User.SetValue(crmDBA.PassWord.SetUpValues.PassWordDosentContainUserName.ToString, CkPasswordNotSimilarTousername.Checked)
+        GlobalApp.User.SetValue(crmDBA.PassWord.SetUpValues.PassWordHasNumberAndDidget.ToString, Ckpasswordcontains1Didgitand1char.Checked)
 
         ' These keys are the enum members' names, so renaming a SetUpValues member changes the
         ' stored key. The decimal Value is stored as text, e.g. 8 becomes "8".
-        GlobalApp.User.SetValue(crmDBA.PassWord.SetUpValues.limitchars.ToString, NumericUpDownPmaxLen.Value.ToString)
-        GlobalApp.User.SetValue(crmDBA.PassWord.SetUpValues.minChars.ToString, NumericUpDownPMinLen.Value.ToString)
+        GlobalApp.User.SetValue(crmDBA.PassWord.SetUpValues.PasswordMaxLength.ToString, NumericUpDownPmaxLen.Value.ToString)
+        GlobalApp.User.SetValue(crmDBA.PassWord.SetUpValues.PasswordMinLength.ToString, NumericUpDownPMinLen.Value.ToString)
         GlobalApp.User.SetValue(crmDBA.PassWord.SetUpValues.MaxLoginAttempts.ToString, NumericUpDownLogginAttempts.Value.ToString)
 
         GlobalApp.User.SetValue("ReviewEndMonthsOffSet", NumericUpDownReviewDefaultEndDate.Value.ToString)

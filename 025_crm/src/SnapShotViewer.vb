@@ -85,9 +85,9 @@ Public Class SnapShotViewer
         If MyScreen.Controller.ClientData.DB.HasChanges Then MyScreen.Controller.ClientData.DB.AcceptChanges()
     End Sub
     Private Sub SnapShotViewer_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        ' Only SesameControl users are prompted, and only while editing, since Save is enabled
+        ' Only Sesame users are prompted, and only while editing, since Save is enabled
         ' only then. Choosing No closes the form without saving.
-        If GlobalApp.User.UserSettings.GetCDversion = SystemInfo.UserSettings.eCDVersions.SesameControl And SaveButton.Enabled = True Then
+        If GlobalApp.User.UserSettings.GetCDversion = SystemInfo.UserSettings.eCDversion.Sesame And SaveButton.Enabled = True Then
             MyScreen.SaveScreen()
             If MyScreen.Controller.ClientData.DB.HasChanges Then
                 Dim myDialogResult As System.Windows.Forms.DialogResult

@@ -42,7 +42,7 @@ Public Class TemplateSettings
             canEditNetworkControlTemplates = GlobalApp.CurrentUser.canEditNetworkControlTemplates
         End If
 
-        If GlobalApp.User.UserSettings.GetFirmFSAtype = SystemInfo.UserSettings.eFirmFSAtype.FSL Then
+        If GlobalApp.User.UserSettings.GetFirmFSAtype = SystemInfo.UserSettings.eFirmFSAtype.ARnetwork Then
             If canEditNetworkControlTemplates = True Then
                 chkNetworkControl.Visible = True
             End If

@@ -508,7 +508,7 @@ Partial Class UserDetails
         '
         'Address
         '
-        Me.Address.Applicant = crmDBA.Applicant.Main
+        Me.Address.Applicant = crmDBA.Applicant.App1
         Me.Address.Location = New System.Drawing.Point(435, 3)
         Me.Address.Name = "Address"
         Me.Address.PostCode = ""

@@ -83,8 +83,8 @@ Public Class UserDetails
         lblBranchTeam.Text = GlobalApp.User.GetValue("UserGroupingLabel", "Branch/Team")
         ViewTeamWork.Text = "User can only view their own " & GlobalApp.User.GetValue("UserGroupingLabel", "Branch/Team") & " work"
 
-        ' Network control template rights apply only to firms of type FirmFSAplusC.
-        If GlobalApp.User.UserSettings.GetFirmFSAtype = crmDBA.SystemInfo.UserSettings.eFirmFSAtype.FirmFSAplusC Then
+        ' Network control template rights apply only to firms of type ARnetwork.
+        If GlobalApp.User.UserSettings.GetFirmFSAtype = crmDBA.SystemInfo.UserSettings.eFirmFSAtype.ARnetwork Then
             CkCanEditNetworkControlTemplate.Visible = True
         Else
             CkCanEditNetworkControlTemplate.Visible = False

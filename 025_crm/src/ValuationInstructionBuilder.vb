@@ -28,7 +28,7 @@ Public Class ValuationInstructionBuilder
             .InsertInstruction = New InsertInstruction
             With .InsertInstruction
                 .InstructionDate = Now
-                .StatusCode = InsertInstructionStatusCode.PostBackReceived
+                .StatusCode = InsertInstructionStatusCode.NEWINSTR
                 .ValuationReqd = "" ' sb 
 
                 ' Fee rows are looked up by valuation type and loan amount, and only the first
@@ -63,7 +63,7 @@ Public Class ValuationInstructionBuilder
                             .Contact = New Contact
                             With .Contact
                                 .AddPhone(String.Empty, PhoneType.Work)
-                                .SetFax(String.Empty, FaxType.Private)
+                                .SetFax(String.Empty, FaxType.Home)
                                 .AddEmail(String.Empty)
                             End With
                         End With
@@ -83,7 +83,7 @@ Public Class ValuationInstructionBuilder
                             .Contact = New Contact
                             With .Contact
                                 .AddPhone(String.Empty, PhoneType.Work)
-                                .SetFax(String.Empty, FaxType.Private)
+                                .SetFax(String.Empty, FaxType.Home)
                                 .AddEmail(String.Empty)
                             End With
                         End With
@@ -98,7 +98,7 @@ Public Class ValuationInstructionBuilder
                             .Contact = New Contact
                             With .Contact
                                 .AddPhone(String.Empty, PhoneType.Work)
-                                .SetFax(String.Empty, FaxType.Private)
+                                .SetFax(String.Empty, FaxType.Home)
                                 .AddEmail(String.Empty)
                             End With
                         End With
@@ -118,7 +118,7 @@ Public Class ValuationInstructionBuilder
                             .Contact = New Contact
                             With .Contact
                                 .AddPhone(String.Empty, PhoneType.Work)
-                                .SetFax(String.Empty, FaxType.Private)
+                                .SetFax(String.Empty, FaxType.Home)
                                 .AddEmail(String.Empty)
                             End With
                         End With
@@ -156,7 +156,7 @@ Public Class ValuationInstructionBuilder
                             .Contact = New Contact
                             With .Contact
                                 .AddPhone(String.Empty, PhoneType.Work)
-                                .SetFax(String.Empty, FaxType.Private)
+                                .SetFax(String.Empty, FaxType.Home)
                                 .AddEmail(String.Empty)
                             End With
                         End With
@@ -330,7 +330,7 @@ Public Class ValuationInstructionBuilder
                         .Contact = New Contact
                         With .Contact
                             .AddPhone("Contact Tel No", PhoneType.Home)
-                            .SetFax(String.Empty, FaxType.Private)
+                            .SetFax(String.Empty, FaxType.Home)
                             .AddEmail(String.Empty)
                         End With
                     End With

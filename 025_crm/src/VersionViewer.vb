@@ -53,7 +53,7 @@ Public Class VersionViewer
 
         ' For the Crm data source, Introducer is removed from both datasets so it is never
         ' compared.
-        If GlobalApp.User.UserSettings.GetCDversion = SystemInfo.UserSettings.eCDversion.CDcrm Then
+        If GlobalApp.User.UserSettings.GetCDversion = SystemInfo.UserSettings.eCDversion.Standard Then
             For Each dt As DataTable In ds1.Tables
                 If Not dt.Columns("Introducer") Is Nothing Then
                     dt.Columns.Remove((dt.Columns("Introducer")))

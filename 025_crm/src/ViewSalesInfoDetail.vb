@@ -37,8 +37,8 @@ Public Class ViewSalesInfoDetail
 
             btnCreateReasonWhyLetter.Visible = rwlShow
 
-            ' Only Optima370 asks whether the IDD was issued.
-            If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Optima370 Then
+            ' Only Sesame asks whether the IDD was issued.
+            If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
                 Label9.Visible = True
                 HasIssuedIDD.Visible = True
             End If
@@ -53,7 +53,7 @@ Public Class ViewSalesInfoDetail
     Private Sub ConfigureByCorporate()
         If GlobalApp.User IsNot Nothing Then
             Dim cdVersion As crmDBA.SystemInfo.UserSettings.eCDversion = GlobalApp.User.UserSettings.GetCDversion()
-            If cdVersion = crmDBA.SystemInfo.UserSettings.eCDversion.Optima325 Then
+            If cdVersion = crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor Then
                 pnlCID.Visible = True
                 ' 195 is the full designed height. 172 is 23 less, which drops the CID row when
                 ' its panel is hidden.
@@ -91,7 +91,7 @@ Public Class ViewSalesInfoDetail
 
             EnableIDDControls()
 
-            ' This runs last so that in Optima325 the CID, IDD, Fact Find and RWL dates stay
+            ' This runs last so that in Lanvalor the CID, IDD, Fact Find and RWL dates stay
             ' read-only. If it ran before EnableIDDControls, the IDD date would follow mReadOnly
             ' again.
             ConfigureByCorporate()
@@ -172,7 +172,7 @@ Public Class ViewSalesInfoDetail
                 ' This date is shown as text only and is never written back in GetData.
                 If Not .IsAppCompletedNull Then txtCompletedApplication.Text = .AppCompleted Else txtCompletedApplication.Text = String.Empty
 
-                If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Optima370 Then
+                If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
 
                     ' The answer used to be kept on the client record. A value found there is
                     ' shown, cleared at the old place and written to the sales relation, so the
@@ -249,7 +249,7 @@ Public Class ViewSalesInfoDetail
 
                 ' The IDD answer is written to the sales relation each time Data is read, not only
                 ' on save.
-                If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Optima370 Then
+                If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
                     GlobalApp.ClientData.SetSalesRelatedValue("HasIssuedIDD", HasIssuedIDD.GetValueString)
                 End If
 
@@ -430,7 +430,7 @@ Public Class ViewSalesInfoDetail
 
         ' Answering No to HasIssuedIDD makes the IDD date read-only and disables its button. No
         ' answer yet, or Yes, leaves both editable unless the whole control is read-only.
-        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Optima370 Then
+        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
             ' In 370 sequence was changed, so user is asked to issue an IDD first before
             ' providing any advice or advice. So enable IDD button after the user has used this optionYesNo
             dtlProduceIDD.ReadOnly = mReadOnly OrElse Not (HasIssuedIDD.GetValueString = String.Empty OrElse HasIssuedIDD.GetValue = True)

@@ -35,7 +35,7 @@ Public Class ViewVexReportListFiltered
         ' before the start date callers get False and the list keeps its old data.
         If btnRefresh.Enabled Then
             Dim sender As New crmDBA.VEx.VExData(GlobalApp.DBsettings)
-            ViewVexReportList1.Data = sender.GetCallbacks_ByFilter(crmDBA.VEx.VExData.CallbackNotificationType.Departing, StartDate, EndDate)
+            ViewVexReportList1.Data = sender.GetCallbacks_ByFilter(crmDBA.VEx.VExData.CallbackNotificationType.CallbackNotification_Report, StartDate, EndDate)
             Return True
         End If
         Return False

@@ -36,8 +36,8 @@ Public Class ViewVexStatusListFiltered
         ' leaves the current list untouched.
         If (btnRefresh.Enabled) Then
             Dim data As New VExData(DBsettings, Nothing)
-            ' Only sent callback notifications are fetched, for the chosen start and end dates.
-            Me.ViewVexStatusList1.Data = data.GetCallbacks_ByFilter(VExData.CallbackNotificationType.Sent, StartDate(), EndDate())
+            ' Only status callback notifications are fetched, for the chosen start and end dates.
+            Me.ViewVexStatusList1.Data = data.GetCallbacks_ByFilter(VExData.CallbackNotificationType.CallbackNotification_Status, StartDate(), EndDate())
             Return True
         Else
             Return False

@@ -36,15 +36,15 @@ Public Class ViewVexValuationInstructionListFiltered
             ' If neither button is checked, no case matches and the getter returns the enum's
             ' default value.
             Select Case True
-                Case rbSent.Checked : Return crmDBA.VEx.VExData.ValuationFilterType.SentOnly
-                Case rbUnsent.Checked : Return crmDBA.VEx.VExData.ValuationFilterType.UnSentOnly
+                Case rbSent.Checked : Return crmDBA.VEx.VExData.ValuationFilterType.Sent
+                Case rbUnsent.Checked : Return crmDBA.VEx.VExData.ValuationFilterType.Unsent
             End Select
         End Get
         Set(ByVal Value As crmDBA.VEx.VExData.ValuationFilterType)
             ' Any other value leaves the radio buttons as they were.
             Select Case Value
-                Case crmDBA.VEx.VExData.ValuationFilterType.SentOnly : rbSent.Checked = True
-                Case crmDBA.VEx.VExData.ValuationFilterType.UnSentOnly : rbUnsent.Checked = True
+                Case crmDBA.VEx.VExData.ValuationFilterType.Sent : rbSent.Checked = True
+                Case crmDBA.VEx.VExData.ValuationFilterType.Unsent : rbUnsent.Checked = True
             End Select
             DecideIfRefreshButtonEnabled()
         End Set

@@ -84,7 +84,7 @@ Partial Class Xit2Interface
         Me.InstructionList.Size = New System.Drawing.Size(906, 571)
         Me.InstructionList.StartDate = New Date(2008, 11, 6, 0, 0, 0, 0)
         Me.InstructionList.TabIndex = 0
-        Me.InstructionList.ValuationFilter = crmDBA.VEx.VExData.ValuationFilterType.Submitted
+        Me.InstructionList.ValuationFilter = crmDBA.VEx.VExData.ValuationFilterType.Sent
         '
         'pageStatuses
         '

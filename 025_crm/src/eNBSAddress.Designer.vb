@@ -26,7 +26,7 @@ Partial Public Class eNBSAddress
         '
         'Address1
         '
-        Me.Address1.Applicant = crmDBA.Applicant.MainApplicant
+        Me.Address1.Applicant = crmDBA.Applicant.App1
         Me.Address1.Location = New System.Drawing.Point(3, 3)
         Me.Address1.Name = "Address1"
         Me.Address1.PostCode = ""

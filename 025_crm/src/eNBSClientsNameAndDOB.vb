@@ -60,11 +60,11 @@ Public Class eNBSClientsNameAndDOB
         ' Holder must be set before LoadData. The text must match an item in ComboBoxApplicant,
         ' and any other result keeps the previous selection.
         Select Case GlobalApp.ClientData.GetHolderFromProduct(_holder)
-            Case crmDBA.Applicant.Main
+            Case crmDBA.Applicant.App1
                 ComboBoxApplicant.Text = "App1"
-            Case crmDBA.Applicant.Joint
+            Case crmDBA.Applicant.App2
                 ComboBoxApplicant.Text = "App2"
-            Case crmDBA.Applicant.Both
+            Case crmDBA.Applicant.Joint
                 ComboBoxApplicant.Text = "Both"
         End Select
 

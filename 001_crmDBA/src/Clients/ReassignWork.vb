@@ -16,6 +16,8 @@ Public Class ReassignWork
         Clients
         Products
         Tasks
+        ' No one kind: the reassign window opens with none chosen and the user picks one.
+        All
     End Enum
     ''' <summary>
     ''' Counts the rows the matching search returns for the chosen item kind; any itemUIDs selection

@@ -218,6 +218,20 @@ Namespace VEx
      System.Xml.Serialization.XmlRootAttribute([Namespace]:="", IsNullable:=false)>  _
     Public Class Instruction
         
+        ''' <summary>
+        ''' The values of the ReadyToSend flag: 0 until the instruction is marked ready.
+        ''' </summary>
+        Public Enum ReadyToSendStatus
+            Pending = 0
+        End Enum
+        
+        ''' <summary>
+        ''' The values of the IsSent flag: 0 until the instruction is sent.
+        ''' </summary>
+        Public Enum IsSentStatus
+            Pending = 0
+        End Enum
+        
         Private instructionRefField As String
         
         Private instructionRef1Field As String

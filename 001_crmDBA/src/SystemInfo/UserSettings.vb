@@ -22,6 +22,42 @@ Namespace SystemInfo
             ' reads as Standard.
             Alranix_Ltd = 326
             FSC = 327
+            ' More editions that only callers name, each its own value; GetCDversion returns none
+            ' of them either, so their checks stay off. Independent360 carries the number in its
+            ' name.
+            CDIreland = 401
+            eMBProduction = 402
+            Jalmelio = 403
+            JalbevikFullFF = 404
+            CyviNexJALBEVIK = 405
+            Ocean = 406
+            Advantage = 407
+            Zalreno = 408
+            Lanberen = 409
+            Intermediary = 410
+            mortgageAdvice = 411
+            eCD = 412
+            Obbenor = 413
+            MPS = 414
+            C4_WEB = 415
+            Light = 416
+            SolteDex = 417
+            _Drariro = 418
+            Cheshire = 419
+            CD_CUSTOM = 420
+            RET = 421
+            Generic = 422
+            eCDDorroZa = 423
+            GraceStaff = 424
+            cdGold = 425
+            cdBlack = 426
+            cdAqua = 427
+            cdBrown = 428
+            cdBlue = 429
+            OBSARIX = 430
+            Ralbemex2003 = 431
+            ValraVan_Ltd = 432
+            Independent360 = 360
         End Enum
 
 

@@ -216,8 +216,8 @@ Partial Class Affordability
         '
         'txtAgreedBudgetFigure
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.txtAgreedBudgetFigure, crm.MandatoryExtender.AlertStyle.crmValueMandatory)
-        Me.MandatoryExtender1.SetClients(Me.txtAgreedBudgetFigure, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.KEY})
+        Me.MandatoryExtender1.SetAlertStyle(Me.txtAgreedBudgetFigure, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender1.SetClients(Me.txtAgreedBudgetFigure, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.MandatoryExtender1.SetContainer(Me.txtAgreedBudgetFigure, Nothing)
         Me.txtAgreedBudgetFigure.ForeColor = System.Drawing.Color.Red
         Me.txtAgreedBudgetFigure.Location = New System.Drawing.Point(643, 50)
@@ -241,8 +241,8 @@ Partial Class Affordability
         '
         'txtNetDisposableIncome
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.txtNetDisposableIncome, crm.MandatoryExtender.AlertStyle.crmValueMandatory)
-        Me.MandatoryExtender1.SetClients(Me.txtNetDisposableIncome, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.KEY})
+        Me.MandatoryExtender1.SetAlertStyle(Me.txtNetDisposableIncome, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender1.SetClients(Me.txtNetDisposableIncome, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.MandatoryExtender1.SetContainer(Me.txtNetDisposableIncome, Nothing)
         Me.txtNetDisposableIncome.ForeColor = System.Drawing.SystemColors.GrayText
         Me.txtNetDisposableIncome.Location = New System.Drawing.Point(15, 19)
@@ -267,8 +267,8 @@ Partial Class Affordability
         '
         'txtTotalExpenditure2
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.txtTotalExpenditure2, crm.MandatoryExtender.AlertStyle.crmValueMandatory)
-        Me.MandatoryExtender1.SetClients(Me.txtTotalExpenditure2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.KEY})
+        Me.MandatoryExtender1.SetAlertStyle(Me.txtTotalExpenditure2, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender1.SetClients(Me.txtTotalExpenditure2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.MandatoryExtender1.SetContainer(Me.txtTotalExpenditure2, Nothing)
         Me.txtTotalExpenditure2.ForeColor = System.Drawing.SystemColors.GrayText
         Me.txtTotalExpenditure2.Location = New System.Drawing.Point(15, 19)
@@ -294,8 +294,8 @@ Partial Class Affordability
         '
         'txtTotalNetIncome2
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.txtTotalNetIncome2, crm.MandatoryExtender.AlertStyle.crmValueMandatory)
-        Me.MandatoryExtender1.SetClients(Me.txtTotalNetIncome2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.KEY})
+        Me.MandatoryExtender1.SetAlertStyle(Me.txtTotalNetIncome2, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender1.SetClients(Me.txtTotalNetIncome2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.MandatoryExtender1.SetContainer(Me.txtTotalNetIncome2, Nothing)
         Me.txtTotalNetIncome2.ForeColor = System.Drawing.SystemColors.GrayText
         Me.txtTotalNetIncome2.Location = New System.Drawing.Point(14, 19)
@@ -342,8 +342,8 @@ Partial Class Affordability
         '
         'txtLoanAmount
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.txtLoanAmount, crm.MandatoryExtender.AlertStyle.crmValueMandatory)
-        Me.MandatoryExtender1.SetClients(Me.txtLoanAmount, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.KEY})
+        Me.MandatoryExtender1.SetAlertStyle(Me.txtLoanAmount, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender1.SetClients(Me.txtLoanAmount, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.MandatoryExtender1.SetContainer(Me.txtLoanAmount, Nothing)
         Me.txtLoanAmount.ForeColor = System.Drawing.Color.Red
         Me.txtLoanAmount.Location = New System.Drawing.Point(81, 27)
@@ -359,8 +359,8 @@ Partial Class Affordability
         '
         'txtMortgageRepayment
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.txtMortgageRepayment, crm.MandatoryExtender.AlertStyle.crmValueMandatory)
-        Me.MandatoryExtender1.SetClients(Me.txtMortgageRepayment, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.KEY})
+        Me.MandatoryExtender1.SetAlertStyle(Me.txtMortgageRepayment, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender1.SetClients(Me.txtMortgageRepayment, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.MandatoryExtender1.SetContainer(Me.txtMortgageRepayment, Nothing)
         Me.txtMortgageRepayment.ForeColor = System.Drawing.SystemColors.GrayText
         Me.txtMortgageRepayment.Location = New System.Drawing.Point(81, 131)
@@ -377,8 +377,8 @@ Partial Class Affordability
         '
         'txtLoanTerm
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.txtLoanTerm, crm.MandatoryExtender.AlertStyle.crmValueMandatory)
-        Me.MandatoryExtender1.SetClients(Me.txtLoanTerm, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.KEY})
+        Me.MandatoryExtender1.SetAlertStyle(Me.txtLoanTerm, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender1.SetClients(Me.txtLoanTerm, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.MandatoryExtender1.SetContainer(Me.txtLoanTerm, Nothing)
         Me.txtLoanTerm.ForeColor = System.Drawing.Color.Red
         Me.txtLoanTerm.Location = New System.Drawing.Point(81, 59)
@@ -394,8 +394,8 @@ Partial Class Affordability
         '
         'txtTotalExpenditure
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.txtTotalExpenditure, crm.MandatoryExtender.AlertStyle.crmValueMandatory)
-        Me.MandatoryExtender1.SetClients(Me.txtTotalExpenditure, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.KEY})
+        Me.MandatoryExtender1.SetAlertStyle(Me.txtTotalExpenditure, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender1.SetClients(Me.txtTotalExpenditure, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.MandatoryExtender1.SetContainer(Me.txtTotalExpenditure, Nothing)
         Me.txtTotalExpenditure.ForeColor = System.Drawing.SystemColors.GrayText
         Me.txtTotalExpenditure.Location = New System.Drawing.Point(244, 233)
@@ -411,8 +411,8 @@ Partial Class Affordability
         '
         'txtOtherRegularCommitments
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.txtOtherRegularCommitments, crm.MandatoryExtender.AlertStyle.crmValueMandatory)
-        Me.MandatoryExtender1.SetClients(Me.txtOtherRegularCommitments, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.KEY})
+        Me.MandatoryExtender1.SetAlertStyle(Me.txtOtherRegularCommitments, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender1.SetClients(Me.txtOtherRegularCommitments, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.MandatoryExtender1.SetContainer(Me.txtOtherRegularCommitments, Nothing)
         Me.txtOtherRegularCommitments.ForeColor = System.Drawing.Color.Red
         Me.txtOtherRegularCommitments.Location = New System.Drawing.Point(244, 191)
@@ -428,8 +428,8 @@ Partial Class Affordability
         '
         'txtExistingProtection
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.txtExistingProtection, crm.MandatoryExtender.AlertStyle.crmValueMandatory)
-        Me.MandatoryExtender1.SetClients(Me.txtExistingProtection, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.KEY})
+        Me.MandatoryExtender1.SetAlertStyle(Me.txtExistingProtection, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender1.SetClients(Me.txtExistingProtection, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.MandatoryExtender1.SetContainer(Me.txtExistingProtection, Nothing)
         Me.txtExistingProtection.ForeColor = System.Drawing.SystemColors.GrayText
         Me.txtExistingProtection.Location = New System.Drawing.Point(244, 159)
@@ -446,8 +446,8 @@ Partial Class Affordability
         '
         'txtExistingCommitments
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.txtExistingCommitments, crm.MandatoryExtender.AlertStyle.crmValueMandatory)
-        Me.MandatoryExtender1.SetClients(Me.txtExistingCommitments, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.KEY})
+        Me.MandatoryExtender1.SetAlertStyle(Me.txtExistingCommitments, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender1.SetClients(Me.txtExistingCommitments, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.MandatoryExtender1.SetContainer(Me.txtExistingCommitments, Nothing)
         Me.txtExistingCommitments.ForeColor = System.Drawing.SystemColors.GrayText
         Me.txtExistingCommitments.Location = New System.Drawing.Point(244, 31)
@@ -464,8 +464,8 @@ Partial Class Affordability
         '
         'txtUtilityCosts
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.txtUtilityCosts, crm.MandatoryExtender.AlertStyle.crmValueMandatory)
-        Me.MandatoryExtender1.SetClients(Me.txtUtilityCosts, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.KEY})
+        Me.MandatoryExtender1.SetAlertStyle(Me.txtUtilityCosts, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender1.SetClients(Me.txtUtilityCosts, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.MandatoryExtender1.SetContainer(Me.txtUtilityCosts, Nothing)
         Me.txtUtilityCosts.ForeColor = System.Drawing.Color.Red
         Me.txtUtilityCosts.Location = New System.Drawing.Point(244, 63)
@@ -480,8 +480,8 @@ Partial Class Affordability
         '
         'txtSubsistenceCosts
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.txtSubsistenceCosts, crm.MandatoryExtender.AlertStyle.crmValueMandatory)
-        Me.MandatoryExtender1.SetClients(Me.txtSubsistenceCosts, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.KEY})
+        Me.MandatoryExtender1.SetAlertStyle(Me.txtSubsistenceCosts, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender1.SetClients(Me.txtSubsistenceCosts, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.MandatoryExtender1.SetContainer(Me.txtSubsistenceCosts, Nothing)
         Me.txtSubsistenceCosts.ForeColor = System.Drawing.Color.Red
         Me.txtSubsistenceCosts.Location = New System.Drawing.Point(244, 127)
@@ -496,8 +496,8 @@ Partial Class Affordability
         '
         'txtTravelCosts
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.txtTravelCosts, crm.MandatoryExtender.AlertStyle.crmValueMandatory)
-        Me.MandatoryExtender1.SetClients(Me.txtTravelCosts, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.KEY})
+        Me.MandatoryExtender1.SetAlertStyle(Me.txtTravelCosts, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender1.SetClients(Me.txtTravelCosts, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.MandatoryExtender1.SetContainer(Me.txtTravelCosts, Nothing)
         Me.txtTravelCosts.ForeColor = System.Drawing.Color.Red
         Me.txtTravelCosts.Location = New System.Drawing.Point(244, 95)
@@ -513,8 +513,8 @@ Partial Class Affordability
         '
         'txtNetIncome1
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.txtNetIncome1, crm.MandatoryExtender.AlertStyle.crmValueMandatory)
-        Me.MandatoryExtender1.SetClients(Me.txtNetIncome1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.KEY})
+        Me.MandatoryExtender1.SetAlertStyle(Me.txtNetIncome1, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender1.SetClients(Me.txtNetIncome1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.MandatoryExtender1.SetContainer(Me.txtNetIncome1, Nothing)
         Me.txtNetIncome1.ForeColor = System.Drawing.Color.Red
         Me.txtNetIncome1.Location = New System.Drawing.Point(83, 29)
@@ -530,8 +530,8 @@ Partial Class Affordability
         '
         'txtTotalNetIncome
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.txtTotalNetIncome, crm.MandatoryExtender.AlertStyle.crmValueMandatory)
-        Me.MandatoryExtender1.SetClients(Me.txtTotalNetIncome, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.KEY})
+        Me.MandatoryExtender1.SetAlertStyle(Me.txtTotalNetIncome, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender1.SetClients(Me.txtTotalNetIncome, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.MandatoryExtender1.SetContainer(Me.txtTotalNetIncome, Nothing)
         Me.txtTotalNetIncome.ForeColor = System.Drawing.SystemColors.GrayText
         Me.txtTotalNetIncome.Location = New System.Drawing.Point(83, 100)
@@ -547,8 +547,8 @@ Partial Class Affordability
         '
         'txtNetIncome2
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.txtNetIncome2, crm.MandatoryExtender.AlertStyle.crmValueMandatory)
-        Me.MandatoryExtender1.SetClients(Me.txtNetIncome2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.KEY})
+        Me.MandatoryExtender1.SetAlertStyle(Me.txtNetIncome2, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender1.SetClients(Me.txtNetIncome2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.MandatoryExtender1.SetContainer(Me.txtNetIncome2, Nothing)
         Me.txtNetIncome2.ForeColor = System.Drawing.Color.Red
         Me.txtNetIncome2.Location = New System.Drawing.Point(83, 61)
@@ -683,9 +683,9 @@ Partial Class Affordability
         '
         'chkReview
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.chkReview, crm.MandatoryExtender.AlertStyle.crmValueMandatory)
+        Me.MandatoryExtender1.SetAlertStyle(Me.chkReview, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.chkReview.AutoSize = True
-        Me.MandatoryExtender1.SetClients(Me.chkReview, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.KEY})
+        Me.MandatoryExtender1.SetClients(Me.chkReview, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.MandatoryExtender1.SetContainer(Me.chkReview, Nothing)
         Me.chkReview.Enabled = False
         Me.chkReview.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

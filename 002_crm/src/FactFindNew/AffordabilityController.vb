@@ -139,7 +139,7 @@ Namespace FactFindNew
         ''' </summary>
         Private Sub MakeControlMandatory(ByVal ctl As Control, ByVal oParent As Control)
             With mAffordabilityControl.MandatoryExtender1
-                .SetAlertStyle(ctl, MandatoryExtender.AlertStyle.Report)
+                .SetAlertStyle(ctl, MandatoryExtender.AlertStyle.IconRight)
                 .SetClients(ctl, UserSettings.eCDversion.Lanvalor)
                 .SetContainer(ctl, oParent)
                 .SetMandatory(ctl, True)

@@ -112,8 +112,8 @@ Partial Class ClientAdditional
         '
         'cboResidentStatus1
         '
-        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.cboResidentStatus1, crm.MandatoryExtender.AlertStyle.None)
-        Me.mandatoryExtenderClientAdditional.SetClients(Me.cboResidentStatus1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmGeneralInsurance})
+        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.cboResidentStatus1, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderClientAdditional.SetClients(Me.cboResidentStatus1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderClientAdditional.SetContainer(Me.cboResidentStatus1, Nothing)
         Me.cboResidentStatus1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboResidentStatus1.Items.AddRange(New Object() {"Owner", "Tenant", "Living with parents", "Other"})
@@ -124,8 +124,8 @@ Partial Class ClientAdditional
         '
         'cboRentFeq1
         '
-        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.cboRentFeq1, crm.MandatoryExtender.AlertStyle.None)
-        Me.mandatoryExtenderClientAdditional.SetClients(Me.cboRentFeq1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmGeneralInsurance})
+        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.cboRentFeq1, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderClientAdditional.SetClients(Me.cboRentFeq1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderClientAdditional.SetContainer(Me.cboRentFeq1, Nothing)
         Me.cboRentFeq1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboRentFeq1.Items.AddRange(New Object() {"Week", "Month", "Other"})
@@ -193,8 +193,8 @@ Partial Class ClientAdditional
         '
         'cboRelas1
         '
-        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.cboRelas1, crm.MandatoryExtender.AlertStyle.None)
-        Me.mandatoryExtenderClientAdditional.SetClients(Me.cboRelas1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmGeneralInsurance})
+        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.cboRelas1, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderClientAdditional.SetClients(Me.cboRelas1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderClientAdditional.SetContainer(Me.cboRelas1, Nothing)
         Me.cboRelas1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboRelas1.Items.AddRange(New Object() {"Spouse", "Civil Partner", "Partner", "Son", "Daughter", "Mother", "Father", "Other"})
@@ -213,8 +213,8 @@ Partial Class ClientAdditional
         '
         'cboTax1
         '
-        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.cboTax1, crm.MandatoryExtender.AlertStyle.None)
-        Me.mandatoryExtenderClientAdditional.SetClients(Me.cboTax1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmGeneralInsurance})
+        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.cboTax1, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderClientAdditional.SetClients(Me.cboTax1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderClientAdditional.SetContainer(Me.cboTax1, Nothing)
         Me.cboTax1.Location = New System.Drawing.Point(205, 6)
         Me.cboTax1.MaxLength = 2
@@ -250,9 +250,9 @@ Partial Class ClientAdditional
         '
         'optMoreReligious1
         '
-        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.optMoreReligious1, crm.MandatoryExtender.AlertStyle.None)
+        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.optMoreReligious1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optMoreReligious1.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderClientAdditional.SetClients(Me.optMoreReligious1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmGeneralInsurance})
+        Me.mandatoryExtenderClientAdditional.SetClients(Me.optMoreReligious1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderClientAdditional.SetContainer(Me.optMoreReligious1, Nothing)
         Me.optMoreReligious1.Location = New System.Drawing.Point(216, 192)
         Me.optMoreReligious1.Name = "optMoreReligious1"
@@ -272,9 +272,9 @@ Partial Class ClientAdditional
         '
         'optMoreHealth1
         '
-        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.optMoreHealth1, crm.MandatoryExtender.AlertStyle.None)
+        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.optMoreHealth1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optMoreHealth1.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderClientAdditional.SetClients(Me.optMoreHealth1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmGeneralInsurance})
+        Me.mandatoryExtenderClientAdditional.SetClients(Me.optMoreHealth1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderClientAdditional.SetContainer(Me.optMoreHealth1, Nothing)
         Me.optMoreHealth1.Location = New System.Drawing.Point(216, 168)
         Me.optMoreHealth1.Name = "optMoreHealth1"
@@ -306,9 +306,9 @@ Partial Class ClientAdditional
         '
         'optElecRoll1
         '
-        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.optElecRoll1, crm.MandatoryExtender.AlertStyle.None)
+        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.optElecRoll1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optElecRoll1.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderClientAdditional.SetClients(Me.optElecRoll1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmGeneralInsurance})
+        Me.mandatoryExtenderClientAdditional.SetClients(Me.optElecRoll1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderClientAdditional.SetContainer(Me.optElecRoll1, Nothing)
         Me.optElecRoll1.Location = New System.Drawing.Point(205, 6)
         Me.optElecRoll1.Name = "optElecRoll1"
@@ -328,8 +328,8 @@ Partial Class ClientAdditional
         '
         'txtRentAmount1
         '
-        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.txtRentAmount1, crm.MandatoryExtender.AlertStyle.None)
-        Me.mandatoryExtenderClientAdditional.SetClients(Me.txtRentAmount1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmGeneralInsurance})
+        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.txtRentAmount1, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderClientAdditional.SetClients(Me.txtRentAmount1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderClientAdditional.SetContainer(Me.txtRentAmount1, Nothing)
         Me.txtRentAmount1.ForeColor = System.Drawing.SystemColors.WindowText
         Me.txtRentAmount1.Location = New System.Drawing.Point(205, 7)
@@ -344,9 +344,9 @@ Partial Class ClientAdditional
         '
         'dteMoved1
         '
-        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.dteMoved1, crm.MandatoryExtender.AlertStyle.None)
+        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.dteMoved1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.dteMoved1.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderClientAdditional.SetClients(Me.dteMoved1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmGeneralInsurance})
+        Me.mandatoryExtenderClientAdditional.SetClients(Me.dteMoved1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderClientAdditional.SetContainer(Me.dteMoved1, Nothing)
         Me.dteMoved1.DateString = ""
         Me.dteMoved1.DisplayTime = False
@@ -374,9 +374,9 @@ Partial Class ClientAdditional
         '
         'optMoreReligious2
         '
-        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.optMoreReligious2, crm.MandatoryExtender.AlertStyle.None)
+        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.optMoreReligious2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optMoreReligious2.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderClientAdditional.SetClients(Me.optMoreReligious2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmGeneralInsurance})
+        Me.mandatoryExtenderClientAdditional.SetClients(Me.optMoreReligious2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderClientAdditional.SetContainer(Me.optMoreReligious2, Nothing)
         Me.optMoreReligious2.Location = New System.Drawing.Point(17, 192)
         Me.optMoreReligious2.Name = "optMoreReligious2"
@@ -388,9 +388,9 @@ Partial Class ClientAdditional
         '
         'optMoreHealth2
         '
-        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.optMoreHealth2, crm.MandatoryExtender.AlertStyle.None)
+        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.optMoreHealth2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optMoreHealth2.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderClientAdditional.SetClients(Me.optMoreHealth2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmGeneralInsurance})
+        Me.mandatoryExtenderClientAdditional.SetClients(Me.optMoreHealth2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderClientAdditional.SetContainer(Me.optMoreHealth2, Nothing)
         Me.optMoreHealth2.Location = New System.Drawing.Point(17, 168)
         Me.optMoreHealth2.Name = "optMoreHealth2"
@@ -411,9 +411,9 @@ Partial Class ClientAdditional
         '
         'optElecRoll2
         '
-        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.optElecRoll2, crm.MandatoryExtender.AlertStyle.None)
+        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.optElecRoll2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optElecRoll2.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderClientAdditional.SetClients(Me.optElecRoll2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmGeneralInsurance})
+        Me.mandatoryExtenderClientAdditional.SetClients(Me.optElecRoll2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderClientAdditional.SetContainer(Me.optElecRoll2, Nothing)
         Me.optElecRoll2.Location = New System.Drawing.Point(0, 4)
         Me.optElecRoll2.Name = "optElecRoll2"
@@ -432,8 +432,8 @@ Partial Class ClientAdditional
         '
         'txtRentAmount2
         '
-        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.txtRentAmount2, crm.MandatoryExtender.AlertStyle.None)
-        Me.mandatoryExtenderClientAdditional.SetClients(Me.txtRentAmount2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmGeneralInsurance})
+        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.txtRentAmount2, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderClientAdditional.SetClients(Me.txtRentAmount2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderClientAdditional.SetContainer(Me.txtRentAmount2, Nothing)
         Me.txtRentAmount2.ForeColor = System.Drawing.SystemColors.WindowText
         Me.txtRentAmount2.Location = New System.Drawing.Point(0, 6)
@@ -448,8 +448,8 @@ Partial Class ClientAdditional
         '
         'cboRentFeq2
         '
-        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.cboRentFeq2, crm.MandatoryExtender.AlertStyle.None)
-        Me.mandatoryExtenderClientAdditional.SetClients(Me.cboRentFeq2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmGeneralInsurance})
+        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.cboRentFeq2, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderClientAdditional.SetClients(Me.cboRentFeq2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderClientAdditional.SetContainer(Me.cboRentFeq2, Nothing)
         Me.cboRentFeq2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboRentFeq2.Items.AddRange(New Object() {"Week", "Month", "Other"})
@@ -468,9 +468,9 @@ Partial Class ClientAdditional
         '
         'dteMoved2
         '
-        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.dteMoved2, crm.MandatoryExtender.AlertStyle.None)
+        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.dteMoved2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.dteMoved2.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderClientAdditional.SetClients(Me.dteMoved2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmGeneralInsurance})
+        Me.mandatoryExtenderClientAdditional.SetClients(Me.dteMoved2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderClientAdditional.SetContainer(Me.dteMoved2, Nothing)
         Me.dteMoved2.DateString = ""
         Me.dteMoved2.DisplayTime = False
@@ -484,8 +484,8 @@ Partial Class ClientAdditional
         '
         'cboResidentStatus2
         '
-        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.cboResidentStatus2, crm.MandatoryExtender.AlertStyle.None)
-        Me.mandatoryExtenderClientAdditional.SetClients(Me.cboResidentStatus2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmGeneralInsurance})
+        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.cboResidentStatus2, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderClientAdditional.SetClients(Me.cboResidentStatus2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderClientAdditional.SetContainer(Me.cboResidentStatus2, Nothing)
         Me.cboResidentStatus2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboResidentStatus2.Items.AddRange(New Object() {"Owner", "Tenant", "Living with parents", "Other"})
@@ -514,8 +514,8 @@ Partial Class ClientAdditional
         '
         'txtDepend1
         '
-        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.txtDepend1, crm.MandatoryExtender.AlertStyle.None)
-        Me.mandatoryExtenderClientAdditional.SetClients(Me.txtDepend1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmGeneralInsurance})
+        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.txtDepend1, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderClientAdditional.SetClients(Me.txtDepend1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderClientAdditional.SetContainer(Me.txtDepend1, Nothing)
         Me.txtDepend1.Location = New System.Drawing.Point(216, 147)
         Me.txtDepend1.MaxLength = 200
@@ -541,8 +541,8 @@ Partial Class ClientAdditional
         '
         'cboNationality2
         '
-        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.cboNationality2, crm.MandatoryExtender.AlertStyle.None)
-        Me.mandatoryExtenderClientAdditional.SetClients(Me.cboNationality2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmGeneralInsurance})
+        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.cboNationality2, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderClientAdditional.SetClients(Me.cboNationality2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderClientAdditional.SetContainer(Me.cboNationality2, Nothing)
         Me.cboNationality2.Items.AddRange(New Object() {"British"})
         Me.cboNationality2.Location = New System.Drawing.Point(24, 93)
@@ -561,8 +561,8 @@ Partial Class ClientAdditional
         '
         'cboTax2
         '
-        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.cboTax2, crm.MandatoryExtender.AlertStyle.None)
-        Me.mandatoryExtenderClientAdditional.SetClients(Me.cboTax2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmGeneralInsurance})
+        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.cboTax2, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderClientAdditional.SetClients(Me.cboTax2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderClientAdditional.SetContainer(Me.cboTax2, Nothing)
         Me.cboTax2.Location = New System.Drawing.Point(0, 6)
         Me.cboTax2.MaxLength = 2
@@ -572,8 +572,8 @@ Partial Class ClientAdditional
         '
         'txtDepend2
         '
-        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.txtDepend2, crm.MandatoryExtender.AlertStyle.None)
-        Me.mandatoryExtenderClientAdditional.SetClients(Me.txtDepend2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmGeneralInsurance})
+        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.txtDepend2, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderClientAdditional.SetClients(Me.txtDepend2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderClientAdditional.SetContainer(Me.txtDepend2, Nothing)
         Me.txtDepend2.Location = New System.Drawing.Point(24, 147)
         Me.txtDepend2.MaxLength = 200
@@ -594,8 +594,8 @@ Partial Class ClientAdditional
         '
         'cboRelas2
         '
-        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.cboRelas2, crm.MandatoryExtender.AlertStyle.None)
-        Me.mandatoryExtenderClientAdditional.SetClients(Me.cboRelas2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmGeneralInsurance})
+        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.cboRelas2, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderClientAdditional.SetClients(Me.cboRelas2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderClientAdditional.SetContainer(Me.cboRelas2, Nothing)
         Me.cboRelas2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboRelas2.Items.AddRange(New Object() {"Spouse", "Civil Partner", "Partner", "Son", "Daughter", "Mother", "Father", "Other"})
@@ -606,9 +606,9 @@ Partial Class ClientAdditional
         '
         'optDependants2
         '
-        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.optDependants2, crm.MandatoryExtender.AlertStyle.None)
+        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.optDependants2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optDependants2.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderClientAdditional.SetClients(Me.optDependants2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmGeneralInsurance})
+        Me.mandatoryExtenderClientAdditional.SetClients(Me.optDependants2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderClientAdditional.SetContainer(Me.optDependants2, Nothing)
         Me.optDependants2.Location = New System.Drawing.Point(24, 123)
         Me.optDependants2.Name = "optDependants2"
@@ -634,9 +634,9 @@ Partial Class ClientAdditional
         '
         'optMoreSmoking1
         '
-        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.optMoreSmoking1, crm.MandatoryExtender.AlertStyle.None)
+        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.optMoreSmoking1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optMoreSmoking1.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderClientAdditional.SetClients(Me.optMoreSmoking1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmGeneralInsurance})
+        Me.mandatoryExtenderClientAdditional.SetClients(Me.optMoreSmoking1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderClientAdditional.SetContainer(Me.optMoreSmoking1, Nothing)
         Me.optMoreSmoking1.Location = New System.Drawing.Point(205, 7)
         Me.optMoreSmoking1.Name = "optMoreSmoking1"
@@ -682,8 +682,8 @@ Partial Class ClientAdditional
         '
         'cboNationality1
         '
-        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.cboNationality1, crm.MandatoryExtender.AlertStyle.None)
-        Me.mandatoryExtenderClientAdditional.SetClients(Me.cboNationality1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmGeneralInsurance})
+        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.cboNationality1, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderClientAdditional.SetClients(Me.cboNationality1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderClientAdditional.SetContainer(Me.cboNationality1, Nothing)
         Me.cboNationality1.Items.AddRange(New Object() {"British"})
         Me.cboNationality1.Location = New System.Drawing.Point(205, 1)
@@ -694,9 +694,9 @@ Partial Class ClientAdditional
         '
         'optMoreSmoking2
         '
-        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.optMoreSmoking2, crm.MandatoryExtender.AlertStyle.None)
+        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.optMoreSmoking2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optMoreSmoking2.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderClientAdditional.SetClients(Me.optMoreSmoking2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmGeneralInsurance})
+        Me.mandatoryExtenderClientAdditional.SetClients(Me.optMoreSmoking2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderClientAdditional.SetContainer(Me.optMoreSmoking2, Nothing)
         Me.optMoreSmoking2.Location = New System.Drawing.Point(440, 413)
         Me.optMoreSmoking2.Name = "optMoreSmoking2"
@@ -708,9 +708,9 @@ Partial Class ClientAdditional
         '
         'optDependants1
         '
-        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.optDependants1, crm.MandatoryExtender.AlertStyle.None)
+        Me.mandatoryExtenderClientAdditional.SetAlertStyle(Me.optDependants1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optDependants1.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderClientAdditional.SetClients(Me.optDependants1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.crmGeneralInsurance})
+        Me.mandatoryExtenderClientAdditional.SetClients(Me.optDependants1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderClientAdditional.SetContainer(Me.optDependants1, Nothing)
         Me.optDependants1.Location = New System.Drawing.Point(216, 123)
         Me.optDependants1.Name = "optDependants1"

@@ -766,12 +766,12 @@ Namespace FactFindNew
 
         End Sub
         ''' <summary>
-        ''' Every registered control gets the same alert style and the client setting NA. Only the
+        ''' Every registered control gets the same alert style and the client setting All. Only the
         ''' container and the mandatory flag vary between calls.
         ''' </summary>
         Private Sub SetGenericMandatoryStatus(ByVal pobjControl As Control, ByVal pobjContainer As System.Windows.Forms.Control, ByVal pblnMandatory As Boolean)
-            Me.GenericMandatoryExtenderControl.SetAlertStyle(pobjControl, crm.MandatoryExtender.AlertStyle.AlwaysOnAllPages)
-            Me.GenericMandatoryExtenderControl.SetClients(pobjControl, crmDBA.SystemInfo.UserSettings.eCDversion.NA)
+            Me.GenericMandatoryExtenderControl.SetAlertStyle(pobjControl, crm.MandatoryExtender.AlertStyle.BackColour)
+            Me.GenericMandatoryExtenderControl.SetClients(pobjControl, crmDBA.SystemInfo.UserSettings.eCDversion.All)
             Me.GenericMandatoryExtenderControl.SetContainer(pobjControl, pobjContainer)
             Me.GenericMandatoryExtenderControl.SetMandatory(pobjControl, pblnMandatory)
         End Sub

@@ -73,7 +73,7 @@ Partial Class Commitment
         '
         'cboComHolder
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.cboComHolder, crm.MandatoryExtender.AlertStyle.implicitMandatory)
+        Me.MandatoryExtender1.SetAlertStyle(Me.cboComHolder, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.MandatoryExtender1.SetClients(Me.cboComHolder, crmDBA.SystemInfo.UserSettings.eCDversion.All)
         Me.MandatoryExtender1.SetContainer(Me.cboComHolder, Me.GroupBox1)
         Me.cboComHolder.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
@@ -86,7 +86,7 @@ Partial Class Commitment
         '
         'txtCompany
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.txtCompany, crm.MandatoryExtender.AlertStyle.explicitMandatory)
+        Me.MandatoryExtender1.SetAlertStyle(Me.txtCompany, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.MandatoryExtender1.SetClients(Me.txtCompany, crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor)
         Me.MandatoryExtender1.SetContainer(Me.txtCompany, Nothing)
         Me.txtCompany.Location = New System.Drawing.Point(228, 9)
@@ -97,7 +97,7 @@ Partial Class Commitment
         '
         'cboComType
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.cboComType, crm.MandatoryExtender.AlertStyle.implicitMandatory)
+        Me.MandatoryExtender1.SetAlertStyle(Me.cboComType, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.MandatoryExtender1.SetClients(Me.cboComType, crmDBA.SystemInfo.UserSettings.eCDversion.All)
         Me.MandatoryExtender1.SetContainer(Me.cboComType, Me.GroupBox1)
         Me.cboComType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
@@ -123,7 +123,7 @@ Partial Class Commitment
         '
         'optComClearBalance
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.optComClearBalance, crm.MandatoryExtender.AlertStyle.explicitMandatory)
+        Me.MandatoryExtender1.SetAlertStyle(Me.optComClearBalance, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optComClearBalance.BackColor = System.Drawing.Color.Transparent
         Me.MandatoryExtender1.SetClients(Me.optComClearBalance, crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor)
         Me.MandatoryExtender1.SetContainer(Me.optComClearBalance, Nothing)
@@ -134,7 +134,7 @@ Partial Class Commitment
         '
         'optComToBeRepaid
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.optComToBeRepaid, crm.MandatoryExtender.AlertStyle.explicitMandatory)
+        Me.MandatoryExtender1.SetAlertStyle(Me.optComToBeRepaid, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optComToBeRepaid.BackColor = System.Drawing.Color.Transparent
         Me.MandatoryExtender1.SetClients(Me.optComToBeRepaid, crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor)
         Me.MandatoryExtender1.SetContainer(Me.optComToBeRepaid, Nothing)
@@ -145,7 +145,7 @@ Partial Class Commitment
         '
         'optRepayBeforeCompletion
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.optRepayBeforeCompletion, crm.MandatoryExtender.AlertStyle.explicitMandatory)
+        Me.MandatoryExtender1.SetAlertStyle(Me.optRepayBeforeCompletion, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optRepayBeforeCompletion.BackColor = System.Drawing.Color.Transparent
         Me.MandatoryExtender1.SetClients(Me.optRepayBeforeCompletion, crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor)
         Me.MandatoryExtender1.SetContainer(Me.optRepayBeforeCompletion, Nothing)
@@ -157,7 +157,7 @@ Partial Class Commitment
         '
         'numMonthsLeft
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.numMonthsLeft, crm.MandatoryExtender.AlertStyle.explicitMandatory)
+        Me.MandatoryExtender1.SetAlertStyle(Me.numMonthsLeft, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.MandatoryExtender1.SetClients(Me.numMonthsLeft, crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor)
         Me.MandatoryExtender1.SetContainer(Me.numMonthsLeft, Nothing)
         Me.numMonthsLeft.ForeColor = System.Drawing.Color.Black
@@ -173,7 +173,7 @@ Partial Class Commitment
         '
         'numBalance
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.numBalance, crm.MandatoryExtender.AlertStyle.explicitMandatory)
+        Me.MandatoryExtender1.SetAlertStyle(Me.numBalance, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.MandatoryExtender1.SetClients(Me.numBalance, crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor)
         Me.MandatoryExtender1.SetContainer(Me.numBalance, Nothing)
         Me.numBalance.ForeColor = System.Drawing.Color.Black
@@ -189,7 +189,7 @@ Partial Class Commitment
         '
         'numPayment
         '
-        Me.MandatoryExtender1.SetAlertStyle(Me.numPayment, crm.MandatoryExtender.AlertStyle.implicitMandatory)
+        Me.MandatoryExtender1.SetAlertStyle(Me.numPayment, crm.MandatoryExtender.AlertStyle.IconRight)
         Me.MandatoryExtender1.SetClients(Me.numPayment, crmDBA.SystemInfo.UserSettings.eCDversion.All)
         Me.MandatoryExtender1.SetContainer(Me.numPayment, Me.GroupBox1)
         Me.numPayment.ForeColor = System.Drawing.Color.Black

@@ -59,7 +59,7 @@ Public Class Commitment
 
     ''' <summary>
     ''' Runs from Load and replaces the designer's mandatory settings for these controls. Every
-    ''' control passed here becomes implicitMandatory, scoped to the current version.
+    ''' control passed here gets the IconRight alert, scoped to the current version.
     ''' </summary>
     Private Sub InitializeMandatoryStatus()
         'Version specific: this code can be removed when this version is phased out.
@@ -67,8 +67,8 @@ Public Class Commitment
 
         Select Case oVersion
             Case eCDversion.Lanvalor
-                If Me.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.OriginalFactFind Or _
-                   Me.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.InCompleteFactFind Then
+                If Me.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.MortgageFound Or _
+                   Me.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.MortgageLooking Then
                     SetMandatoryStatus(cboComType, GroupBox1, True, oVersion)
                     SetMandatoryStatus(txtCompany, CommitmentDetailsPanel, True, oVersion)
                     SetMandatoryStatus(numPayment, CommitmentDetailsPanel, True, oVersion)
@@ -76,9 +76,9 @@ Public Class Commitment
                     SetMandatoryStatus(numMonthsLeft, CommitmentDetailsPanel, True, oVersion)
                 End If
 
-                ' Only OriginalFactFind adds balance and the three Yes/No answers.
-                ' InCompleteFactFind stops at the five fields above.
-                If Me.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.OriginalFactFind Then
+                ' Only MortgageFound adds balance and the three Yes/No answers.
+                ' MortgageLooking stops at the five fields above.
+                If Me.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.MortgageFound Then
                     SetMandatoryStatus(numBalance, CommitmentDetailsPanel, True, oVersion)
                     SetMandatoryStatus(optRepayBeforeCompletion, CommitmentDetailsPanel, True, oVersion)
                     SetMandatoryStatus(optComToBeRepaid, CommitmentDetailsPanel, True, oVersion)
@@ -114,7 +114,7 @@ Public Class Commitment
     ''' container is overwritten as well as the flag.
     ''' </summary>
     Private Sub SetMandatoryStatus(ByVal pobjControl As Control, ByVal pobjContainer As Control, ByVal pblnMandatory As Boolean, ByVal oVersion As eCDversion)
-        MandatoryExtender1.SetAlertStyle(pobjControl, MandatoryExtender.AlertStyle.implicitMandatory)
+        MandatoryExtender1.SetAlertStyle(pobjControl, MandatoryExtender.AlertStyle.IconRight)
         MandatoryExtender1.SetClients(pobjControl, oVersion)
         MandatoryExtender1.SetContainer(pobjControl, pobjContainer)
         MandatoryExtender1.SetMandatory(pobjControl, pblnMandatory)

@@ -159,7 +159,7 @@ Partial Class CurrentMortgage
         '
         'optBuyToLet
         '
-        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.optBuyToLet, crm.MandatoryExtender.AlertStyle.Integer)
+        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.optBuyToLet, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optBuyToLet.BackColor = System.Drawing.Color.Transparent
         Me.mandatoryExtenderCurrentMortgage.SetClients(Me.optBuyToLet, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.RET})
         Me.mandatoryExtenderCurrentMortgage.SetContainer(Me.optBuyToLet, Nothing)
@@ -170,7 +170,7 @@ Partial Class CurrentMortgage
         '
         'txtPrice
         '
-        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.txtPrice, crm.MandatoryExtender.AlertStyle.Integer)
+        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.txtPrice, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderCurrentMortgage.SetClients(Me.txtPrice, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.RET})
         Me.mandatoryExtenderCurrentMortgage.SetContainer(Me.txtPrice, Nothing)
         Me.txtPrice.ForeColor = System.Drawing.SystemColors.WindowText
@@ -186,7 +186,7 @@ Partial Class CurrentMortgage
         '
         'txtMonthlyPay
         '
-        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.txtMonthlyPay, crm.MandatoryExtender.AlertStyle.Integer)
+        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.txtMonthlyPay, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderCurrentMortgage.SetClients(Me.txtMonthlyPay, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.RET})
         Me.mandatoryExtenderCurrentMortgage.SetContainer(Me.txtMonthlyPay, Nothing)
         Me.txtMonthlyPay.ForeColor = System.Drawing.SystemColors.WindowText
@@ -202,7 +202,7 @@ Partial Class CurrentMortgage
         '
         'txtRate
         '
-        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.txtRate, crm.MandatoryExtender.AlertStyle.Integer)
+        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.txtRate, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderCurrentMortgage.SetClients(Me.txtRate, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.RET})
         Me.mandatoryExtenderCurrentMortgage.SetContainer(Me.txtRate, Nothing)
         Me.txtRate.DecimalPlaces = 2
@@ -219,7 +219,7 @@ Partial Class CurrentMortgage
         '
         'txtTerm
         '
-        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.txtTerm, crm.MandatoryExtender.AlertStyle.Integer)
+        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.txtTerm, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderCurrentMortgage.SetClients(Me.txtTerm, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.RET})
         Me.mandatoryExtenderCurrentMortgage.SetContainer(Me.txtTerm, Nothing)
         Me.txtTerm.ForeColor = System.Drawing.SystemColors.WindowText
@@ -235,7 +235,7 @@ Partial Class CurrentMortgage
         '
         'txtOutstandLoan
         '
-        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.txtOutstandLoan, crm.MandatoryExtender.AlertStyle.Integer)
+        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.txtOutstandLoan, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.txtOutstandLoan.BackColor = System.Drawing.SystemColors.Window
         Me.mandatoryExtenderCurrentMortgage.SetClients(Me.txtOutstandLoan, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.RET})
         Me.mandatoryExtenderCurrentMortgage.SetContainer(Me.txtOutstandLoan, Nothing)
@@ -252,7 +252,7 @@ Partial Class CurrentMortgage
         '
         'optPenaltiesLanvalor
         '
-        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.optPenaltiesLanvalor, crm.MandatoryExtender.AlertStyle.Integer)
+        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.optPenaltiesLanvalor, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optPenaltiesLanvalor.BackColor = System.Drawing.Color.Transparent
         Me.mandatoryExtenderCurrentMortgage.SetClients(Me.optPenaltiesLanvalor, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.RET})
         Me.mandatoryExtenderCurrentMortgage.SetContainer(Me.optPenaltiesLanvalor, Nothing)
@@ -265,7 +265,7 @@ Partial Class CurrentMortgage
         '
         'txtRateEndDate
         '
-        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.txtRateEndDate, crm.MandatoryExtender.AlertStyle.Integer)
+        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.txtRateEndDate, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.txtRateEndDate.BackColor = System.Drawing.Color.Transparent
         Me.mandatoryExtenderCurrentMortgage.SetClients(Me.txtRateEndDate, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.RET})
         Me.mandatoryExtenderCurrentMortgage.SetContainer(Me.txtRateEndDate, Nothing)
@@ -327,7 +327,7 @@ Partial Class CurrentMortgage
         '
         'txtInterrestOnly
         '
-        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.txtInterrestOnly, crm.MandatoryExtender.AlertStyle.Integer)
+        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.txtInterrestOnly, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderCurrentMortgage.SetClients(Me.txtInterrestOnly, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.RET})
         Me.mandatoryExtenderCurrentMortgage.SetContainer(Me.txtInterrestOnly, Nothing)
         Me.txtInterrestOnly.ForeColor = System.Drawing.SystemColors.WindowText
@@ -343,7 +343,7 @@ Partial Class CurrentMortgage
         '
         'optKeepRepayVech
         '
-        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.optKeepRepayVech, crm.MandatoryExtender.AlertStyle.Integer)
+        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.optKeepRepayVech, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optKeepRepayVech.BackColor = System.Drawing.Color.Transparent
         Me.mandatoryExtenderCurrentMortgage.SetClients(Me.optKeepRepayVech, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.RET})
         Me.mandatoryExtenderCurrentMortgage.SetContainer(Me.optKeepRepayVech, Nothing)
@@ -393,7 +393,7 @@ Partial Class CurrentMortgage
         '
         'cboRepayVehicle
         '
-        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.cboRepayVehicle, crm.MandatoryExtender.AlertStyle.Integer)
+        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.cboRepayVehicle, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderCurrentMortgage.SetClients(Me.cboRepayVehicle, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.RET})
         Me.mandatoryExtenderCurrentMortgage.SetContainer(Me.cboRepayVehicle, Nothing)
         Me.cboRepayVehicle.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
@@ -414,7 +414,7 @@ Partial Class CurrentMortgage
         '
         'optPenalties
         '
-        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.optPenalties, crm.MandatoryExtender.AlertStyle.Integer)
+        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.optPenalties, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optPenalties.BackColor = System.Drawing.Color.Transparent
         Me.mandatoryExtenderCurrentMortgage.SetClients(Me.optPenalties, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.RET})
         Me.mandatoryExtenderCurrentMortgage.SetContainer(Me.optPenalties, Nothing)
@@ -441,7 +441,7 @@ Partial Class CurrentMortgage
         '
         'txtPenaltiesAmount
         '
-        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.txtPenaltiesAmount, crm.MandatoryExtender.AlertStyle.Integer)
+        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.txtPenaltiesAmount, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderCurrentMortgage.SetClients(Me.txtPenaltiesAmount, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.RET})
         Me.mandatoryExtenderCurrentMortgage.SetContainer(Me.txtPenaltiesAmount, Nothing)
         Me.txtPenaltiesAmount.ForeColor = System.Drawing.SystemColors.WindowText
@@ -457,7 +457,7 @@ Partial Class CurrentMortgage
         '
         'txtPenaltiesAmountLanvalor
         '
-        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.txtPenaltiesAmountLanvalor, crm.MandatoryExtender.AlertStyle.Integer)
+        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.txtPenaltiesAmountLanvalor, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderCurrentMortgage.SetClients(Me.txtPenaltiesAmountLanvalor, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.RET})
         Me.mandatoryExtenderCurrentMortgage.SetContainer(Me.txtPenaltiesAmountLanvalor, Nothing)
         Me.txtPenaltiesAmountLanvalor.ForeColor = System.Drawing.SystemColors.WindowText
@@ -473,7 +473,7 @@ Partial Class CurrentMortgage
         '
         'optPayPenaltiesLanvalor
         '
-        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.optPayPenaltiesLanvalor, crm.MandatoryExtender.AlertStyle.Integer)
+        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.optPayPenaltiesLanvalor, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optPayPenaltiesLanvalor.BackColor = System.Drawing.Color.Transparent
         Me.mandatoryExtenderCurrentMortgage.SetClients(Me.optPayPenaltiesLanvalor, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.RET})
         Me.mandatoryExtenderCurrentMortgage.SetContainer(Me.optPayPenaltiesLanvalor, Nothing)
@@ -486,7 +486,7 @@ Partial Class CurrentMortgage
         '
         'dteERCEndDate
         '
-        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.dteERCEndDate, crm.MandatoryExtender.AlertStyle.Integer)
+        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.dteERCEndDate, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.dteERCEndDate.BackColor = System.Drawing.Color.Transparent
         Me.mandatoryExtenderCurrentMortgage.SetClients(Me.dteERCEndDate, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.RET})
         Me.mandatoryExtenderCurrentMortgage.SetContainer(Me.dteERCEndDate, Nothing)
@@ -502,7 +502,7 @@ Partial Class CurrentMortgage
         '
         'optPayPenalties
         '
-        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.optPayPenalties, crm.MandatoryExtender.AlertStyle.Integer)
+        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.optPayPenalties, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optPayPenalties.BackColor = System.Drawing.Color.Transparent
         Me.mandatoryExtenderCurrentMortgage.SetClients(Me.optPayPenalties, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.RET})
         Me.mandatoryExtenderCurrentMortgage.SetContainer(Me.optPayPenalties, Nothing)
@@ -538,7 +538,7 @@ Partial Class CurrentMortgage
         '
         'Portable
         '
-        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.Portable, crm.MandatoryExtender.AlertStyle.Integer)
+        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.Portable, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderCurrentMortgage.SetClients(Me.Portable, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.RET})
         Me.mandatoryExtenderCurrentMortgage.SetContainer(Me.Portable, Nothing)
         Me.Portable.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
@@ -550,7 +550,7 @@ Partial Class CurrentMortgage
         '
         'Holders
         '
-        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.Holders, crm.MandatoryExtender.AlertStyle.Integer)
+        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.Holders, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderCurrentMortgage.SetClients(Me.Holders, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.RET})
         Me.mandatoryExtenderCurrentMortgage.SetContainer(Me.Holders, Nothing)
         Me.Holders.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
@@ -561,7 +561,7 @@ Partial Class CurrentMortgage
         '
         'RateType
         '
-        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.RateType, crm.MandatoryExtender.AlertStyle.Integer)
+        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.RateType, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderCurrentMortgage.SetClients(Me.RateType, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.RET})
         Me.mandatoryExtenderCurrentMortgage.SetContainer(Me.RateType, Nothing)
         Me.RateType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
@@ -573,7 +573,7 @@ Partial Class CurrentMortgage
         '
         'RepaymentType
         '
-        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.RepaymentType, crm.MandatoryExtender.AlertStyle.Integer)
+        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.RepaymentType, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderCurrentMortgage.SetClients(Me.RepaymentType, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.RET})
         Me.mandatoryExtenderCurrentMortgage.SetContainer(Me.RepaymentType, Nothing)
         Me.RepaymentType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
@@ -675,7 +675,7 @@ Partial Class CurrentMortgage
         '
         'cboLender
         '
-        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.cboLender, crm.MandatoryExtender.AlertStyle.Integer)
+        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.cboLender, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderCurrentMortgage.SetClients(Me.cboLender, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.RET})
         Me.mandatoryExtenderCurrentMortgage.SetContainer(Me.cboLender, Nothing)
         Me.cboLender.Location = New System.Drawing.Point(57, 5)
@@ -694,7 +694,7 @@ Partial Class CurrentMortgage
         '
         'txtAccountNo
         '
-        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.txtAccountNo, crm.MandatoryExtender.AlertStyle.Integer)
+        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.txtAccountNo, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderCurrentMortgage.SetClients(Me.txtAccountNo, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.RET})
         Me.mandatoryExtenderCurrentMortgage.SetContainer(Me.txtAccountNo, Nothing)
         Me.txtAccountNo.Location = New System.Drawing.Point(512, 68)
@@ -722,7 +722,7 @@ Partial Class CurrentMortgage
         '
         'cboCurrentMortgage
         '
-        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.cboCurrentMortgage, crm.MandatoryExtender.AlertStyle.Integer)
+        Me.mandatoryExtenderCurrentMortgage.SetAlertStyle(Me.cboCurrentMortgage, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderCurrentMortgage.SetClients(Me.cboCurrentMortgage, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.RET})
         Me.mandatoryExtenderCurrentMortgage.SetContainer(Me.cboCurrentMortgage, Nothing)
         Me.cboCurrentMortgage.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList

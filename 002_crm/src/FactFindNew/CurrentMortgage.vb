@@ -698,7 +698,7 @@ Public Class CurrentMortgage
     End Sub
 
     Private Sub SetMandatoryStatus(ByVal pobjControl As Control, ByVal pobjContainer As Control, ByVal pblnMandatory As Boolean)
-        mandatoryExtenderCurrentMortgage.SetAlertStyle(pobjControl, MandatoryExtender.AlertStyle.Text)
+        mandatoryExtenderCurrentMortgage.SetAlertStyle(pobjControl, MandatoryExtender.AlertStyle.IconRight)
         mandatoryExtenderCurrentMortgage.SetClients(pobjControl, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.ALL})
         mandatoryExtenderCurrentMortgage.SetContainer(pobjControl, pobjContainer)
         mandatoryExtenderCurrentMortgage.SetMandatory(pobjControl, pblnMandatory)

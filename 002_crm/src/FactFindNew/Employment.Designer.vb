@@ -98,7 +98,7 @@ Partial Class Employment
         '
         'lstEmploy2
         '
-        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.lstEmploy2, crm.MandatoryExtender.AlertStyle.Red)
+        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.lstEmploy2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.lstEmploy2.CheckOnClick = True
         Me.mandatoryExtenderEmployment.SetClients(Me.lstEmploy2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.lstEmploy2, Nothing)
@@ -110,7 +110,7 @@ Partial Class Employment
         '
         'txtOcc2
         '
-        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtOcc2, crm.MandatoryExtender.AlertStyle.Red)
+        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtOcc2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderEmployment.SetClients(Me.txtOcc2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.txtOcc2, Nothing)
         Me.txtOcc2.Location = New System.Drawing.Point(19, 120)
@@ -137,7 +137,7 @@ Partial Class Employment
         '
         'txtProb2
         '
-        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtProb2, crm.MandatoryExtender.AlertStyle.Red)
+        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtProb2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderEmployment.SetClients(Me.txtProb2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.txtProb2, Nothing)
         Me.txtProb2.Location = New System.Drawing.Point(19, 257)
@@ -176,7 +176,7 @@ Partial Class Employment
         '
         'txtRetire2
         '
-        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtRetire2, crm.MandatoryExtender.AlertStyle.Red)
+        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtRetire2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.txtRetire2.AllowZero = False
         Me.mandatoryExtenderEmployment.SetClients(Me.txtRetire2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.txtRetire2, Nothing)
@@ -193,7 +193,7 @@ Partial Class Employment
         '
         'txtHours2
         '
-        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtHours2, crm.MandatoryExtender.AlertStyle.Red)
+        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtHours2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderEmployment.SetClients(Me.txtHours2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.txtHours2, Nothing)
         Me.txtHours2.Enabled = False
@@ -210,7 +210,7 @@ Partial Class Employment
         '
         'optInProbation2
         '
-        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.optInProbation2, crm.MandatoryExtender.AlertStyle.Red)
+        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.optInProbation2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optInProbation2.BackColor = System.Drawing.Color.Transparent
         Me.mandatoryExtenderEmployment.SetClients(Me.optInProbation2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.optInProbation2, Nothing)
@@ -221,7 +221,7 @@ Partial Class Employment
         '
         'dteContractEnd2
         '
-        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.dteContractEnd2, crm.MandatoryExtender.AlertStyle.Red)
+        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.dteContractEnd2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.dteContractEnd2.BackColor = System.Drawing.Color.Transparent
         Me.mandatoryExtenderEmployment.SetClients(Me.dteContractEnd2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.dteContractEnd2, Nothing)
@@ -239,7 +239,7 @@ Partial Class Employment
         '
         'dteStarted2
         '
-        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.dteStarted2, crm.MandatoryExtender.AlertStyle.Red)
+        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.dteStarted2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.dteStarted2.BackColor = System.Drawing.Color.Transparent
         Me.mandatoryExtenderEmployment.SetClients(Me.dteStarted2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.dteStarted2, Nothing)
@@ -255,7 +255,7 @@ Partial Class Employment
         '
         'txtEmploy2
         '
-        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtEmploy2, crm.MandatoryExtender.AlertStyle.Red)
+        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtEmploy2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderEmployment.SetClients(Me.txtEmploy2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.txtEmploy2, Nothing)
         Me.txtEmploy2.Location = New System.Drawing.Point(19, 94)
@@ -266,7 +266,7 @@ Partial Class Employment
         '
         'cboEmpBasis2
         '
-        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.cboEmpBasis2, crm.MandatoryExtender.AlertStyle.Red)
+        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.cboEmpBasis2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderEmployment.SetClients(Me.cboEmpBasis2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.cboEmpBasis2, Nothing)
         Me.cboEmpBasis2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
@@ -297,7 +297,7 @@ Partial Class Employment
         '
         'lstEmploy1
         '
-        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.lstEmploy1, crm.MandatoryExtender.AlertStyle.Red)
+        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.lstEmploy1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.lstEmploy1.CheckOnClick = True
         Me.mandatoryExtenderEmployment.SetClients(Me.lstEmploy1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.lstEmploy1, Nothing)
@@ -317,7 +317,7 @@ Partial Class Employment
         '
         'txtOcc1
         '
-        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtOcc1, crm.MandatoryExtender.AlertStyle.Red)
+        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtOcc1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderEmployment.SetClients(Me.txtOcc1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.txtOcc1, Nothing)
         Me.txtOcc1.Location = New System.Drawing.Point(209, 121)
@@ -377,7 +377,7 @@ Partial Class Employment
         '
         'txtPreEmp2
         '
-        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtPreEmp2, crm.MandatoryExtender.AlertStyle.Red)
+        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtPreEmp2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderEmployment.SetClients(Me.txtPreEmp2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.txtPreEmp2, Nothing)
         Me.txtPreEmp2.Location = New System.Drawing.Point(0, 24)
@@ -459,7 +459,7 @@ Partial Class Employment
         '
         'dtePrevEmpLeft1
         '
-        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.dtePrevEmpLeft1, crm.MandatoryExtender.AlertStyle.Red)
+        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.dtePrevEmpLeft1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.dtePrevEmpLeft1.BackColor = System.Drawing.Color.Transparent
         Me.mandatoryExtenderEmployment.SetClients(Me.dtePrevEmpLeft1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.dtePrevEmpLeft1, Nothing)
@@ -475,7 +475,7 @@ Partial Class Employment
         '
         'dtePrevEmpStart1
         '
-        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.dtePrevEmpStart1, crm.MandatoryExtender.AlertStyle.Red)
+        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.dtePrevEmpStart1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.dtePrevEmpStart1.BackColor = System.Drawing.Color.Transparent
         Me.mandatoryExtenderEmployment.SetClients(Me.dtePrevEmpStart1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.dtePrevEmpStart1, Nothing)
@@ -491,7 +491,7 @@ Partial Class Employment
         '
         'txtPreEmp1
         '
-        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtPreEmp1, crm.MandatoryExtender.AlertStyle.Red)
+        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtPreEmp1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderEmployment.SetClients(Me.txtPreEmp1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.txtPreEmp1, Nothing)
         Me.txtPreEmp1.Location = New System.Drawing.Point(0, 24)
@@ -502,7 +502,7 @@ Partial Class Employment
         '
         'txtPrevOcc1
         '
-        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtPrevOcc1, crm.MandatoryExtender.AlertStyle.Red)
+        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtPrevOcc1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderEmployment.SetClients(Me.txtPrevOcc1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.txtPrevOcc1, Nothing)
         Me.txtPrevOcc1.Location = New System.Drawing.Point(0, 0)
@@ -513,7 +513,7 @@ Partial Class Employment
         '
         'cboEmpBasis1
         '
-        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.cboEmpBasis1, crm.MandatoryExtender.AlertStyle.Red)
+        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.cboEmpBasis1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderEmployment.SetClients(Me.cboEmpBasis1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.cboEmpBasis1, Nothing)
         Me.cboEmpBasis1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
@@ -569,7 +569,7 @@ Partial Class Employment
         '
         'dtePrevEmpLeft2
         '
-        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.dtePrevEmpLeft2, crm.MandatoryExtender.AlertStyle.Red)
+        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.dtePrevEmpLeft2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.dtePrevEmpLeft2.BackColor = System.Drawing.Color.Transparent
         Me.mandatoryExtenderEmployment.SetClients(Me.dtePrevEmpLeft2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.dtePrevEmpLeft2, Nothing)
@@ -585,7 +585,7 @@ Partial Class Employment
         '
         'dtePrevEmpStart2
         '
-        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.dtePrevEmpStart2, crm.MandatoryExtender.AlertStyle.Red)
+        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.dtePrevEmpStart2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.dtePrevEmpStart2.BackColor = System.Drawing.Color.Transparent
         Me.mandatoryExtenderEmployment.SetClients(Me.dtePrevEmpStart2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.dtePrevEmpStart2, Nothing)
@@ -601,7 +601,7 @@ Partial Class Employment
         '
         'txtPrevOcc2
         '
-        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtPrevOcc2, crm.MandatoryExtender.AlertStyle.Red)
+        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtPrevOcc2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderEmployment.SetClients(Me.txtPrevOcc2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.txtPrevOcc2, Nothing)
         Me.txtPrevOcc2.Location = New System.Drawing.Point(0, 0)
@@ -612,7 +612,7 @@ Partial Class Employment
         '
         'txtProb1
         '
-        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtProb1, crm.MandatoryExtender.AlertStyle.Red)
+        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtProb1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderEmployment.SetClients(Me.txtProb1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.txtProb1, Nothing)
         Me.txtProb1.Location = New System.Drawing.Point(209, 258)
@@ -631,7 +631,7 @@ Partial Class Employment
         '
         'txtEmploy1
         '
-        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtEmploy1, crm.MandatoryExtender.AlertStyle.Red)
+        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtEmploy1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderEmployment.SetClients(Me.txtEmploy1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.txtEmploy1, Nothing)
         Me.txtEmploy1.Location = New System.Drawing.Point(209, 95)
@@ -642,7 +642,7 @@ Partial Class Employment
         '
         'txtRetire1
         '
-        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtRetire1, crm.MandatoryExtender.AlertStyle.Red)
+        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtRetire1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.txtRetire1.AllowZero = False
         Me.mandatoryExtenderEmployment.SetClients(Me.txtRetire1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.txtRetire1, Nothing)
@@ -659,7 +659,7 @@ Partial Class Employment
         '
         'txtHours1
         '
-        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtHours1, crm.MandatoryExtender.AlertStyle.Red)
+        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.txtHours1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.mandatoryExtenderEmployment.SetClients(Me.txtHours1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.txtHours1, Nothing)
         Me.txtHours1.Enabled = False
@@ -686,7 +686,7 @@ Partial Class Employment
         '
         'optInProbation1
         '
-        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.optInProbation1, crm.MandatoryExtender.AlertStyle.Red)
+        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.optInProbation1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optInProbation1.BackColor = System.Drawing.Color.Transparent
         Me.mandatoryExtenderEmployment.SetClients(Me.optInProbation1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.optInProbation1, Nothing)
@@ -697,7 +697,7 @@ Partial Class Employment
         '
         'dteContractEnd1
         '
-        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.dteContractEnd1, crm.MandatoryExtender.AlertStyle.Red)
+        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.dteContractEnd1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.dteContractEnd1.BackColor = System.Drawing.Color.Transparent
         Me.mandatoryExtenderEmployment.SetClients(Me.dteContractEnd1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.dteContractEnd1, Nothing)
@@ -715,7 +715,7 @@ Partial Class Employment
         '
         'dteStarted1
         '
-        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.dteStarted1, crm.MandatoryExtender.AlertStyle.Red)
+        Me.mandatoryExtenderEmployment.SetAlertStyle(Me.dteStarted1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.dteStarted1.BackColor = System.Drawing.Color.Transparent
         Me.mandatoryExtenderEmployment.SetClients(Me.dteStarted1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderEmployment.SetContainer(Me.dteStarted1, Nothing)

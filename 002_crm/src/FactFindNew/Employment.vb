@@ -291,13 +291,13 @@ Namespace FactFindNew
 #Region " Methods - event handlers "
 
         ''' <summary>
-        ''' This replaces the designer's Red alert style and eC100 client list with Icon and
-        ''' undefined before the container and mandatory flag are set.
+        ''' This replaces the designer's BackColour alert style and Standard client list with IconRight and
+        ''' All before the container and mandatory flag are set.
         ''' </summary>
         Private Sub SetMandatoryStatus(ByVal pobjControl As Control, ByVal pobjContainer As Control, ByVal pblnMandatory As Boolean)
 
-            mandatoryExtenderEmployment.SetAlertStyle(pobjControl, MandatoryExtender.AlertStyle.Icon)
-            mandatoryExtenderEmployment.SetClients(pobjControl, New eCDversion() {eCDversion.undefined})
+            mandatoryExtenderEmployment.SetAlertStyle(pobjControl, MandatoryExtender.AlertStyle.IconRight)
+            mandatoryExtenderEmployment.SetClients(pobjControl, New eCDversion() {eCDversion.All})
 
             mandatoryExtenderEmployment.SetContainer(pobjControl, pobjContainer)
 

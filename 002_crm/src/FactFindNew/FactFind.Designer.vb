@@ -168,7 +168,7 @@ Private Sub InitializeComponent()
         'MortPrefs1
         '
         Me.MortPrefs1.BackColor = System.Drawing.Color.Transparent
-        Me.MortPrefs1.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.Mortgage
+        Me.MortPrefs1.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.NotKnown
         Me.MortPrefs1.Location = New System.Drawing.Point(8, 8)
         Me.MortPrefs1.Name = "MortPrefs1"
         Me.MortPrefs1.Size = New System.Drawing.Size(757, 545)
@@ -243,7 +243,7 @@ Private Sub InitializeComponent()
         '
         'FinancialsLanvalor
         '
-        Me.FinancialsLanvalor.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.Mortgage
+        Me.FinancialsLanvalor.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.NotKnown
         Me.FinancialsLanvalor.FactFindType = ""
         Me.FinancialsLanvalor.Location = New System.Drawing.Point(8, 8)
         Me.FinancialsLanvalor.Name = "FinancialsLanvalor"
@@ -302,7 +302,7 @@ Private Sub InitializeComponent()
 		'
 		'ProductList1
 		'
-		Me.ProductList1.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.Mortgage
+		Me.ProductList1.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.NotKnown
 		Me.ProductList1.InsuranceMode = True
 		Me.ProductList1.Location = New System.Drawing.Point(8, 16)
 		Me.ProductList1.Name = "ProductList1"
@@ -384,7 +384,7 @@ Private Sub InitializeComponent()
 		'
 		'EmploymentLanvalor
 		'
-		Me.EmploymentLanvalor.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.Mortgage
+		Me.EmploymentLanvalor.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.NotKnown
 		Me.EmploymentLanvalor.FactFindType = Nothing
 		Me.EmploymentLanvalor.Location = New System.Drawing.Point(3, 3)
 		Me.EmploymentLanvalor.Name = "EmploymentLanvalor"
@@ -403,7 +403,7 @@ Private Sub InitializeComponent()
 		'
 		'CurrentMortgageLanvalor
 		'
-		Me.CurrentMortgageLanvalor.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.Mortgage
+		Me.CurrentMortgageLanvalor.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.NotKnown
 		Me.CurrentMortgageLanvalor.Location = New System.Drawing.Point(4, 4)
 		Me.CurrentMortgageLanvalor.Name = "CurrentMortgageLanvalor"
 		Me.CurrentMortgageLanvalor.Size = New System.Drawing.Size(761, 513)
@@ -422,7 +422,7 @@ Private Sub InitializeComponent()
 		'NewMortgageLanvalor
 		'
 		Me.NewMortgageLanvalor.BackColor = System.Drawing.Color.Transparent
-		Me.NewMortgageLanvalor.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.Mortgage
+		Me.NewMortgageLanvalor.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.NotKnown
 		Me.NewMortgageLanvalor.FactFindType = Nothing
 		Me.NewMortgageLanvalor.Location = New System.Drawing.Point(0, 4)
 		Me.NewMortgageLanvalor.Margin = New System.Windows.Forms.Padding(0)

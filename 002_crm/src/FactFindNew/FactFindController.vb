@@ -204,9 +204,9 @@ Namespace FactFindNew
 
             'no insurance section for own green workerbases
             Dim myCDversionApp As crmDBA.SystemInfo.UserSettings.eCDversion = crm.GlobalApp.User.UserSettings.GetCDversion
-            ' For RENBETEC_OwnGreen the insurance section is loaded later, after the Pink flags
+            ' For Pink the insurance section is loaded later, after the Pink flags
             ' are set, so this load is skipped for that version.
-            If myCDversionApp <> crmDBA.SystemInfo.UserSettings.eCDversion.RENBETEC_OwnGreen Then
+            If myCDversionApp <> crmDBA.SystemInfo.UserSettings.eCDversion.Pink Then
                 Me.InsuranceNeedsControl.LoadData(Me._objClientData)
             End If
 
@@ -257,7 +257,7 @@ Namespace FactFindNew
 
             ' In this version GICheckbox stands for "Prot" (protection) and GI2Checkbox for "GI".
             ' In other versions GICheckbox maps to "GI". The Pink flags mirror the two boxes.
-            If crmDBA.SystemInfo.UserSettings.eCDversion.RENBETEC_OwnGreen = crm.GlobalApp.User.UserSettings.GetCDversion Then
+            If crmDBA.SystemInfo.UserSettings.eCDversion.Pink = crm.GlobalApp.User.UserSettings.GetCDversion Then
                 If Me.FactFindType.Contains("GI") Then
                     crm.GlobalApp.Pink_chkGI = True
                     Me.GI2Checkbox.Checked = True
@@ -290,7 +290,7 @@ Namespace FactFindNew
 
             'special rules for different workerbases
             Select Case crm.GlobalApp.User.UserSettings.GetCDversion
-                Case crmDBA.SystemInfo.UserSettings.eCDversion.RENBETEC_OwnGreen
+                Case crmDBA.SystemInfo.UserSettings.eCDversion.Pink
                     If ClientData.GetSalesRelatedValue("GI_Checked") = "True" Then
                         Me.GI2Checkbox.Checked = True
                     End If
@@ -317,7 +317,7 @@ Namespace FactFindNew
             Me.TabControl.TabPages.Remove(Me.FactFind.TabCurMortLanvalor)
             Me.TabControl.TabPages.Remove(Me.FactFind.TabNewMortgLanvalor)
 
-            ' A user setting of "True" hides the box. For RENBETEC_OwnGreen this is the Protection
+            ' A user setting of "True" hides the box. For Pink this is the Protection
             ' box.
             Me.GICheckbox.Visible = Not crm.GlobalApp.User.GetValue("HideInsuranceFactFind", "") = "True"
             Me.GICheckbox.Enabled = Not crm.GlobalApp.User.GetValue("HideInsuranceFactFind", "") = "True" And Not Me._objClientData.ClientReadOnly And Not Me._objClientData.ClientMode And Not Me._objClientData.IsCurrentSaleReadOnly
@@ -746,9 +746,9 @@ Namespace FactFindNew
             If Me.LoanCheckBox.Checked Then FactFindType = "Secured Loan"
             strDescription = FactFindType
 
-            If crm.GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.RENBETEC_OwnGreen Then
+            If crm.GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Pink Then
                 If GICheckbox.Checked Then
-                    ' In RENBETEC_OwnGreen, Mortgage with both boxes checked gives
+                    ' In Pink, Mortgage with both boxes checked gives
                     ' "MortgageProtGI" and "Mortgage + Protection + General Insurance". In other
                     ' versions, Loan with GI gives "Secured LoanGI" and "Secured Loan + General
                     ' Insurance".
@@ -873,7 +873,7 @@ Namespace FactFindNew
                 Me.TabControl.Visible = False
             End If
 
-            If crm.GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.RENBETEC_OwnGreen Then
+            If crm.GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Pink Then
                 Me.NewMortgageControl.Size = New Size(736, 550)
                 Me.NewMortgageControl.TabProperty.Size = New Size(688, 620)
                 Me.GI2Checkbox.Visible = True
@@ -889,7 +889,7 @@ Namespace FactFindNew
                 Me.EmploymentControl.Size = New Size(720, 600)
                 Me.FinancialsControl.Size = New Size(720, 600)
 
-                ' For RENBETEC_OwnGreen, either insurance box shows the insurance pages, not just
+                ' For Pink, either insurance box shows the insurance pages, not just
                 ' protection.
                 If Me.GICheckbox.Checked Or Me.GI2Checkbox.Checked Then
                     If Not Me.TabControl.TabPages.IndexOf(Me.InsureTabPage) > -1 Then
@@ -1084,7 +1084,7 @@ Namespace FactFindNew
             If Me.Loading = False Then Me.FactFindTypeChange()
             crm.GlobalApp.Pink_chkIP = Me.GICheckbox.Checked
 
-            If crmDBA.SystemInfo.UserSettings.eCDversion.RENBETEC_OwnGreen = crm.GlobalApp.User.UserSettings.GetCDversion Then
+            If crmDBA.SystemInfo.UserSettings.eCDversion.Pink = crm.GlobalApp.User.UserSettings.GetCDversion Then
                 ' The insurance section is reloaded after the flags change, and its icon is set
                 ' here because the validation inside FactFindTypeChange ran before the reload.
                 Me.InsuranceNeedsControl.LoadData(Me.ClientData)
@@ -1100,7 +1100,7 @@ Namespace FactFindNew
             If Me.Loading = False Then Me.FactFindTypeChange()
             crm.GlobalApp.Pink_chkGI = Me.GI2Checkbox.Checked
 
-            If crmDBA.SystemInfo.UserSettings.eCDversion.RENBETEC_OwnGreen = crm.GlobalApp.User.UserSettings.GetCDversion Then
+            If crmDBA.SystemInfo.UserSettings.eCDversion.Pink = crm.GlobalApp.User.UserSettings.GetCDversion Then
                 Me.InsuranceNeedsControl.LoadData(Me.ClientData)
                 ' This also runs when LoadData sets the box, storing GI_Checked for the next load.
                 Me.ClientData.SetSalesRelatedValue("GI_Checked", GI2Checkbox.Checked.ToString())

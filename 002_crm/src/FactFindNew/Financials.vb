@@ -201,7 +201,7 @@ Public Class Financials
     End Sub
 
     Protected Sub SetMandatoryStatus(ByVal pobjControl As Control, ByVal pobjContainer As Control, ByVal pblnMandatory As Boolean, ByVal oVersion As eCDversion)
-        mandatoryExtenderFinancials.SetAlertStyle(pobjControl, MandatoryExtender.AlertStyle.implicitMandatory)
+        mandatoryExtenderFinancials.SetAlertStyle(pobjControl, MandatoryExtender.AlertStyle.IconRight)
         mandatoryExtenderFinancials.SetClients(pobjControl, New eCDversion() {oVersion})
         mandatoryExtenderFinancials.SetContainer(pobjControl, pobjContainer)
         mandatoryExtenderFinancials.SetMandatory(pobjControl, pblnMandatory)

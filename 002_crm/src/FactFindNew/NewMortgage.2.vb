@@ -128,12 +128,12 @@ Partial Public Class NewMortgage
     End Sub
 
     ''' <summary>
-    ''' Each flagged control gets the error-provider alert style and applies to all client versions;
+    ''' Each flagged control gets the right-hand icon alert style and applies to all client versions;
     ''' the container is passed through to the extender with the control.
     ''' </summary>
     Private Sub SetMandatoryStatus(ByVal pobjControl As System.Windows.Forms.Control, ByVal pobjContainer As System.Windows.Forms.Control, ByVal pblnMandatory As Boolean)
 
-        mandatoryExtenderNewMortgage.SetAlertStyle(pobjControl, MandatoryExtender.AlertStyle.ErrorProvider)
+        mandatoryExtenderNewMortgage.SetAlertStyle(pobjControl, MandatoryExtender.AlertStyle.IconRight)
         mandatoryExtenderNewMortgage.SetClients(pobjControl, crmDBA.SystemInfo.UserSettings.eCDversion.All)
         mandatoryExtenderNewMortgage.SetContainer(pobjControl, pobjContainer)
         mandatoryExtenderNewMortgage.SetMandatory(pobjControl, pblnMandatory)

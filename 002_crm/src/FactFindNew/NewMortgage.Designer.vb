@@ -165,8 +165,8 @@ Partial Class NewMortgage
         '
         'cboTenure
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.cboTenure, crm.MandatoryExtender.AlertStyle.Standard)
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.cboTenure, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.cboTenure, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.cboTenure, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.cboTenure, Nothing)
         Me.cboTenure.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboTenure.Items.AddRange(New Object() {"Freehold", "Leasehold", "Feuhold", "Commonhold", "Flying Freehold"})
@@ -188,8 +188,8 @@ Partial Class NewMortgage
         '
         'txtLease
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.txtLease, crm.MandatoryExtender.AlertStyle.Standard)
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.txtLease, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.txtLease, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.txtLease, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.txtLease, Nothing)
         Me.txtLease.ForeColor = System.Drawing.SystemColors.WindowText
         Me.txtLease.Location = New System.Drawing.Point(127, 5)
@@ -257,8 +257,8 @@ Partial Class NewMortgage
         '
         'txtMainReasonForBuying
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.txtMainReasonForBuying, crm.MandatoryExtender.AlertStyle.Standard)
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.txtMainReasonForBuying, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.txtMainReasonForBuying, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.txtMainReasonForBuying, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.txtMainReasonForBuying, Nothing)
         Me.txtMainReasonForBuying.Location = New System.Drawing.Point(223, 414)
         Me.txtMainReasonForBuying.Name = "txtMainReasonForBuying"
@@ -283,9 +283,9 @@ Partial Class NewMortgage
         '
         'optClearOthMort
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.optClearOthMort, crm.MandatoryExtender.AlertStyle.Standard)
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.optClearOthMort, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optClearOthMort.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.optClearOthMort, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.optClearOthMort, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.optClearOthMort, Nothing)
         Me.optClearOthMort.Location = New System.Drawing.Point(269, 56)
         Me.optClearOthMort.Name = "optClearOthMort"
@@ -294,9 +294,9 @@ Partial Class NewMortgage
         '
         'optOthMort
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.optOthMort, crm.MandatoryExtender.AlertStyle.Standard)
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.optOthMort, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optOthMort.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.optOthMort, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.optOthMort, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.optOthMort, Nothing)
         Me.optOthMort.Location = New System.Drawing.Point(269, 32)
         Me.optOthMort.Name = "optOthMort"
@@ -305,9 +305,9 @@ Partial Class NewMortgage
         '
         'optMainRes
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.optMainRes, crm.MandatoryExtender.AlertStyle.Standard)
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.optMainRes, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optMainRes.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.optMainRes, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.optMainRes, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.optMainRes, Nothing)
         Me.optMainRes.Location = New System.Drawing.Point(269, 10)
         Me.optMainRes.Name = "optMainRes"
@@ -378,8 +378,8 @@ Partial Class NewMortgage
         '
         'txtStoreys
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.txtStoreys, crm.MandatoryExtender.AlertStyle.Standard)
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.txtStoreys, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.txtStoreys, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.txtStoreys, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.txtStoreys, Nothing)
         Me.txtStoreys.ForeColor = System.Drawing.SystemColors.WindowText
         Me.txtStoreys.Location = New System.Drawing.Point(286, 45)
@@ -394,8 +394,8 @@ Partial Class NewMortgage
         '
         'txtFlatFloor
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.txtFlatFloor, crm.MandatoryExtender.AlertStyle.Standard)
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.txtFlatFloor, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.txtFlatFloor, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.txtFlatFloor, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.txtFlatFloor, Nothing)
         Me.txtFlatFloor.ForeColor = System.Drawing.SystemColors.WindowText
         Me.txtFlatFloor.Location = New System.Drawing.Point(104, 45)
@@ -410,8 +410,8 @@ Partial Class NewMortgage
         '
         'txtExpectedIncome
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.txtExpectedIncome, crm.MandatoryExtender.AlertStyle.Standard)
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.txtExpectedIncome, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.txtExpectedIncome, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.txtExpectedIncome, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.txtExpectedIncome, Nothing)
         Me.txtExpectedIncome.ForeColor = System.Drawing.SystemColors.WindowText
         Me.txtExpectedIncome.Location = New System.Drawing.Point(168, 2)
@@ -426,9 +426,9 @@ Partial Class NewMortgage
         '
         'optNewBuild
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.optNewBuild, crm.MandatoryExtender.AlertStyle.Standard)
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.optNewBuild, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optNewBuild.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.optNewBuild, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.optNewBuild, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.optNewBuild, Nothing)
         Me.optNewBuild.Location = New System.Drawing.Point(297, 69)
         Me.optNewBuild.Name = "optNewBuild"
@@ -455,9 +455,9 @@ Partial Class NewMortgage
         '
         'optExLA
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.optExLA, crm.MandatoryExtender.AlertStyle.Standard)
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.optExLA, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optExLA.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.optExLA, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.optExLA, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.optExLA, Nothing)
         Me.optExLA.Location = New System.Drawing.Point(104, 69)
         Me.optExLA.Name = "optExLA"
@@ -475,8 +475,8 @@ Partial Class NewMortgage
         '
         'txtBusType
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.txtBusType, crm.MandatoryExtender.AlertStyle.Standard)
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.txtBusType, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.txtBusType, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.txtBusType, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.txtBusType, Nothing)
         Me.txtBusType.Location = New System.Drawing.Point(520, 25)
         Me.txtBusType.Name = "txtBusType"
@@ -485,9 +485,9 @@ Partial Class NewMortgage
         '
         'optAboveCP
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.optAboveCP, crm.MandatoryExtender.AlertStyle.Standard)
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.optAboveCP, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optAboveCP.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.optAboveCP, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.optAboveCP, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.optAboveCP, Nothing)
         Me.optAboveCP.Location = New System.Drawing.Point(520, 4)
         Me.optAboveCP.Name = "optAboveCP"
@@ -532,8 +532,8 @@ Partial Class NewMortgage
         '
         'txtTenant
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.txtTenant, crm.MandatoryExtender.AlertStyle.Standard)
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.txtTenant, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.txtTenant, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.txtTenant, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.txtTenant, Nothing)
         Me.txtTenant.Location = New System.Drawing.Point(168, 25)
         Me.txtTenant.MaxLength = 50
@@ -561,9 +561,9 @@ Partial Class NewMortgage
         '
         'optOnlyProp
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.optOnlyProp, crm.MandatoryExtender.AlertStyle.Standard)
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.optOnlyProp, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optOnlyProp.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.optOnlyProp, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.optOnlyProp, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.optOnlyProp, Nothing)
         Me.optOnlyProp.Location = New System.Drawing.Point(272, 295)
         Me.optOnlyProp.Name = "optOnlyProp"
@@ -572,9 +572,9 @@ Partial Class NewMortgage
         '
         'opt40PercentQuestion
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.opt40PercentQuestion, crm.MandatoryExtender.AlertStyle.Standard)
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.opt40PercentQuestion, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.opt40PercentQuestion.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.opt40PercentQuestion, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.opt40PercentQuestion, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.opt40PercentQuestion, Nothing)
         Me.opt40PercentQuestion.Location = New System.Drawing.Point(408, 394)
         Me.opt40PercentQuestion.Name = "opt40PercentQuestion"
@@ -583,9 +583,9 @@ Partial Class NewMortgage
         '
         'optSharedOwner
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.optSharedOwner, crm.MandatoryExtender.AlertStyle.Standard)
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.optSharedOwner, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optSharedOwner.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.optSharedOwner, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.optSharedOwner, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.optSharedOwner, Nothing)
         Me.optSharedOwner.Location = New System.Drawing.Point(272, 271)
         Me.optSharedOwner.Name = "optSharedOwner"
@@ -597,9 +597,9 @@ Partial Class NewMortgage
         '
         'OptPropNonStd
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.OptPropNonStd, crm.MandatoryExtender.AlertStyle.Standard)
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.OptPropNonStd, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.OptPropNonStd.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.OptPropNonStd, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.OptPropNonStd, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.OptPropNonStd, Nothing)
         Me.OptPropNonStd.Location = New System.Drawing.Point(432, 247)
         Me.OptPropNonStd.Name = "OptPropNonStd"
@@ -618,8 +618,8 @@ Partial Class NewMortgage
         '
         'cboLoanType
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.cboLoanType, crm.MandatoryExtender.AlertStyle.Standard)
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.cboLoanType, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.cboLoanType, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.cboLoanType, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.cboLoanType, Nothing)
         Me.cboLoanType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboLoanType.ItemHeight = 13
@@ -649,8 +649,8 @@ Partial Class NewMortgage
         '
         'txtSecLoanReason
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.txtSecLoanReason, crm.MandatoryExtender.AlertStyle.Standard)
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.txtSecLoanReason, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.txtSecLoanReason, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.txtSecLoanReason, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.txtSecLoanReason, Nothing)
         Me.txtSecLoanReason.Location = New System.Drawing.Point(192, 0)
         Me.txtSecLoanReason.Name = "txtSecLoanReason"
@@ -728,8 +728,8 @@ Partial Class NewMortgage
         '
         'NumberBoxInterestOnlyAmount
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.NumberBoxInterestOnlyAmount, crm.MandatoryExtender.AlertStyle.Standard)
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.NumberBoxInterestOnlyAmount, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.NumberBoxInterestOnlyAmount, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.NumberBoxInterestOnlyAmount, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.NumberBoxInterestOnlyAmount, Nothing)
         Me.NumberBoxInterestOnlyAmount.ForeColor = System.Drawing.SystemColors.WindowText
         Me.NumberBoxInterestOnlyAmount.Location = New System.Drawing.Point(499, 125)
@@ -743,9 +743,9 @@ Partial Class NewMortgage
         '
         'ComboBoxRepaymentMethod
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.ComboBoxRepaymentMethod, crm.MandatoryExtender.AlertStyle.Standard)
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.ComboBoxRepaymentMethod, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.ComboBoxRepaymentMethod.BackColor = System.Drawing.SystemColors.Window
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.ComboBoxRepaymentMethod, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.ComboBoxRepaymentMethod, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.ComboBoxRepaymentMethod, Nothing)
         Me.ComboBoxRepaymentMethod.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBoxRepaymentMethod.FormattingEnabled = True
@@ -757,8 +757,8 @@ Partial Class NewMortgage
         '
         'numHouseAmount
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.numHouseAmount, crm.MandatoryExtender.AlertStyle.Standard)
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.numHouseAmount, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.numHouseAmount, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.numHouseAmount, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.numHouseAmount, Nothing)
         Me.numHouseAmount.ForeColor = System.Drawing.SystemColors.WindowText
         Me.numHouseAmount.Location = New System.Drawing.Point(160, 45)
@@ -773,8 +773,8 @@ Partial Class NewMortgage
         '
         'numLoanAmount
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.numLoanAmount, crm.MandatoryExtender.AlertStyle.Standard)
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.numLoanAmount, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.numLoanAmount, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.numLoanAmount, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.numLoanAmount, Nothing)
         Me.numLoanAmount.ForeColor = System.Drawing.SystemColors.WindowText
         Me.numLoanAmount.Location = New System.Drawing.Point(160, 70)
@@ -789,8 +789,8 @@ Partial Class NewMortgage
         '
         'numTerm
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.numTerm, crm.MandatoryExtender.AlertStyle.Standard)
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.numTerm, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.numTerm, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.numTerm, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.numTerm, Nothing)
         Me.numTerm.ForeColor = System.Drawing.SystemColors.WindowText
         Me.numTerm.Location = New System.Drawing.Point(160, 121)
@@ -805,8 +805,8 @@ Partial Class NewMortgage
         '
         'txtEquitySavingsAvailable
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.txtEquitySavingsAvailable, crm.MandatoryExtender.AlertStyle.Standard)
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.txtEquitySavingsAvailable, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.txtEquitySavingsAvailable, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.txtEquitySavingsAvailable, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.txtEquitySavingsAvailable, Nothing)
         Me.txtEquitySavingsAvailable.ForeColor = System.Drawing.SystemColors.WindowText
         Me.txtEquitySavingsAvailable.Location = New System.Drawing.Point(499, 70)
@@ -821,8 +821,8 @@ Partial Class NewMortgage
         '
         'numDeposit
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.numDeposit, crm.MandatoryExtender.AlertStyle.Standard)
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.numDeposit, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.numDeposit, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.numDeposit, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.numDeposit, Nothing)
         Me.numDeposit.ForeColor = System.Drawing.SystemColors.WindowText
         Me.numDeposit.Location = New System.Drawing.Point(331, 240)
@@ -837,8 +837,8 @@ Partial Class NewMortgage
         '
         'txtCostOfMoving
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.txtCostOfMoving, crm.MandatoryExtender.AlertStyle.Standard)
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.txtCostOfMoving, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.txtCostOfMoving, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.txtCostOfMoving, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.txtCostOfMoving, Nothing)
         Me.txtCostOfMoving.ForeColor = System.Drawing.SystemColors.WindowText
         Me.txtCostOfMoving.Location = New System.Drawing.Point(99, 364)
@@ -880,8 +880,8 @@ Partial Class NewMortgage
         '
         'LTV
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.LTV, crm.MandatoryExtender.AlertStyle.Standard)
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.LTV, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.LTV, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.LTV, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.LTV, Nothing)
         Me.LTV.Location = New System.Drawing.Point(160, 96)
         Me.LTV.Name = "LTV"
@@ -922,9 +922,9 @@ Partial Class NewMortgage
         '
         'optAddBorrow
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.optAddBorrow, crm.MandatoryExtender.AlertStyle.Standard)
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.optAddBorrow, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optAddBorrow.BackColor = System.Drawing.Color.Transparent
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.optAddBorrow, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.optAddBorrow, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.optAddBorrow, Nothing)
         Me.optAddBorrow.Location = New System.Drawing.Point(408, 154)
         Me.optAddBorrow.Name = "optAddBorrow"
@@ -956,8 +956,8 @@ Partial Class NewMortgage
         '
         'txtAddAmount
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.txtAddAmount, crm.MandatoryExtender.AlertStyle.Standard)
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.txtAddAmount, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.txtAddAmount, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.txtAddAmount, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.txtAddAmount, Nothing)
         Me.txtAddAmount.ForeColor = System.Drawing.SystemColors.WindowText
         Me.txtAddAmount.Location = New System.Drawing.Point(320, 8)
@@ -980,8 +980,8 @@ Partial Class NewMortgage
         '
         'txtAddReason
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.txtAddReason, crm.MandatoryExtender.AlertStyle.Standard)
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.txtAddReason, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.txtAddReason, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.txtAddReason, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.txtAddReason, Nothing)
         Me.txtAddReason.Location = New System.Drawing.Point(320, 32)
         Me.txtAddReason.MaxLength = 50
@@ -1007,8 +1007,8 @@ Partial Class NewMortgage
         '
         'txtDepsitSource
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.txtDepsitSource, crm.MandatoryExtender.AlertStyle.Standard)
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.txtDepsitSource, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.txtDepsitSource, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.txtDepsitSource, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.txtDepsitSource, Nothing)
         Me.txtDepsitSource.Location = New System.Drawing.Point(160, 264)
         Me.txtDepsitSource.MaxLength = 100
@@ -1048,8 +1048,8 @@ Partial Class NewMortgage
         '
         'txtValuation
         '
-        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.txtValuation, crm.MandatoryExtender.AlertStyle.Standard)
-        Me.mandatoryExtenderNewMortgage.SetClients(Me.txtValuation, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Manager})
+        Me.mandatoryExtenderNewMortgage.SetAlertStyle(Me.txtValuation, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.mandatoryExtenderNewMortgage.SetClients(Me.txtValuation, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.mandatoryExtenderNewMortgage.SetContainer(Me.txtValuation, Nothing)
         Me.txtValuation.ForeColor = System.Drawing.SystemColors.WindowText
         Me.txtValuation.Location = New System.Drawing.Point(230, 2)

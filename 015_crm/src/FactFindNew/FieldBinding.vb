@@ -18,6 +18,12 @@ Namespace FactFindNew
         HowMuchIncomeIfUnableToWork
         HowLongInMonthsIncomeReceivedIfUnableToWork
         SourceOfIncomeIfUnableToWork
+        ' Fields that bindings test for but that no control raises.
+        Title
+        ASU_Type
+        ASU_Benefit
+        ASU_For
+        ASU_Term
     End Enum
 
 End Namespace

@@ -124,7 +124,7 @@ Public Class ProductBasic
         Else
             SaveData()
 
-            If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor_prod Then
+            If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor Then
                 ' Reached only after DataIsValid has passed, which guarantees optReplace is not
                 ' null here.
                 If Me.TypeList.Text = "Investment" And Not Me.optReplace.GetValue Then
@@ -139,7 +139,7 @@ Public Class ProductBasic
     ''' <summary>
     ''' Each check sets or clears its own error, so the markers always reflect the current state.
     ''' Sub-type and holder are required only while their controls are enabled. The extra
-    ''' Lanvalor_prod checks apply only to that version.
+    ''' Lanvalor checks apply only to that version.
     ''' </summary>
     Private Function DataIsValid() As Boolean
 
@@ -181,7 +181,7 @@ Public Class ProductBasic
 
         End If
 
-        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor_prod Then
+        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor Then
 
             If Me.optReplace.IsNull Then
                 Me.ErrorProv.SetError(Me.optReplace, "Please complete")
@@ -318,7 +318,7 @@ Public Class ProductBasic
         ' read-only.
         Me.SubType.Enabled = Not mReadOnly And Not _objClientData.ClientReadOnly And Not _objClientData.IsCurrentSaleReadOnly
 
-        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor_prod Then
+        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor Then
             Me.ProductSummary1.ProviderContact.Visible = False
         End If
 

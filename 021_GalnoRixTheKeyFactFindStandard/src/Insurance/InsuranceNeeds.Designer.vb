@@ -155,7 +155,7 @@ Partial Class InsuranceNeeds
         '
         'txtBuild2
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtBuild2, Global.crm.MandatoryExtender.AlertStyle.Mandatory)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtBuild2, Global.crm.MandatoryExtender.AlertStyle.BackColour)
         Me.txtBuild2.BackColor = System.Drawing.SystemColors.Window
         Me.MandatoryExtender.SetClients(Me.txtBuild2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.txtBuild2, Nothing)
@@ -169,7 +169,7 @@ Partial Class InsuranceNeeds
         '
         'txtContents2
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtContents2, Global.crm.MandatoryExtender.AlertStyle.Mandatory)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtContents2, Global.crm.MandatoryExtender.AlertStyle.BackColour)
         Me.txtContents2.BackColor = System.Drawing.SystemColors.Window
         Me.MandatoryExtender.SetClients(Me.txtContents2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.txtContents2, Nothing)
@@ -183,7 +183,7 @@ Partial Class InsuranceNeeds
         '
         'txtASU2
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtASU2, Global.crm.MandatoryExtender.AlertStyle.Mandatory)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtASU2, Global.crm.MandatoryExtender.AlertStyle.BackColour)
         Me.txtASU2.BackColor = System.Drawing.SystemColors.Window
         Me.MandatoryExtender.SetClients(Me.txtASU2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.txtASU2, Nothing)
@@ -197,7 +197,7 @@ Partial Class InsuranceNeeds
         '
         'txtLife2
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtLife2, Global.crm.MandatoryExtender.AlertStyle.Mandatory)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtLife2, Global.crm.MandatoryExtender.AlertStyle.BackColour)
         Me.txtLife2.BackColor = System.Drawing.SystemColors.Window
         Me.MandatoryExtender.SetClients(Me.txtLife2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.txtLife2, Nothing)
@@ -211,7 +211,7 @@ Partial Class InsuranceNeeds
         '
         'optWill2
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optWill2, Global.crm.MandatoryExtender.AlertStyle.Mandatory)
+        Me.MandatoryExtender.SetAlertStyle(Me.optWill2, Global.crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optWill2.BackColor = System.Drawing.Color.Transparent
         Me.MandatoryExtender.SetClients(Me.optWill2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.optWill2, Nothing)
@@ -222,7 +222,7 @@ Partial Class InsuranceNeeds
         '
         'MedicalInsurance2TextBox
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.MedicalInsurance2TextBox, Global.crm.MandatoryExtender.AlertStyle.Mandatory)
+        Me.MandatoryExtender.SetAlertStyle(Me.MedicalInsurance2TextBox, Global.crm.MandatoryExtender.AlertStyle.BackColour)
         Me.MedicalInsurance2TextBox.BackColor = System.Drawing.SystemColors.Window
         Me.MandatoryExtender.SetClients(Me.MedicalInsurance2TextBox, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.MedicalInsurance2TextBox, Nothing)
@@ -236,7 +236,7 @@ Partial Class InsuranceNeeds
         '
         'optCont2
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optCont2, Global.crm.MandatoryExtender.AlertStyle.Mandatory)
+        Me.MandatoryExtender.SetAlertStyle(Me.optCont2, Global.crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optCont2.BackColor = System.Drawing.Color.Transparent
         Me.MandatoryExtender.SetClients(Me.optCont2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.optCont2, Nothing)
@@ -247,7 +247,7 @@ Partial Class InsuranceNeeds
         '
         'optBuild2
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optBuild2, Global.crm.MandatoryExtender.AlertStyle.Mandatory)
+        Me.MandatoryExtender.SetAlertStyle(Me.optBuild2, Global.crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optBuild2.BackColor = System.Drawing.Color.Transparent
         Me.MandatoryExtender.SetClients(Me.optBuild2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.optBuild2, Nothing)
@@ -258,7 +258,7 @@ Partial Class InsuranceNeeds
         '
         'CriticalIllness2TextBox
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.CriticalIllness2TextBox, Global.crm.MandatoryExtender.AlertStyle.Mandatory)
+        Me.MandatoryExtender.SetAlertStyle(Me.CriticalIllness2TextBox, Global.crm.MandatoryExtender.AlertStyle.BackColour)
         Me.CriticalIllness2TextBox.BackColor = System.Drawing.SystemColors.Window
         Me.MandatoryExtender.SetClients(Me.CriticalIllness2TextBox, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.CriticalIllness2TextBox, Nothing)
@@ -272,7 +272,7 @@ Partial Class InsuranceNeeds
         '
         'optPMI2
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optPMI2, Global.crm.MandatoryExtender.AlertStyle.Mandatory)
+        Me.MandatoryExtender.SetAlertStyle(Me.optPMI2, Global.crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optPMI2.BackColor = System.Drawing.Color.Transparent
         Me.MandatoryExtender.SetClients(Me.optPMI2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.optPMI2, Nothing)
@@ -283,7 +283,7 @@ Partial Class InsuranceNeeds
         '
         'optASU2
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optASU2, Global.crm.MandatoryExtender.AlertStyle.Mandatory)
+        Me.MandatoryExtender.SetAlertStyle(Me.optASU2, Global.crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optASU2.BackColor = System.Drawing.Color.Transparent
         Me.MandatoryExtender.SetClients(Me.optASU2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.optASU2, Nothing)
@@ -294,7 +294,7 @@ Partial Class InsuranceNeeds
         '
         'optCI2
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optCI2, Global.crm.MandatoryExtender.AlertStyle.Mandatory)
+        Me.MandatoryExtender.SetAlertStyle(Me.optCI2, Global.crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optCI2.BackColor = System.Drawing.Color.Transparent
         Me.MandatoryExtender.SetClients(Me.optCI2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.optCI2, Nothing)
@@ -305,7 +305,7 @@ Partial Class InsuranceNeeds
         '
         'optLife2
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optLife2, Global.crm.MandatoryExtender.AlertStyle.Mandatory)
+        Me.MandatoryExtender.SetAlertStyle(Me.optLife2, Global.crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optLife2.BackColor = System.Drawing.Color.Transparent
         Me.MandatoryExtender.SetClients(Me.optLife2, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.optLife2, Nothing)
@@ -361,7 +361,7 @@ Partial Class InsuranceNeeds
         '
         'txtContents1
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtContents1, Global.crm.MandatoryExtender.AlertStyle.Mandatory)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtContents1, Global.crm.MandatoryExtender.AlertStyle.BackColour)
         Me.txtContents1.BackColor = System.Drawing.SystemColors.Window
         Me.MandatoryExtender.SetClients(Me.txtContents1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.txtContents1, Nothing)
@@ -375,7 +375,7 @@ Partial Class InsuranceNeeds
         '
         'optLife1
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optLife1, Global.crm.MandatoryExtender.AlertStyle.Mandatory)
+        Me.MandatoryExtender.SetAlertStyle(Me.optLife1, Global.crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optLife1.BackColor = System.Drawing.Color.Transparent
         Me.MandatoryExtender.SetClients(Me.optLife1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.optLife1, Nothing)
@@ -386,7 +386,7 @@ Partial Class InsuranceNeeds
         '
         'txtBuild1
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtBuild1, Global.crm.MandatoryExtender.AlertStyle.Mandatory)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtBuild1, Global.crm.MandatoryExtender.AlertStyle.BackColour)
         Me.txtBuild1.BackColor = System.Drawing.SystemColors.Window
         Me.MandatoryExtender.SetClients(Me.txtBuild1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.txtBuild1, Nothing)
@@ -409,7 +409,7 @@ Partial Class InsuranceNeeds
         '
         'MedicalInsurance1TextBox
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.MedicalInsurance1TextBox, Global.crm.MandatoryExtender.AlertStyle.Mandatory)
+        Me.MandatoryExtender.SetAlertStyle(Me.MedicalInsurance1TextBox, Global.crm.MandatoryExtender.AlertStyle.BackColour)
         Me.MedicalInsurance1TextBox.BackColor = System.Drawing.SystemColors.Window
         Me.MandatoryExtender.SetClients(Me.MedicalInsurance1TextBox, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.MedicalInsurance1TextBox, Nothing)
@@ -423,7 +423,7 @@ Partial Class InsuranceNeeds
         '
         'txtASU1
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtASU1, Global.crm.MandatoryExtender.AlertStyle.Mandatory)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtASU1, Global.crm.MandatoryExtender.AlertStyle.BackColour)
         Me.txtASU1.BackColor = System.Drawing.SystemColors.Window
         Me.MandatoryExtender.SetClients(Me.txtASU1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.txtASU1, Nothing)
@@ -437,7 +437,7 @@ Partial Class InsuranceNeeds
         '
         'optCI1
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optCI1, Global.crm.MandatoryExtender.AlertStyle.Mandatory)
+        Me.MandatoryExtender.SetAlertStyle(Me.optCI1, Global.crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optCI1.BackColor = System.Drawing.Color.Transparent
         Me.MandatoryExtender.SetClients(Me.optCI1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.optCI1, Nothing)
@@ -448,7 +448,7 @@ Partial Class InsuranceNeeds
         '
         'CriticalIllness1TextBox
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.CriticalIllness1TextBox, Global.crm.MandatoryExtender.AlertStyle.Mandatory)
+        Me.MandatoryExtender.SetAlertStyle(Me.CriticalIllness1TextBox, Global.crm.MandatoryExtender.AlertStyle.BackColour)
         Me.CriticalIllness1TextBox.BackColor = System.Drawing.SystemColors.Window
         Me.MandatoryExtender.SetClients(Me.CriticalIllness1TextBox, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.CriticalIllness1TextBox, Nothing)
@@ -462,7 +462,7 @@ Partial Class InsuranceNeeds
         '
         'txtLife1
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtLife1, Global.crm.MandatoryExtender.AlertStyle.Mandatory)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtLife1, Global.crm.MandatoryExtender.AlertStyle.BackColour)
         Me.txtLife1.BackColor = System.Drawing.SystemColors.Window
         Me.MandatoryExtender.SetClients(Me.txtLife1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.txtLife1, Nothing)
@@ -485,7 +485,7 @@ Partial Class InsuranceNeeds
         '
         'optWill1
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optWill1, Global.crm.MandatoryExtender.AlertStyle.Mandatory)
+        Me.MandatoryExtender.SetAlertStyle(Me.optWill1, Global.crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optWill1.BackColor = System.Drawing.Color.Transparent
         Me.MandatoryExtender.SetClients(Me.optWill1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.optWill1, Nothing)
@@ -496,7 +496,7 @@ Partial Class InsuranceNeeds
         '
         'optASU1
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optASU1, Global.crm.MandatoryExtender.AlertStyle.Mandatory)
+        Me.MandatoryExtender.SetAlertStyle(Me.optASU1, Global.crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optASU1.BackColor = System.Drawing.Color.Transparent
         Me.MandatoryExtender.SetClients(Me.optASU1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.optASU1, Nothing)
@@ -523,7 +523,7 @@ Partial Class InsuranceNeeds
         '
         'optCont1
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optCont1, Global.crm.MandatoryExtender.AlertStyle.Mandatory)
+        Me.MandatoryExtender.SetAlertStyle(Me.optCont1, Global.crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optCont1.BackColor = System.Drawing.Color.Transparent
         Me.MandatoryExtender.SetClients(Me.optCont1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.optCont1, Nothing)
@@ -534,7 +534,7 @@ Partial Class InsuranceNeeds
         '
         'optPMI1
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optPMI1, Global.crm.MandatoryExtender.AlertStyle.Mandatory)
+        Me.MandatoryExtender.SetAlertStyle(Me.optPMI1, Global.crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optPMI1.BackColor = System.Drawing.Color.Transparent
         Me.MandatoryExtender.SetClients(Me.optPMI1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.optPMI1, Nothing)
@@ -561,7 +561,7 @@ Partial Class InsuranceNeeds
         '
         'optBuild1
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optBuild1, Global.crm.MandatoryExtender.AlertStyle.Mandatory)
+        Me.MandatoryExtender.SetAlertStyle(Me.optBuild1, Global.crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optBuild1.BackColor = System.Drawing.Color.Transparent
         Me.MandatoryExtender.SetClients(Me.optBuild1, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.All})
         Me.MandatoryExtender.SetContainer(Me.optBuild1, Nothing)

@@ -185,10 +185,10 @@ Public Class DataImportWizard
             Try
 
                 Dim advisor As crmDBA.UserData.UsersRow = GlobalApp.User.GetUserByFullName(Me.mWizardData.AdvisorName)
-                ' Only Independent360 with a tclass firm passes the advisor's branch to the
+                ' Only Independent360 with an AR network firm passes the advisor's branch to the
                 ' import.
-                If GlobalApp.User.UserSettings.GetCDversion = SystemInfo.dealerVersion.Independent360 AndAlso _
-                   GlobalApp.User.UserSettings.GetFirmFSAtype = SystemInfo.UserSettings.eFirmFSAtype.tclass Then
+                If GlobalApp.User.UserSettings.GetCDversion = SystemInfo.UserSettings.eCDversion.Independent360 AndAlso _
+                   GlobalApp.User.UserSettings.GetFirmFSAtype = SystemInfo.UserSettings.eFirmFSAtype.ARnetwork Then
                     numberOfRecordsImported = Me.mWizardData.DataImport.ImportDataFromDataSource(GlobalApp.CurrentUser.UserRef, advisor.UserRef, advisor.Branch)
                 Else
                     numberOfRecordsImported = Me.mWizardData.DataImport.ImportDataFromDataSource(GlobalApp.CurrentUser.UserRef, advisor.UserRef)

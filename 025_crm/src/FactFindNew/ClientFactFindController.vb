@@ -214,9 +214,9 @@ Public Class ClientFactFindController : Implements IDisposable
         ' returns Nothing when no row changed, so the reminder, task and snapshot below are all
         ' skipped.
         If IsNothing(ClientData.DB.GetChanges) Then Exit Sub ' no need for saving changes on screen if the data never changed anything
-        ' For QuabelixPivotal, an incomplete fact find shows a reminder and creates a Meeting
+        ' For Lanvalor, an incomplete fact find shows a reminder and creates a Meeting
         ' Outcome task. The task is due 24 hours from now and is assigned to the client's advisor.
-        If GlobalApp.User.UserSettings().GetCDversion = SystemInfo.UserSettings.eCDVersions.QuabelixPivotal Then
+        If GlobalApp.User.UserSettings().GetCDversion = SystemInfo.UserSettings.eCDversion.Lanvalor Then
             If Not ClientData.FactFindCompleted Then
                 GlobalFunctions.MsgBox("The Fact Find is not completed. Please ensure you book a follow up meeting with your client.", MsgBoxStyle.Information, "The Key", False)
                 ' Automaticly create a task of type Meeting Outcome
@@ -294,21 +294,21 @@ Public Class ClientFactFindController : Implements IDisposable
         Me.ClientFactFind.btnMortgageLinks.Visible = _ShowIntegrationButtons And FactFindControl.FactFindTypeIsMortgage
     End Sub
     Private Sub OnNewMortgageCompleteChanged(ByVal IsComplete As Boolean)
-        ' Winalink ties the button to the new-mortgage section being complete, and leaves it
-        ' unchanged for read-only clients. Cranium always enables it. Other sourcing options do
+        ' MortgageTabComplete ties the button to the new-mortgage section being complete, and leaves it
+        ' unchanged for read-only clients. Always enables it in any case. Other sourcing options do
         ' not change it here.
-        If GlobalApp.User.UserSettings().FactFindMortgageSourcingAvailable = SystemInfo.UserSettings.eFFsourcingOption.Winalink Then
+        If GlobalApp.User.UserSettings().FactFindMortgageSourcingAvailable = SystemInfo.UserSettings.eFFsourcingOption.MortgageTabComplete Then
             If GlobalApp.ClientData.ClientReadOnly = False Then
                 Me.ClientFactFind.btnMortgageLinks.Enabled = IsComplete
             End If
-        ElseIf GlobalApp.User.UserSettings().FactFindMortgageSourcingAvailable = SystemInfo.UserSettings.eFFsourcingOption.Cranium Then
+        ElseIf GlobalApp.User.UserSettings().FactFindMortgageSourcingAvailable = SystemInfo.UserSettings.eFFsourcingOption.Always Then
             Me.ClientFactFind.btnMortgageLinks.Enabled = True
         End If
     End Sub
     Private Sub OnAllCompleteChanged(ByVal IsComplete As Boolean)
-        ' Hybrid sourcing ties the button to every section being complete, not just the mortgage
+        ' FullFactFindComplete ties the button to every section being complete, not just the mortgage
         ' section.
-        If GlobalApp.User.UserSettings().FactFindMortgageSourcingAvailable = SystemInfo.UserSettings.eFFsourcingOption.Hybrid Then
+        If GlobalApp.User.UserSettings().FactFindMortgageSourcingAvailable = SystemInfo.UserSettings.eFFsourcingOption.FullFactFindComplete Then
             If GlobalApp.ClientData.ClientReadOnly = False Then
                 Me.ClientFactFind.btnMortgageLinks.Enabled = IsComplete
             End If
@@ -352,7 +352,7 @@ Public Class ClientFactFindController : Implements IDisposable
                     GlobalFunctions.MsgBox("Template not available", MsgBoxStyle.Information, "The Key", False)
             End Select
         Else
-            If GlobalApp.User.UserSettings().GetCDversion = SystemInfo.UserSettings.eCDVersions.QuabelixPivotal Then
+            If GlobalApp.User.UserSettings().GetCDversion = SystemInfo.UserSettings.eCDversion.Lanvalor Then
                 ' Compared in lower case, so "MortgageLooking" matches "mortgagelooking".
                 Select Case FactFindControl.FactFindType.ToLower
                     Case "protectiononly"

@@ -63,18 +63,18 @@ Partial Public Class MarketingMailShotReportSelector
         ' The first checked radio wins. Only one can be checked because they share GroupBox2.
         Select Case True
             Case Me.RbReview.Checked
-                Return MailShotReportType.MailShot_Review
+                Return MailShotReportType.ProductsReviewByDate
             Case Me.RbExpire.Checked
-                Return MailShotReportType.MailShot_ExpiredProducts
+                Return MailShotReportType.ProductsExpireOrMatureByDate
             Case Me.RbMortgaeRenew.Checked
-                Return MailShotReportType.MailShot_MortgageRenew
+                Return MailShotReportType.MortgageExpireOrMatureByDate
             Case Me.RbNoReview.Checked
-                Return MailShotReportType.MailShot_NoReview
+                Return MailShotReportType.ProductsReviewNoDate
             Case Me.RbCustomQuery.Checked
-                Return MailShotReportType.MailShot_Custom
+                Return MailShotReportType.CustomReport
             Case Else
                 ' This is returned when no radio is checked. ButtonRun_Click throws for it.
-                Return MailShotReportType.MailShotUnknown
+                Return MailShotReportType.UnKnown
         End Select
 
 
@@ -111,11 +111,11 @@ Partial Public Class MarketingMailShotReportSelector
             .CustomReportType = ComboBoxReportType.Text
             .Name = GetReportName()
 
-            ' Only index 1 gives general reports. Index 0 or no selection (-1) gives MailShot.
+            ' Only index 1 gives general. Index 0 or no selection (-1) gives marketing.
             If ComboBoxReportType.SelectedIndex = 1 Then
-                .Type = crmDBA.Mailshot.Type.MailShot_GeneralReports
+                .Type = crmDBA.Mailshot.Type.general
             Else
-                .Type = crmDBA.Mailshot.Type.MailShot
+                .Type = crmDBA.Mailshot.Type.marketing
             End If
         End With
 
@@ -151,20 +151,20 @@ Partial Public Class MarketingMailShotReportSelector
     Private Function GetReportName() As String
         Select Case GetReportType()
 
-            Case MailShotReportType.MailShot_Custom
+            Case MailShotReportType.CustomReport
                 ' The name is the report type text, a space, then the title.
                 Return ComboBoxReportType.Text & " " & ComboBoxReportTitles.Text
 
-            Case MailShotReportType.MailShot_MortgageRenew
+            Case MailShotReportType.MortgageExpireOrMatureByDate
                 Return RbMortgaeRenew.Text
 
-            Case MailShotReportType.MailShot_ExpiredProducts
+            Case MailShotReportType.ProductsExpireOrMatureByDate
                 Return RbExpire.Text
 
-            Case MailShotReportType.MailShot_Review
+            Case MailShotReportType.ProductsReviewByDate
                 Return RbReview.Text
 
-            Case MailShotReportType.MailShot_NoReview
+            Case MailShotReportType.ProductsReviewNoDate
                 Return RbNoReview.Text
 
 
@@ -177,7 +177,7 @@ Partial Public Class MarketingMailShotReportSelector
 
         Select Case GetReportType()
 
-            Case MailShotReportType.MailShot_Custom
+            Case MailShotReportType.CustomReport
 
                 ' The type is checked before the title, so the user is prompted for the first
                 ' missing choice.
@@ -192,7 +192,7 @@ Partial Public Class MarketingMailShotReportSelector
                 End If
 
                 LaunchCustomReport()
-            Case MailShotReportType.MailShotUnknown
+            Case MailShotReportType.UnKnown
                 ' Throw rather than run a report with no type.
                 Throw New crmDBA.Mailshot.MailShotException("Unknown report type")
             Case Else

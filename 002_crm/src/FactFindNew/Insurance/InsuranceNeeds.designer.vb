@@ -274,9 +274,9 @@ Partial Class InsuranceNeeds
         '
         'txtBuild2
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtBuild2, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtBuild2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.txtBuild2.BackColor = System.Drawing.SystemColors.Window
-        Me.MandatoryExtender.SetClients(Me.txtBuild2, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.txtBuild2, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.txtBuild2, Nothing)
         Me.txtBuild2.Enabled = False
         Me.txtBuild2.Location = New System.Drawing.Point(5, 261)
@@ -288,9 +288,9 @@ Partial Class InsuranceNeeds
         '
         'txtContents2
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtContents2, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtContents2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.txtContents2.BackColor = System.Drawing.SystemColors.Window
-        Me.MandatoryExtender.SetClients(Me.txtContents2, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.txtContents2, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.txtContents2, Nothing)
         Me.txtContents2.Enabled = False
         Me.txtContents2.Location = New System.Drawing.Point(5, 309)
@@ -302,9 +302,9 @@ Partial Class InsuranceNeeds
         '
         'txtASU2
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtASU2, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtASU2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.txtASU2.BackColor = System.Drawing.SystemColors.Window
-        Me.MandatoryExtender.SetClients(Me.txtASU2, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.txtASU2, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.txtASU2, Nothing)
         Me.txtASU2.Enabled = False
         Me.txtASU2.Location = New System.Drawing.Point(5, 148)
@@ -316,9 +316,9 @@ Partial Class InsuranceNeeds
         '
         'txtLife2
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtLife2, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtLife2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.txtLife2.BackColor = System.Drawing.SystemColors.Window
-        Me.MandatoryExtender.SetClients(Me.txtLife2, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.txtLife2, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.txtLife2, Nothing)
         Me.txtLife2.Enabled = False
         Me.txtLife2.Location = New System.Drawing.Point(5, 35)
@@ -330,9 +330,9 @@ Partial Class InsuranceNeeds
         '
         'optWill2
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optWill2, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optWill2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optWill2.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optWill2, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optWill2, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optWill2, Nothing)
         Me.optWill2.Location = New System.Drawing.Point(5, 337)
         Me.optWill2.Name = "optWill2"
@@ -341,9 +341,9 @@ Partial Class InsuranceNeeds
         '
         'optCont2
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optCont2, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optCont2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optCont2.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optCont2, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optCont2, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optCont2, Nothing)
         Me.optCont2.Location = New System.Drawing.Point(5, 289)
         Me.optCont2.Name = "optCont2"
@@ -352,9 +352,9 @@ Partial Class InsuranceNeeds
         '
         'optBuild2
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optBuild2, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optBuild2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optBuild2.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optBuild2, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optBuild2, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optBuild2, Nothing)
         Me.optBuild2.Location = New System.Drawing.Point(5, 241)
         Me.optBuild2.Name = "optBuild2"
@@ -363,9 +363,9 @@ Partial Class InsuranceNeeds
         '
         'optPMI2
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optPMI2, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optPMI2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optPMI2.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optPMI2, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optPMI2, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optPMI2, Nothing)
         Me.optPMI2.Location = New System.Drawing.Point(5, 193)
         Me.optPMI2.Name = "optPMI2"
@@ -374,9 +374,9 @@ Partial Class InsuranceNeeds
         '
         'optASU2
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optASU2, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optASU2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optASU2.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optASU2, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optASU2, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optASU2, Nothing)
         Me.optASU2.Location = New System.Drawing.Point(5, 129)
         Me.optASU2.Name = "optASU2"
@@ -385,9 +385,9 @@ Partial Class InsuranceNeeds
         '
         'optCI2
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optCI2, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optCI2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optCI2.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optCI2, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optCI2, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optCI2, Nothing)
         Me.optCI2.Location = New System.Drawing.Point(5, 73)
         Me.optCI2.Name = "optCI2"
@@ -396,9 +396,9 @@ Partial Class InsuranceNeeds
         '
         'optLife2
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optLife2, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optLife2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optLife2.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optLife2, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optLife2, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optLife2, Nothing)
         Me.optLife2.Location = New System.Drawing.Point(5, 17)
         Me.optLife2.Name = "optLife2"
@@ -450,9 +450,9 @@ Partial Class InsuranceNeeds
         '
         'txtContents1
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtContents1, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtContents1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.txtContents1.BackColor = System.Drawing.SystemColors.Window
-        Me.MandatoryExtender.SetClients(Me.txtContents1, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.txtContents1, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.txtContents1, Nothing)
         Me.txtContents1.Enabled = False
         Me.txtContents1.Location = New System.Drawing.Point(327, 309)
@@ -464,9 +464,9 @@ Partial Class InsuranceNeeds
         '
         'optLife1
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optLife1, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optLife1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optLife1.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optLife1, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optLife1, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optLife1, Nothing)
         Me.optLife1.Location = New System.Drawing.Point(327, 17)
         Me.optLife1.Name = "optLife1"
@@ -475,9 +475,9 @@ Partial Class InsuranceNeeds
         '
         'txtBuild1
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtBuild1, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtBuild1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.txtBuild1.BackColor = System.Drawing.SystemColors.Window
-        Me.MandatoryExtender.SetClients(Me.txtBuild1, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.txtBuild1, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.txtBuild1, Nothing)
         Me.txtBuild1.Enabled = False
         Me.txtBuild1.Location = New System.Drawing.Point(327, 261)
@@ -498,9 +498,9 @@ Partial Class InsuranceNeeds
         '
         'txtASU1
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtASU1, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtASU1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.txtASU1.BackColor = System.Drawing.SystemColors.Window
-        Me.MandatoryExtender.SetClients(Me.txtASU1, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.txtASU1, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.txtASU1, Nothing)
         Me.txtASU1.Enabled = False
         Me.txtASU1.Location = New System.Drawing.Point(327, 148)
@@ -512,9 +512,9 @@ Partial Class InsuranceNeeds
         '
         'optCI1
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optCI1, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optCI1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optCI1.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optCI1, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optCI1, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optCI1, Nothing)
         Me.optCI1.Location = New System.Drawing.Point(327, 73)
         Me.optCI1.Name = "optCI1"
@@ -523,9 +523,9 @@ Partial Class InsuranceNeeds
         '
         'txtLife1
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtLife1, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtLife1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.txtLife1.BackColor = System.Drawing.SystemColors.Window
-        Me.MandatoryExtender.SetClients(Me.txtLife1, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.txtLife1, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.txtLife1, Nothing)
         Me.txtLife1.Enabled = False
         Me.txtLife1.Location = New System.Drawing.Point(327, 35)
@@ -546,9 +546,9 @@ Partial Class InsuranceNeeds
         '
         'optWill1
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optWill1, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optWill1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optWill1.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optWill1, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optWill1, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optWill1, Nothing)
         Me.optWill1.Location = New System.Drawing.Point(327, 337)
         Me.optWill1.Name = "optWill1"
@@ -557,9 +557,9 @@ Partial Class InsuranceNeeds
         '
         'optASU1
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optASU1, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optASU1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optASU1.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optASU1, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optASU1, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optASU1, Nothing)
         Me.optASU1.Location = New System.Drawing.Point(327, 129)
         Me.optASU1.Name = "optASU1"
@@ -584,9 +584,9 @@ Partial Class InsuranceNeeds
         '
         'optCont1
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optCont1, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optCont1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optCont1.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optCont1, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optCont1, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optCont1, Nothing)
         Me.optCont1.Location = New System.Drawing.Point(327, 289)
         Me.optCont1.Name = "optCont1"
@@ -595,9 +595,9 @@ Partial Class InsuranceNeeds
         '
         'optPMI1
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optPMI1, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optPMI1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optPMI1.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optPMI1, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optPMI1, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optPMI1, Nothing)
         Me.optPMI1.Location = New System.Drawing.Point(327, 193)
         Me.optPMI1.Name = "optPMI1"
@@ -622,9 +622,9 @@ Partial Class InsuranceNeeds
         '
         'optBuild1
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optBuild1, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optBuild1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optBuild1.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optBuild1, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optBuild1, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optBuild1, Nothing)
         Me.optBuild1.Location = New System.Drawing.Point(327, 241)
         Me.optBuild1.Name = "optBuild1"
@@ -743,8 +743,8 @@ Partial Class InsuranceNeeds
         '
         'cmbPriority1
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.cmbPriority1, crm.MandatoryExtender.AlertStyle.Insurance)
-        Me.MandatoryExtender.SetClients(Me.cmbPriority1, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetAlertStyle(Me.cmbPriority1, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.cmbPriority1, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.cmbPriority1, Nothing)
         Me.cmbPriority1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbPriority1.Items.AddRange(New Object() {"", "1", "2", "3"})
@@ -772,8 +772,8 @@ Partial Class InsuranceNeeds
         '
         'txtReason8
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtReason8, crm.MandatoryExtender.AlertStyle.Insurance)
-        Me.MandatoryExtender.SetClients(Me.txtReason8, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtReason8, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.txtReason8, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.txtReason8, Nothing)
         Me.txtReason8.Location = New System.Drawing.Point(152, 432)
         Me.txtReason8.Name = "txtReason8"
@@ -783,8 +783,8 @@ Partial Class InsuranceNeeds
         '
         'txtReason9
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtReason9, crm.MandatoryExtender.AlertStyle.Insurance)
-        Me.MandatoryExtender.SetClients(Me.txtReason9, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtReason9, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.txtReason9, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.txtReason9, Nothing)
         Me.txtReason9.Location = New System.Drawing.Point(152, 480)
         Me.txtReason9.Name = "txtReason9"
@@ -794,8 +794,8 @@ Partial Class InsuranceNeeds
         '
         'cmbPriority9
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.cmbPriority9, crm.MandatoryExtender.AlertStyle.Insurance)
-        Me.MandatoryExtender.SetClients(Me.cmbPriority9, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetAlertStyle(Me.cmbPriority9, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.cmbPriority9, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.cmbPriority9, Nothing)
         Me.cmbPriority9.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbPriority9.Items.AddRange(New Object() {"", "1", "2", "3"})
@@ -806,8 +806,8 @@ Partial Class InsuranceNeeds
         '
         'cmbPriority8
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.cmbPriority8, crm.MandatoryExtender.AlertStyle.Insurance)
-        Me.MandatoryExtender.SetClients(Me.cmbPriority8, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetAlertStyle(Me.cmbPriority8, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.cmbPriority8, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.cmbPriority8, Nothing)
         Me.cmbPriority8.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbPriority8.Items.AddRange(New Object() {"", "1", "2", "3"})
@@ -818,8 +818,8 @@ Partial Class InsuranceNeeds
         '
         'cmbPriority7
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.cmbPriority7, crm.MandatoryExtender.AlertStyle.Insurance)
-        Me.MandatoryExtender.SetClients(Me.cmbPriority7, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetAlertStyle(Me.cmbPriority7, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.cmbPriority7, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.cmbPriority7, Nothing)
         Me.cmbPriority7.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbPriority7.Items.AddRange(New Object() {"", "1", "2", "3"})
@@ -830,8 +830,8 @@ Partial Class InsuranceNeeds
         '
         'cmbPriority6
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.cmbPriority6, crm.MandatoryExtender.AlertStyle.Insurance)
-        Me.MandatoryExtender.SetClients(Me.cmbPriority6, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetAlertStyle(Me.cmbPriority6, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.cmbPriority6, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.cmbPriority6, Nothing)
         Me.cmbPriority6.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbPriority6.Items.AddRange(New Object() {"", "1", "2", "3"})
@@ -842,8 +842,8 @@ Partial Class InsuranceNeeds
         '
         'cmbPriority5
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.cmbPriority5, crm.MandatoryExtender.AlertStyle.Insurance)
-        Me.MandatoryExtender.SetClients(Me.cmbPriority5, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetAlertStyle(Me.cmbPriority5, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.cmbPriority5, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.cmbPriority5, Nothing)
         Me.cmbPriority5.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbPriority5.Items.AddRange(New Object() {"", "1", "2", "3"})
@@ -854,8 +854,8 @@ Partial Class InsuranceNeeds
         '
         'cmbPriority4
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.cmbPriority4, crm.MandatoryExtender.AlertStyle.Insurance)
-        Me.MandatoryExtender.SetClients(Me.cmbPriority4, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetAlertStyle(Me.cmbPriority4, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.cmbPriority4, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.cmbPriority4, Nothing)
         Me.cmbPriority4.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbPriority4.Items.AddRange(New Object() {"", "1", "2", "3"})
@@ -866,8 +866,8 @@ Partial Class InsuranceNeeds
         '
         'cmbPriority3
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.cmbPriority3, crm.MandatoryExtender.AlertStyle.Insurance)
-        Me.MandatoryExtender.SetClients(Me.cmbPriority3, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetAlertStyle(Me.cmbPriority3, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.cmbPriority3, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.cmbPriority3, Nothing)
         Me.cmbPriority3.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbPriority3.Items.AddRange(New Object() {"", "1", "2", "3"})
@@ -878,8 +878,8 @@ Partial Class InsuranceNeeds
         '
         'cmbPriority2
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.cmbPriority2, crm.MandatoryExtender.AlertStyle.Insurance)
-        Me.MandatoryExtender.SetClients(Me.cmbPriority2, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetAlertStyle(Me.cmbPriority2, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.cmbPriority2, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.cmbPriority2, Nothing)
         Me.cmbPriority2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbPriority2.Items.AddRange(New Object() {"", "1", "2", "3"})
@@ -899,8 +899,8 @@ Partial Class InsuranceNeeds
         '
         'txtReason7
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtReason7, crm.MandatoryExtender.AlertStyle.Insurance)
-        Me.MandatoryExtender.SetClients(Me.txtReason7, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtReason7, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.txtReason7, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.txtReason7, Nothing)
         Me.txtReason7.Location = New System.Drawing.Point(152, 392)
         Me.txtReason7.Name = "txtReason7"
@@ -919,8 +919,8 @@ Partial Class InsuranceNeeds
         '
         'txtReason6
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtReason6, crm.MandatoryExtender.AlertStyle.Insurance)
-        Me.MandatoryExtender.SetClients(Me.txtReason6, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtReason6, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.txtReason6, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.txtReason6, Nothing)
         Me.txtReason6.Location = New System.Drawing.Point(152, 336)
         Me.txtReason6.Name = "txtReason6"
@@ -939,8 +939,8 @@ Partial Class InsuranceNeeds
         '
         'txtReason5
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtReason5, crm.MandatoryExtender.AlertStyle.Insurance)
-        Me.MandatoryExtender.SetClients(Me.txtReason5, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtReason5, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.txtReason5, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.txtReason5, Nothing)
         Me.txtReason5.Location = New System.Drawing.Point(152, 280)
         Me.txtReason5.Name = "txtReason5"
@@ -959,8 +959,8 @@ Partial Class InsuranceNeeds
         '
         'txtReason4
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtReason4, crm.MandatoryExtender.AlertStyle.Insurance)
-        Me.MandatoryExtender.SetClients(Me.txtReason4, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtReason4, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.txtReason4, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.txtReason4, Nothing)
         Me.txtReason4.Location = New System.Drawing.Point(152, 224)
         Me.txtReason4.Name = "txtReason4"
@@ -979,8 +979,8 @@ Partial Class InsuranceNeeds
         '
         'txtReason3
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtReason3, crm.MandatoryExtender.AlertStyle.Insurance)
-        Me.MandatoryExtender.SetClients(Me.txtReason3, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtReason3, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.txtReason3, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.txtReason3, Nothing)
         Me.txtReason3.Location = New System.Drawing.Point(152, 168)
         Me.txtReason3.Name = "txtReason3"
@@ -999,8 +999,8 @@ Partial Class InsuranceNeeds
         '
         'txtReason2
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtReason2, crm.MandatoryExtender.AlertStyle.Insurance)
-        Me.MandatoryExtender.SetClients(Me.txtReason2, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtReason2, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.txtReason2, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.txtReason2, Nothing)
         Me.txtReason2.Location = New System.Drawing.Point(152, 112)
         Me.txtReason2.Name = "txtReason2"
@@ -1019,8 +1019,8 @@ Partial Class InsuranceNeeds
         '
         'txtReason1
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtReason1, crm.MandatoryExtender.AlertStyle.Insurance)
-        Me.MandatoryExtender.SetClients(Me.txtReason1, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtReason1, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.txtReason1, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.txtReason1, Nothing)
         Me.txtReason1.Location = New System.Drawing.Point(152, 56)
         Me.txtReason1.Name = "txtReason1"
@@ -1131,9 +1131,9 @@ Partial Class InsuranceNeeds
         '
         'optApp2Q9
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optApp2Q9, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optApp2Q9, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optApp2Q9.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optApp2Q9, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optApp2Q9, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optApp2Q9, Nothing)
         Me.optApp2Q9.Location = New System.Drawing.Point(16, 464)
         Me.optApp2Q9.Name = "optApp2Q9"
@@ -1142,9 +1142,9 @@ Partial Class InsuranceNeeds
         '
         'optApp2Q8
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optApp2Q8, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optApp2Q8, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optApp2Q8.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optApp2Q8, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optApp2Q8, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optApp2Q8, Nothing)
         Me.optApp2Q8.Location = New System.Drawing.Point(16, 416)
         Me.optApp2Q8.Name = "optApp2Q8"
@@ -1153,9 +1153,9 @@ Partial Class InsuranceNeeds
         '
         'optApp2Q7
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optApp2Q7, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optApp2Q7, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optApp2Q7.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optApp2Q7, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optApp2Q7, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optApp2Q7, Nothing)
         Me.optApp2Q7.Location = New System.Drawing.Point(16, 360)
         Me.optApp2Q7.Name = "optApp2Q7"
@@ -1164,9 +1164,9 @@ Partial Class InsuranceNeeds
         '
         'optApp2Q6
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optApp2Q6, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optApp2Q6, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optApp2Q6.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optApp2Q6, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optApp2Q6, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optApp2Q6, Nothing)
         Me.optApp2Q6.Location = New System.Drawing.Point(16, 304)
         Me.optApp2Q6.Name = "optApp2Q6"
@@ -1175,9 +1175,9 @@ Partial Class InsuranceNeeds
         '
         'optApp2Q5
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optApp2Q5, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optApp2Q5, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optApp2Q5.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optApp2Q5, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optApp2Q5, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optApp2Q5, Nothing)
         Me.optApp2Q5.Location = New System.Drawing.Point(16, 248)
         Me.optApp2Q5.Name = "optApp2Q5"
@@ -1186,9 +1186,9 @@ Partial Class InsuranceNeeds
         '
         'optApp2Q4
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optApp2Q4, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optApp2Q4, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optApp2Q4.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optApp2Q4, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optApp2Q4, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optApp2Q4, Nothing)
         Me.optApp2Q4.Location = New System.Drawing.Point(16, 192)
         Me.optApp2Q4.Name = "optApp2Q4"
@@ -1197,9 +1197,9 @@ Partial Class InsuranceNeeds
         '
         'optApp2Q3
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optApp2Q3, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optApp2Q3, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optApp2Q3.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optApp2Q3, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optApp2Q3, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optApp2Q3, Nothing)
         Me.optApp2Q3.Location = New System.Drawing.Point(16, 136)
         Me.optApp2Q3.Name = "optApp2Q3"
@@ -1208,9 +1208,9 @@ Partial Class InsuranceNeeds
         '
         'optApp2Q2
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optApp2Q2, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optApp2Q2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optApp2Q2.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optApp2Q2, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optApp2Q2, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optApp2Q2, Nothing)
         Me.optApp2Q2.Location = New System.Drawing.Point(16, 80)
         Me.optApp2Q2.Name = "optApp2Q2"
@@ -1227,9 +1227,9 @@ Partial Class InsuranceNeeds
         '
         'optApp2Q1
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optApp2Q1, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optApp2Q1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optApp2Q1.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optApp2Q1, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optApp2Q1, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optApp2Q1, Nothing)
         Me.optApp2Q1.Location = New System.Drawing.Point(16, 32)
         Me.optApp2Q1.Name = "optApp2Q1"
@@ -1254,9 +1254,9 @@ Partial Class InsuranceNeeds
         '
         'optApp1Q9
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optApp1Q9, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optApp1Q9, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optApp1Q9.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optApp1Q9, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optApp1Q9, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optApp1Q9, Nothing)
         Me.optApp1Q9.Location = New System.Drawing.Point(360, 464)
         Me.optApp1Q9.Name = "optApp1Q9"
@@ -1265,9 +1265,9 @@ Partial Class InsuranceNeeds
         '
         'optApp1Q8
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optApp1Q8, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optApp1Q8, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optApp1Q8.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optApp1Q8, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optApp1Q8, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optApp1Q8, Nothing)
         Me.optApp1Q8.Location = New System.Drawing.Point(360, 416)
         Me.optApp1Q8.Name = "optApp1Q8"
@@ -1276,9 +1276,9 @@ Partial Class InsuranceNeeds
         '
         'optApp1Q7
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optApp1Q7, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optApp1Q7, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optApp1Q7.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optApp1Q7, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optApp1Q7, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optApp1Q7, Nothing)
         Me.optApp1Q7.Location = New System.Drawing.Point(360, 360)
         Me.optApp1Q7.Name = "optApp1Q7"
@@ -1287,9 +1287,9 @@ Partial Class InsuranceNeeds
         '
         'optApp1Q6
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optApp1Q6, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optApp1Q6, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optApp1Q6.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optApp1Q6, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optApp1Q6, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optApp1Q6, Nothing)
         Me.optApp1Q6.Location = New System.Drawing.Point(360, 304)
         Me.optApp1Q6.Name = "optApp1Q6"
@@ -1298,9 +1298,9 @@ Partial Class InsuranceNeeds
         '
         'optApp1Q5
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optApp1Q5, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optApp1Q5, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optApp1Q5.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optApp1Q5, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optApp1Q5, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optApp1Q5, Nothing)
         Me.optApp1Q5.Location = New System.Drawing.Point(360, 248)
         Me.optApp1Q5.Name = "optApp1Q5"
@@ -1309,9 +1309,9 @@ Partial Class InsuranceNeeds
         '
         'optApp1Q4
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optApp1Q4, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optApp1Q4, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optApp1Q4.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optApp1Q4, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optApp1Q4, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optApp1Q4, Nothing)
         Me.optApp1Q4.Location = New System.Drawing.Point(360, 192)
         Me.optApp1Q4.Name = "optApp1Q4"
@@ -1320,9 +1320,9 @@ Partial Class InsuranceNeeds
         '
         'optApp1Q3
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optApp1Q3, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optApp1Q3, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optApp1Q3.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optApp1Q3, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optApp1Q3, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optApp1Q3, Nothing)
         Me.optApp1Q3.Location = New System.Drawing.Point(360, 136)
         Me.optApp1Q3.Name = "optApp1Q3"
@@ -1331,9 +1331,9 @@ Partial Class InsuranceNeeds
         '
         'optApp1Q2
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optApp1Q2, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optApp1Q2, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optApp1Q2.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optApp1Q2, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optApp1Q2, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optApp1Q2, Nothing)
         Me.optApp1Q2.Location = New System.Drawing.Point(360, 80)
         Me.optApp1Q2.Name = "optApp1Q2"
@@ -1342,9 +1342,9 @@ Partial Class InsuranceNeeds
         '
         'optApp1Q1
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optApp1Q1, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optApp1Q1, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optApp1Q1.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optApp1Q1, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optApp1Q1, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optApp1Q1, Nothing)
         Me.optApp1Q1.Location = New System.Drawing.Point(360, 32)
         Me.optApp1Q1.Name = "optApp1Q1"
@@ -1436,9 +1436,9 @@ Partial Class InsuranceNeeds
         '
         'optCICchildren
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optCICchildren, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optCICchildren, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optCICchildren.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optCICchildren, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optCICchildren, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optCICchildren, Nothing)
         Me.optCICchildren.Location = New System.Drawing.Point(496, 48)
         Me.optCICchildren.Name = "optCICchildren"
@@ -1447,9 +1447,9 @@ Partial Class InsuranceNeeds
         '
         'optExtBenefits
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optExtBenefits, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optExtBenefits, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optExtBenefits.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optExtBenefits, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optExtBenefits, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optExtBenefits, Nothing)
         Me.optExtBenefits.Location = New System.Drawing.Point(288, 24)
         Me.optExtBenefits.Name = "optExtBenefits"
@@ -1458,9 +1458,9 @@ Partial Class InsuranceNeeds
         '
         'optLimitedBenefits
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optLimitedBenefits, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optLimitedBenefits, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optLimitedBenefits.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optLimitedBenefits, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optLimitedBenefits, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optLimitedBenefits, Nothing)
         Me.optLimitedBenefits.Location = New System.Drawing.Point(288, 0)
         Me.optLimitedBenefits.Name = "optLimitedBenefits"
@@ -1493,9 +1493,9 @@ Partial Class InsuranceNeeds
         '
         'optCICPermDis
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optCICPermDis, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optCICPermDis, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optCICPermDis.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optCICPermDis, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optCICPermDis, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optCICPermDis, Nothing)
         Me.optCICPermDis.Location = New System.Drawing.Point(216, 72)
         Me.optCICPermDis.Name = "optCICPermDis"
@@ -1512,9 +1512,9 @@ Partial Class InsuranceNeeds
         '
         'optCICBuyBack
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optCICBuyBack, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optCICBuyBack, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optCICBuyBack.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optCICBuyBack, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optCICBuyBack, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optCICBuyBack, Nothing)
         Me.optCICBuyBack.Location = New System.Drawing.Point(200, 48)
         Me.optCICBuyBack.Name = "optCICBuyBack"
@@ -1592,8 +1592,8 @@ Partial Class InsuranceNeeds
         '
         'txtReason10
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtReason10, crm.MandatoryExtender.AlertStyle.Insurance)
-        Me.MandatoryExtender.SetClients(Me.txtReason10, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtReason10, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.txtReason10, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.txtReason10, Nothing)
         Me.txtReason10.Location = New System.Drawing.Point(144, 80)
         Me.txtReason10.Name = "txtReason10"
@@ -1603,8 +1603,8 @@ Partial Class InsuranceNeeds
         '
         'txtReason11
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtReason11, crm.MandatoryExtender.AlertStyle.Insurance)
-        Me.MandatoryExtender.SetClients(Me.txtReason11, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtReason11, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.txtReason11, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.txtReason11, Nothing)
         Me.txtReason11.Location = New System.Drawing.Point(144, 136)
         Me.txtReason11.Name = "txtReason11"
@@ -1614,8 +1614,8 @@ Partial Class InsuranceNeeds
         '
         'txtReason12
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.txtReason12, crm.MandatoryExtender.AlertStyle.Insurance)
-        Me.MandatoryExtender.SetClients(Me.txtReason12, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetAlertStyle(Me.txtReason12, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.txtReason12, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.txtReason12, Nothing)
         Me.txtReason12.Location = New System.Drawing.Point(144, 192)
         Me.txtReason12.Name = "txtReason12"
@@ -1643,8 +1643,8 @@ Partial Class InsuranceNeeds
         '
         'cmbPriority12
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.cmbPriority12, crm.MandatoryExtender.AlertStyle.Insurance)
-        Me.MandatoryExtender.SetClients(Me.cmbPriority12, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetAlertStyle(Me.cmbPriority12, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.cmbPriority12, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.cmbPriority12, Nothing)
         Me.cmbPriority12.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbPriority12.Items.AddRange(New Object() {"", "1", "2", "3"})
@@ -1655,8 +1655,8 @@ Partial Class InsuranceNeeds
         '
         'cmbPriority11
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.cmbPriority11, crm.MandatoryExtender.AlertStyle.Insurance)
-        Me.MandatoryExtender.SetClients(Me.cmbPriority11, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetAlertStyle(Me.cmbPriority11, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.cmbPriority11, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.cmbPriority11, Nothing)
         Me.cmbPriority11.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbPriority11.Items.AddRange(New Object() {"", "1", "2", "3"})
@@ -1667,8 +1667,8 @@ Partial Class InsuranceNeeds
         '
         'cmbPriority10
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.cmbPriority10, crm.MandatoryExtender.AlertStyle.Insurance)
-        Me.MandatoryExtender.SetClients(Me.cmbPriority10, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetAlertStyle(Me.cmbPriority10, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.cmbPriority10, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.cmbPriority10, Nothing)
         Me.cmbPriority10.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbPriority10.Items.AddRange(New Object() {"", "1", "2", "3"})
@@ -1725,9 +1725,9 @@ Partial Class InsuranceNeeds
         '
         'optApp2Q12
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optApp2Q12, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optApp2Q12, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optApp2Q12.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optApp2Q12, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optApp2Q12, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optApp2Q12, Nothing)
         Me.optApp2Q12.Location = New System.Drawing.Point(16, 152)
         Me.optApp2Q12.Name = "optApp2Q12"
@@ -1736,9 +1736,9 @@ Partial Class InsuranceNeeds
         '
         'optApp2Q11
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optApp2Q11, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optApp2Q11, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optApp2Q11.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optApp2Q11, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optApp2Q11, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optApp2Q11, Nothing)
         Me.optApp2Q11.Location = New System.Drawing.Point(16, 96)
         Me.optApp2Q11.Name = "optApp2Q11"
@@ -1755,9 +1755,9 @@ Partial Class InsuranceNeeds
         '
         'optApp2Q10
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optApp2Q10, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optApp2Q10, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optApp2Q10.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optApp2Q10, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optApp2Q10, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optApp2Q10, Nothing)
         Me.optApp2Q10.Location = New System.Drawing.Point(16, 40)
         Me.optApp2Q10.Name = "optApp2Q10"
@@ -1801,9 +1801,9 @@ Partial Class InsuranceNeeds
         '
         'optApp1Q12
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optApp1Q12, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optApp1Q12, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optApp1Q12.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optApp1Q12, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optApp1Q12, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optApp1Q12, Nothing)
         Me.optApp1Q12.Location = New System.Drawing.Point(352, 171)
         Me.optApp1Q12.Name = "optApp1Q12"
@@ -1812,9 +1812,9 @@ Partial Class InsuranceNeeds
         '
         'optApp1Q11
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optApp1Q11, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optApp1Q11, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optApp1Q11.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optApp1Q11, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optApp1Q11, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optApp1Q11, Nothing)
         Me.optApp1Q11.Location = New System.Drawing.Point(352, 115)
         Me.optApp1Q11.Name = "optApp1Q11"
@@ -1823,9 +1823,9 @@ Partial Class InsuranceNeeds
         '
         'optApp1Q10
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optApp1Q10, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optApp1Q10, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optApp1Q10.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optApp1Q10, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optApp1Q10, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optApp1Q10, Nothing)
         Me.optApp1Q10.Location = New System.Drawing.Point(352, 59)
         Me.optApp1Q10.Name = "optApp1Q10"
@@ -1852,9 +1852,9 @@ Partial Class InsuranceNeeds
         '
         'CombineCIOptionYesNo
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.CombineCIOptionYesNo, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.CombineCIOptionYesNo, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.CombineCIOptionYesNo.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.CombineCIOptionYesNo, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.CombineCIOptionYesNo, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.CombineCIOptionYesNo, Nothing)
         Me.CombineCIOptionYesNo.Location = New System.Drawing.Point(232, 300)
         Me.CombineCIOptionYesNo.Name = "CombineCIOptionYesNo"
@@ -1882,8 +1882,8 @@ Partial Class InsuranceNeeds
         '
         'cboLifeDeath
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.cboLifeDeath, crm.MandatoryExtender.AlertStyle.Insurance)
-        Me.MandatoryExtender.SetClients(Me.cboLifeDeath, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetAlertStyle(Me.cboLifeDeath, crm.MandatoryExtender.AlertStyle.BackColour)
+        Me.MandatoryExtender.SetClients(Me.cboLifeDeath, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.cboLifeDeath, Nothing)
         Me.cboLifeDeath.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboLifeDeath.Items.AddRange(New Object() {"First Death", "Last Death"})
@@ -1918,9 +1918,9 @@ Partial Class InsuranceNeeds
         '
         'optLifeTrust
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optLifeTrust, crm.MandatoryExtender.AlertStyle.Insurance)
+        Me.MandatoryExtender.SetAlertStyle(Me.optLifeTrust, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optLifeTrust.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optLifeTrust, crmDBA.SystemInfo.UserSettings.eCDversion.WEBTrue)
+        Me.MandatoryExtender.SetClients(Me.optLifeTrust, crmDBA.SystemInfo.UserSettings.eCDversion.Standard)
         Me.MandatoryExtender.SetContainer(Me.optLifeTrust, Nothing)
         Me.optLifeTrust.Location = New System.Drawing.Point(353, 361)
         Me.optLifeTrust.Name = "optLifeTrust"

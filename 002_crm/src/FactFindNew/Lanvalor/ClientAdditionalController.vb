@@ -90,9 +90,9 @@ Public Class ClientAdditionalController : Inherits crm.FactFindNew.ClientAdditio
 
 			Dim App1PrevAddressListComplete As Boolean = True
 			Dim App2PrevAddressListComplete As Boolean = True
-			' Only PrideRia checks previous-address history; for every other type both flags stay
+			' Only MortgageFound checks previous-address history; for every other type both flags stay
 			' True and the result rests on the mandatory extender alone.
-			If LanvalorFactFindType = LanvalorFactFindType.PrideRia Then
+			If LanvalorFactFindType = LanvalorFactFindType.MortgageFound Then
 				' Three years is taken as 1095 days, so leap days are ignored: when the span
 				' crosses a 29 February, the cutoff falls one calendar day later than the same
 				' date three years back. The time of day is then dropped so comparisons count
@@ -128,8 +128,8 @@ Public Class ClientAdditionalController : Inherits crm.FactFindNew.ClientAdditio
 			' When both applicants are covered, the stars are cleared for both buttons before
 			' returning, because an earlier call may have added them.
 			If App1PrevAddressListComplete And App2PrevAddressListComplete Then
-				MandatoryExtenderControl.RemoveExternalAlert(PreviousAddress1Button, MortPanel, MandatoryExtender.AlertStyle.Star)
-				MandatoryExtenderControl.RemoveExternalAlert(PreviousAddress2Button, App2MortPanel, MandatoryExtender.AlertStyle.Star)
+				MandatoryExtenderControl.RemoveExternalAlert(PreviousAddress1Button, MortPanel, MandatoryExtender.AlertStyle.IconRight)
+				MandatoryExtenderControl.RemoveExternalAlert(PreviousAddress2Button, App2MortPanel, MandatoryExtender.AlertStyle.IconRight)
 
 				Return MandatoryExtenderControl.IsValid
 			End If
@@ -143,18 +143,18 @@ Public Class ClientAdditionalController : Inherits crm.FactFindNew.ClientAdditio
 			' True.
 			If Not blnMandatoryCheck.HasValue Or blnMandatoryCheck = True Then
 				If App1PrevAddressListComplete = True Then
-					MandatoryExtenderControl.RemoveExternalAlert(PreviousAddress1Button, MortPanel, MandatoryExtender.AlertStyle.Star)
+					MandatoryExtenderControl.RemoveExternalAlert(PreviousAddress1Button, MortPanel, MandatoryExtender.AlertStyle.IconRight)
 				Else
-					MandatoryExtenderControl.AddExternalAlert(PreviousAddress1Button, MortPanel, MandatoryExtender.AlertStyle.Star)
+					MandatoryExtenderControl.AddExternalAlert(PreviousAddress1Button, MortPanel, MandatoryExtender.AlertStyle.IconRight)
 					App1Valid = False
 				End If
 			End If
 			blnMandatoryCheck = MandatoryExtenderControl.GetMandatoryStatusFromSetupValues(PreviousAddress2Button.Name, App2MortPanel.Name)
 			If Not blnMandatoryCheck.HasValue Or blnMandatoryCheck = True Then
 				If App2PrevAddressListComplete = True Then
-					MandatoryExtenderControl.RemoveExternalAlert(PreviousAddress2Button, App2MortPanel, MandatoryExtender.AlertStyle.Star)
+					MandatoryExtenderControl.RemoveExternalAlert(PreviousAddress2Button, App2MortPanel, MandatoryExtender.AlertStyle.IconRight)
 				Else
-					MandatoryExtenderControl.AddExternalAlert(PreviousAddress2Button, App2MortPanel, MandatoryExtender.AlertStyle.Star)
+					MandatoryExtenderControl.AddExternalAlert(PreviousAddress2Button, App2MortPanel, MandatoryExtender.AlertStyle.IconRight)
 					App2Valid = False
 				End If
 			End If
@@ -419,7 +419,7 @@ Public Class ClientAdditionalController : Inherits crm.FactFindNew.ClientAdditio
 		CopyPreviousAddressButton.Enabled = ClientData.isJoint _
 		 And Not pobjClientData.ClientReadOnly
 
-		' Runs after the data is loaded. For Life, this disables the previous-address buttons and
+		' Runs after the data is loaded. For ProtectionOnly, this disables the previous-address buttons and
 		' the residential and electoral controls after the load has set them.
 		InitializeMandatoryStatus()
 
@@ -516,24 +516,24 @@ Public Class ClientAdditionalController : Inherits crm.FactFindNew.ClientAdditio
 		SetMandatoryStatus(Smoker2OptionMoreControl, ClientAdditionalLanvalor, True)
 
 
-		' PrideRia and Annex make the same controls mandatory. Life makes residential status and
+		' MortgageFound and MortgageLooking make the same controls mandatory. ProtectionOnly makes residential status and
 		' electoral roll optional and also disables them.
 		Select Case LanvalorFactFindType
-			Case LanvalorFactFindType.PrideRia
+			Case LanvalorFactFindType.MortgageFound
 				SetMandatoryStatus(ResidentialStatus1ComboBox, MortPanel, True)
 				SetMandatoryStatus(ResidentialStatus2ComboBox, App2MortPanel, True)
 				SetMandatoryStatus(ElectoralRoll1OptionYesNoControl, ElectoralRoll1Panel, True)
 				SetMandatoryStatus(ElectoralRoll2OptionYesNoControl, ElectoralRoll2Panel, True)
 
 
-			Case LanvalorFactFindType.Annex
+			Case LanvalorFactFindType.MortgageLooking
 				SetMandatoryStatus(ResidentialStatus1ComboBox, MortPanel, True)
 				SetMandatoryStatus(ResidentialStatus2ComboBox, App2MortPanel, True)
 				SetMandatoryStatus(ElectoralRoll1OptionYesNoControl, ElectoralRoll1Panel, True)
 				SetMandatoryStatus(ElectoralRoll2OptionYesNoControl, ElectoralRoll2Panel, True)
 
 
-			Case LanvalorFactFindType.Life
+			Case LanvalorFactFindType.ProtectionOnly
 				SetMandatoryStatus(ResidentialStatus1ComboBox, MortPanel, False)
 				SetMandatoryStatus(ResidentialStatus2ComboBox, App2MortPanel, False)
 
@@ -553,12 +553,12 @@ Public Class ClientAdditionalController : Inherits crm.FactFindNew.ClientAdditio
 	End Sub
 
 	''' <summary>
-	''' Every control is registered with a star alert, the lanvalor client version and the container
+	''' Every control is registered with the IconRight alert, the lanvalor client version and the container
 	''' passed in, so each one uses the same alert style.
 	''' </summary>
 	Private Sub SetMandatoryStatus(ByVal pobjControl As Control, ByVal pobjContainer As Control, ByVal pblnMandatory As Boolean)
 
-		MandatoryExtenderControl.SetAlertStyle(pobjControl, MandatoryExtender.AlertStyle.Star)
+		MandatoryExtenderControl.SetAlertStyle(pobjControl, MandatoryExtender.AlertStyle.IconRight)
 		MandatoryExtenderControl.SetClients(pobjControl, crmDBA.SystemInfo.UserSettings.eCDversion.lanvalor)
 		MandatoryExtenderControl.SetContainer(pobjControl, pobjContainer)
 		MandatoryExtenderControl.SetMandatory(pobjControl, pblnMandatory)
@@ -640,9 +640,9 @@ Public Class ClientAdditionalController : Inherits crm.FactFindNew.ClientAdditio
 
 		If sender Is Moved1DateLookupControl Then
 			If IsDate(Moved1DateLookupControl.Text) Then
-				' Life fact finds never allow previous addresses, whatever the move-in date.
+				' Protection-only fact finds never allow previous addresses, whatever the move-in date.
 				' Unparseable text in the date box also disables the button.
-				PreviousAddress1Button.Enabled = (LanvalorFactFindType <> LanvalorFactFindType.Life) _
+				PreviousAddress1Button.Enabled = (LanvalorFactFindType <> LanvalorFactFindType.ProtectionOnly) _
 				  And (DateDiff(DateInterval.Day, CDate(Moved1DateLookupControl.Text), ThreeYrsAgo) < 0)
 			Else
 				PreviousAddress1Button.Enabled = False
@@ -652,7 +652,7 @@ Public Class ClientAdditionalController : Inherits crm.FactFindNew.ClientAdditio
 		If sender Is Moved2DateLookupControl Then
 			If IsDate(Moved2DateLookupControl.Text) Then
 
-				PreviousAddress2Button.Enabled = (LanvalorFactFindType <> LanvalorFactFindType.Life) _
+				PreviousAddress2Button.Enabled = (LanvalorFactFindType <> LanvalorFactFindType.ProtectionOnly) _
 				  And (DateDiff(DateInterval.Day, CDate(Moved2DateLookupControl.Text), ThreeYrsAgo) < 0)
 			Else
 				PreviousAddress2Button.Enabled = False

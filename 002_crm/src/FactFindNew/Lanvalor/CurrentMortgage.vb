@@ -280,10 +280,10 @@ Partial Public Class CurrentMortgage
     End Sub
 
     Private Sub SetMandatoryStatus(ByVal pobjControl As Control, ByVal pobjContainer As Control, ByVal pblnMandatory As Boolean)
-        mandatoryExtenderCurrentMortgage.SetAlertStyle(pobjControl, crm.MandatoryExtender.AlertStyle.ControlStyle)
-        ' Every mandatory control set here applies only to the LanvalorClientDirect client
+        mandatoryExtenderCurrentMortgage.SetAlertStyle(pobjControl, crm.MandatoryExtender.AlertStyle.IconRight)
+        ' Every mandatory control set here applies only to the Lanvalor client
         ' version.
-        mandatoryExtenderCurrentMortgage.SetClients(pobjControl, crmDBA.SystemInfo.UserSettings.eCDversion.LanvalorClientDirect)
+        mandatoryExtenderCurrentMortgage.SetClients(pobjControl, crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor)
         mandatoryExtenderCurrentMortgage.SetContainer(pobjControl, pobjContainer)
 
         mandatoryExtenderCurrentMortgage.SetMandatory(pobjControl, pblnMandatory)

@@ -16,7 +16,7 @@ Public Class Employment
 #Region "Overridden Followup.IsComplete Property"
 
     ''' <summary>
-    ''' Redemption counts only the mandatory extender's result. Otherwise employer address validity
+    ''' ProtectionOnly counts only the mandatory extender's result. Otherwise employer address validity
     ''' for each applicant is ANDed in, and its alert is added or removed to match.
     ''' </summary>
     Public Overrides ReadOnly Property IsComplete() As Boolean
@@ -41,18 +41,18 @@ Public Class Employment
                 Or GlobalApp.CheckListItemIsChecked(lstEmploy2, "Self Employed", False)) _
                 And blnIsJoint
 
-            ' ReferralAgent never needs an employer address, so both flags drop to the Else
+            ' MortgageLooking never needs an employer address, so both flags drop to the Else
             ' branches, which clear the alerts.
-            If Me.LanvalorFactFindType = Lanvalor.FactFindType.ReferralAgent Then
+            If Me.LanvalorFactFindType = Lanvalor.FactFindType.MortgageLooking Then
                 blnFullAddressRequired = False
                 If blnIsJoint Then
                     blnJointFullAddressRequired = False
                 End If
             End If
 
-            ' Redemption returns before the address checks, so existing address alerts are left as
+            ' ProtectionOnly returns before the address checks, so existing address alerts are left as
             ' they are for that type.
-            If Me.LanvalorFactFindType = Lanvalor.FactFindType.Redemption Then Return blnIsComplete
+            If Me.LanvalorFactFindType = Lanvalor.FactFindType.ProtectionOnly Then Return blnIsComplete
 
             Dim blnApp1EmploymentAddressHasValue As Boolean? = MandatoryExtenderEmployment.GetMandatoryStatusFromSetupValues(Me.btnEmploymentAddress1.Name, Me.Name)
             If blnFullAddressRequired Then
@@ -61,13 +61,13 @@ Public Class Employment
                 If Not blnApp1EmploymentAddressHasValue.HasValue OrElse blnApp1EmploymentAddressHasValue.Value Then
                     blnIsComplete = blnIsComplete And Controller.IsApp1EmploymentAddressValid
                     If Not Controller.IsApp1EmploymentAddressValid Then
-                        MandatoryExtenderEmployment.AddExternalAlert(btnEmploymentAddress1, Me, MandatoryExtender.AlertStyle.ValidationAlert)
+                        MandatoryExtenderEmployment.AddExternalAlert(btnEmploymentAddress1, Me, MandatoryExtender.AlertStyle.IconRight)
                     Else
-                        MandatoryExtenderEmployment.RemoveExternalAlert(btnEmploymentAddress1, Me, MandatoryExtender.AlertStyle.ValidationAlert)
+                        MandatoryExtenderEmployment.RemoveExternalAlert(btnEmploymentAddress1, Me, MandatoryExtender.AlertStyle.IconRight)
                     End If
                 End If
             Else
-                MandatoryExtenderEmployment.RemoveExternalAlert(btnEmploymentAddress1, Me, MandatoryExtender.AlertStyle.ValidationAlert)
+                MandatoryExtenderEmployment.RemoveExternalAlert(btnEmploymentAddress1, Me, MandatoryExtender.AlertStyle.IconRight)
             End If
 
             If blnIsJoint Then
@@ -76,13 +76,13 @@ Public Class Employment
                     If Not blnApp2EmploymentAddressHasValue.HasValue OrElse blnApp2EmploymentAddressHasValue.Value Then
                         blnIsComplete = blnIsComplete And Controller.IsApp2EmploymentAddressValid
                         If Not Controller.IsApp2EmploymentAddressValid Then
-                            MandatoryExtenderEmployment.AddExternalAlert(btnEmploymentAddress2, PanelJoint, MandatoryExtender.AlertStyle.ValidationAlert)
+                            MandatoryExtenderEmployment.AddExternalAlert(btnEmploymentAddress2, PanelJoint, MandatoryExtender.AlertStyle.IconRight)
                         Else
-                            MandatoryExtenderEmployment.RemoveExternalAlert(btnEmploymentAddress2, PanelJoint, MandatoryExtender.AlertStyle.ValidationAlert)
+                            MandatoryExtenderEmployment.RemoveExternalAlert(btnEmploymentAddress2, PanelJoint, MandatoryExtender.AlertStyle.IconRight)
                         End If
                     End If
                 Else
-                    MandatoryExtenderEmployment.RemoveExternalAlert(btnEmploymentAddress2, PanelJoint, MandatoryExtender.AlertStyle.ValidationAlert)
+                    MandatoryExtenderEmployment.RemoveExternalAlert(btnEmploymentAddress2, PanelJoint, MandatoryExtender.AlertStyle.IconRight)
                 End If
             End If
 
@@ -118,9 +118,9 @@ Public Class Employment
         Me.btnPreviousEmployment1.Text = "Previous Employment Details"
         Me.btnPreviousEmployment2.Text = "Previous Employment Details"
 
-        ' The status handler rewrites Enabled on txtEmploy and cboEmpBasis later. For Redemption
+        ' The status handler rewrites Enabled on txtEmploy and cboEmpBasis later. For ProtectionOnly
         ' it forces those to False, so this lock holds.
-        If Me.LanvalorFactFindType = Lanvalor.FactFindType.Redemption Then
+        If Me.LanvalorFactFindType = Lanvalor.FactFindType.ProtectionOnly Then
 
             '... set other employment controls to readonly
             Me.lstEmploy1.Enabled = False
@@ -174,8 +174,8 @@ Public Class Employment
         AddHandler Me.lstEmploy2.SelectedIndexChanged, AddressOf Me.App2EmploymentStatusSelectedIndexChangedHandler
         AddHandler Me.lstEmploy2.Leave, AddressOf Me.App2EmploymentStatusLeaveHandler
 
-        ' Redemption has no mortgage section.
-        Me.PanelMort.Visible = Not (LanvalorFactFindType = Lanvalor.FactFindType.Redemption)
+        ' ProtectionOnly has no mortgage section.
+        Me.PanelMort.Visible = Not (LanvalorFactFindType = Lanvalor.FactFindType.ProtectionOnly)
 
     End Sub
 
@@ -184,28 +184,28 @@ Public Class Employment
 
         Dim blnIsJoint As Boolean = Controller.ClientData.isJoint
 
-        ' Occupation is mandatory for every type, including Redemption. Everything below is
-        ' skipped for Redemption.
+        ' Occupation is mandatory for every type, including ProtectionOnly. Everything below is
+        ' skipped for ProtectionOnly.
         SetMandatoryStatus(txtOcc1, Me, True)
 
         If blnIsJoint Then
             SetMandatoryStatus(txtOcc2, Me.PanelJoint, True)
         End If
 
-        If Not Me.LanvalorFactFindType = Lanvalor.FactFindType.Redemption Then
+        If Not Me.LanvalorFactFindType = Lanvalor.FactFindType.ProtectionOnly Then
 
             SetMandatoryStatus(lstEmploy1, Me, True)
             SetMandatoryStatus(txtEmploy1, Me, True)
-            ' Mirrors IsComplete: ReferralAgent never gets an employer address alert.
-            If Not Controller.IsApp1EmploymentAddressValid AndAlso Me.LanvalorFactFindType <> Lanvalor.FactFindType.ReferralAgent Then
-                MandatoryExtenderEmployment.AddExternalAlert(btnEmploymentAddress1, Me, MandatoryExtender.AlertStyle.ValidationAlert)
+            ' Mirrors IsComplete: MortgageLooking never gets an employer address alert.
+            If Not Controller.IsApp1EmploymentAddressValid AndAlso Me.LanvalorFactFindType <> Lanvalor.FactFindType.MortgageLooking Then
+                MandatoryExtenderEmployment.AddExternalAlert(btnEmploymentAddress1, Me, MandatoryExtender.AlertStyle.IconRight)
             End If
             SetMandatoryStatus(txtOcc1, Me, True)
             SetMandatoryStatus(cboEmpBasis1, Me, True)
             SetMandatoryStatus(dteContractEnd1, Me, True)
             ' Start date, retirement and previous employment are only mandatory for
-            ' ReferralNotSet.
-            If Me.LanvalorFactFindType = Lanvalor.FactFindType.ReferralNotSet Then
+            ' MortgageFound.
+            If Me.LanvalorFactFindType = Lanvalor.FactFindType.MortgageFound Then
                 SetMandatoryStatus(dteStarted1, Me, True)
                 SetMandatoryStatus(txtRetire1, Me, True)
                 ' Previous employment fields are registered against their own panel, not the page.
@@ -219,13 +219,13 @@ Public Class Employment
 
                 SetMandatoryStatus(lstEmploy2, Me.PanelJoint, True)
                 SetMandatoryStatus(txtEmploy2, Me.PanelJoint, True)
-                If Not Controller.IsApp2EmploymentAddressValid AndAlso Me.LanvalorFactFindType <> Lanvalor.FactFindType.ReferralAgent Then
-                    MandatoryExtenderEmployment.AddExternalAlert(btnEmploymentAddress2, Me.PanelJoint, MandatoryExtender.AlertStyle.ValidationAlert)
+                If Not Controller.IsApp2EmploymentAddressValid AndAlso Me.LanvalorFactFindType <> Lanvalor.FactFindType.MortgageLooking Then
+                    MandatoryExtenderEmployment.AddExternalAlert(btnEmploymentAddress2, Me.PanelJoint, MandatoryExtender.AlertStyle.IconRight)
                 End If
                 SetMandatoryStatus(txtOcc2, Me.PanelJoint, True)
                 SetMandatoryStatus(cboEmpBasis2, Me.PanelJoint, True)
                 SetMandatoryStatus(dteContractEnd2, Me.PanelJoint, True)
-                If LanvalorFactFindType = Lanvalor.FactFindType.ReferralNotSet Then
+                If LanvalorFactFindType = Lanvalor.FactFindType.MortgageFound Then
                     SetMandatoryStatus(dteStarted2, Me.PanelJoint, True)
                     SetMandatoryStatus(txtRetire2, Me.PanelJoint, True)
                     SetMandatoryStatus(txtPreEmp2, Me.PanelPrevEmp2, True)
@@ -240,14 +240,14 @@ Public Class Employment
     End Sub
 
     ''' <summary>
-    ''' Registers the control for the LanvalorLimited client and the given container. Passing False
+    ''' Registers the control for the Lanvalor client and the given container. Passing False
     ''' keeps the registration but clears the mandatory flag.
     ''' </summary>
     Private Sub SetMandatoryStatus(ByVal pobjControl As Control, ByVal pobjContainer As Control, ByVal pblnMandatory As Boolean)
         'Note:  Why isn't MandatoryExtender TypeConverter doing this automatically?
 
-        MandatoryExtenderEmployment.SetAlertStyle(pobjControl, MandatoryExtender.AlertStyle.ValidationAlert)
-        MandatoryExtenderEmployment.SetClients(pobjControl, crmDBA.SystemInfo.UserSettings.eCDversion.LanvalorLimited)
+        MandatoryExtenderEmployment.SetAlertStyle(pobjControl, MandatoryExtender.AlertStyle.IconRight)
+        MandatoryExtenderEmployment.SetClients(pobjControl, crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor)
         MandatoryExtenderEmployment.SetContainer(pobjControl, pobjContainer)
         MandatoryExtenderEmployment.SetMandatory(pobjControl, pblnMandatory)
 
@@ -302,10 +302,10 @@ Public Class Employment
         _blnRankVisible1 = _blnEmployVisible1
 
         '//Reset visibility for some controls on the page, date and employed address for redemption
-        If LanvalorFactFindType = Lanvalor.FactFindType.Redemption Then
+        If LanvalorFactFindType = Lanvalor.FactFindType.ProtectionOnly Then
             _blnEmployVisible1 = False
             _blnEmployBasisVisible1 = False
-            ' Occupation stays mandatory for Redemption, so it is kept visible even when no status
+            ' Occupation stays mandatory for ProtectionOnly, so it is kept visible even when no status
             ' is ticked.
             _blnRankVisible1 = _blnRankVisible1 Or Me.lstEmploy1.CheckedIndices.Count = 0
         End If
@@ -318,14 +318,14 @@ Public Class Employment
         ' Hidden employer fields must not block completion, so the address alert is removed and
         ' the start date is made non-mandatory.
         If Not _blnEmployVisible1 Then
-            MandatoryExtenderEmployment.RemoveExternalAlert(btnEmploymentAddress1, Me, MandatoryExtender.AlertStyle.ValidationAlert)
+            MandatoryExtenderEmployment.RemoveExternalAlert(btnEmploymentAddress1, Me, MandatoryExtender.AlertStyle.IconRight)
             SetMandatoryStatus(dteStarted1, Me, False)
         Else
-            If Not Controller.IsApp1EmploymentAddressValid AndAlso Me.LanvalorFactFindType <> Lanvalor.FactFindType.ReferralAgent Then
-                MandatoryExtenderEmployment.AddExternalAlert(btnEmploymentAddress1, Me, MandatoryExtender.AlertStyle.ValidationAlert)
+            If Not Controller.IsApp1EmploymentAddressValid AndAlso Me.LanvalorFactFindType <> Lanvalor.FactFindType.MortgageLooking Then
+                MandatoryExtenderEmployment.AddExternalAlert(btnEmploymentAddress1, Me, MandatoryExtender.AlertStyle.IconRight)
             End If
             ' This applies whenever the employer fields show, for any type, and overrides the
-            ' ReferralNotSet-only rule in InitializeMandatoryStatus.
+            ' MortgageFound-only rule in InitializeMandatoryStatus.
             SetMandatoryStatus(dteStarted1, Me, True)
         End If
 
@@ -357,7 +357,7 @@ Public Class Employment
         _blnRankVisible2 = _blnEmployVisible2
 
         '//Reset visibility for some controls on the page, date and employed address for redemption
-        If LanvalorFactFindType = Lanvalor.FactFindType.Redemption Then
+        If LanvalorFactFindType = Lanvalor.FactFindType.ProtectionOnly Then
             _blnEmployVisible2 = False
             _blnEmployBasisVisible2 = False
             _blnRankVisible2 = _blnRankVisible2 Or Me.lstEmploy2.CheckedIndices.Count = 0
@@ -369,11 +369,11 @@ Public Class Employment
         Me.dteStarted2.Visible = _blnEmployVisible2
 
         If Not _blnEmployVisible2 Then
-            MandatoryExtenderEmployment.RemoveExternalAlert(btnEmploymentAddress2, PanelJoint, MandatoryExtender.AlertStyle.ValidationAlert)
+            MandatoryExtenderEmployment.RemoveExternalAlert(btnEmploymentAddress2, PanelJoint, MandatoryExtender.AlertStyle.IconRight)
             SetMandatoryStatus(dteStarted2, PanelJoint, False)
         Else
-            If Not Controller.IsApp2EmploymentAddressValid AndAlso Me.LanvalorFactFindType <> Lanvalor.FactFindType.ReferralAgent Then
-                MandatoryExtenderEmployment.AddExternalAlert(btnEmploymentAddress2, PanelJoint, MandatoryExtender.AlertStyle.ValidationAlert)
+            If Not Controller.IsApp2EmploymentAddressValid AndAlso Me.LanvalorFactFindType <> Lanvalor.FactFindType.MortgageLooking Then
+                MandatoryExtenderEmployment.AddExternalAlert(btnEmploymentAddress2, PanelJoint, MandatoryExtender.AlertStyle.IconRight)
             End If
             SetMandatoryStatus(dteStarted2, PanelJoint, True)
         End If

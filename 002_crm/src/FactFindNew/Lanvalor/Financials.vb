@@ -151,7 +151,7 @@ Namespace FactFindNew.Lanvalor
 		End Sub
 
 		''' <summary>
-		''' Only the Assisted and SelfAssessment types add mandatory fields here. The second
+		''' Only the MortgageFound and MortgageLooking types add mandatory fields here. The second
 		''' applicant's fields are added only for a joint case. The same version value is passed to
 		''' every call.
 		''' </summary>
@@ -160,8 +160,8 @@ Namespace FactFindNew.Lanvalor
 			Dim lngUserVersion As crmDBA.SystemInfo.UserSettings.eCDversion = 325
 
 			'---set the mandatory status specific to this app type
-			If Me.LanvalorFactFindType = Lanvalor.FactFindType.LanvalorAssisted Or _
-			Me.LanvalorFactFindType = Lanvalor.FactFindType.LanvalorSelfAssessment Then
+			If Me.LanvalorFactFindType = Lanvalor.FactFindType.MortgageFound Or _
+			Me.LanvalorFactFindType = Lanvalor.FactFindType.MortgageLooking Then
 
 				'---App1
 				SetMandatoryStatus(Me.numGrossIncome1, Me, True, lngUserVersion)

@@ -76,7 +76,7 @@ Namespace FactFindNew.Lanvalor
 			Me.optNewBuild.Visible = False
 
 			'---remortgage specific stuff
-			If Me.LanvalorFactFindType = Lanvalor.FactFindType.LanvalorRemortgage Then
+			If Me.LanvalorFactFindType = Lanvalor.FactFindType.ProtectionOnly Then
 				Me.cboLoanType.Enabled = False
 				Me.Label20.Enabled = False
 				Me.optAddBorrow.Enabled = False
@@ -91,7 +91,7 @@ Namespace FactFindNew.Lanvalor
 		End Sub
 
 		''' <summary>
-		''' Alerts use back colour, apply only to the Lanvalor_7612 version, and report against the
+		''' Alerts use back colour, apply only to the Lanvalor version, and report against the
 		''' given container.
 		''' </summary>
 		Private Sub SetMandatoryStatus(ByVal pobjControl As System.Windows.Forms.Control, _
@@ -99,36 +99,36 @@ Namespace FactFindNew.Lanvalor
 			ByVal pblnMandatory As Boolean)
 
 			Me.mandatoryExtenderNewMortgage.SetAlertStyle(pobjControl, crm.MandatoryExtender.AlertStyle.BackColour)
-			Me.mandatoryExtenderNewMortgage.SetClients(pobjControl, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor_7612})
+			Me.mandatoryExtenderNewMortgage.SetClients(pobjControl, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor})
 			Me.mandatoryExtenderNewMortgage.SetContainer(pobjControl, pobjContainer)
 			Me.mandatoryExtenderNewMortgage.SetMandatory(pobjControl, pblnMandatory)
 
 		End Sub
 
 		''' <summary>
-		''' A Remortgage type adds no mandatory fields in either mortgage block. Assisted also
+		''' A ProtectionOnly type adds no mandatory fields in either mortgage block. MortgageFound also
 		''' covers term and property. Positions other than those listed in the Select Case change
-		''' nothing. For buy-to-let, Assisted makes the 40 percent question mandatory, while
-		''' SelfAssessment only enables it.
+		''' nothing. For buy-to-let, MortgageFound makes the 40 percent question mandatory, while
+		''' MortgageLooking only enables it.
 		''' </summary>
 		Protected Overrides Sub InitializeMandatoryStatus()
 
 			'---mortgage
 			'---- Equity Available
-			If Me.LanvalorFactFindType <> Lanvalor.FactFindType.LanvalorRemortgage Then
+			If Me.LanvalorFactFindType <> Lanvalor.FactFindType.ProtectionOnly Then
 				Me.SetMandatoryStatus(Me.txtEquitySavingsAvailable, Me.TabPage1, True)
 			End If
 
 			'---property
-			If Me.LanvalorFactFindType = Lanvalor.FactFindType.LanvalorAssisted Then
+			If Me.LanvalorFactFindType = Lanvalor.FactFindType.MortgageFound Then
 				'---do some RE-Mortgage fields also
 				Me.SetMandatoryStatus(Me.numTerm, Me.TabPage1, True)
 
 				'---property address components
 				Me.MortProperty.pAddress.IsRequired = True
-				Me.MortProperty.SetMandatoryStatus(Me.MortProperty.YearBuilt, True, crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor_7612)
-				Me.MortProperty.SetMandatoryStatus(Me.MortProperty.Bedrooms, True, crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor_7612)
-				Me.MortProperty.SetMandatoryStatus(Me.MortProperty.PropType, True, crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor_7612)
+				Me.MortProperty.SetMandatoryStatus(Me.MortProperty.YearBuilt, True, crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor)
+				Me.MortProperty.SetMandatoryStatus(Me.MortProperty.Bedrooms, True, crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor)
+				Me.MortProperty.SetMandatoryStatus(Me.MortProperty.PropType, True, crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor)
 
 				'---rest of property settings
 				Me.SetMandatoryStatus(Me.cboTenure, Me.TabProperty, True)
@@ -161,7 +161,7 @@ Namespace FactFindNew.Lanvalor
 			End If
 
 			'---new mortgage
-			If Me.LanvalorFactFindType <> Lanvalor.FactFindType.LanvalorRemortgage Then
+			If Me.LanvalorFactFindType <> Lanvalor.FactFindType.ProtectionOnly Then
 				'---- Borrowing Requirement
 				Me.SetMandatoryStatus(Me.cboLoanType, Me.TabPage1, True)
 				Me.SetMandatoryStatus(Me.numHouseAmount, Me.TabPage1, True)
@@ -175,7 +175,7 @@ Namespace FactFindNew.Lanvalor
 
 				'--- Deposit / Equity source
 				Me.SetMandatoryStatus(Me.txtDepsitSource, Me.TabPage1, True)
-				If Me.LanvalorFactFindType = Lanvalor.FactFindType.LanvalorSelfAssessment Then
+				If Me.LanvalorFactFindType = Lanvalor.FactFindType.MortgageLooking Then
 					Select Case m_Client2.InitialClientPosition.ToLower
 						Case "first time buyer", "homemover", "remortgage"
 							Me.SetMandatoryStatus(Me.optSharedOwner, Me.TabProperty, True)
@@ -316,19 +316,19 @@ Namespace FactFindNew.Lanvalor
 
 		''' <summary>
 		''' The base handler runs first. When this is the only property, none of the three are
-		''' mandatory. Otherwise Assisted requires all three and SelfAssessment only optOthMort.
+		''' mandatory. Otherwise MortgageFound requires all three and MortgageLooking only optOthMort.
 		''' Everything is revalidated at once so the alerts match the new rules.
 		''' </summary>
 		Protected Overrides Sub optOnlyProp_ValueChanged(ByVal sender As Object, ByVal value As Boolean)
 
 			MyBase.optOnlyProp_ValueChanged(sender, value)
 
-			If Not value AndAlso Me.LanvalorFactFindType = Lanvalor.FactFindType.LanvalorAssisted Then
+			If Not value AndAlso Me.LanvalorFactFindType = Lanvalor.FactFindType.MortgageFound Then
 				'---all are mandatory here
 				Me.SetMandatoryStatus(Me.optMainRes, Me.PanelMoreProp, True)
 				Me.SetMandatoryStatus(Me.optOthMort, Me.PanelMoreProp, True)
 				Me.SetMandatoryStatus(Me.optClearOthMort, Me.PanelMoreProp, True)
-			ElseIf Not value AndAlso Me.LanvalorFactFindType = Lanvalor.FactFindType.LanvalorSelfAssessment Then
+			ElseIf Not value AndAlso Me.LanvalorFactFindType = Lanvalor.FactFindType.MortgageLooking Then
 				'---only optOthMort is mandatory here
 				Me.SetMandatoryStatus(Me.optMainRes, Me.PanelMoreProp, False)
 				Me.SetMandatoryStatus(Me.optOthMort, Me.PanelMoreProp, True)

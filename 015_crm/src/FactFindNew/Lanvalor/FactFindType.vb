@@ -8,7 +8,11 @@ Namespace FactFindNew.Lanvalor
         ProtectionOnly
         MortgageLooking
         MortgageFound
-        OwnerOccupied
+        ' Types the screens test for that LanvalorFactFindType, worked out from the client's
+        ' initial position, never gives, so those tests stay off.
+        AssistedRemortgage
+        TransferOfEquity
+        Cancellation
     End Enum
 
 End Namespace

@@ -44,9 +44,9 @@ Partial Class BuildingsContents
         '
         'MandatoryExtender
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optCfacts, crm.MandatoryExtender.AlertStyle.NONE)
+        Me.MandatoryExtender.SetAlertStyle(Me.optCfacts, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optCfacts.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optCfacts, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.FinalIncome})
+        Me.MandatoryExtender.SetClients(Me.optCfacts, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.MandatoryExtender.SetContainer(Me.optCfacts, Nothing)
         Me.optCfacts.Location = New System.Drawing.Point(260, 91)
         Me.optCfacts.Name = "optCfacts"
@@ -57,9 +57,9 @@ Partial Class BuildingsContents
         '
         'MandatoryExtender
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optCexcess, crm.MandatoryExtender.AlertStyle.NONE)
+        Me.MandatoryExtender.SetAlertStyle(Me.optCexcess, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optCexcess.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optCexcess, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.FinalIncome})
+        Me.MandatoryExtender.SetClients(Me.optCexcess, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.MandatoryExtender.SetContainer(Me.optCexcess, Nothing)
         Me.optCexcess.Location = New System.Drawing.Point(260, 59)
         Me.optCexcess.Name = "optCexcess"
@@ -70,9 +70,9 @@ Partial Class BuildingsContents
         '
         'MandatoryExtender
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.cboExcess, crm.MandatoryExtender.AlertStyle.NONE)
+        Me.MandatoryExtender.SetAlertStyle(Me.cboExcess, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.cboExcess.BackColor = System.Drawing.SystemColors.Window
-        Me.MandatoryExtender.SetClients(Me.cboExcess, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.FinalIncome})
+        Me.MandatoryExtender.SetClients(Me.cboExcess, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.MandatoryExtender.SetContainer(Me.cboExcess, Nothing)
         Me.cboExcess.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboExcess.FormattingEnabled = True
@@ -84,9 +84,9 @@ Partial Class BuildingsContents
         '
         'MandatoryExtender
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.optBCcoverExists, crm.MandatoryExtender.AlertStyle.NONE)
+        Me.MandatoryExtender.SetAlertStyle(Me.optBCcoverExists, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.optBCcoverExists.BackColor = System.Drawing.Color.Transparent
-        Me.MandatoryExtender.SetClients(Me.optBCcoverExists, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.FinalIncome})
+        Me.MandatoryExtender.SetClients(Me.optBCcoverExists, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.MandatoryExtender.SetContainer(Me.optBCcoverExists, Nothing)
         Me.optBCcoverExists.Location = New System.Drawing.Point(260, 30)
         Me.optBCcoverExists.Name = "optBCcoverExists"
@@ -95,9 +95,9 @@ Partial Class BuildingsContents
         '
         'MandatoryExtender
         '
-        Me.MandatoryExtender.SetAlertStyle(Me.numCcover, crm.MandatoryExtender.AlertStyle.NONE)
+        Me.MandatoryExtender.SetAlertStyle(Me.numCcover, crm.MandatoryExtender.AlertStyle.BackColour)
         Me.numCcover.BackColor = System.Drawing.SystemColors.Window
-        Me.MandatoryExtender.SetClients(Me.numCcover, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.FinalIncome})
+        Me.MandatoryExtender.SetClients(Me.numCcover, New crmDBA.SystemInfo.UserSettings.eCDversion() {crmDBA.SystemInfo.UserSettings.eCDversion.Standard})
         Me.MandatoryExtender.SetContainer(Me.numCcover, Nothing)
         Me.numCcover.Location = New System.Drawing.Point(260, 23)
         Me.numCcover.MaxLength = 8

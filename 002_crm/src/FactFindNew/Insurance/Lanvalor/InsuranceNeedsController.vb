@@ -507,10 +507,10 @@ Public Class InsuranceNeedsController
 
 #Region "Option yes no handlers"
     Friend Overrides Sub LifeOptionYesNoValueChangedHandler(ByVal sender As Object, ByVal pblnValue As Boolean)
-        ' The reason boxes are shown, enabled and mandatory only for ClientsIntroduction and
-        ' AdviceOnly fact-finds. The yes/no answer in pblnValue does not affect this; only the
+        ' The reason boxes are shown, enabled and mandatory only for MortgageLooking and
+        ' MortgageFound fact-finds. The yes/no answer in pblnValue does not affect this; only the
         ' fact-find type does.
-        Dim pblnVisible As Boolean = (Me.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.ClientsIntroduction Or Me.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.AdviceOnly)
+        Dim pblnVisible As Boolean = (Me.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.MortgageLooking Or Me.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.MortgageFound)
 
         If sender Is Me.Life1OptionYesNoControl Then
             Me.InsuranceNeedsControl.txtLife1.Visible = pblnVisible
@@ -533,7 +533,7 @@ Public Class InsuranceNeedsController
         Me.MandatoryExtender.ValidateAll()
     End Sub
     Friend Overrides Sub ASUOptionYesNoValueChangedHandler(ByVal sender As Object, ByVal pblnValue As Boolean)
-        Dim pblnVisible As Boolean = (Me.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.ClientsIntroduction Or Me.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.AdviceOnly)
+        Dim pblnVisible As Boolean = (Me.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.MortgageLooking Or Me.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.MortgageFound)
 
         If sender Is Me.ASU1OptionYesNoControl Then
             Me.InsuranceNeedsControl.txtASU1.Visible = pblnVisible
@@ -558,7 +558,7 @@ Public Class InsuranceNeedsController
         Me.MandatoryExtender.ValidateAll()
     End Sub
     Friend Overrides Sub BuildContOptionYesNoValueChangedHandler(ByVal sender As Object, ByVal pblnValue As Boolean)
-        Dim pblnVisible As Boolean = (Me.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.ClientsIntroduction Or Me.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.AdviceOnly)
+        Dim pblnVisible As Boolean = (Me.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.MortgageLooking Or Me.LanvalorFactFindType = crm.FactFindNew.Lanvalor.FactFindType.MortgageFound)
 
         If sender Is Me.Build1OptionYesNoControl Then
             Me.InsuranceNeedsControl.txtBuild1.Visible = pblnVisible
