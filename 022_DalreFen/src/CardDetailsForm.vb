@@ -140,9 +140,9 @@ Public Class CardDetailsForm
         Dim randomStr As String
 
         If sandBox Then
-            WhichSite = "https://dalrefen.com:5533/"
+            WhichSite = My.Settings.GatewayTestSite
         Else
-            WhichSite = "https://dalrefen.com:4433/"
+            WhichSite = My.Settings.GatewaySite
         End If
         Try
             randomStr = ComboBoxExpYear.Text.Substring(2, 2) & ComboBoxExpMonth.Text

@@ -28,7 +28,7 @@ Namespace My
         ''' </summary>
         <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/updates/")> _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8091/updates/")> _
         Public ReadOnly Property UpdateURL1() As String
             Get
                 Return CType(Me("UpdateURL1"), String)
@@ -40,7 +40,7 @@ Namespace My
         ''' </summary>
         <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/Default/Updates/")> _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8091/Default/Updates/")> _
         Public ReadOnly Property UpdateURL2() As String
             Get
                 Return CType(Me("UpdateURL2"), String)

@@ -23,12 +23,25 @@ Namespace My
         End Property
 
         ''' <summary>
+        ''' The MI logging service (errorws.MI); by default on this machine.
+        ''' </summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl), _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8091/Central/Mi.asmx")> _
+        Public ReadOnly Property errorws_MI() As String
+            Get
+                Return CType(Me("errorws_MI"), String)
+            End Get
+        End Property
+
+        ''' <summary>
         ''' The quote-persist service (thekeywebService.QuotePersist); by default on this machine.
         ''' </summary>
         <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl), _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/QuotePersist/test/quotepersist.asmx")> _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8091/QuotePersist/test/quotepersist.asmx")> _
         Public ReadOnly Property thekeywebService_QuotePersist() As String
             Get
                 Return CType(Me("thekeywebService_QuotePersist"), String)
@@ -40,7 +53,7 @@ Namespace My
         ''' </summary>
         <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/ifapreview/Portal/ClientDataSystems/launchquote.asp")> _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8091/ifapreview/Portal/ClientDataSystems/launchquote.asp")> _
         Public ReadOnly Property ExchangePreviewUrl() As String
             Get
                 Return CType(Me("ExchangePreviewUrl"), String)
@@ -52,7 +65,7 @@ Namespace My
         ''' </summary>
         <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/exweb/Portal/ClientDataSystems/launchquote.asp")> _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8091/exweb/Portal/ClientDataSystems/launchquote.asp")> _
         Public ReadOnly Property ExchangeUrl() As String
             Get
                 Return CType(Me("ExchangeUrl"), String)

@@ -38,7 +38,7 @@ Namespace errorws
         ''' </summary>
         Public Sub New()
             MyBase.New
-            Me.Url = "http://203.0.113.5/Central/Mi.asmx"
+            Me.Url = Global.My.MySettings.Default.errorws_MI
             If (Me.IsLocalFileSystemWebService(Me.Url) = true) Then
                 Me.UseDefaultCredentials = true
                 Me.useDefaultCredentialsSetExplicitly = false

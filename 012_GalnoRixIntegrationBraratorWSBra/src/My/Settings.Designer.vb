@@ -28,7 +28,7 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl), _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/webservices/Service1.asmx")> _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8091/webservices/Service1.asmx")> _
         Public ReadOnly Property GalnoRix_Integration_Brarator_uk_co_brarator_www_Service1() As String
             Get
                 Return CType(Me("GalnoRix_Integration_Brarator_uk_co_brarator_www_Service1"), String)

@@ -27,7 +27,7 @@ Namespace My
         ''' </summary>
         <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/Elmelia/quote")> _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8091/Elmelia/quote")> _
         Public ReadOnly Property ElmeliaUrl() As String
             Get
                 Return CType(Me("ElmeliaUrl"), String)

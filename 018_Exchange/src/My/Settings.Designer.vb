@@ -47,7 +47,17 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/QuotePersist2/QuotePersist2.asmx")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8091/Central/Mi.asmx")>  _
+        Public ReadOnly Property Errorws_MI() As String
+            Get
+                Return CType(Me("Errorws_MI"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8091/QuotePersist2/QuotePersist2.asmx")>  _
         Public ReadOnly Property GalnoRix_Integration_Exchange2_Quotepersist2_QuotePersist2() As String
             Get
                 Return CType(Me("GalnoRix_Integration_Exchange2_Quotepersist2_QuotePersist2"), String)
@@ -59,7 +69,7 @@ Namespace My
         ''' </summary>
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/ifapreview/Portal/ClientDataSystems/launchquote.asp")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8091/ifapreview/Portal/ClientDataSystems/launchquote.asp")>  _
         Public ReadOnly Property ExchangePreviewUrl() As String
             Get
                 Return CType(Me("ExchangePreviewUrl"), String)
@@ -71,7 +81,7 @@ Namespace My
         ''' </summary>
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/exweb/Portal/ClientDataSystems/launchquote.asp")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8091/exweb/Portal/ClientDataSystems/launchquote.asp")>  _
         Public ReadOnly Property ExchangeUrl() As String
             Get
                 Return CType(Me("ExchangeUrl"), String)
