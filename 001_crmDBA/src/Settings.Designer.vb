@@ -68,7 +68,7 @@ Partial Friend NotInheritable Class MySettings
     <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
-     Global.System.Configuration.DefaultSettingValueAttribute("http://203.0.113.5/Central/Mi.asmx")>  _
+     Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8091/Central/Mi.asmx")>  _
     Public ReadOnly Property crmDBA_sollaVik_MI() As String
         Get
             Return CType(Me("crmDBA_sollaVik_MI"),String)

@@ -24,10 +24,30 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/MBIntegration/MBIntegration.svc")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8091/MBIntegration/MBIntegration.svc")>  _
         Public ReadOnly Property crmLinks_WebReference3_MBIntegration() As String
             Get
                 Return CType(Me("crmLinks_WebReference3_MBIntegration"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8091/Central/Mi.asmx")>  _
+        Public ReadOnly Property crmLinks_sollaVik_MI() As String
+            Get
+                Return CType(Me("crmLinks_sollaVik_MI"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8091/ta_sms.asmx")>  _
+        Public ReadOnly Property crmLinks_textanywhereWS_TextAnywhere_SMS() As String
+            Get
+                Return CType(Me("crmLinks_textanywhereWS_TextAnywhere_SMS"), String)
             End Get
         End Property
     End Class

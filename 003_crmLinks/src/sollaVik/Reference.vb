@@ -55,7 +55,7 @@ Namespace sollaVik
             MyBase.New
             ' The default endpoint. Callers that need another server assign Url before the first
             ' call, and that assignment goes through the credential check above.
-            Me.Url = "http://203.0.113.5/Central/Mi.asmx"
+            Me.Url = Global.crmLinks.My.MySettings.Default.crmLinks_sollaVik_MI
             ' With a local URL, the proxy sends the current Windows credentials, but marks them as
             ' not chosen by the caller. A later move to a remote URL can then clear them.
             If (Me.IsLocalFileSystemWebService(Me.Url) = true) Then

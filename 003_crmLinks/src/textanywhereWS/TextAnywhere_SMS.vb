@@ -60,9 +60,7 @@ Namespace textanywhereWS
         
         Public Sub New()
             MyBase.New
-            Me.Url = "https://ws.textanywhere.net/ta_sms.asmx"
-            ' For the address above, the port is 443 and the host is not localhost, so this test
-            ' is false.
+            Me.Url = Global.crmLinks.My.MySettings.Default.crmLinks_textanywhereWS_TextAnywhere_SMS
             If (Me.IsLocalFileSystemWebService(Me.Url) = true) Then
                 Me.UseDefaultCredentials = true
                 Me.useDefaultCredentialsSetExplicitly = false

@@ -28,7 +28,7 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl), _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1/Central/Mi.asmx")> _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8091/Central/Mi.asmx")> _
         Public ReadOnly Property GalnoRix_Intergration_errorws_MI() As String
             Get
                 Return CType(Me("GalnoRix_Intergration_errorws_MI"), String)
