@@ -10,7 +10,7 @@ results=$(mktemp -d)
 crashed=0
 for dll in tests/*/bin/Debug/*.Tests.dll; do
   xml="$results/$(basename "$dll").xml"
-  xvfb-run -a mono "$runner" "$dll" -noshadow -noappdomain -xml "$xml"
+  HOME=$(mktemp -d) timeout 1800 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" "$dll" -noshadow -noappdomain -xml "$xml"
   [ -s "$xml" ] || { echo "$dll: the runner wrote no results"; crashed=$((crashed + 1)); }
 done
 sum() { cat "$results"/*.xml 2>/dev/null | grep -o "<assembly [^>]*" | grep -o " $1=\"[0-9]*\"" | grep -o "[0-9]*" | awk '{ n += $1 } END { print n + 0 }'; }

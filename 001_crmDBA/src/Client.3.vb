@@ -95,9 +95,9 @@ Partial Public Class Client
         For Each table In DB.Tables
             Dim row As DataRow
             ' Deleted rows are tested first because reading uid or any other field of a deleted
-            ' row's current version throws. Every table in the dataset must have uid,
-            ' Created_Date, Created_By, Last_Modified_Date and Last_Modified_By columns, or the
-            ' stamping below fails.
+            ' row's current version throws. Every table in the dataset must have a uid column;
+            ' the created and modified stamps are written where the table keeps them
+            ' (CommissionSplit keeps none).
             For Each row In table.Rows
                 If row.RowState = DataRowState.Deleted Then
                     historyText &= table.TableName & " Deleted, "
@@ -106,10 +106,12 @@ Partial Public Class Client
                     ' This runs after the DBNull check, so an empty uid is only compared once it
                     ' holds a value.
                     If row("uid") = "" Then row("uid") = DataAccess.uniqueKey
-                    If IsDBNull(row("Created_Date")) Then row("Created_Date") = Now
-                    If IsDBNull(row("Created_By")) Then row("Created_By") = m_UserRef
-                    row.Item("Last_Modified_Date") = Now
-                    row.Item("Last_Modified_By") = m_UserRef
+                    If table.Columns.Contains("Created_Date") Then
+                        If IsDBNull(row("Created_Date")) Then row("Created_Date") = Now
+                        If IsDBNull(row("Created_By")) Then row("Created_By") = m_UserRef
+                        row.Item("Last_Modified_Date") = Now
+                        row.Item("Last_Modified_By") = m_UserRef
+                    End If
 
                     ' These tables are stamped but left out of the note. One added ClientTasks row
                     ' and one deleted Documents row give "ClientTasks Added, Documents Deleted, ",

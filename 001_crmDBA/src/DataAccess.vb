@@ -187,7 +187,8 @@ Retry:
         If (buttons And MsgBoxStyle.YesNo) Then
             buttons = buttons Or MsgBoxStyle.Question
         End If
-        If Environment.UserInteractive Then
+        ' Mono reports no desktop session as interactive; a program with a window open is one.
+        If Environment.UserInteractive OrElse System.Windows.Forms.Application.OpenForms.Count > 0 Then
             Return Microsoft.VisualBasic.MsgBox(prompt, buttons, title)
         Else
             ' Outside an interactive session the result is 0, which matches no defined

@@ -120,6 +120,7 @@ Public Class DataImport
             table.DataSet.Tables.Remove(table)
             Return table
         End If
+        If m_Source Is TextFileSettings Then Return ReadTextFile(tableName, columns, schemaOnly)
         table = New DataTable(tableName)
         Using connection As New OleDbConnection(m_Source.ConnectionString)
             connection.Open()
@@ -135,6 +136,55 @@ Public Class DataImport
         Return table
     End Function
 
+    ''' <summary>
+    ''' A text file read as the text driver of the connection string reads it: the file of the
+    ''' table tableName (leads#csv is leads.csv) in the folder named by Data Source, its first line
+    ''' the column names, its delimiter the Format of the file's section in Schema.ini beside it
+    ''' (CSVDelimited, TabDelimited or Delimited(x); a comma without one). Every column is text.
+    ''' </summary>
+    Private Function ReadTextFile(ByVal tableName As String, ByVal columns() As String, ByVal schemaOnly As Boolean) As DataTable
+        Dim fileName As String = tableName.Replace("#", ".")
+        Dim folder As String = System.Text.RegularExpressions.Regex.Match(m_Source.ConnectionString, "Data Source=([^;]*)", System.Text.RegularExpressions.RegexOptions.IgnoreCase).Groups(1).Value
+        Dim delimiter As String = ","
+        Dim schemaIni As String = IO.Path.Combine(folder, "Schema.ini")
+        If IO.File.Exists(schemaIni) Then
+            Dim section As String = ""
+            For Each line As String In IO.File.ReadAllLines(schemaIni)
+                If line.Trim.StartsWith("[") Then section = line.Trim.Trim("["c, "]"c)
+                If String.Equals(section, fileName, StringComparison.OrdinalIgnoreCase) AndAlso line.Trim.StartsWith("Format=", StringComparison.OrdinalIgnoreCase) Then
+                    Dim format As String = line.Trim.Substring(7).Trim
+                    If format.StartsWith("TabDelimited", StringComparison.OrdinalIgnoreCase) Then
+                        delimiter = vbTab
+                    ElseIf format.StartsWith("Delimited(", StringComparison.OrdinalIgnoreCase) AndAlso format.EndsWith(")") Then
+                        delimiter = format.Substring(10, format.Length - 11)
+                    End If
+                End If
+            Next
+        End If
+        Dim table As New DataTable(tableName)
+        Using parser As New Microsoft.VisualBasic.FileIO.TextFieldParser(IO.Path.Combine(folder, fileName))
+            parser.SetDelimiters(delimiter)
+            parser.HasFieldsEnclosedInQuotes = True
+            Dim names() As String = If(parser.EndOfData, New String() {}, parser.ReadFields())
+            Dim wanted As New List(Of Integer)
+            For i As Integer = 0 To names.Length - 1
+                If columns Is Nothing OrElse Array.FindIndex(columns, Function(c) String.Equals(c, names(i), StringComparison.OrdinalIgnoreCase)) >= 0 Then
+                    table.Columns.Add(names(i), GetType(String))
+                    wanted.Add(i)
+                End If
+            Next
+            While Not schemaOnly AndAlso Not parser.EndOfData
+                Dim fields() As String = parser.ReadFields()
+                Dim row As DataRow = table.NewRow
+                For i As Integer = 0 To wanted.Count - 1
+                    If wanted(i) < fields.Length Then row(i) = fields(wanted(i))
+                Next
+                table.Rows.Add(row)
+            End While
+        End Using
+        Return table
+    End Function
+
     Public Function GetSourceTables() As DataImportDataSet.SourceTablesRow()
         With m_DataImportDataSet
             If .SourceTables.Rows.Count = 0 Then
@@ -143,7 +193,8 @@ Public Class DataImport
                 ElseIf UsesQuery() Then
                     .SourceTables.AddSourceTablesRow(QueryTableName)
                 ElseIf m_Source Is TextFileSettings Then
-                    .SourceTables.AddSourceTablesRow(TextFileSettings.FileName)
+                    ' Named as the text driver names a file's table: leads.csv is leads#csv.
+                    .SourceTables.AddSourceTablesRow(TextFileSettings.FileName.Replace(".", "#"))
                 ElseIf m_Source IsNot Nothing Then
                     Using connection As New OleDbConnection(m_Source.ConnectionString)
                         connection.Open()
@@ -346,8 +397,16 @@ Public Class DataImport
                 Dim mappings() As DataImportDataSet.ColumnMappingsRow = GetColumnMappingsBySourceTableName(tableMapping.SourceTableName, True)
                 If mappings.Length = 0 Then Continue For
                 For Each source As DataRow In GetDataFromDataSource(tableMapping.SourceTableName, mappings).Tables(0).Rows
-                    ' The values of one source row, by physical table and column.
+                    ' The values of one source row, by physical table and column; every table of the
+                    ' virtual table gets its row (a client its Client and Client2 rows).
                     Dim rows As New Dictionary(Of String, Dictionary(Of String, Object))
+                    For Each destination As String() In Destinations
+                        If String.Equals(destination(0), tableMapping.DestinationVirtualTableName, StringComparison.OrdinalIgnoreCase) Then
+                            For i As Integer = 1 To destination.Length - 1
+                                rows.Add(destination(i), New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase))
+                            Next
+                        End If
+                    Next
                     For Each mapping As DataImportDataSet.ColumnMappingsRow In mappings
                         If mapping.IsDestinationPhysicalTableNameNull Then Continue For
                         If Not rows.ContainsKey(mapping.DestinationPhysicalTableName) Then rows.Add(mapping.DestinationPhysicalTableName, New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase))

@@ -140,7 +140,8 @@ Partial Public Class FormWait
     End Sub
 
     Private Sub FormWait_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-
+        ' A program that ended before the window was shown raised Exited too early to close it.
+        If _Process IsNot Nothing AndAlso _Process.HasExited Then ProcessExit(Me, EventArgs.Empty)
     End Sub
 
     Private Sub Lbl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lbl.Click

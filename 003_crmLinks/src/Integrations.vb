@@ -39,7 +39,7 @@ Public NotInheritable Class Integrations
     Private Shared _PropertyDetails As crmDBA.PropertyDetails
     Private _LastError As String
     ''' <summary>
-    ''' Set only by ProcessQuotes for card payment quotes, and kept until the next one.
+    ''' Set by ProcessQuotes for a card payment, and cleared when the next card payment starts.
     ''' </summary>
     Private Shared _CardPaymentReturnData As CreditCardPayment
 
@@ -169,6 +169,7 @@ Public NotInheritable Class Integrations
                              , ByRef Integration As IntegrationDetail, ByRef Advisor As crmDBA.UserData.UsersRow) As Boolean
         _Integration = Integration
         LastError = String.Empty
+        If Integration.IntegrationType = eIntegrationType.CardPayment Then _CardPaymentReturnData = Nothing
         _client = Client
         ClientInfo.SiteRef = _SiteRef
         _AdvisorUserRow = Advisor
@@ -856,6 +857,13 @@ Public NotInheritable Class Integrations
         End If
 
 
+        ' A card payment brings its outcome back in CreditCardPayment, with no quote to make a
+        ' product of.
+        If isCardPaymentIntegration() Then
+            _CardPaymentReturnData = QuoteInfo.CreditCardPayment
+            Return True
+        End If
+
         ' Top-level documents are attached to the current sale's UID; each quote's own documents
         ' go to its product below.
         ProcessDocuments(client, client.CurrentSalesInfoRow.UID, QuoteInfo.Documents)
@@ -1034,6 +1042,10 @@ Public NotInheritable Class Integrations
 
     Private Shared Function isConveyancerIntegration() As Boolean
         Return _Integration.IntegrationType = eIntegrationType.Conveyance
+    End Function
+
+    Private Shared Function isCardPaymentIntegration() As Boolean
+        Return _Integration.IntegrationType = eIntegrationType.CardPayment
     End Function
 
     ''' <summary>

@@ -71,7 +71,6 @@ Public Class CustomisableDataGridView
             ' Columns are rebuilt from the bound table on every rebind.
             .AutoGenerateColumns = True
             .RowHeadersVisible = False
-            .AutoSize = True
             .AllowUserToResizeColumns = True
             ' Users cannot edit cells; only code can.
             .EditMode = DataGridViewEditMode.EditProgrammatically

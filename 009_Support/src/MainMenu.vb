@@ -27,6 +27,8 @@ Public Class MainMenu
         oSetup.Header1.Title = "Network Settings"
         oSetup.Height = 550
         oSetup.ShowDialog()
+        ' The row still shown and the ticked default reach g_Connections only through the screen's save.
+        NetworkSetup.SaveScreen()
         ' Saves even when the dialog is closed without changes. If Network.xml is still missing,
         ' the file prompt appears again before saving.
         DataAccess.SaveClass(getNetworkXMLfilename, g_Connections)
@@ -97,7 +99,7 @@ Public Class MainMenu
         Else
             ' The sync date is written through setting 1, and only after a successful sync.
             oTmp.SetSyncDate(Now)
-            DataAccess.SaveClass(Application.StartupPath & "\data\" & "Network.xml", g_Connections)
+            DataAccess.SaveClass(getNetworkXMLfilename, g_Connections)
         End If
     End Sub
     Private Sub cmdRestoreConfig_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRestoreConfig.Click
@@ -189,7 +191,7 @@ Public Class MainMenu
         ' Microsoft\Windows.
         SaveSetting("Microsoft", "Windows", "DateS", "")
 
-        file = Application.StartupPath & "\Data\" & "License.xml"
+        file = FileLocations.DataFilePath & "License.xml"
         Try
             ' A missing license file is not an error, and "Completed" is shown either way.
             If System.IO.File.Exists(file) = True Then

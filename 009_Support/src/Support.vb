@@ -42,7 +42,7 @@ Public Class Support
             Dim ZipF As New crmDBA.ZipFunctions
 
             ' Removes the zip from any earlier report before this one is built.
-            If File.Exists(zipFilePath) Then File.Delete(zipFilePath)
+            If IO.File.Exists(zipFilePath) Then IO.File.Delete(zipFilePath)
 
             ZipF.ZipFile = zipFilePath
             ZipF.ZipAdd(New String() {Application.StartupPath & "\SysInfo.txt"})
@@ -105,7 +105,7 @@ Public Class Support
             sysInfo.AppendLine()
             os = Nothing
 
-            File.WriteAllText(Application.StartupPath & "\SysInfo.txt", sysInfo.ToString())
+            IO.File.WriteAllText(Application.StartupPath & "\SysInfo.txt", sysInfo.ToString())
 
         Catch ex As Exception
             ' The error is shown, not rethrown, so sending carries on.

@@ -1,8 +1,9 @@
 Imports GalnoRix.Intergration
 
 ''' <summary>
-''' Plug-in entry point: takes a card payment through CardDetailsForm. Start returns True only
-''' when the gateway accepted the payment; QuoteInformation.CreditCardPayment holds the outcome.
+''' Plug-in entry point: takes a card payment through CardDetailsForm. Start returns True when the
+''' gateway answered, accepting or refusing the card; QuoteInformation.CreditCardPayment holds the
+''' outcome. Without an answer (no payment made, service down) it returns False with LastError.
 ''' </summary>
 <IntegratorStartup()> _
 Public Class Main
@@ -17,7 +18,9 @@ Public Class Main
             _LastError = f.LastErr
             _QuoteInformation = f.QuoteInformation
         End Using
-        Return _QuoteInformation.CreditCardPayment.PaymentSuccess
+        With _QuoteInformation.CreditCardPayment
+            Return .PaymentSuccess OrElse Not String.IsNullOrEmpty(.FailureReason)
+        End With
     End Function
 
     Public ReadOnly Property LastError() As String Implements Iintegration.LastError

@@ -54,7 +54,8 @@ Public Class AdminDetail
         ClientIsReadOnly = GlobalApp.ClientData.ClientReadOnly
         ' A read-only product lock makes the form read-only even when the client itself is
         ' editable.
-        If crmDBA.Client.isProductLockingEnabled(GlobalApp.User) AndAlso GlobalApp.ClientData.isProductLocked(Me.m_ProductID, GlobalApp.CurrentUser.UserRef) = crmDBA.Client.LockedState.Locked Then
+        Dim lockedBy As String = ""
+        If crmDBA.Client.isProductLockingEnabled(GlobalApp.User) AndAlso GlobalApp.ClientData.isProductLocked(Me.m_ProductID, lockedBy) = crmDBA.Client.LockedState.Locked Then
             ClientIsReadOnly = True
         End If
         If ClientIsReadOnly Then

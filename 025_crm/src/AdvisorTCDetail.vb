@@ -10,7 +10,8 @@ Public Class AdvisorTCDetail
     ''' Save closes the form through its DialogResult, so the required fields are checked here.
     ''' </summary>
     Private Sub AdvisorTCDetail_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        If Not m_Saved Then
+        ' Save's DialogResult may close the form before its Click handler has run (Mono does).
+        If Not m_Saved AndAlso Me.DialogResult <> DialogResult.OK Then
             If MsgBox("Are you sure you wish to close without saving?", MsgBoxStyle.OkCancel, "The Key", False) = MsgBoxResult.Cancel Then
                 e.Cancel = True
             End If

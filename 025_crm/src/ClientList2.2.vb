@@ -750,6 +750,7 @@ Public Class ClientList2
         Dim title As Text.StringBuilder
         Dim clientRef As String
         Dim row As DataRow
+        IO.Directory.CreateDirectory(ClientData.DBsetting.TempFilePath & "ExportedDocuments")
         For Each row In MyDataSet.Tables(0).Rows
             clientRef = CStr(row("ClientRef"))
 

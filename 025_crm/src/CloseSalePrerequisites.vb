@@ -86,7 +86,9 @@ Public Class CloseSalePrerequisites
             Me.ProductGrid.DataSource = Nothing
         End If
 
-        Me.ProductGrid.DataSource = dr
+        ' The grid shows the same products through a view: a typed row's empty date cannot be read
+        ' as a property (Mono's grid lets that error out rather than raising DataError).
+        Me.ProductGrid.DataSource = New DataView(GlobalApp.ClientData.DB.ClientProducts, where, "", DataViewRowState.CurrentRows)
 
         ' True while any open product remains. False means nothing is left that blocks closing the
         ' sale.

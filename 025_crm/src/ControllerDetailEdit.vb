@@ -29,9 +29,10 @@ Public Class ControllerDetailEdit(Of TRow As DataRow)
     End Property
 
     ''' <summary>
-    ''' Shows the row (Nothing gives an empty view for a new row), in edit mode when asked.
+    ''' Shows the row (Nothing gives an empty view for a new row), in edit mode unless told not
+    ''' to: the detail dialogs show only Save and Cancel.
     ''' </summary>
-    Public Sub LoadData(ByVal Data As TRow, Optional ByVal EditMode As Boolean = False)
+    Public Sub LoadData(ByVal Data As TRow, Optional ByVal EditMode As Boolean = True)
         m_Data = Data
         m_ViewDetail.Data = Data
         SetEditMode(EditMode)

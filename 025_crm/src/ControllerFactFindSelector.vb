@@ -126,8 +126,8 @@ Public Class ControllerFactFindSelector
             'Get Status
             If Not (SalesInfoRow.IsStatusNull) Then
                 Select Case SalesInfoRow.Status
-                    Case crmDBA.SalesInfoStatus.Completed.ToString
-                        SaleStatus = crmDBA.SalesInfoStatus.Completed
+                    Case crmDBA.SalesInfoStatus.Abandoned.ToString
+                        SaleStatus = crmDBA.SalesInfoStatus.Abandoned
                     Case crmDBA.SalesInfoStatus.Closed.ToString
                         SaleStatus = crmDBA.SalesInfoStatus.Closed
                     Case crmDBA.SalesInfoStatus.Open.ToString
@@ -142,7 +142,7 @@ Public Class ControllerFactFindSelector
         End If
 
         ActionStrip.DeleteEnabled = Not mReadOnly AndAlso AddDelete
-        ActionStrip.ReopenEnabled = Not mReadOnly AndAlso (SaleStatus = crmDBA.SalesInfoStatus.Closed Or SaleStatus = crmDBA.SalesInfoStatus.Completed)
+        ActionStrip.ReopenEnabled = Not mReadOnly AndAlso (SaleStatus = crmDBA.SalesInfoStatus.Closed Or SaleStatus = crmDBA.SalesInfoStatus.Abandoned)
         ActionStrip.CloseEnabled = Not mReadOnly AndAlso SaleStatus = crmDBA.SalesInfoStatus.Open
         ActionStrip.CopyEnabled = Not mReadOnly AndAlso SaleStatus <> Nothing
         ActionStrip.NewEnabled = Not mReadOnly  '18.09.06 #4988
@@ -167,7 +167,7 @@ Public Class ControllerFactFindSelector
         m_ViewList.DescriptionEnabled = Not mReadOnly AndAlso SaleStatus <> Nothing
 
         '26.05.06 #4602
-        m_FFNotes.ReadOnly = Not mReadOnly AndAlso (SaleStatus = crmDBA.SalesInfoStatus.Closed Or SaleStatus = crmDBA.SalesInfoStatus.Completed)
+        m_FFNotes.ReadOnly = Not mReadOnly AndAlso (SaleStatus = crmDBA.SalesInfoStatus.Closed Or SaleStatus = crmDBA.SalesInfoStatus.Abandoned)
     End Sub
 
 #Region "Data Methods"
@@ -245,10 +245,11 @@ Public Class ControllerFactFindSelector
     Private Function CloseCurrentSale() As Boolean
         Dim Msg As String = String.Empty
         Dim SaleStatus As crmDBA.SalesInfoStatus
-        ' The call fills Msg and SaleStatus. Only Closed or Completed allows a direct close.
+        ' The call fills Msg and SaleStatus. Closed, or Abandoned (no new-business product was
+        ' taken up), allows a direct close; Open means products are still to be closed.
         GlobalApp.ClientData.SeeIfCanCloseCurrentSale(Msg, SaleStatus)
         Select Case SaleStatus
-            Case crmDBA.SalesInfoStatus.Closed, crmDBA.SalesInfoStatus.Completed
+            Case crmDBA.SalesInfoStatus.Closed, crmDBA.SalesInfoStatus.Abandoned
                 ' Button2, Cancel, is the default, so pressing Enter does not close the sale.
                 Dim Res As DialogResult = MessageBox.Show(Msg, "Close Sale " & GlobalApp.ClientData.SalesInfoRow.Description, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
                 If Res = Windows.Forms.DialogResult.OK Then

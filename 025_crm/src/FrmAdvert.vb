@@ -28,7 +28,7 @@ Public Class FrmAdvert
     Public Sub DownLoadNewFile()
         Dim CdVersion As Integer = CType(GlobalApp.User.UserSettings.GetCDversion(), Integer)
 
-        serverPath = String.Format("http://www.keylicence.example/adverts/{0}.xml", CStr(CdVersion))
+        serverPath = String.Format("{0}{1}.xml", My.Settings.AdvertsURL, CStr(CdVersion))
 
         Dim myWebRequest As System.Net.WebRequest = System.Net.WebRequest.Create(serverPath)
         myWebRequest.Timeout = -1

@@ -201,6 +201,12 @@ Public Module GlobalFunctions
         Dim s As New Setup
         Dim noLicense As New NoLicenseKey
         noLicense.Dock = DockStyle.Fill
+        ' The designer keeps the evaluation choice hidden behind the picture; here, with no
+        ' licence yet, it is offered (its Load disables it once a trial was started).
+        noLicense.PictureBox1.Visible = False
+        noLicense.RadioButton1.Visible = True
+        noLicense.Label4.Visible = True
+        noLicense.CompanyNameInput.Visible = True
         s.Panel.Controls.Add(noLicense)
         s.Header1.Title = "Please enter a License key or start your evaluation"
         s.Text = "License"
@@ -241,9 +247,12 @@ Public Module GlobalFunctions
     End Function
 
     ''' <summary>
-    ''' Sends the MI entries logged locally to the MI service.
+    ''' Sends the MI entries logged locally to the MI service. They are kept in mi.mdb, which
+    ''' cMI writes only where the file is (its own or the program's copy): without it there is
+    ''' nothing to send.
     ''' </summary>
     Public Sub SyncMI()
+        If Dir(GlobalApp.GetTempPath() & "mi.mdb") = "" AndAlso Dir(Application.StartupPath & "\mi.mdb") = "" Then Exit Sub
         Dim mi As New cMI
         mi.Sync()
     End Sub
@@ -253,17 +262,24 @@ Public Module GlobalFunctions
 #Region "GlobalApp event handlers"
 
     ''' <summary>
-    ''' Handler of GlobalApp.OpenProductWindowEvent: opens the case of the loaded client.
+    ''' Handler of GlobalApp.OpenProductWindowEvent: opens the case of the loaded client, then
+    ''' redraws the screen behind it with the case's changes.
     ''' </summary>
     Public Sub OpenProductWindow(ByVal id As String)
         Using frm As New ProductDetail(id)
             frm.ShowDialog()
         End Using
+        RefreshScreen()
+    End Sub
+
+    Private Sub RefreshScreen()
+        If Main.CurrentScreen IsNot Nothing Then Main.CurrentScreen.Refresh()
     End Sub
 
     ''' <summary>
     ''' Handler of GlobalApp.ExecuteIntegrationEvent: lets the user pick a provider of the type,
-    ''' then opens its web link or runs the integration and reports its error.
+    ''' then opens its web link or runs the integration, reports its error and redraws the screen
+    ''' with the quotes it brought back.
     ''' </summary>
     Public Sub ExecuteIntegration(ByRef Client As crmDBA.Client, ByRef ClientInfo As ClientInformation, ByVal Type As eIntegrationType)
         Dim picker As New IntegrationPicker(Type)
@@ -300,6 +316,7 @@ Public Module GlobalFunctions
         Finally
             Cursor.Current = Cursors.Default
         End Try
+        RefreshScreen()
     End Sub
 
 #End Region

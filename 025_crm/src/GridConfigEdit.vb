@@ -17,11 +17,11 @@ Public Class GridConfigEdit
                 CustomGridResultType.ClientProductResults, CustomGridResultType.AdminPipelineProductsResults, _
                 CustomGridResultType.AdminPipelineSalesResults, CustomGridResultType.AdminDiaryTasksResults, _
                 CustomGridResultType.AdminContactsResults, CustomGridResultType.CommissionsDueResults}
-            lstGrids.Items.Add(resultType)
+            If GlobalApp.GridConfig.GetSystemConfigXML(resultType).Length > 0 Then lstGrids.Items.Add(resultType)
         Next
-        lstGrids.SelectedIndex = 0
+        If lstGrids.Items.Count > 0 Then lstGrids.SelectedIndex = 0
         m_Grid.AllowConfig = True
-        btnCustomise.Enabled = GlobalApp.GetCustomGridConfigFileName.Length > 0
+        btnCustomise.Enabled = lstGrids.Items.Count > 0 AndAlso GlobalApp.GetCustomGridConfigFileName.Length > 0
     End Sub
 
     Private Sub btnCustomise_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCustomise.Click, lstGrids.DoubleClick

@@ -25,7 +25,9 @@ Public Class Login
 
         Try
             ' A missing image is logged and the form still opens.
-            Me.BackgroundImage = Bitmap.FromFile(Application.StartupPath & "\images\login.bmp")
+            ' Joined with the system's separator: the image is read by the graphics library, which
+            ' takes the path as it is.
+            Me.BackgroundImage = Bitmap.FromFile(IO.Path.Combine(Application.StartupPath, "images", "login.bmp"))
         Catch ex As Exception
             LogError("Missing file login.bmp", False, True)
         End Try

@@ -417,7 +417,8 @@ ConitnueLogin:
                 Case "-import"
                     Try
                         Dim iclient As New crmDBA.Client(GlobalApp.DBsettings, GlobalApp.CurrentUser.UserRef, "")
-                        If iclient.Import(args(1), True) Then
+                        ' The file is the rest of the command line, so a path with spaces (quoted or not) is whole.
+                        If iclient.Import(Oinfo.Substring(args(0).Length).Trim.Trim(""""c), True) Then
                             MsgBox("Import Complete", vbInformation, "The Key", True)
                         Else
                             MsgBox("Import Failed", vbInformation, "The Key", True)
@@ -538,6 +539,7 @@ endMain:
 
     Public Sub MoveToScreen(ByVal name As String, Optional ByVal Options As String = "")
         Dim creatingNewScreen As Boolean = False
+        Dim leftScreenName As String = ""
         Cursor.Current = Cursors.WaitCursor
 
 
@@ -574,6 +576,7 @@ endMain:
                 End If
             End If
 postSaveScreen:
+            leftScreenName = Screen.Name
             Screen.Dispose()
 
         End If
@@ -892,7 +895,13 @@ openMoveToScreen:
                     Screen = New Xit2Interface
             End Select
 endMoveToSceen:
-
+        ' No screen was made for the name (access refused, a dialog only, or no screen): the
+        ' screen that was left opens again, as the disposed one can't be shown.
+        If Screen IsNot Nothing AndAlso Screen.IsDisposed AndAlso leftScreenName <> "" Then
+            name = leftScreenName
+            leftScreenName = ""
+            GoTo openMoveToScreen
+        End If
 
         Screen.Dock = DockStyle.Fill
         Screen.Name = name
@@ -1176,6 +1185,7 @@ startChecks:
         GlobalApp.LogAction("Sync Started " & Now().ToString)
         Dim SyncStartTime As Date = Now()
         Dim tSync As New Sync.Transfer
+        AddHandler tSync.MIerror, AddressOf GlobalApp.AddMIerror
         Dim ssets As DataAccess.DBSetting
         Dim setsD As DataAccess.DBSetting
         ssets = GlobalApp.DBsettings

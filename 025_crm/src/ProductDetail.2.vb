@@ -177,7 +177,11 @@ Partial Public Class ProductDetail
     Private Sub TypeList_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TypeList.SelectedIndexChanged
         Dim i As Integer
         Dim Orgprovider As String
+        ' Under Mono, removing the placeholder below moves the selection (raising this event again)
+        ' before the item is gone, so the nested call would see the type above the one chosen.
+        Static removingPlaceholder As Boolean
 
+        If removingPlaceholder Then Exit Sub
         If TypeList.Text = "Please Select" Then Exit Sub
 
         ' The count rises only for real selections, so after the second one the type list is
@@ -187,7 +191,9 @@ Partial Public Class ProductDetail
             TypeList.Enabled = False
         End If
         ' Once a real type is chosen, the placeholder is removed so it cannot be selected again.
+        removingPlaceholder = True
         TypeList.Items.Remove("Please Select")
+        removingPlaceholder = False
 
         'Try to fill the status and sub lists based on the selection
         'Hard coded string reference - not good 

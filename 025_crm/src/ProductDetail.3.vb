@@ -566,5 +566,314 @@ Partial Public Class ProductDetail
     End Sub
 #End Region
 #Region "Bits handleded via designer"
+
+    ''' <summary>
+    ''' The LTV follows the valuation and the loan amount once either is left; an LTV typed over
+    ''' them is put back to what they give (without a valuation it is kept as typed).
+    ''' </summary>
+    Private Sub Amounts_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles HouseAmount.Validated, LoanAmount.Validated, LTV.Validated
+        CalcLTVAmount()
+    End Sub
+
+    ''' <summary>
+    ''' An application date entered for the first time is when firms that check case files on
+    ''' application (ComplianceCheckWhen) run the file check; CloseWork does it on completion.
+    ''' The check runs once for the date held in tempApplicationDate.
+    ''' </summary>
+    Private Sub AppDate_Changed(ByVal sender As Object) Handles AppDate.Changed
+        If isloading OrElse m_ProductRec Is Nothing Then Exit Sub
+        If Not AppDate.HasValue OrElse Not m_ProductRec.IsApplication_DateNull Then Exit Sub
+        If tempApplicationDate IsNot Nothing Then Exit Sub
+        tempApplicationDate = AppDate.DateString
+        If GlobalApp.User.GetValue("ComplianceCheckWhen", "") = "Application" Then
+            If ProductDetail_Func.DoFlagCheck(TypeList.Text, m_ProductRec, Me, True) Then
+                MarkProductforAudit()
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The ERC is read-only for products held (not new business) at the status "Current".
+    ''' </summary>
+    Private Sub StatusList_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles StatusList.SelectedIndexChanged
+        If isloading Then Exit Sub
+        MakeERCReadOnly()
+    End Sub
+
+    Private Sub NewBusiness_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NewBusiness.CheckedChanged
+        If isloading OrElse m_ProductRec Is Nothing Then Exit Sub
+        MakeERCReadOnly()
+        ' The eNBS submission is offered for new business only, read from the product row.
+        crmDBA.DataAccess.updateBoolean(m_ProductRec, "NewBusiness", NewBusiness.Checked)
+        Sesame_Establish_eNBS_SubmissionStatus()
+    End Sub
+
+    ''' <summary>
+    ''' A case is reviewed when its initial rate ends; without an end date, the setting
+    ''' ReviewDateAddMonths (set up as the months to add when no initial rate expiry date is
+    ''' present) after completion, or after today before completion.
+    ''' </summary>
+    Private Sub RateEndDate_Changed(ByVal sender As Object) Handles RateEndDate.Changed
+        If isloading Then Exit Sub
+        If RateEndDate.HasValue Then
+            ReviewDate.DateValue = RateEndDate.DateValue
+        Else
+            Dim fromDate As Date = If(CompletDate.HasValue, CompletDate.DateValue, Today)
+            ReviewDate.DateValue = fromDate.AddMonths(CInt(Val(GlobalApp.User.GetValue("ReviewDateAddMonths", "24"))))
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The increase rate applies to increasing cover only.
+    ''' </summary>
+    Private Sub BenefitBasis_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbTermBB.SelectedIndexChanged, CboMPPIBenefitBasis.SelectedIndexChanged, CboIPBenefitBasis.SelectedIndexChanged
+        Select Case True
+            Case sender Is CmbTermBB
+                CmbtermBy.Enabled = (CmbTermBB.Text = "Increasing")
+            Case sender Is CboMPPIBenefitBasis
+                CboMPPIby.Enabled = (CboMPPIBenefitBasis.Text = "Increasing")
+            Case sender Is CboIPBenefitBasis
+                CboIpBy.Enabled = (CboIPBenefitBasis.Text = "Increasing")
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' Follow-up actions entered for the case are dated as requested today, unless a date is set.
+    ''' </summary>
+    Private Sub txtAuditFollowup_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAuditFollowup.TextChanged
+        If isloading Then Exit Sub
+        If txtAuditFollowup.Text.Trim <> "" AndAlso Not dteComplianceActionReq.HasValue Then
+            dteComplianceActionReq.DateValue = Today
+        End If
+    End Sub
+
+    Private Sub ViewTaskListAdmin1_OnTaskChanged() Handles ViewTaskListAdmin1.OnTaskChanged
+        WorkList.RefreshAdmin(False)
+    End Sub
+
+    Private Sub btnCreateRWL_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCreateRWL.Click
+        SaveData()
+        RWL.Processing.CreateRWLForProduct(m_ProductID)
+        DocView.RefreshDocs()
+    End Sub
+
+    Private Sub btnEnForm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEnForm.Click
+        SaveData()
+        Dim enForms As New crmLinks.EnForm(Application.StartupPath, GlobalApp.User, GlobalApp.ClientData, m_ProductID)
+        enForms.Export(m_ProductID)
+    End Sub
+
+#Region "Case fees"
+
+    Private Sub btnEditCaseFee_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEditCaseFee.Click
+        OpenCaseFeeItem(False)
+        CaseAccGrid.SetDataBinding(GlobalApp.ClientData.GetMortgageCaseAccounts(m_ProductID), "ClientProductAcc")
+    End Sub
+
+    ''' <summary>
+    ''' Deletes the entry selected in the case accounts grid (column 0 holds its UID) once confirmed.
+    ''' </summary>
+    Private Sub btnDeleteCaseFee_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDeleteCaseFee.Click
+        Dim uid As String
+        Try
+            uid = CStr(CaseAccGrid.Item(CaseAccGrid.CurrentCell.RowNumber, 0))
+        Catch ex As Exception
+            GlobalFunctions.MsgBox("Please select an item from the list", MsgBoxStyle.Information, "The Key", False)
+            Exit Sub
+        End Try
+        Dim accRow As ClientProductAccRow = GlobalApp.ClientData.DB.ClientProductAcc.FindByClientRefProductIDUID(GlobalApp.ClientData.ClientRef, m_ProductID, uid)
+        If accRow Is Nothing Then Exit Sub
+        If GlobalFunctions.MsgBox("Delete this case fee?", MsgBoxStyle.YesNo, "The Key", False) <> MsgBoxResult.Yes Then Exit Sub
+        accRow.Delete()
+        CaseAccGrid.SetDataBinding(GlobalApp.ClientData.GetMortgageCaseAccounts(m_ProductID), "ClientProductAcc")
+    End Sub
+
+    ''' <summary>
+    ''' Enters the client's valuation fee for the valuation type and loan (the set-up fee bands)
+    ''' into the case accounts, as a fee to be paid in.
+    ''' </summary>
+    Private Sub EnterValuation_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles EnterValuation.Click
+        Dim bands As crmDBA.UserData.ValuationTypePropertiesRow() = GlobalApp.User.GetValuationTypePropertiesByValuationTypeAndPropertyValue(ValuationType.Text, LoanAmount.GetInteger)
+        If bands.Length = 0 Then
+            GlobalFunctions.MsgBox("No valuation fee is set up for " & ValuationType.Text & " and this loan amount", MsgBoxStyle.Information, "The Key", False)
+            Exit Sub
+        End If
+        Dim accRow As ClientProductAccRow = GlobalApp.ClientData.DB.ClientProductAcc.NewClientProductAccRow
+        accRow.ClientRef = GlobalApp.ClientData.ClientRef
+        accRow.ProductID = m_ProductID
+        accRow.UID = crmDBA.DataAccess.uniqueKey
+        accRow.TransType = If(dbnonull(bands(0)("FeeType")) <> "", dbnonull(bands(0)("FeeType")), "Valuation Fee")
+        accRow.CreditAmount = CDbl(bands(0).ClientFee)
+        accRow.DebitAmount = 0
+        accRow.Recieved = False
+        accRow.TransactionDate = Today
+        GlobalApp.ClientData.DB.ClientProductAcc.AddClientProductAccRow(accRow)
+        CaseAccGrid.SetDataBinding(GlobalApp.ClientData.GetMortgageCaseAccounts(m_ProductID), "ClientProductAcc")
+    End Sub
+
+#End Region
+
+#Region "Integrations"
+
+    Private Sub ButtonHouseholdQuote_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonInsuranceHouseHoldQuote.Click, ButtonMortgageBCQuote.Click
+        ExecuteCaseIntegration(GalnoRix.Intergration.eIntegrationType.BondCode, GalnoRix.Intergration.Mode.Quote)
+    End Sub
+
+    Private Sub ButtonMPPIQuote_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonInsuranceMPPIQuote.Click, ButtonMortgageQuoteMPPI.Click
+        ExecuteCaseIntegration(GalnoRix.Intergration.eIntegrationType.MPPICode, GalnoRix.Intergration.Mode.Quote)
+    End Sub
+
+    Private Sub ButtonTermQuote_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonInsuranceTermQuote.Click, ButtonMortgageProtection.Click
+        ExecuteCaseIntegration(GalnoRix.Intergration.eIntegrationType.TermCode, GalnoRix.Intergration.Mode.Quote)
+    End Sub
+
+    Private Sub ButtonInsuranceIncomeProtectionQuote_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonInsuranceIncomeProtectionQuote.Click
+        ExecuteCaseIntegration(GalnoRix.Intergration.eIntegrationType.CINopolis, GalnoRix.Intergration.Mode.Quote)
+    End Sub
+
+    Private Sub ButtonConvayancing_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonConvayancing.Click
+        ExecuteCaseIntegration(GalnoRix.Intergration.eIntegrationType.Converancer2_0, GalnoRix.Intergration.Mode.Quote)
+    End Sub
+
+    Private Sub ButtonApply_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonApply.Click
+        ExecuteCaseIntegration(GalnoRix.Intergration.eIntegrationType.Application, GalnoRix.Intergration.Mode.Apply)
+    End Sub
+
+    Private Sub ButtonReview_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonReview.Click
+        ExecuteCaseIntegration(GalnoRix.Intergration.eIntegrationType.Application, GalnoRix.Intergration.Mode.Review)
+    End Sub
+
+    ''' <summary>
+    ''' Runs an integration from the case, saved first so the request holds what is on screen: a
+    ''' quote of the type from the provider picked among those set up, or Apply/Review through
+    ''' the integration that quoted the case (ApplicationData_Integration). A web link opens in
+    ''' the browser; otherwise the request is built from the case and the client, the quotes and
+    ''' documents it brings back are imported onto the client, and its error is shown.
+    ''' </summary>
+    Private Sub ExecuteCaseIntegration(ByVal type As GalnoRix.Intergration.eIntegrationType, ByVal mode As GalnoRix.Intergration.Mode)
+        SaveData()
+
+        Dim name As String
+        If mode = GalnoRix.Intergration.Mode.Quote Then
+            Dim picker As New IntegrationPicker(type)
+            name = picker.GetProvider()
+            type = picker.Type
+        Else
+            name = dbnonull(m_ProductRec("ApplicationData_Integration"))
+            Dim quoted As GalnoRix.IntergrationSDK.IntegrationDetail = Nothing
+            If GlobalFunctions.g_Integrations IsNot Nothing Then
+                quoted = GlobalFunctions.g_Integrations.IntegrationDetails.Find(Function(d) d.IntegrationName = name)
+            End If
+            If quoted IsNot Nothing Then type = quoted.IntegrationType
+        End If
+        If name = "" Then Exit Sub
+
+        Dim integration As GalnoRix.IntergrationSDK.IntegrationDetail = crmLinks.Integrations.GetIntegration(name, type)
+        If integration Is Nothing Then
+            GlobalFunctions.MsgBox("Integration " & name & " is not configured in InsuranceConfig.xml", MsgBoxStyle.Information, "The Key", False)
+            Exit Sub
+        End If
+        If integration.IntegrationMethod = GalnoRix.Intergration.eIntegrationMethod.Weblink Then
+            crmLinks.Integrations.StartWebLink(name, type)
+            Exit Sub
+        End If
+
+        Dim advisor As crmDBA.UserData.UsersRow = GlobalApp.User.db.Users.FindByUserRef(m_ProductRec.Advisor)
+        If advisor Is Nothing Then advisor = GlobalApp.CurrentUser
+        Dim caseIntegration As New crmLinks.Integrations(integration, m_ProductRec, GlobalApp.User, m_MortgageRec, m_InsuranceRec, GlobalApp.License.SiteRef, advisor, GlobalApp.GlobalVars)
+        Dim info As GalnoRix.Intergration.ClientInformation = caseIntegration.GetClientInfoFromProduct(GlobalApp.ClientData, Holder)
+        info.mode = mode
+        If Not GlobalApp.ValidateIntegration(GlobalApp.ClientData, info, type) Then Exit Sub
+
+        Cursor.Current = Cursors.WaitCursor
+        Try
+            If Not caseIntegration.ExecuteFromProduct(GlobalApp.ClientData, info, integration) AndAlso caseIntegration.LastError <> "" Then
+                GlobalFunctions.LogError(name & ": " & caseIntegration.LastError, False, True)
+            End If
+        Finally
+            Cursor.Current = Cursors.Default
+        End Try
+        DocView.RefreshDocs()
+    End Sub
+
+    ''' <summary>
+    ''' Sources a mortgage for the client from the case as the fact find's sourcing button does: the
+    ''' case is saved and the fact find snapshot taken before the sourcing program starts.
+    ''' </summary>
+    Private Sub BMortgageSourcing_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BMortgageSourcing.Click
+        If GlobalApp.User.UserSettings.FactFindMortgageSourcingAvailable = crmDBA.SystemInfo.UserSettings.eFFsourcingOption.FullFactFindComplete _
+            AndAlso Not GlobalApp.ClientData.FactFindCompleted Then
+            GlobalFunctions.MsgBox("Please complete the fact find before sourcing a mortgage", MsgBoxStyle.Information, "The Key", False)
+            Exit Sub
+        End If
+        SaveData()
+        GlobalFunctions.TakeFFsnapOnLaunchMortgageSourcing()
+
+        Dim isQuoteOnly As Boolean
+        Dim applicantOption As crmLinks.SourcingApplicantOption = If(GlobalApp.ClientData.isJoint, crmLinks.SourcingApplicantOption.JointApplication, crmLinks.SourcingApplicantOption.PrimaryClientApplication)
+        Select Case crmLinks.MortgageSourcingIntegration.Execute(GlobalApp.ClientData, GlobalApp.Links, isQuoteOnly, applicantOption)
+            Case crmLinks.SourcingIntegration.Scenario
+                GlobalApp.AddMI(cMI.MiEventTypes.MB, crmLinks.MBLapplication.MTE.GetBrokerSiteRef())
+            Case crmLinks.SourcingIntegration.Broker
+                GlobalApp.AddMI(cMI.MiEventTypes.BrokerSourcing, "")
+        End Select
+        DocView.RefreshDocs()
+    End Sub
+
+    ''' <summary>
+    ''' Applies through the insurer's quote engine with the quote (or part-complete application)
+    ''' stored on the case, found when the case was opened (IsApplyAvailable).
+    ''' </summary>
+    Private Sub button_LandG_InsuanceApply_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles button_LandG_InsuanceApply.Click
+        SaveData()
+        Dim quote As DocumentsRow = GlobalApp.ClientData.GetDocRec(m_ProductID, "LG_QAT_QUOTE")
+        If quote Is Nothing OrElse Not GlobalApp.ClientData.LoadDoc(quote, False) Then
+            GlobalFunctions.MsgBox("The quote stored on this case could not be opened", MsgBoxStyle.Information, "The Key", False)
+            Exit Sub
+        End If
+        Dim lg As New crmLinks.LG2
+        lg.Client = GlobalApp.ClientData
+        lg.sysData = GlobalApp.User
+        If m_MortgageRec IsNot Nothing Then
+            lg.LoanAmountRequired = CLng(LoanAmount.GetDouble)
+            lg.TermRequired = CByte(Math.Min(Term.GetInteger, Byte.MaxValue))
+        End If
+        Dim mode As crmLinks.LG2.Mode = If(SubType.Text = "Buildings/Contents", crmLinks.LG2.Mode.HIC, crmLinks.LG2.Mode.PC)
+        Dim applySDF As DocumentsRow = GlobalApp.ClientData.GetDocRec(m_ProductID, "LG_QAT_APPLYSDF")
+        Dim transmitted As Boolean
+        lg.Apply(mode, m_ProductID, StatusList.Text, GlobalApp.DBsettings.TempFilePath & quote.DocRef & ".xml", "", applySDF, transmitted)
+        DocView.RefreshDocs()
+    End Sub
+
+    ''' <summary>
+    ''' Submits the case's eNBS data (Sesame): the mortgage or insurance submission form opens with
+    ''' the case, read-only once submitted; saving it submits and marks the case (status code -1).
+    ''' </summary>
+    Private Sub btnSesame_eNBS_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSesame_eNBS.Click
+        SaveData()
+        Dim frm As Form
+        Select Case TypeList.Text
+            Case "Mortgage"
+                frm = New frmSesameMortgageDetails
+            Case "Insurance"
+                frm = New frmSesameInsuranceDetails
+            Case Else
+                Exit Sub
+        End Select
+        Using frm
+            Dim detail As IDetailInterface(Of ClientProductsRow) = CType(frm, IDetailInterface(Of ClientProductsRow))
+            If m_ProductRec.CorporateSubmissionStatusCode = -1 Then
+                CType(frm, Controller.ISubmiteNBS).ReadOnlyLoad(m_ProductRec)
+                frm.ShowDialog(Me)
+            Else
+                detail.LoadData(m_ProductRec)
+                If frm.ShowDialog(Me) = DialogResult.OK Then detail.SaveData(m_ProductRec)
+            End If
+        End Using
+        Sesame_Establish_eNBS_SubmissionStatus()
+    End Sub
+
+#End Region
+
 #End Region
 End Class

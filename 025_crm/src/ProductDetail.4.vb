@@ -151,15 +151,11 @@ Partial Public Class ProductDetail
         If Not m_ProductRec.IsIntroducer_PaymentNull Then txtIntroAmount.Text = m_ProductRec.Introducer_Payment
         If Not m_ProductRec.IsIntroductionGradeNull Then txtIntroGrade.Text = m_ProductRec.IntroductionGrade
 
-        ' The payment boxes have no change handler, so one final calculation is needed here to
-        ' include every loaded value.
         CalcCommis()
 
     End Sub
 
     Private Sub Introducer_Contact_Changed() Handles Introducer.Contact_Changed
-        ' Setting IntroSplit recalculates straight away using the old introducer amount, because
-        ' txtIntroAmount is only set on the next line and has no handler of its own.
         IntroSplit.Text = Introducer.CommisSplit
         txtIntroAmount.Text = Introducer.CommisAmount
     End Sub
@@ -285,6 +281,13 @@ Partial Public Class ProductDetail
     End Sub
 
     Private Sub Advisor2Split_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Advisor2Split.TextChanged
+        CalcCommis()
+    End Sub
+
+    ''' <summary>
+    ''' A payee's share also depends on the fixed payment and, through the basis, on the advisor.
+    ''' </summary>
+    Private Sub Payment_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAdvisor1Payment.TextChanged, txtAdvisor2Payment.TextChanged, txtIntroAmount.TextChanged, Advisor.SelectedIndexChanged, Advisor2.SelectedIndexChanged
         CalcCommis()
     End Sub
 

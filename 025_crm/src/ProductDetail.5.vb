@@ -534,7 +534,7 @@ Partial Public Class ProductDetail
         End If
     End Sub
 
-    Private Sub LoanAmount_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles LoanAmount.TextChanged
+    Private Sub LoanAmount_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles LoanAmount.TextChanged, ValuationType.SelectedIndexChanged
         ' Valuation needs a type past the first list item and a numeric loan amount.
         EnterValuation.Enabled = ((ValuationType.SelectedIndex > 0) And IsNumeric(LoanAmount.Text))
 

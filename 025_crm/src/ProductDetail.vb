@@ -368,7 +368,7 @@ Partial Public Class ProductDetail
         ' callback. Without it, only the whole-client read-only flag applies.
         If isProductLockingEnabled = True Then GlobalApp.ClientData.LockProduct(Me.m_ProductID, New crmDBA.Client.MakeFormReadOnly(AddressOf Me.ReadOnly))
 
-        If GlobalApp.CurrentUser.Delete_Data Then btnDeleteCaseFee.Visible = False
+        If Not GlobalApp.CurrentUser.Delete_Data Then btnDeleteCaseFee.Visible = False
 
         Select Case GlobalApp.User.UserSettings.GetCDversion
             Case crmDBA.SystemInfo.UserSettings.eCDversion.Sesame

@@ -57,6 +57,7 @@ Public Class Start
             News2.Text = nr.Created_Date.ToShortDateString & " - " & nr.NewsTitle
             Newsitem2.Text = nr.NewsText
             News2.Tag = nr.UID
+            News2.Tag = nr.UID
         Else
             News2.Visible = False
         End If
@@ -264,7 +265,9 @@ Public Class Start
     End Sub
 
     Private Sub LinkSupportMyfiles_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkSupportMyfiles.LinkClicked
-        System.Diagnostics.Process.Start(Application.StartupPath & "\support.exe", "-SupportCall")
+        ' Joined with the system's separator: the started program finds its libraries in the
+        ' folder its path names.
+        System.Diagnostics.Process.Start(System.IO.Path.Combine(Application.StartupPath, "support.exe"), "-SupportCall")
     End Sub
 
     Private Sub LinkSupport_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)

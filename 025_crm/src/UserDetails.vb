@@ -270,7 +270,7 @@ Public Class UserDetails
         chkIntroducerRole.Checked = _UserRec.CanAssignIntroducer
 
         Title.Text = _UserRec.Title
-        Password.MaxLength = GlobalApp.User.GetValue(crmDBA.PassWord.SetUpValues.PasswordMinLength.ToString, "8")
+        Password.MaxLength = GlobalApp.User.GetValue(crmDBA.PassWord.SetUpValues.PasswordMaxLength.ToString, "8")
 
         LevelList.Text = _UserRec.Advisor_Level
         If _UserRec.IsLeaving_DateNull = False Then LeaveDate.Text = _UserRec.Leaving_Date
@@ -570,14 +570,15 @@ Public Class UserDetails
     ''' <summary>
     ''' Called only with TextBox senders from PasswordValidated. A renamed existing user is checked
     ''' for duplicates only when the name differs from the one loaded. The duplicate message appears
-    ''' only when leaving UserName, but OK is disabled either way.
+    ''' only when leaving UserName, but OK is disabled either way. The user's own row, which holds the
+    ''' name once saved (the form is validated again as it closes), is no duplicate.
     ''' </summary>
     Friend Sub validateDATA(ByVal sender As Object)
         If UserName.Text = "" Then
             GlobalFunctions.MsgBox("Username is required", MsgBoxStyle.Information, "The Key", False)
             UserName.Focus()
             OK.Enabled = False
-        ElseIf ((IsNew = True And GlobalApp.User.FindUserByName(UserName.Text, True) <> "") OrElse (IsNew = False And originalUsername <> UserName.Text AndAlso GlobalApp.User.FindUserByName(UserName.Text, True) <> "")) Then
+        ElseIf ((IsNew = True Or originalUsername <> UserName.Text) AndAlso GlobalApp.User.FindUserByName(UserName.Text, True) <> "" AndAlso GlobalApp.User.FindUserByName(UserName.Text, True) <> _UserRec.UserRef) Then
             If String.Compare(CType(sender, System.Windows.Forms.TextBox).Name, UserName.Name, True) = 0 Then
                 GlobalFunctions.MsgBox("The user name " & UserName.Text & " already exists. " & System.Environment.NewLine & "please enter a unique one", MsgBoxStyle.Information, "The Key", False)
                 UserName.SelectionStart = 0
@@ -597,6 +598,9 @@ Public Class UserDetails
 
     Private Sub PasswordValidated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Password.Validated, UserName.Validated
         If TypeOf sender Is System.Windows.Forms.TextBox Then
+            ' A hidden password box (an existing user's, until Reset) is not being typed in; the
+            ' form is validated again as it closes.
+            If CType(sender, System.Windows.Forms.TextBox) Is Password AndAlso Not Password.Visible Then Exit Sub
             If CType(sender, System.Windows.Forms.TextBox) Is Password Then
                 ' A rejected password is cleared and validateDATA is skipped, so OK keeps its
                 ' current state.

@@ -340,7 +340,7 @@ Public Class ValuationInstructionBuilder
         ' The writer is opened before the Try, so a failure to create the file goes to the caller
         ' instead of the message box. An existing file at this path is overwritten. The wrapper
         ' type is serialized, not the bare Instruction.
-        Dim writer As New StreamWriter("C:\Development\The Key 1.0\Main Projects\crmDBA\Evdetec\data.xml")
+        Dim writer As New StreamWriter(FileLocations.TempFilePath & "data.xml")
         Try
             Dim serializer As New XmlSerializer(GetType(KeyValuationInstructionWizardData))
             serializer.Serialize(writer, Data.KeyInstruction)

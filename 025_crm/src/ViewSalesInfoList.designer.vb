@@ -7,6 +7,11 @@ Partial Class ViewSalesInfoList
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
             If disposing AndAlso components IsNot Nothing Then
+                ' The client's sales table outlives this list: the list stops listening to it, as
+                ' a disposed BindingSource does not under Mono (a later deleted sale would reach
+                ' this disposed grid and stop the live list from moving on).
+                RemoveHandler bs.CurrentChanged, AddressOf bs_CurrentChanged
+                bs.DataSource = Nothing
                 components.Dispose()
             End If
         Finally

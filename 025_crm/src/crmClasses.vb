@@ -25,8 +25,9 @@ Imports Microsoft.Win32.Registry
 ''' </summary>
 Public Class AutoUpdate
 
-    Const URL1 As String = "https://updates.example/updates/"
-    Const URL2 As String = "https://downloads.example/Default/Updates/"
+    ' The update site: settings UpdateURL1/UpdateURL2, as AutoUpdate.exe's.
+    ReadOnly URL1 As String = My.Settings.UpdateURL1
+    ReadOnly URL2 As String = My.Settings.UpdateURL2
 
     Dim m_ForceUpdate As Boolean
 

@@ -103,15 +103,21 @@ Public Class frmIDD
             Next
         End With
 
+        If Not docGen Is Nothing Then docGen.Dispose()
+        docGen = New IDDdoc(data, cdSave.FileName)
+        ' The wait window names each section as it is written and, once the document is saved,
+        ' tells where it is and closes.
+        Dim wait As New frmWait
+        AddHandler docGen.SectionStarted, AddressOf wait.UpdateStatus
+        AddHandler docGen.Finished, AddressOf wait.Finished
+        wait.Show(Me)
         Cursor = Cursors.WaitCursor
         Try
-            If Not docGen Is Nothing Then docGen.Dispose()
-            docGen = New IDDdoc(data, cdSave.FileName)
             docGen.GenerateIDD()
         Finally
             Cursor = Cursors.Default
+            If Not wait.IsDisposed Then wait.Close()
         End Try
-        GlobalFunctions.MsgBox("IDD saved as " & docGen.Filename, MsgBoxStyle.Information, "The Key", False)
     End Sub
 
     ''' <summary>

@@ -46,6 +46,8 @@ Public Class NoLicenseKey
         End If
         ' Written on every Next click, in either branch.
         SaveSetting("Microsoft", "Windows", "DateL", Now)
+        ' A trial started or a key validated: the set-up window that holds this screen is done.
+        If (Me.RadioButton1.Checked OrElse bIsValid) AndAlso Me.ParentForm IsNot Nothing Then Me.ParentForm.DialogResult = DialogResult.OK
     End Sub
 
 

@@ -244,6 +244,7 @@ Namespace Infragistics.Win.UltraWinSchedule
         AllDayEvent
         ReminderEnabled
         ReminderInterval
+        ReminderUnits
         OwnerKey
         Location
     End Enum
@@ -292,7 +293,8 @@ Namespace Infragistics.Win.UltraWinSchedule
                     Return Date.MinValue
                 Case AppointmentField.AllDayEvent, AppointmentField.ReminderEnabled
                     Return False
-                Case AppointmentField.ReminderInterval
+                Case AppointmentField.ReminderInterval, AppointmentField.ReminderUnits
+                    ' The reminder's unit of a new appointment: minutes (0).
                     Return 0
                 Case Else
                     Return ""
@@ -307,12 +309,15 @@ Namespace Infragistics.Win.UltraWinSchedule
         End Sub
 
         ''' <summary>
-        ''' Writes every value the appointment holds into its (new) bound row.
+        ''' Writes every bound value of the (not yet bound) appointment, its own or the default,
+        ''' into a new row of the bound table.
         ''' </summary>
-        Friend Sub WriteAllToRow()
-            For Each pair As KeyValuePair(Of AppointmentField, Object) In m_Values
-                Dim column As String = BoundColumn(pair.Key)
-                If Not column Is Nothing Then m_Row.Row(column) = If(pair.Value Is Nothing, DBNull.Value, pair.Value)
+        Friend Sub WriteAllToRow(ByVal row As DataRow)
+            For Each field As AppointmentField In [Enum].GetValues(GetType(AppointmentField))
+                Dim column As String = Calendar.DataBindingsForAppointments.MemberFor(field)
+                If String.IsNullOrEmpty(column) OrElse Not row.Table.Columns.Contains(column) Then Continue For
+                Dim value As Object = GetValue(field)
+                row(column) = If(value Is Nothing, DBNull.Value, value)
             Next
         End Sub
 
@@ -658,11 +663,19 @@ Namespace Infragistics.Win.UltraWinSchedule
             End Set
         End Property
 
+        Public Property ReminderUnitsMember() As String
+            Get
+                Return MemberFor(AppointmentField.ReminderUnits)
+            End Get
+            Set(ByVal value As String)
+                SetMember(AppointmentField.ReminderUnits, value)
+            End Set
+        End Property
+
         ''' <summary>
-        ''' Columns of the row that the stand-in keeps as they are: the reminder's unit, the
-        ''' recurrence and its original start, the serialised extra properties and the row key.
+        ''' Columns of the row that the stand-in keeps as they are: the recurrence and its original
+        ''' start, the serialised extra properties and the row key.
         ''' </summary>
-        Public Property ReminderUnitsMember As String
         Public Property RecurrenceIdMember As String
         Public Property RecurrenceMember As String
         Public Property OriginalStartDateTimeMember As String
@@ -943,11 +956,13 @@ Namespace Infragistics.Win.UltraWinSchedule
         End Function
 
         ''' <summary>
-        ''' A new appointment gets a new row in the bound table, filled from its values.
+        ''' A new appointment gets a new row in the bound table, filled from its values before it
+        ''' is added (the table's required columns, and the handlers of its added rows, see them).
         ''' </summary>
         Friend Sub AddRow(ByVal appointment As Appointment)
             If m_BoundTable Is Nothing Then Exit Sub
             Dim row As DataRow = m_BoundTable.NewRow()
+            appointment.WriteAllToRow(row)
             Unbinding = True
             Try
                 m_BoundTable.Rows.Add(row)
@@ -955,7 +970,6 @@ Namespace Infragistics.Win.UltraWinSchedule
                 Unbinding = False
             End Try
             appointment.Row = ViewOf(row)
-            appointment.WriteAllToRow()
         End Sub
 
         Private Sub BoundTable_RowChanged(ByVal sender As Object, ByVal e As DataRowChangeEventArgs)

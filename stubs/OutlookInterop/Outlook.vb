@@ -2,10 +2,12 @@
 ' New Outlook.Application from 003_crmLinks' OutlookLinks and by CreateObject("Outlook.Application").
 ' It holds only the members the program calls: mail items that are sent (raising ItemSend) into the
 ' Sent Items folder or saved to a file, and calendar items kept in the calendar folder under an
-' EntryID given on Save. Its folders live as long as the process; no window is shown.
+' EntryID given on Save. Its folders live as long as the process. Displayed items open in a plain
+' window with their fields and a Send (mail) or Save (appointment) button.
 Imports System.Collections.Generic
 Imports System.IO
 Imports System.Runtime.InteropServices
+Imports System.Windows.Forms
 
 Namespace Outlook
 
@@ -217,9 +219,24 @@ Namespace Outlook
         End Function
 
         ''' <summary>
-        ''' No mail window is shown; the item stays unsent.
+        ''' The mail window: the recipient and subject can be changed, and Send sends the mail.
         ''' </summary>
         Public Sub Display(Optional ByVal Modal As Object = Nothing)
+            Dim window As New ItemWindow("Message - " & Subject, "Send")
+            Dim toBox As TextBox = window.AddField("To", [To], False)
+            Dim subjectBox As TextBox = window.AddField("Subject", Subject, False)
+            Dim files As New List(Of String)
+            For index As Integer = 1 To m_Attachments.Count
+                files.Add(System.IO.Path.GetFileName(m_Attachments(index)))
+            Next
+            window.AddField("Attached", String.Join("; ", files.ToArray), True)
+            window.AddField("Message", ItemWindow.PlainText(HTMLBody), True)
+            AddHandler window.Action, Sub()
+                                          [To] = toBox.Text
+                                          Subject = subjectBox.Text
+                                          Send()
+                                      End Sub
+            window.ShowItem(Modal)
         End Sub
 
         ''' <summary>
@@ -236,7 +253,7 @@ Namespace Outlook
         ''' <summary>
         ''' Writes the mail as headers, a blank line and the HTML body.
         ''' </summary>
-        Public Sub SaveAs(ByVal Path As String, Optional ByVal Type As Object = Nothing)
+        Public Sub SaveAs(ByVal Path As String)
             Using writer As New StreamWriter(Path, False)
                 writer.WriteLine("To: " & [To])
                 writer.WriteLine("Subject: " & Subject)
@@ -302,10 +319,84 @@ Namespace Outlook
         End Sub
 
         ''' <summary>
-        ''' No window is shown; the item stays unsaved.
+        ''' The appointment window: Save puts the appointment in the calendar.
         ''' </summary>
         Public Sub Display(Optional ByVal Modal As Object = Nothing)
+            Dim window As New ItemWindow("Appointment - " & Subject, "Save")
+            Dim subjectBox As TextBox = window.AddField("Subject", Subject, False)
+            Dim locationBox As TextBox = window.AddField("Location", Location, False)
+            window.AddField("Start", Start.ToString("g"), True)
+            window.AddField("End", [End].ToString("g"), True)
+            Dim bodyBox As TextBox = window.AddField("Notes", Body, False)
+            AddHandler window.Action, Sub()
+                                          Subject = subjectBox.Text
+                                          Location = locationBox.Text
+                                          Body = bodyBox.Text
+                                          Save()
+                                      End Sub
+            window.ShowItem(Modal)
         End Sub
+    End Class
+
+    ''' <summary>
+    ''' The window an item is shown in: its fields, one a row, and the button that sends or saves
+    ''' it (named after its text); closing it otherwise leaves the item as it was.
+    ''' </summary>
+    Friend Class ItemWindow
+        Inherits Form
+
+        Private ReadOnly m_Fields As New TableLayoutPanel With {.Dock = DockStyle.Fill, .ColumnCount = 2, .AutoScroll = True}
+        Public Event Action()
+
+        Public Sub New(ByVal title As String, ByVal actionText As String)
+            Text = title
+            Size = New System.Drawing.Size(560, 420)
+            m_Fields.ColumnStyles.Add(New ColumnStyle(SizeType.AutoSize))
+            m_Fields.ColumnStyles.Add(New ColumnStyle(SizeType.Percent, 100))
+            Dim button As New Button With {.Name = actionText, .Text = actionText, .Dock = DockStyle.Bottom}
+            AddHandler button.Click, Sub()
+                                         RaiseEvent Action()
+                                         DialogResult = DialogResult.OK
+                                         Close()
+                                     End Sub
+            Controls.Add(m_Fields)
+            Controls.Add(button)
+        End Sub
+
+        Public Function AddField(ByVal name As String, ByVal value As String, ByVal [readOnly] As Boolean) As TextBox
+            Dim box As New TextBox With {.Name = name, .Text = value, .ReadOnly = [readOnly], .Dock = DockStyle.Fill}
+            If name = "Message" OrElse name = "Notes" Then
+                box.Multiline = True
+                box.ScrollBars = ScrollBars.Vertical
+                box.Height = 200
+            End If
+            m_Fields.Controls.Add(New Label With {.Text = name, .AutoSize = True})
+            m_Fields.Controls.Add(box)
+            Return box
+        End Function
+
+        ''' <summary>
+        ''' Modal (True) waits until the window is closed.
+        ''' </summary>
+        Public Sub ShowItem(ByVal modal As Object)
+            If modal IsNot Nothing AndAlso Not TypeOf modal Is System.Reflection.Missing AndAlso CBool(modal) Then
+                ShowDialog()
+                Dispose()
+            Else
+                Show()
+            End If
+        End Sub
+
+        ''' <summary>
+        ''' The text of an HTML body: line and paragraph ends kept, tags dropped.
+        ''' </summary>
+        Public Shared Function PlainText(ByVal html As String) As String
+            ' Line ends in the source mean nothing in HTML; line breaks and paragraph ends do.
+            Dim plain As String = System.Text.RegularExpressions.Regex.Replace(html, "\r?\n", "")
+            plain = System.Text.RegularExpressions.Regex.Replace(plain, "<(br|/p|p /)[^>]*>", vbCrLf, System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+            plain = System.Text.RegularExpressions.Regex.Replace(plain, "<[^>]+>", "")
+            Return System.Net.WebUtility.HtmlDecode(plain).Trim
+        End Function
     End Class
 
 End Namespace

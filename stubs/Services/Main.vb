@@ -8,6 +8,7 @@
 '   /dalrefen/...                  the card-payment gateway (CardGateway)
 '   ta_sms.asmx                    the TextAnywhere SMS service (SmsService)
 '   addresslist.pce, addresslookup.pce   the AFD postcode lookup (AddressLookup)
+'   VEx.asmx                       the VEx valuation exchange (VExService)
 ' Any other GET is the update site: the file of that path under <folder>/site, except the licence
 ' server's keys and setups (paths with /keys/ or /setups/), which are always refused.
 ' The services keep what they are sent in <folder> (see each service).
@@ -21,6 +22,7 @@ Module Main
     Private m_QuotePersist As SoapService
     Private m_QuotePersist2 As SoapService
     Private m_Sms As SoapService
+    Private m_VEx As SoapService
     Private m_Exchange As ExchangeService
     Private m_Elmelia As ElmeliaService
     Private m_Gateway As CardGateway
@@ -40,6 +42,7 @@ Module Main
         m_QuotePersist = New SoapService(New QuotePersist(m_Exchange), "http://exchange.co.uk/")
         m_QuotePersist2 = New SoapService(New QuotePersist2(m_Exchange), "http://exchange.co.uk/")
         m_Sms = New SoapService(New SmsService(m_Folder), "http://ws.textanywhere.net/TA_WS")
+        m_VEx = New SoapService(New VExService(m_Folder), "http://tempuri.org/")
         m_Elmelia = New ElmeliaService
         m_Gateway = New CardGateway
         m_Addresses = New AddressLookup(Path.Combine(m_Folder, "addresses.txt"))
@@ -85,6 +88,8 @@ Module Main
                 m_Exchange.HandlePortal(context)
             ElseIf name = "ta_sms.asmx" Then
                 m_Sms.Handle(context)
+            ElseIf name = "vex.asmx" Then
+                m_VEx.Handle(context)
             ElseIf name = "addresslist.pce" Then
                 SendText(context, 200, "text/xml", m_Addresses.List(request.QueryString("postcode")))
             ElseIf name = "addresslookup.pce" Then

@@ -350,16 +350,35 @@ Namespace TXTextControl
 #Region "Find"
 
         ''' <summary>
-        ''' Finds text from start and selects it; -1 when it is not there.
+        ''' Finds text (case aside) from the top and selects it; -1 when it is not there.
         ''' </summary>
+        Public Overloads Function Find(ByVal text As String) As Integer
+            Return FindText(text, 0, False)
+        End Function
+
         Public Overloads Function Find(ByVal text As String, ByVal start As Integer) As Integer
-            If start < 0 OrElse start > TextLength Then Return -1
-            Return MyBase.Find(text, start, RichTextBoxFinds.None)
+            Return FindText(text, start, False)
         End Function
 
         Public Overloads Function Find(ByVal text As String, ByVal start As Integer, ByVal options As FindOptions) As Integer
-            If start < 0 OrElse start > TextLength Then Return -1
-            Return MyBase.Find(text, start, RichTextBoxFinds.WholeWord)
+            Return FindText(text, start, options = FindOptions.WholeWordOnly)
+        End Function
+
+        ''' <summary>
+        ''' The search is done here, as Mono's RichTextBox.Find does not select what it finds. A
+        ''' whole word has no letter or digit joined to its own first or last letter or digit.
+        ''' </summary>
+        Private Function FindText(ByVal text As String, ByVal start As Integer, ByVal wholeWord As Boolean) As Integer
+            If start < 0 OrElse start > TextLength OrElse String.IsNullOrEmpty(text) Then Return -1
+            Dim content As String = Me.Text
+            Dim index As Integer = content.IndexOf(text, start, StringComparison.OrdinalIgnoreCase)
+            While index >= 0 AndAlso wholeWord AndAlso _
+                ((index > 0 AndAlso Char.IsLetterOrDigit(content(index - 1)) AndAlso Char.IsLetterOrDigit(text(0))) OrElse _
+                 (index + text.Length < content.Length AndAlso Char.IsLetterOrDigit(content(index + text.Length)) AndAlso Char.IsLetterOrDigit(text(text.Length - 1))))
+                index = content.IndexOf(text, index + 1, StringComparison.OrdinalIgnoreCase)
+            End While
+            If index >= 0 Then [Select](index, text.Length)
+            Return index
         End Function
 
 #End Region

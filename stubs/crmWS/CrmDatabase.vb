@@ -15,6 +15,15 @@ Public Class CrmDatabase
 
     Private m_Connection As SqliteConnection
     Private m_Columns As New Dictionary(Of String, List(Of String))(StringComparer.OrdinalIgnoreCase)
+    ''' <summary>
+    ''' The names of the identity keys that the DataSets declare as Integer (SQL Server's int); SQLite
+    ''' reads its INTEGER PRIMARY KEY back as a long.
+    ''' </summary>
+    Private m_IntegerKeys As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
+    ''' <summary>
+    ''' How many of the DataSets' columns of each name have each type.
+    ''' </summary>
+    Private m_ColumnTypes As New Dictionary(Of String, Dictionary(Of Type, Integer))(StringComparer.OrdinalIgnoreCase)
 
     ''' <summary>
     ''' Tables the client keeps only for itself (UserData.Network is its connection list) or that
@@ -24,17 +33,33 @@ Public Class CrmDatabase
 
     ''' <summary>
     ''' Tables that no typed DataSet describes: RWL (loadUser3 sends it as an extra table; its
-    ''' columns are those of the upgrade that made it), the audit rows the client inserts and the
-    ''' tokens this server hands out.
+    ''' columns are those of the upgrade that made it), the audit rows the client inserts, the
+    ''' tokens this server hands out, the saved ad-hoc reports (crmReports' KeyReporting) and the
+    ''' corporate submission states with their fixed IDs (crmDBA's upgrade makes them).
     ''' </summary>
     Private Shared ReadOnly ExtraTables As String() = {
         "CREATE TABLE IF NOT EXISTS [RWL] ([UID] TEXT COLLATE NOCASE, [Last_Modified_Date] DATETIME, [Last_Modified_By] TEXT COLLATE NOCASE, [Created_Date] DATETIME, [Created_By] TEXT COLLATE NOCASE, [Seq] FLOAT, [ProductType] TEXT COLLATE NOCASE, [GroupName] TEXT COLLATE NOCASE, [GroupSelectionRequired] BIT, [TreeText] TEXT COLLATE NOCASE, [TreeType] TEXT COLLATE NOCASE, [OutputText] TEXT COLLATE NOCASE, [FormatOptions] TEXT COLLATE NOCASE, [SelectWhere] TEXT COLLATE NOCASE)",
         "CREATE TABLE IF NOT EXISTS [SystemAudit] ([Type] TEXT COLLATE NOCASE, [BatchId] TEXT COLLATE NOCASE, [CreatedDateTime] DATETIME, [Amending_User] TEXT COLLATE NOCASE, [ItemChanged] TEXT COLLATE NOCASE, [Field] TEXT COLLATE NOCASE, [OriginalValue] TEXT COLLATE NOCASE, [NewValue] TEXT COLLATE NOCASE, [RecordState] TEXT COLLATE NOCASE)",
-        "CREATE TABLE IF NOT EXISTS [WSTokens] ([Token] TEXT PRIMARY KEY, [UserRef] TEXT, [Issued] DATETIME)"}
+        "CREATE TABLE IF NOT EXISTS [WSTokens] ([Token] TEXT PRIMARY KEY, [UserRef] TEXT, [Issued] DATETIME)",
+        "CREATE TABLE IF NOT EXISTS [AdHockReports] ([id] INTEGER PRIMARY KEY, [Name] TEXT COLLATE NOCASE, [ReportXml] TEXT, [Branch] TEXT COLLATE NOCASE, [UserName] TEXT COLLATE NOCASE, [Type] TEXT COLLATE NOCASE)",
+        "CREATE TABLE IF NOT EXISTS [CorporateSubmissionStatusCode] ([ID] INT PRIMARY KEY, [Description] TEXT COLLATE NOCASE)",
+        "INSERT OR IGNORE INTO [CorporateSubmissionStatusCode] ([ID], [Description]) VALUES (-2, 'Ready to Submit'), (-1, 'Submitted'), (0, 'Error'), (1, 'Success')"}
 
     ''' <summary>
-    ''' Views the client's SQL reads: the history of a client, and the products with the contact
-    ''' details the mailshots select and filter on.
+    ''' Columns of the VEx tables that VExData's SQL writes and reads besides those of its typed
+    ''' result tables (VExDataSet): the instruction and callback XML, their errors, the callback's
+    ''' source and case.
+    ''' </summary>
+    Private Shared ReadOnly ExtraColumns As String()() = {
+        New String() {"VExValuationInstruction", "[Xml] TEXT COLLATE NOCASE", "[ErrorMessage] TEXT COLLATE NOCASE"},
+        New String() {"VExCallback", "[Xml] TEXT COLLATE NOCASE", "[VersionID] INT", "[SourceGUID] TEXT COLLATE NOCASE", "[ClientRef] TEXT COLLATE NOCASE",
+                      "[ProductID] TEXT COLLATE NOCASE", "[InstructionSystemID] TEXT COLLATE NOCASE", "[ErrorMessage] TEXT COLLATE NOCASE"}}
+
+    ''' <summary>
+    ''' Views the client's SQL reads: the history of a client, the products with the contact
+    ''' details the mailshots select and filter on, and SQL Server's INFORMATION_SCHEMA.TABLES and
+    ''' COLUMNS (the ad-hoc reports list the vwReports_ views and their columns) under the names
+    ''' ToSqlite gives them.
     ''' </summary>
     Private Shared ReadOnly Views As String() = {
         "CREATE VIEW [HistoryView] AS SELECT * FROM [History]",
@@ -42,7 +67,12 @@ Public Class CrmDatabase
             "p.Status, p.EndDate, p.BenefitEndDate, p.Effective_Date AS [Effective Date], p.Next_Review_Date AS [Next Review Date], " &
             "c.Salutation, c.Email_1 AS [MailShot Email], c.Allow_Contact_Via_Mail_1 AS [Can Contact By Mail], " &
             "c.Allow_Contact_Via_Email_1 AS [Can Contact By Email], u.Branch " &
-            "FROM ClientProducts p INNER JOIN Client c ON c.ClientRef = p.ClientRef LEFT JOIN Users u ON u.UserRef = p.Advisor"}
+            "FROM ClientProducts p INNER JOIN Client c ON c.ClientRef = p.ClientRef LEFT JOIN Users u ON u.UserRef = p.Advisor",
+        "CREATE VIEW [INFORMATION_SCHEMA_TABLES] AS SELECT name AS TABLE_NAME, CASE type WHEN 'view' THEN 'VIEW' ELSE 'BASE TABLE' END AS TABLE_TYPE " &
+            "FROM sqlite_master WHERE type IN ('table', 'view')",
+        "CREATE VIEW [INFORMATION_SCHEMA_COLUMNS] AS SELECT m.name AS TABLE_NAME, p.name AS COLUMN_NAME, p.cid + 1 AS ORDINAL_POSITION, " &
+            "CASE WHEN p.type LIKE 'TEXT%' THEN 'nvarchar' WHEN p.type = 'BLOB' THEN 'Image' ELSE lower(p.type) END AS DATA_TYPE " &
+            "FROM sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type IN ('table', 'view')"}
 
     Public Sub New(ByVal fileName As String)
         m_Connection = New SqliteConnection("Data Source=" & fileName & ";Version=3")
@@ -77,6 +107,14 @@ Public Class CrmDatabase
             For Each sql As String In ExtraTables
                 Execute(sql)
             Next
+            For Each table As String() In ExtraColumns
+                For Each column As String In table.Skip(1)
+                    If Not TableColumns(table(0)).Contains(Regex.Match(column, "\[(\w+)\]").Groups(1).Value, StringComparer.OrdinalIgnoreCase) Then
+                        Execute("ALTER TABLE [" & table(0) & "] ADD COLUMN " & column)
+                    End If
+                Next
+                m_Columns.Remove(table(0))
+            Next
             For Each sql As String In Views
                 Execute("DROP VIEW IF EXISTS [" & Regex.Match(sql, "\[(\w+)\]").Groups(1).Value & "]")
                 Execute(sql)
@@ -92,6 +130,13 @@ Public Class CrmDatabase
         ' inserts expect.
         Dim identity As DataColumn = Nothing
         If t.PrimaryKey.Length = 1 AndAlso IsWholeNumber(t.PrimaryKey(0).DataType) Then identity = t.PrimaryKey(0)
+        If identity IsNot Nothing AndAlso identity.DataType Is GetType(Integer) Then m_IntegerKeys.Add(identity.ColumnName)
+        For Each c As DataColumn In t.Columns
+            If Not m_ColumnTypes.ContainsKey(c.ColumnName) Then m_ColumnTypes(c.ColumnName) = New Dictionary(Of Type, Integer)
+            Dim count As Integer = 0
+            m_ColumnTypes(c.ColumnName).TryGetValue(c.DataType, count)
+            m_ColumnTypes(c.ColumnName)(c.DataType) = count + 1
+        Next
 
         If existing.Count = 0 Then
             Dim defs As New List(Of String)
@@ -195,10 +240,45 @@ Public Class CrmDatabase
     Public Sub Fill(ByVal ds As DataSet, ByVal tableName As String, ByVal sql As String, ByVal ParamArray nameValues() As Object)
         Using cmd = NewCommand(sql, nameValues)
             Using da As New SqliteDataAdapter(cmd)
-                da.MissingSchemaAction = If(ds.Tables.Contains(tableName), MissingSchemaAction.Ignore, MissingSchemaAction.Add)
+                Dim added As Boolean = Not ds.Tables.Contains(tableName)
+                da.MissingSchemaAction = If(added, MissingSchemaAction.Add, MissingSchemaAction.Ignore)
                 da.Fill(ds, tableName)
+                If added Then ResultTypes(ds.Tables(tableName))
             End Using
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' The columns of a query's table get the types the DataSets (and SQL Server) give them, so the
+    ''' client can merge the rows into its typed tables: an identity key comes back as an Integer,
+    ''' a real as a Single, and a computed column of an empty result, which SQLite leaves untyped,
+    ''' as the DataSets most often type its name.
+    ''' </summary>
+    Private Sub ResultTypes(ByVal t As DataTable)
+        Dim known As Dictionary(Of Type, Integer) = Nothing
+        For Each c As DataColumn In t.Columns
+            If c.DataType Is GetType(Object) AndAlso t.Rows.Count = 0 AndAlso m_ColumnTypes.TryGetValue(c.ColumnName, known) Then
+                c.DataType = known.OrderByDescending(Function(k) k.Value).First.Key
+            End If
+        Next
+        For Each old As DataColumn In t.Columns.Cast(Of DataColumn).ToList
+            Dim target As Type = Nothing
+            If old.DataType Is GetType(Long) AndAlso m_IntegerKeys.Contains(old.ColumnName) Then target = GetType(Integer)
+            ' SQLite reads FLOAT back as a Double; a column the DataSets type only as Single is
+            ' SQL Server's real.
+            If old.DataType Is GetType(Double) AndAlso m_ColumnTypes.TryGetValue(old.ColumnName, known) AndAlso known.Count = 1 AndAlso known.ContainsKey(GetType(Single)) Then target = GetType(Single)
+            If target Is Nothing Then Continue For
+            Dim key As New DataColumn(old.ColumnName & "~", target)
+            t.Columns.Add(key)
+            For Each row As DataRow In t.Rows
+                row(key) = If(row.IsNull(old), DBNull.Value, Convert.ChangeType(row(old), target))
+            Next
+            Dim ordinal As Integer = old.Ordinal
+            t.Columns.Remove(old)
+            key.ColumnName = old.ColumnName
+            key.SetOrdinal(ordinal)
+        Next
+        t.AcceptChanges()
     End Sub
 
     ''' <summary>
@@ -284,9 +364,10 @@ Public Class CrmDatabase
     ''' <summary>
     ''' Rewrites the SQL Server forms the client sends (its WS path always takes the SQL Server
     ''' branch) that SQLite lacks: CONVERT(datetime,'MM/dd/yyyy[ H:mm:ss]',101), TOP n, GETDATE(),
-    ''' DateAdd(unit, n, date), Len(), @@Identity and DELETE without FROM. Text inside quotes is
-    ''' left alone, but for a whole 'dd MMM yyyy[ HH:mm[:ss]]' date, which SQL Server reads as a
-    ''' date and SQLite would keep as text.
+    ''' DateAdd(unit, n, date), Len(), @@Identity (also as SELECT name = @@Identity),
+    ''' INFORMATION_SCHEMA, DELETE without FROM and + joining text. Text inside quotes is left alone, but for a
+    ''' whole 'dd MMM yyyy[ HH:mm[:ss]]' date, which SQL Server reads as a date and SQLite would
+    ''' keep as text.
     ''' </summary>
     Public Shared Function ToSqlite(ByVal sql As String) As String
         sql = Regex.Replace(sql, "CONVERT\s*\(\s*datetime\s*,\s*'([^']*)'\s*,\s*101\s*\)", AddressOf ConvertDate, RegexOptions.IgnoreCase)
@@ -298,8 +379,13 @@ Public Class CrmDatabase
             Dim p As String = parts(i)
             p = Regex.Replace(p, "\bGETDATE\s*\(\s*\)", "datetime('now','localtime')", RegexOptions.IgnoreCase)
             p = Regex.Replace(p, "\bLen\s*\(", "length(", RegexOptions.IgnoreCase)
+            p = Regex.Replace(p, "\bSELECT\s+(\w+)\s*=\s*@@Identity\b", "SELECT @@Identity AS $1", RegexOptions.IgnoreCase)
             p = Regex.Replace(p, "@@Identity\b", "last_insert_rowid()", RegexOptions.IgnoreCase)
+            p = Regex.Replace(p, "\bINFORMATION_SCHEMA\.(TABLES|COLUMNS)\b", "INFORMATION_SCHEMA_$1", RegexOptions.IgnoreCase)
             p = Regex.Replace(p, "\bDELETE\s+(?!FROM\b)(?=[\[\w])", "DELETE FROM ", RegexOptions.IgnoreCase)
+            ' A + next to a text literal joins text ('a' + ' ' + b).
+            If i > 0 Then p = Regex.Replace(p, "^\s*\+", " ||")
+            If i < parts.Length - 1 Then p = Regex.Replace(p, "\+\s*$", "|| ")
             Dim m As Match = Regex.Match(p, "\bSELECT(\s+DISTINCT)?\s+TOP\s+(\d+)\s", RegexOptions.IgnoreCase)
             If m.Success AndAlso top Is Nothing Then
                 top = m.Groups(2).Value

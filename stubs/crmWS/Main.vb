@@ -18,7 +18,7 @@ Module Main
     End Function
 
     ''' <summary>
-    ''' Makes the tables and the first user, who may edit the settings and the users; the
+    ''' Makes the tables, the firm's settings row and the first user, who may edit the settings and the users; the
     ''' program's own screens do the rest. An existing database is left alone.
     ''' </summary>
     Private Function Setup(ByVal dbFile As String, ByVal userName As String, ByVal password As String) As Integer
@@ -48,7 +48,25 @@ Module Main
         user.Last_Modified_Date = Now
         user.Last_Modified_By = "1"
         users.Users.AddUsersRow(user)
+        ' The firm's one settings row, which the program reads and the setup screen fills in.
+        Dim settings As UserData.SystemSettingsRow = users.SystemSettings.NewSystemSettingsRow
+        settings.UID = DataAccess.uniqueKey()
+        settings.AllUsersAreAdvisors = False
+        settings.Created_Date = Now
+        settings.Created_By = "1"
+        settings.Last_Modified_Date = Now
+        settings.Last_Modified_By = "1"
+        users.SystemSettings.AddSystemSettingsRow(settings)
         db.SaveChanges(users)
+        ' The default grid layouts a new database holds (crmDBA's upgrade inserts them from its
+        ' resources, UpgradeCheck.GenerateGridConfigInsertSQL); those the resources have.
+        Dim grids As New GridConfigData
+        Dim layouts As New Resources.ResourceManager("crmDBA.Resources", GetType(DataAccess).Assembly)
+        For Each layout As String() In {New String() {"1", "ClientSearchResults", "ClientSearch_Results"}, New String() {"2", "CaseSearchResults", "CaseSearchresults"}}
+            Dim xml As String = layouts.GetString(layout(2))
+            If xml IsNot Nothing Then grids._GridConfig.AddGridConfigRow(CInt(layout(0)), layout(1), xml, DataAccess.uniqueKey(), "1", Now, "1", Now)
+        Next
+        db.SaveChanges(grids)
         Console.WriteLine("crmWS: made " & dbFile & " with user " & userName)
         Return 0
     End Function

@@ -5,8 +5,8 @@ Imports ICSharpCode.SharpZipLib.Zip.Compression.Streams
 Imports crmDBA
 
 ''' <summary>
-''' Every method but GetToken2 first checks the token; an unknown or stale one fails with
-''' "Invalid token", which the client answers by asking for the login again.
+''' Every method but GetToken2 and GetServerDate first checks the token; an unknown or stale one
+''' fails with "Invalid token", which the client answers by asking for the login again.
 ''' </summary>
 Public Class crmWSService
     Private m_Db As CrmDatabase
@@ -397,6 +397,14 @@ Public Class crmWSService
     ''' </summary>
     Private Function FilePath(ByVal folder As String, ByVal fileName As String) As String
         Return Path.Combine(m_FilesPath, Path.GetFileName(If(folder, "").Replace("\", "/")), Path.GetFileName(If(fileName, "").Replace("\", "/")))
+    End Function
+
+    ''' <summary>
+    ''' sync.asmx at the same address (Sync's proxy, the network screen's connection test): the
+    ''' server's clock, asked without a token.
+    ''' </summary>
+    Public Function GetServerDate() As Date
+        Return Now
     End Function
 
     ''' <summary>

@@ -23,7 +23,7 @@ Public Class ServicesServer
 
     Public Sub New()
         Dim root As String = Path.GetDirectoryName(GetType(ServicesServer).Assembly.Location)
-        While Not File.Exists(Path.Combine(root, "stubs", "Services", "start.sh"))
+        While Not System.IO.File.Exists(Path.Combine(root, "stubs", "Services", "start.sh"))
             root = Path.GetDirectoryName(root)
             If root Is Nothing Then Throw New Exception("stubs/Services/start.sh not found above the test assembly")
         End While
@@ -58,14 +58,14 @@ Public Class ServicesServer
     ''' What the server logged: one line a request.
     ''' </summary>
     Public Function Log() As String
-        Return File.ReadAllText(Path.Combine(Folder, "services.log"))
+        Return System.IO.File.ReadAllText(Path.Combine(Folder, "services.log"))
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Dim PidFile As String = Path.Combine(Folder, "services.pid")
-        If File.Exists(PidFile) Then
+        If System.IO.File.Exists(PidFile) Then
             Try
-                Using server As Process = Process.GetProcessById(CInt(File.ReadAllText(PidFile).Trim))
+                Using server As Process = Process.GetProcessById(CInt(System.IO.File.ReadAllText(PidFile).Trim))
                     server.Kill()
                     server.WaitForExit()
                 End Using

@@ -105,8 +105,12 @@ Namespace VEx
 
 #Region "VEx Web Services : Methods"
 
+        ''' <summary>
+        ''' Sends an instruction from this firm's source to the instruction service; its answer is
+        ''' returned, a refusal thrown.
+        ''' </summary>
         Public Function SubmitVExInstruction(ByVal InstructionXml As String, Version As Integer) As String
-
+            Return WsVExInstruction.SubmitVExInstruction(InstructionXml, Version, mSystemData.GetValue("VExInstructionSourceGUID", ""))
         End Function
 
 #End Region

@@ -271,8 +271,8 @@ Public Class Field
             Case EType.String, EType.Numeric, EType.Date
 
                 Try
-                    ' The 30 slots match TOP 30. Fewer rows leave the remaining slots as Nothing,
-                    ' and a database null becomes an empty string.
+                    ' The 30 slots match TOP 30; the slots no row fills are dropped (a list
+                    ' takes no Nothing item), and a database null becomes an empty string.
                     Dim values(29) As String
                     Dim query As String = String.Concat("SELECT DISTINCT TOP ", 30.ToString, " [", SqlName(field.Name), "] FROM [", SqlName(viewName), "]")
                     ' The view must have the hidden user and branch columns whenever either
@@ -299,6 +299,7 @@ Public Class Field
                         values(idx) = row(0).ToString
                         idx += 1
                     Next
+                    ReDim Preserve values(idx - 1)
 
                     Return values
                 Catch ex As Exception

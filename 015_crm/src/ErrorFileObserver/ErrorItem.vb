@@ -17,7 +17,8 @@ Public Structure ErrorItem
         'Thread process id: 2154
         'Message: this and that
         'Error attacht!
-        Dim sa As String() = Split(value, vbNewLine)
+        ' The log's lines end as the writer's platform ends them (CR LF or LF alone).
+        Dim sa As String() = Split(value.Replace(vbCrLf, vbLf), vbLf)
         ' Rejoins every line after the first, e.g. "d", "A", "B" gives message "A" newline "B".
         ErrorMessage = String.Join(vbNewLine, sa, 1, sa.Length - 1)
         LoggedDate = [DateTime].Parse(sa(0))

@@ -225,6 +225,15 @@ Namespace Insurance
       End Get
       Set(ByVal value As CriticalIllness)
         _objCICCoverControl = value
+        ' As for the life control: the CI control reads the client through this controller, and
+        ' its health, smoker and quote controls are wired here.
+        _objCICCoverControl.Controller = Me
+        CIGoodHealth1OptionMoreControl = _objCICCoverControl.optMoreHealth1
+        CIGoodHealth2OptionMoreControl = _objCICCoverControl.optMoreHealth2
+        CISmoker1OptionMoreControl = _objCICCoverControl.optMoreSmoking1
+        CISmoker2OptionMoreControl = _objCICCoverControl.optMoreSmoking2
+        CriticalIllnessQuote1Button = _objCICCoverControl.ButtonQuote1
+        CriticalIllnessQuote2Button = _objCICCoverControl.ButtonQuote2
       End Set
     End Property
 #Region "Critical Illness Quoting Buttons"

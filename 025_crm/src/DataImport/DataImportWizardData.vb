@@ -599,11 +599,13 @@ Public Class TextSettings
             End Select
 
 
-            If IO.File.Exists("Schema.ini") Then
-                IO.File.Delete("Schema.ini")
+            ' The text driver reads Schema.ini from the folder of the file.
+            Dim schemaIni As String = System.IO.Path.Combine(System.IO.Directory.GetParent(Me._fileName).FullName, "Schema.ini")
+            If IO.File.Exists(schemaIni) Then
+                IO.File.Delete(schemaIni)
             End If
 
-            Using sw As New System.IO.StreamWriter("Schema.ini")
+            Using sw As New System.IO.StreamWriter(schemaIni)
                 sw.WriteLine("[" + Me.FileName + "]")
                 sw.Write("Format=" + Format)
             End Using

@@ -57,6 +57,8 @@ Public Class DataImportWizard_ColumnMappings
     If columnMappings.Length > 0 Then
 
       With Me.ColumnMappingsView
+        ' Only the designer's columns: the rows' typed properties throw on a column still null.
+        .AutoGenerateColumns = False
         .DataSource = New BindingSource(columnMappings, Nothing)
       End With
 

@@ -68,11 +68,12 @@ Public Class DataImportWizard_ImportSpecification
     Private Sub DataImportWizard_ImportSpecification_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         FileNames.BeginUpdate()
         For Each sFile As String In Directory.GetFiles(GlobalFunctions.DataImportSpecificationFilePath)
-            ' The search starts after the folder prefix. For example, "Orders.xml" gives 6, so the
-            ' list shows "Orders".
-            Dim iExtension As Integer = sFile.Substring(GlobalFunctions.DataImportSpecificationFilePath.Length).LastIndexOf(".xml")
+            ' The search is in the file's name (Mono returns the folder with a separator of its own
+            ' added). For example, "Orders.xml" gives 6, so the list shows "Orders".
+            Dim sName As String = Path.GetFileName(sFile)
+            Dim iExtension As Integer = sName.LastIndexOf(".xml")
             If iExtension > -1 Then
-                FileNames.Items.Add(sFile.Substring(GlobalFunctions.DataImportSpecificationFilePath.Length, iExtension))
+                FileNames.Items.Add(sName.Substring(0, iExtension))
             End If
         Next
         ' The list is Sorted, so names appear alphabetically whatever order GetFiles returns.

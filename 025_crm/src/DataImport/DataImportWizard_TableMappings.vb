@@ -29,6 +29,8 @@ Public Class DataImportWizard_TableMappings
                 End Try
 
                 If tableMappings.Length > 0 Then
+                    ' Only the designer's columns, as on the column mappings window.
+                    Me.TableMappingsView.AutoGenerateColumns = False
                     Me.TableMappingsView.DataSource = New BindingSource(tableMappings, Nothing)
                 End If
 

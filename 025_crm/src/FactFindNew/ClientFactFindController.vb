@@ -280,8 +280,9 @@ Public Class ClientFactFindController : Implements IDisposable
     ''' <remarks></remarks>
     Private Sub FactFindControlLoadHandler(ByVal sender As Object, ByVal e As EventArgs)
         ' Permission-based hiding runs once the fact-find control has loaded, so it also covers
-        ' the controls inside FactFindPanel.
-        GlobalApp.User.HideControls(Me.ClientFactFind)
+        ' the controls inside FactFindPanel. The field is passed (HideControls takes it ByRef): the
+        ' property's setter would build and load another fact-find control on the copy-back.
+        GlobalApp.User.HideControls(Me._objClientFactFind)
     End Sub
     ''' <summary>
     ''' method to be called when the FactFindControl signals it's OnFactFindTypeChanged event 

@@ -11,16 +11,20 @@ Namespace My.Resources
 
         ' The client list's base query. ClientList2 and the -telsearch start add " Where ..." with
         ' conditions on the aliases Client, Users (the advisor), Admin1User, Admin2User,
-        ' LockedByUser and Contacts (the introducer). The joins are nested in brackets, the
-        ' form Access needs and SQL Server accepts, so both databases take the same text.
+        ' LockedByUser and Contacts (the introducer); each column its custom search offers by name
+        ' (AdvisorName, Admin1Branch, ...) is selected here under that name. The joins are nested
+        ' in brackets, the form Access needs and SQL Server accepts, so both databases take the
+        ' same text.
         Private Const ClientSelection As String = _
             "SELECT Client.ClientRef, Client.Salutation, Client.Title_1, Client.FirstName_1, Client.Surname_1, Client.DOB_1 AS dob_1," & _
             " Client.Title_2, Client.FirstName_2, Client.Surname_2, Client.DOB_2 AS dob_2, Client.PresentAddress_Line1_1, Client.PresentAddress_PostCode_1," & _
             " Client.Home_Tel_No_1, Client.Work_Tel_No_1, Client.Mobile_Tel_No_1, Client.Mobile_Tel_No_2, Client.Email_1, Client.Status, Client.CustRef," & _
             " Client.Source, Client.Lead_Received, Client.Created_Date, Client.Last_Modified_Date, Client.IsProspect, Client.LockedOffline," & _
-            " Users.User_Name AS AdvisorUserName, Users.Firstname AS AdvisorFirstname, Users.Surname AS AdvisorSurname, Users.Branch AS AdvisorBranch," & _
-            " Admin1User.User_Name AS Admin1UserName, Admin1User.Branch AS Admin1Branch, Admin2User.User_Name AS Admin2UserName, Admin2User.Branch AS Admin2Branch," & _
-            " LockedByUser.User_Name AS LockedByUserName, Contacts.Contact_Name AS IntroducerName, Contacts.Company_Name AS IntroducerCompanyName" & _
+            " Users.User_Name AS AdvisorUserName, Users.Surname AS AdvisorName, Users.Branch AS AdvisorBranch," & _
+            " Admin1User.User_Name AS Admin1UserName, Admin1User.Surname AS Admin1Name, Admin1User.Branch AS Admin1Branch," & _
+            " Admin2User.User_Name AS Admin2UserName, Admin2User.Surname AS Admin2Name, Admin2User.Branch AS Admin2Branch," & _
+            " LockedByUser.User_Name AS LockedByUserName, LockedByUser.Surname AS LockedByName, LockedByUser.Branch AS LockedByBranch," & _
+            " Contacts.Contact_Name AS IntroducerName, Contacts.Company_Name AS IntroducerCompanyName" & _
             " FROM ((((Client LEFT JOIN Users ON Client.Advisor = Users.UserRef)" & _
             " LEFT JOIN Users AS Admin1User ON Client.Admin1Ref = Admin1User.UserRef)" & _
             " LEFT JOIN Users AS Admin2User ON Client.Admin2Ref = Admin2User.UserRef)" & _

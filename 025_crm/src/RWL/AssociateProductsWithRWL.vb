@@ -25,14 +25,16 @@ Public Class AssociateProductsWithRWL
     End Sub
 
     Private Sub DataBindAssociateProductsView()
-        Dim productList() As ClientDataSet.ClientProductsRow
+        Dim productFilter As String
 
         ' Only new-business products of this sale are listed. The status texts are compared
         ' exactly, so they must match the stored values character for character.
-        productList = CType(ClientData.DB.ClientProducts, DataTable).Select("NewBusiness <> 0 AND SalesInfoUID = " & dbS(_salesInfoUID) & " AND Status <> 'Not proceeded with' AND Status <> 'Declined by Client' AND Status <> 'Declined by Client' AND Status <> 'Declined by Lender' AND Status <> 'Redeemed' AND Status <> 'No Immediate Need' AND Status <> 'Uncontactable' AND Status <> 'Cancelled' AND Status <> 'Surrended' AND Status <> 'Expired' AND Status <> 'Declined'")  'can only process linked products
+        productFilter = "NewBusiness <> 0 AND SalesInfoUID = " & dbS(_salesInfoUID) & " AND Status <> 'Not proceeded with' AND Status <> 'Declined by Client' AND Status <> 'Declined by Client' AND Status <> 'Declined by Lender' AND Status <> 'Redeemed' AND Status <> 'No Immediate Need' AND Status <> 'Uncontactable' AND Status <> 'Cancelled' AND Status <> 'Surrended' AND Status <> 'Expired' AND Status <> 'Declined'"  'can only process linked products
         ' The Select and RWL Product Type columns have no DataPropertyName, so ticks and paragraph
         ' sets live only in the grid cells and are never written back to the product rows.
-        AssociateProductsView.DataSource = New BindingSource(productList, Nothing)
+        ' The rows are shown through a view: a typed row's empty date cannot be read as a property
+        ' (Mono's grid lets that error out rather than raising DataError).
+        AssociateProductsView.DataSource = New BindingSource(New DataView(ClientData.DB.ClientProducts, productFilter, "", DataViewRowState.CurrentRows), Nothing)
 
     End Sub
 

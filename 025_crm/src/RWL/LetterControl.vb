@@ -144,7 +144,10 @@ Public Class LetterControl
         Dim email As String = GlobalApp.ClientData.DB.Client(0).Email_1
         template = New WordView(_ClientDataSetForPrint, WordView.RunMode.Document, GlobalApp.DBsettings.TempFilePath + "\" + templateFilename, docTitle, ProductId, "", email, savetPdf, False)
         template.CleanNotUsed = False
-        template.Show()
+        ' SetUp loads and merges the template before the paragraphs go in, without showing the
+        ' window (its Load then finds it done): a window shown and hidden first stays disabled
+        ' when it is then shown as a dialog under Mono.
+        template.SetUp()
         template.Replace("<<RWL>>", RWLText.ToString)
         template.Highlight()
 
@@ -158,7 +161,6 @@ Public Class LetterControl
         ' printing.
         GlobalApp.ClientData.RWLCompleted = Now
         GlobalApp.AddMI(cMI.MiEventTypes.RwlCreated, "")
-        template.Hide()
         template.ShowDialog()
         template = Nothing
     End Sub

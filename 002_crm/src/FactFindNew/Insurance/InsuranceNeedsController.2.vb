@@ -33,10 +33,51 @@ Partial Public Class InsuranceNeedsController
 #Region " Methods "
 
     ''' <summary>
-    ''' Does nothing here: the answers BindData sets already show their pages through the
-    ''' ValueChanged handlers. It is Overridable so that a variant can load its detail tabs.
+    ''' Loads the life and critical illness cover pages (the answers BindData sets show the pages
+    ''' through the ValueChanged handlers), under the keys the quotes read
+    ''' (FactFindStandardIntegrationController). Overridable so that a variant can load its own tabs.
     ''' </summary>
     Public Overridable Sub BindDataCommon() Implements IInsuranceNeedsController.BindDataCommon
+        LoadCover(Me.LifeCoverControl, "Life")
+        LoadCover(Me.CICCoverControl, "CI")
+        Me.InsuranceNeedsControl.CombineCIOptionYesNo.SetValue(ClientData.GetSalesRelatedValue("CombineCI"))
+        Me.LifeDeathComboBox.Text = ClientData.GetSalesRelatedValue("LifeDeath")
+        Me.LifeTrustOptionYesNoControl.SetValue(ClientData.GetSalesRelatedValue("LifeTrust"))
+        Me.LimitedBenefitsOptionYesNoControl.SetValue(ClientData.GetSalesRelatedValue("CILimitedBenefit"))
+        Me.ExtraBenefitsOptionYesNoControl.SetValue(ClientData.GetSalesRelatedValue("CIExtBenefit"))
+        Me.CICBuyBackOptionYesNoControl.SetValue(ClientData.GetSalesRelatedValue("CIBuyBack"))
+        Me.CICChildrenOptionYesNoControl.SetValue(ClientData.GetSalesRelatedValue("CIchildren"))
+        Me.PermanentDisabilityOptionYesNoControl.SetValue(ClientData.GetSalesRelatedValue("CIPermDis"))
+    End Sub
+
+    ''' <summary>
+    ''' One cover page's answers, each under the page's prefix ("Life" or "CI").
+    ''' </summary>
+    Private Sub LoadCover(ByVal pobjCover As TermCICShared, ByVal pstrPrefix As String)
+        pobjCover.ClientData = ClientData
+        pobjCover.cboProtectFor.Text = ClientData.GetSalesRelatedValue(pstrPrefix & "CoverFor")
+        pobjCover.cboProtectWhat.Text = ClientData.GetSalesRelatedValue(pstrPrefix & "ProtectWhat")
+        pobjCover.numTermCover.Text = ClientData.GetSalesRelatedValue(pstrPrefix & "TermCover")
+        pobjCover.numTermTerm.Text = ClientData.GetSalesRelatedValue(pstrPrefix & "Term")
+        pobjCover.cboBasis.Text = ClientData.GetSalesRelatedValue(pstrPrefix & "Basis")
+        pobjCover.cboIncrease.Text = ClientData.GetSalesRelatedValue(pstrPrefix & "Increase")
+        pobjCover.optGura.SetValue(ClientData.GetSalesRelatedValue(pstrPrefix & "Gura"))
+        pobjCover.optPremiumIncrease.SetValue(ClientData.GetSalesRelatedValue(pstrPrefix & "PremiumIncrease"))
+        pobjCover.optWaiver.SetValue(ClientData.GetSalesRelatedValue(pstrPrefix & "Waiver"))
+        pobjCover.optTerminalIllness.SetValue(ClientData.GetSalesRelatedValue(pstrPrefix & "TerminalIllness"))
+    End Sub
+
+    Private Sub SaveCover(ByVal pobjCover As TermCICShared, ByVal pstrPrefix As String)
+        ClientData.SetSalesRelatedValue(pstrPrefix & "CoverFor", pobjCover.cboProtectFor.Text)
+        ClientData.SetSalesRelatedValue(pstrPrefix & "ProtectWhat", pobjCover.cboProtectWhat.Text)
+        ClientData.SetSalesRelatedValue(pstrPrefix & "TermCover", pobjCover.numTermCover.Text)
+        ClientData.SetSalesRelatedValue(pstrPrefix & "Term", pobjCover.numTermTerm.Text)
+        ClientData.SetSalesRelatedValue(pstrPrefix & "Basis", pobjCover.cboBasis.Text)
+        ClientData.SetSalesRelatedValue(pstrPrefix & "Increase", pobjCover.cboIncrease.Text)
+        ClientData.SetSalesRelatedValue(pstrPrefix & "Gura", pobjCover.optGura.GetValueString)
+        ClientData.SetSalesRelatedValue(pstrPrefix & "PremiumIncrease", pobjCover.optPremiumIncrease.GetValueString)
+        ClientData.SetSalesRelatedValue(pstrPrefix & "Waiver", pobjCover.optWaiver.GetValueString)
+        ClientData.SetSalesRelatedValue(pstrPrefix & "TerminalIllness", pobjCover.optTerminalIllness.GetValueString)
     End Sub
 
     ''' <summary>
@@ -55,6 +96,16 @@ Partial Public Class InsuranceNeedsController
         ClientData.SetSalesRelatedValue("Build2", Me.Build2OptionYesNoControl.GetValueString)
         ClientData.SetSalesRelatedValue("Cont1", Me.Cont1OptionYesNoControl.GetValueString)
         ClientData.SetSalesRelatedValue("Cont2", Me.Cont2OptionYesNoControl.GetValueString)
+        SaveCover(Me.LifeCoverControl, "Life")
+        SaveCover(Me.CICCoverControl, "CI")
+        ClientData.SetSalesRelatedValue("CombineCI", Me.InsuranceNeedsControl.CombineCIOptionYesNo.GetValueString)
+        ClientData.SetSalesRelatedValue("LifeDeath", Me.LifeDeathComboBox.Text)
+        ClientData.SetSalesRelatedValue("LifeTrust", Me.LifeTrustOptionYesNoControl.GetValueString)
+        ClientData.SetSalesRelatedValue("CILimitedBenefit", Me.LimitedBenefitsOptionYesNoControl.GetValueString)
+        ClientData.SetSalesRelatedValue("CIExtBenefit", Me.ExtraBenefitsOptionYesNoControl.GetValueString)
+        ClientData.SetSalesRelatedValue("CIBuyBack", Me.CICBuyBackOptionYesNoControl.GetValueString)
+        ClientData.SetSalesRelatedValue("CIchildren", Me.CICChildrenOptionYesNoControl.GetValueString)
+        ClientData.SetSalesRelatedValue("CIPermDis", Me.PermanentDisabilityOptionYesNoControl.GetValueString)
         ' Each of these saves only once it has been loaded.
         Me.ASU1Control.SaveData()
         Me.PHIControl.SaveData()

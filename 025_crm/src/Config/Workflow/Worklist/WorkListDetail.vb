@@ -178,7 +178,8 @@ Public Class WorkListDetail
     Private Sub AdminTemplate_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' OK sets this flag and closes through its DialogResult. Forcing OK and dirty here tells
         ' the caller to save without asking.
-        If DoSaveWithoutConformation Then
+        ' OK's DialogResult may close the form before its Click handler has run (Mono does).
+        If DoSaveWithoutConformation OrElse Me.DialogResult = DialogResult.OK Then
             Me.DialogResult = DialogResult.OK
             Me._isDirty = True
         Else
@@ -243,7 +244,9 @@ Public Class WorkListDetail
             If sender Is ComboBoxTypeList Then
                 Dim index As Integer
                 index = ComboBoxTypeList.FindStringExact("Please Select")
-                If Not index.Equals(-1) Then
+                ' Not while the placeholder is the selection (the list moves the selection before
+                ' it takes an item out, which calls this again).
+                If Not index.Equals(-1) AndAlso index <> ComboBoxTypeList.SelectedIndex Then
                     ComboBoxTypeList.Items.RemoveAt(index)
                 End If
             End If

@@ -57,7 +57,8 @@ Public Class WorkListTaskDetaiDisplay : Implements IDetailInterface(Of AdminTemp
                                         ByVal e As System.Windows.Forms.FormClosingEventArgs) _
                                         Handles MyBase.FormClosing
         ' The OK path forces the result to OK without checking IsValid.
-        If _DoSaveWithoutConformation Then
+        ' OK's DialogResult may close the form before its Click handler has run (Mono does).
+        If _DoSaveWithoutConformation OrElse Me.DialogResult = Windows.Forms.DialogResult.OK Then
             Me.DialogResult = Windows.Forms.DialogResult.OK
 
         Else

@@ -1,0 +1,515 @@
+Imports System.IO
+Imports crmDBA
+
+''' <summary>
+''' The fact-find jobs run from a client after the start: the sales of a client (J14) and the fact
+''' find of a sale (J13), in crmFactFind and in the Standard fact find the setting FactFindDllName
+''' names.
+''' </summary>
+<Collection("program")>
+Public Class FactFindJobsTests
+
+    Private ReadOnly m_Program As ProgramFixture
+
+    Public Sub New(ByVal program As ProgramFixture)
+        m_Program = program
+        ' Joined at the start (Main), as the quote buttons need them.
+        RemoveHandler crm.GlobalApp.ExecuteIntegrationEvent, AddressOf crm.GlobalFunctions.ExecuteIntegration
+        AddHandler crm.GlobalApp.ExecuteIntegrationEvent, AddressOf crm.GlobalFunctions.ExecuteIntegration
+    End Sub
+
+    ''' <summary>
+    ''' Opens the screen of the menu's tag, as a click in the menu tree does.
+    ''' </summary>
+    Private Shared Function MoveTo(Of T As crm.BaseScreen)(ByVal tag As String, Optional ByVal options As String = "") As T
+        crm.Main.MoveToScreen(tag, options)
+        Application.DoEvents()
+        Return Assert.IsAssignableFrom(Of T)(crm.Main.CurrentScreen)
+    End Function
+
+    ''' <summary>
+    ''' Runs body, answering each window the program opens on its way with answer; returns the
+    ''' titles of the windows it answered.
+    ''' </summary>
+    Private Shared Function Answered(ByVal answer As Action(Of Form), ByVal body As Action) As List(Of String)
+        Dim titles As New List(Of String)
+        ProgramFixture.Answering(Sub(f)
+                                     ' The program's own "please wait" windows close by themselves.
+                                     If TypeOf f Is SaveLoad Then Exit Sub
+                                     titles.Add(f.Text)
+                                     answer(f)
+                                 End Sub, body)
+        Return titles
+    End Function
+
+    Private Shared Sub Ok(ByVal f As Form)
+        f.DialogResult = DialogResult.OK
+    End Sub
+
+    Private Shared Function Find(Of T As Control)(ByVal parent As Control, ByVal name As String) As T
+        Return DirectCast(parent.Controls.Find(name, True)(0), T)
+    End Function
+
+    ''' <summary>
+    ''' A client added on the new-client screen, as the client jobs add one.
+    ''' </summary>
+    Private Shared Function AddClient(ByVal firstName As String, ByVal surname As String, Optional ByVal secondFirstName As String = "") As String
+        Dim screen As crm.NewClient = MoveTo(Of crm.NewClient)("NewClient")
+        screen.Title1.Text = "Mr"
+        screen.FirstName1.Text = firstName
+        screen.Surname1.Text = surname
+        If secondFirstName <> "" Then
+            screen.Title2.Text = "Mrs"
+            screen.FirstName2.Text = secondFirstName
+            screen.Surname2.Text = surname
+        End If
+        screen.btnCreate.PerformClick()
+        Application.DoEvents()
+        Return crm.GlobalApp.ClientData.ClientRef
+    End Function
+
+    ''' <summary>
+    ''' The client's sales (fact-find selector), then its Next: the fact find of the current sale.
+    ''' </summary>
+    Private Shared Function OpenFactFind() As crm.FactFindNew.ClientFactFind
+        Dim selector As crm.ClientFactFindSelector = MoveTo(Of crm.ClientFactFindSelector)("ClientFactfind")
+        Assert.Empty(Answered(AddressOf Ok, Sub() selector.cmdNext.PerformClick()))
+        Application.DoEvents()
+        Return Assert.IsType(Of crm.FactFindNew.ClientFactFind)(crm.Main.CurrentScreen)
+    End Function
+
+    ''' <summary>
+    ''' Shows a tab of the fact find, as a click on it does (its buttons work only once shown).
+    ''' </summary>
+    Private Shared Sub ShowTab(ByVal factFind As Control, ByVal page As String)
+        Dim tabs As TabControl = Find(Of TabControl)(factFind, "TabControl1")
+        tabs.SelectedTab = tabs.TabPages(page)
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' The client as another session loads it from the database, once the program has saved it.
+    ''' </summary>
+    Private Shared Function Reloaded(ByVal clientRef As String) As Client
+        Assert.True(crm.GlobalApp.SaveClient(), crm.GlobalApp.ClientData.m_lastError)
+        Dim other As New Client(crm.GlobalApp.DBsettings, crm.GlobalApp.CurrentUser.UserRef)
+        other.UserDataDS = crm.GlobalApp.User.db
+        Dim message As String = ""
+        Assert.True(other.Load(clientRef, message), message)
+        Return other
+    End Function
+
+    ''' <summary>
+    ''' J13: from a client, the fact find opens on its sale; with a mortgage and insurance ticked each
+    ''' tab shows, and an income on Financials and a life-cover answer on Insurance are saved to the
+    ''' client as the tabs change, and read back from the database.
+    ''' </summary>
+    <Fact>
+    Public Sub FactFindOpensFromTheClientAndSavesItsTabs()
+        Dim clientRef As String = AddClient("Fred", "Factsmith")
+        Dim screen As crm.FactFindNew.ClientFactFind = OpenFactFind()
+        Dim factFind As Control = Assert.IsType(Of crm.FactFindNew.FactFind)(screen.FactFindPanel.Controls(0))
+        Dim tabs As TabControl = Find(Of TabControl)(factFind, "TabControl1")
+        Find(Of CheckBox)(factFind, "chkMortgage").Checked = True
+        Find(Of CheckBox)(factFind, "chkGI").Checked = True
+        Dim names As New List(Of String)
+        For Each page As TabPage In tabs.TabPages
+            names.Add(page.Name)
+        Next
+        Assert.Equal(New String() {"TabClient1", "TabFinancials", "TabEmploy", "TabCurMort", "TabNewMort", "TabMortPref", "TabInsure", "TabPlans", "TabNotes"}, names)
+
+        ShowTab(factFind, "TabFinancials")
+        Find(Of crm.NumberBox)(tabs.SelectedTab, "numGrossIncome1").Text = "45000"
+        ShowTab(factFind, "TabInsure")
+        Find(Of crm.OptionYesNo)(tabs.SelectedTab, "optLife1").SetValue(True)
+        ShowTab(factFind, "TabNotes")
+
+        Dim saved As Client = Reloaded(clientRef)
+        Assert.Equal("MortgageGI", saved.DB.Client2(0).FactFindType)
+        Assert.Equal(45000, saved.DB.Client2(0).TotalIncomePA)
+        Assert.Equal("Yes", saved.GetSalesRelatedValue("Life1"))
+    End Sub
+
+    ''' <summary>
+    ''' Chooses the fact find on the advanced settings window (behind its password) and saves it.
+    ''' </summary>
+    Private Shared Sub ChooseFactFind(ByVal dllName As String)
+        Using settings As New crm.AdvancedSettings
+            Answered(Sub(f)
+                         If TypeOf f Is crm.Password Then
+                             DirectCast(f, crm.Password).TxtPassword.Text = "PASSWORD_PLACEHOLDER"
+                             DirectCast(f, crm.Password).Bok.PerformClick()
+                         ElseIf f Is settings Then
+                             settings.ComboBoxfactFind.SelectedIndex = settings.ComboBoxfactFind.FindStringExact(dllName)
+                             settings.Bok.PerformClick()
+                         Else
+                             Ok(f)
+                         End If
+                     End Sub, Sub() settings.ShowDialog())
+        End Using
+        Assert.Equal(dllName, crm.GlobalApp.User.GetValue("FactFindDllName", ""))
+    End Sub
+
+    ''' <summary>
+    ''' J13 in the Standard fact find: chosen in the settings, it is the fact find the client's sale
+    ''' opens; an income and an insurance answer entered on its tabs are saved to the client.
+    ''' </summary>
+    <Fact>
+    Public Sub StandardFactFindChosenInTheSettingsOpensAndSavesItsTabs()
+        Dim clientRef As String = AddClient("Stan", "Standardsmith")
+        ChooseFactFind("GalnoRix.TheKey.FactFind.Standard.dll")
+        Try
+            Dim screen As crm.FactFindNew.ClientFactFind = OpenFactFind()
+            Dim factFind As Control = Assert.IsType(Of GalnoRix.TheKey.FactFind.Standard.FactFind)(screen.FactFindPanel.Controls(0))
+            Dim tabs As TabControl = Find(Of TabControl)(factFind, "TabControl1")
+            Find(Of CheckBox)(factFind, "chkMortgage").Checked = True
+            Find(Of CheckBox)(factFind, "chkGI").Checked = True
+            Assert.True(tabs.TabPages.ContainsKey("TabInsure"))
+
+            ShowTab(factFind, "TabFinancials")
+            Find(Of crm.NumberBox)(tabs.SelectedTab, "numGrossIncome1").Text = "38000"
+            ShowTab(factFind, "TabInsure")
+            Find(Of crm.OptionYesNo)(tabs.SelectedTab, "optCI1").SetValue(True)
+            ShowTab(factFind, "TabNotes")
+
+            Dim saved As Client = Reloaded(clientRef)
+            Assert.Equal(38000, saved.DB.Client2(0).TotalIncomePA)
+            Assert.Equal("Yes", saved.GetSalesRelatedValue("CIC1"))
+        Finally
+            ChooseFactFind("crmFactFind.dll")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The firm offers the integration (Setup, links: the integrations ticked for a type), or
+    ''' stops offering it.
+    ''' </summary>
+    Private Shared Sub OfferIntegration(ByVal type As GalnoRix.Intergration.eIntegrationType, ByVal name As String, ByVal offered As Boolean)
+        Dim setup As New crm.Integrators
+        setup.SetUpList(type)
+        setup.lstIntegrations.SetItemChecked(setup.lstIntegrations.Items.IndexOf(name), offered)
+        setup.Save()
+    End Sub
+
+    ''' <summary>
+    ''' J13: the print preview merges the fact find into the firm's mortgage fact-find template, and
+    ''' the previous versions show a snapshot of the fact find as it was when it was taken.
+    ''' </summary>
+    <Fact>
+    Public Sub PrintPreviewMergesTheFactFindAndPreviousVersionsShowASnapshot()
+        Dim template As String = Path.Combine(m_Program.Folder, "FactFindTemplate.doc")
+        File.WriteAllText(template, "<?xml version=""1.0""?><w:wordDocument xmlns:w=""http://schemas.microsoft.com/office/word/2003/wordml""><w:body><w:p><w:r><w:t>Income &lt;&lt;CLIENT2.TOTALINCOMEPA&gt;&gt;</w:t></w:r></w:p></w:body></w:wordDocument>")
+        Assert.True(crm.GlobalApp.User.ImportDoc(template, "Mortgage fact find", False))
+        crm.GlobalApp.User.SetValue("FFMortTemplate", "Mortgage fact find")
+        crm.GlobalApp.User.SetValue("FFsnapChanges", "True")
+        crm.GlobalApp.SaveSystemData()
+        Try
+            AddClient("Vera", "Versionsmith")
+            Dim screen As crm.FactFindNew.ClientFactFind = OpenFactFind()
+            Dim factFind As Control = screen.FactFindPanel.Controls(0)
+            Find(Of CheckBox)(factFind, "chkMortgage").Checked = True
+            Find(Of crm.NumberBox)(factFind, "numGrossIncome1").Text = "30000"
+            ' Leaving the fact find saves it, with a snapshot of the changes.
+            MoveTo(Of crm.ClientFactFindSelector)("ClientFactfind")
+            screen = OpenFactFind()
+            factFind = screen.FactFindPanel.Controls(0)
+            Find(Of crm.NumberBox)(factFind, "numGrossIncome1").Text = "40000"
+
+            Dim merged As String = Nothing
+            Answered(Sub(f)
+                         Dim view As crm.WordView = TryCast(f, crm.WordView)
+                         If view IsNot Nothing Then merged = view.TXTextControl1.Text
+                         f.Close()
+                     End Sub, Sub() screen.btnPrintPreview.PerformClick())
+            Assert.Contains("Income 40000", merged)
+
+            Dim snapshot As String = Nothing
+            Dim listed As Integer = 0
+            Answered(Sub(f)
+                         Dim versions As crm.VersionViewer = TryCast(f, crm.VersionViewer)
+                         Dim viewer As crm.SnapShotViewer = TryCast(f, crm.SnapShotViewer)
+                         If versions IsNot Nothing AndAlso listed = 0 AndAlso versions.lstDocs.Items.Count > 1 Then
+                             ' The current fact find, then the snapshots, newest first, on the second tab.
+                             listed = versions.lstDocs.Items.Count
+                             versions.lstDocs.SetItemChecked(1, True)
+                             versions.TabControl1.SelectedTab = versions.TabPage2
+                             versions.btnView.PerformClick()
+                         ElseIf viewer IsNot Nothing Then
+                             snapshot = Find(Of crm.NumberBox)(viewer, "numGrossIncome1").Text
+                             viewer.Close()
+                         Else
+                             f.Close()
+                         End If
+                     End Sub, Sub() ClickLink(screen.lnkPrevoius))
+            Assert.Equal(2, listed)
+            Assert.Equal("30,000", snapshot)
+        Finally
+            crm.GlobalApp.User.SetValue("FFMortTemplate", "")
+            crm.GlobalApp.User.SetValue("FFsnapChanges", "")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A click on the link, as the link label raises it.
+    ''' </summary>
+    Private Shared Sub ClickLink(ByVal link As LinkLabel)
+        GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(link, New Object() {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+    End Sub
+
+    ''' <summary>
+    ''' J13 with J46: the life-cover quote on the Insurance tab, once the firm offers a life quote
+    ''' integration, saves the fact find and hands the integration runner a life request.
+    ''' </summary>
+    <Fact>
+    Public Sub LifeQuoteReachesTheIntegrationRunner()
+        AddClient("Quentin", "Quotesmith")
+        OfferIntegration(GalnoRix.Intergration.eIntegrationType.LifeInsurance, "TheExchange", True)
+        Dim request As GalnoRix.Intergration.ClientInformation = Nothing
+        Dim type As GalnoRix.Intergration.eIntegrationType
+        Dim probe As crm.GlobalApp.ExecuteIntegrationEventEventHandler = Sub(ByRef c As Client, ByRef info As GalnoRix.Intergration.ClientInformation, t As GalnoRix.Intergration.eIntegrationType)
+                                                                               request = info
+                                                                               type = t
+                                                                           End Sub
+        AddHandler crm.GlobalApp.ExecuteIntegrationEvent, probe
+        Try
+            Dim screen As crm.FactFindNew.ClientFactFind = OpenFactFind()
+            Dim factFind As Control = screen.FactFindPanel.Controls(0)
+            Find(Of CheckBox)(factFind, "chkGI").Checked = True
+            ShowTab(factFind, "TabInsure")
+            Find(Of crm.OptionYesNo)(factFind, "optLife1").SetValue(True)
+            Dim insurance As TabControl = Find(Of TabControl)(factFind, "tabControlIns")
+            insurance.SelectedTab = insurance.TabPages("TabLife")
+            Application.DoEvents()
+            Dim cover As Control = Find(Of Control)(factFind, "LifeCover1")
+            Find(Of ComboBox)(cover, "cboProtectFor").Text = "1st App"
+            Find(Of crm.NumberBox)(cover, "numTermCover").Text = "150000"
+            Find(Of crm.NumberBox)(cover, "numTermTerm").Text = "25"
+            Find(Of ComboBox)(cover, "cboBasis").Text = "Level"
+            ' The quote needs the applicant's smoker answer (Client Cont. tab).
+            Find(Of crm.OptionYesNo)(factFind, "optMoreSmoking1").SetValue(False)
+            Dim qb As Button = Find(Of Button)(factFind, "ButtonLifeQuote")
+            ' The runner itself (its provider and plug-in) answers on its own windows.
+            Answered(Sub(f) f.Close(), Sub() qb.PerformClick())
+            Assert.NotNull(request)
+            Assert.Equal(GalnoRix.Intergration.eIntegrationType.LifeInsurance, type)
+            Assert.Equal(150000D, request.InsuranceRequest.BenefitAmount)
+            Assert.Equal(25, request.InsuranceRequest.Term)
+            Assert.Equal("150000", crm.GlobalApp.ClientData.GetSalesRelatedValue("LifeTermCover").Replace(",", ""))
+        Finally
+            RemoveHandler crm.GlobalApp.ExecuteIntegrationEvent, probe
+            OfferIntegration(GalnoRix.Intergration.eIntegrationType.LifeInsurance, "TheExchange", False)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Clicks a button of the sales screen (the action strip's buttons are its own).
+    ''' </summary>
+    Private Shared Function ClickSale(ByVal selector As crm.ClientFactFindSelector, ByVal button As String, ByVal answer As Action(Of Form)) As List(Of String)
+        Return Answered(answer, Sub() Find(Of Button)(selector, button).PerformClick())
+    End Function
+
+    ''' <summary>
+    ''' J14: a sale with no new-business product is closed (confirmed, as abandoned) and re-opened;
+    ''' a new sale closes the open one first; a sale is deleted after the fact find was opened, and
+    ''' the sales list moves on to the sale left.
+    ''' </summary>
+    <Fact>
+    Public Sub SalesAreClosedReopenedStartedAndDeleted()
+        AddClient("Sam", "Salesmith")
+        crm.GlobalApp.User.SetValue("AllowReOpenSale", "True")
+        crm.GlobalApp.CurrentUser.Delete_Data = True
+        Try
+            Dim selector As crm.ClientFactFindSelector = MoveTo(Of crm.ClientFactFindSelector)("ClientFactfind")
+            Dim first As ClientDataSet.SalesInfoRow = crm.GlobalApp.ClientData.CurrentSalesInfoRow
+            Assert.Equal(New String() {"Close Sale New Sale 1"}, ClickSale(selector, "btnClose", AddressOf Ok))
+            Assert.Equal("Abandoned", first.Status)
+            Assert.True(crm.GlobalApp.ClientData.IsCurrentSaleReadOnly)
+
+            ClickSale(selector, "btnReOpen", AddressOf Ok)
+            Assert.Equal("Open", first.Status)
+            Assert.IsType(Of crm.FactFindNew.ClientFactFind)(crm.Main.CurrentScreen)
+
+            selector = MoveTo(Of crm.ClientFactFindSelector)("ClientFactfind")
+            Assert.Equal(New String() {"Start New Sale", "Close Sale New Sale 1"}, ClickSale(selector, "btnNew", Sub(f) f.DialogResult = If(f.Text = "Start New Sale", DialogResult.Yes, DialogResult.OK)))
+            Assert.Equal("Abandoned", first.Status)
+            Assert.Equal("New Sale 2", crm.GlobalApp.ClientData.CurrentSalesInfoRow.Description)
+            Assert.Equal("New Sale 2", selector.ViewSalesInfoList1.SelectedRow.Description)
+
+            OpenFactFind()
+            selector = MoveTo(Of crm.ClientFactFindSelector)("ClientFactfind")
+            ClickSale(selector, "btnDelete", Sub(f) f.DialogResult = DialogResult.Yes)
+            Assert.Equal(1, crm.GlobalApp.ClientData.DB.SalesInfo.Select().Length)
+            Assert.Same(first, selector.ViewSalesInfoList1.SelectedRow)
+            Assert.Same(first, crm.GlobalApp.ClientData.CurrentSalesInfoRow)
+        Finally
+            crm.GlobalApp.User.SetValue("AllowReOpenSale", "False")
+            crm.GlobalApp.CurrentUser.Delete_Data = False
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' J14: a sale whose new-business product is not yet closed cannot be closed: the products to
+    ''' close are listed, and cancelling leaves the sale open.
+    ''' </summary>
+    <Fact>
+    Public Sub SaleWithAnOpenNewBusinessProductIsNotClosed()
+        AddClient("Olive", "Opensalesmith")
+        Dim id As String = crm.GlobalApp.ClientData.CreateProduct("Mortgage")
+        Dim product As ClientDataSet.ClientProductsRow = crm.GlobalApp.ClientData.GetProductByProductId(id)
+        product.NewBusiness = True
+        product.SalesInfoUID = crm.GlobalApp.ClientData.CurrentSalesInfoUID
+        Dim selector As crm.ClientFactFindSelector = MoveTo(Of crm.ClientFactFindSelector)("ClientFactfind")
+        Dim listed As Integer = -1
+        ClickSale(selector, "btnClose", Sub(f)
+                                            Dim prerequisites As crm.CloseSalePrerequisites = TryCast(f, crm.CloseSalePrerequisites)
+                                            If prerequisites IsNot Nothing Then listed = prerequisites.ProductGrid.Rows.Count
+                                            f.DialogResult = DialogResult.Cancel
+                                        End Sub)
+        Assert.Equal(1, listed)
+        Assert.Equal("Open", crm.GlobalApp.ClientData.CurrentSalesInfoRow.Status)
+    End Sub
+
+    ''' <summary>
+    ''' The Insurance tab shows a cover page while an applicant wants that cover; the second
+    ''' applicant's answer counts only for a joint client.
+    ''' </summary>
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Public Sub SecondApplicantsCoverShowsThePageOnlyForAJointClient(ByVal joint As Boolean)
+        AddClient("Tom", "Tabsmith", If(joint, "Tina", ""))
+        Dim factFind As Control = OpenFactFind().FactFindPanel.Controls(0)
+        Find(Of CheckBox)(factFind, "chkGI").Checked = True
+        Dim insurance As TabControl = Find(Of TabControl)(factFind, "tabControlIns")
+        Find(Of crm.OptionYesNo)(factFind, "optLife2").SetValue(True)
+        Assert.Equal(joint, insurance.TabPages.ContainsKey("TabLife"))
+        Find(Of crm.OptionYesNo)(factFind, "optLife1").SetValue(True)
+        Assert.True(insurance.TabPages.ContainsKey("TabLife"))
+    End Sub
+
+    ''' <summary>
+    ''' Financials is complete only when an applicant who reports credit problems has answered the
+    ''' credit history questions.
+    ''' </summary>
+    <Fact>
+    Public Sub FinancialsNeedTheCreditHistoryOfAnApplicantWithCreditProblems()
+        AddClient("Carl", "Creditsmith")
+        Dim factFind As Control = OpenFactFind().FactFindPanel.Controls(0)
+        Find(Of CheckBox)(factFind, "chkMortgage").Checked = True
+        ShowTab(factFind, "TabFinancials")
+        Dim financials As crm.FactFindNew.Financials = Find(Of crm.FactFindNew.Financials)(factFind, "Financials1")
+        Find(Of crm.NumberBox)(financials, "numGrossIncome1").Text = "30000"
+        Find(Of crm.NumberBox)(financials, "numTotalNetIncome1").Text = "1900"
+        Find(Of crm.OptionYesNo)(financials, "optProveIncome1").SetValue(True)
+        Find(Of crm.OptionYesNo)(financials, "optAdverse1").SetValue(False)
+        Assert.True(financials.IsComplete)
+
+        Find(Of crm.OptionYesNo)(financials, "optAdverse1").SetValue(True)
+        Assert.False(financials.IsComplete)
+        Answered(Sub(f)
+                     Find(Of crm.OptionYesNo)(f, "optCCJ1").SetValue(True)
+                     f.Close()
+                 End Sub, Sub() Find(Of Button)(financials, "btnAdverse").PerformClick())
+        Assert.Equal("Yes", crm.GlobalApp.ClientData.DB.Client2(0).Prev_CCJ_1)
+        Assert.True(financials.IsComplete)
+    End Sub
+
+    ''' <summary>
+    ''' The monthly commitments of each applicant, as the Commitments screen adds them: an
+    ''' applicant's own in full, a joint one half each, one repaid with the mortgage not at all.
+    ''' </summary>
+    <Fact>
+    Public Sub CommitmentTotalsSplitJointOnesAndLeaveOutThoseRepaidWithTheMortgage()
+        AddClient("Connie", "Commitsmith", "Colin")
+        Dim factFind As Control = OpenFactFind().FactFindPanel.Controls(0)
+        Find(Of CheckBox)(factFind, "chkMortgage").Checked = True
+        ShowTab(factFind, "TabFinancials")
+        Dim financials As Control = Find(Of Control)(factFind, "Financials1")
+        Dim holders As String() = crm.GlobalApp.ClientData.GetHolders(False)
+        Dim entries As New Queue(Of Object())({New Object() {holders(0), "200", False}, New Object() {holders(2), "100", False}, New Object() {holders(0), "300", True}})
+        Answered(Sub(f)
+                     Dim list As crm.FactFindNew.Commitments = TryCast(f, crm.FactFindNew.Commitments)
+                     Dim entry As crm.FactFindNew.Commitment = TryCast(f, crm.FactFindNew.Commitment)
+                     If entry IsNot Nothing Then
+                         Dim values As Object() = entries.Dequeue()
+                         Find(Of ComboBox)(f, "cboComType").Text = "Loan Agreement"
+                         Find(Of TextBox)(f, "txtCompany").Text = "Lender"
+                         Find(Of ComboBox)(f, "cboComHolder").Text = CStr(values(0))
+                         Find(Of crm.NumberBox)(f, "numPayment").Text = CStr(values(1))
+                         Find(Of crm.NumberBox)(f, "numBalance").Text = "5000"
+                         Find(Of crm.NumberBox)(f, "numMonthsLeft").Text = "24"
+                         Find(Of crm.OptionYesNo)(f, "optComToBeRepaid").SetValue(CBool(values(2)))
+                         Find(Of Button)(f, "btnOK").PerformClick()
+                     ElseIf list IsNot Nothing Then
+                         If entries.Count > 0 Then Find(Of Button)(f, "btnAdd").PerformClick() Else f.Close()
+                     Else
+                         Ok(f)
+                     End If
+                 End Sub, Sub() Find(Of Button)(financials, "btnCommits").PerformClick())
+        Assert.Equal(3, crm.GlobalApp.ClientData.DB.ffCommitments.Rows.Count)
+        Assert.Equal("250", Find(Of crm.NumberBox)(financials, "numCommits1").Text)
+        Assert.Equal("50", Find(Of crm.NumberBox)(financials, "numCommits2").Text)
+    End Sub
+
+    ''' <summary>
+    ''' The Standard fact find offers to combine life cover with critical illness only to an
+    ''' applicant who wants critical illness cover; otherwise the answer is set back to No.
+    ''' </summary>
+    <Fact>
+    Public Sub StandardLifeCoverCombinesCriticalIllnessOnlyWhenItIsWanted()
+        AddClient("Cyril", "Combinesmith")
+        ChooseFactFind("GalnoRix.TheKey.FactFind.Standard.dll")
+        Try
+            Dim factFind As Control = OpenFactFind().FactFindPanel.Controls(0)
+            Find(Of CheckBox)(factFind, "chkGI").Checked = True
+            Find(Of crm.OptionYesNo)(factFind, "optLife1").SetValue(True)
+            Dim life As Control = Find(Of Control)(factFind, "LifeProtectionTerm")
+            Find(Of ComboBox)(life, "cboProtectFor").Text = "1st App"
+            Dim combine As crm.OptionYesNo = Find(Of crm.OptionYesNo)(life, "CombineCIOptionYesNo1")
+
+            Find(Of crm.OptionYesNo)(factFind, "optCI1").SetValue(True)
+            Assert.True(combine.Enabled)
+            combine.SetValue(True)
+            Find(Of crm.OptionYesNo)(factFind, "optCI1").SetValue(False)
+            Assert.False(combine.Enabled)
+            Assert.False(combine.GetValue)
+        Finally
+            ChooseFactFind("crmFactFind.dll")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ExploreRwl()
+        Dim template As String = Path.Combine(m_Program.Folder, "Rwl.doc")
+        File.WriteAllText(template, "<?xml version=""1.0""?><w:wordDocument xmlns:w=""http://schemas.microsoft.com/office/word/2003/wordml""><w:body><w:p><w:r><w:t>Dear &lt;&lt;CLIENT.SURNAME_1&gt;&gt;</w:t></w:r></w:p></w:body></w:wordDocument>")
+        Assert.True(crm.GlobalApp.User.ImportDoc(template, "Reason why", False))
+        Dim ref As String = crm.GlobalApp.User.FindDocByDescription("Reason why").DocRef
+        crm.GlobalApp.User.SetValue("RWLTemplate", ref)
+        crm.GlobalApp.User.SetValue("RWLShow", "True")
+        AddClient("Rita", "Rwlsmith")
+        Dim id As String = crm.GlobalApp.ClientData.CreateProduct("Mortgage")
+        Dim product As ClientDataSet.ClientProductsRow = crm.GlobalApp.ClientData.GetProductByProductId(id)
+        product.NewBusiness = True
+        product.Provider = "Lender plc"
+        product.SalesInfoUID = crm.GlobalApp.ClientData.CurrentSalesInfoUID
+        Dim selector As crm.ClientFactFindSelector = MoveTo(Of crm.ClientFactFindSelector)("ClientFactfind")
+        Dim b As Button = Find(Of Button)(selector, "btnCreateReasonWhyLetter")
+        Console.WriteLine("RWL visible=" & b.Visible & " enabled=" & b.Enabled)
+        Dim titles As List(Of String) = ClickSale(selector, "btnCreateReasonWhyLetter", Sub(f)
+                                                                                         Console.WriteLine("RWL window " & f.GetType.FullName & " [" & f.Text & "]")
+                                                                                         For Each c As Control In f.Controls
+                                                                                             Console.WriteLine("RWL    " & c.GetType.Name & " " & c.Name & " '" & c.Text & "'")
+                                                                                         Next
+                                                                                         If TypeOf f Is crm.RWL.AssociateProductsWithRWL Then
+                                                                                             Dim g As DataGridView = Find(Of DataGridView)(f, "AssociateProductsView")
+                                                                                             Console.WriteLine("RWL rows=" & g.Rows.Count & " paras=" & Find(Of ComboBox)(f, "AssociateProductsView_RWLProductTypeList").Items.Count)
+                                                                                             Find(Of Button)(f, "SelectAll").PerformClick()
+                                                                                             Console.WriteLine("RWL ok enabled=" & Find(Of Button)(f, "Ok").Enabled)
+                                                                                             Find(Of Button)(f, "Ok").PerformClick()
+                                                                                         Else
+                                                                                             f.Close()
+                                                                                         End If
+                                                                                     End Sub)
+    End Sub
+
+End Class

@@ -1,0 +1,538 @@
+Imports crmDBA
+
+''' <summary>
+''' The jobs of a client's case: recording a product sale on the products screen, its commission,
+''' case fees (and a card payment through the integration runner), its tasks and closing the work,
+''' a quote from a plug-in, and the rules the case form rests on.
+''' </summary>
+<Collection("program")>
+Public Class ProductJobsTests
+    Implements IDisposable
+
+    Private ReadOnly m_Program As ProgramFixture
+    ''' <summary>The texts of the message boxes shown while a window was answered.</summary>
+    Private ReadOnly m_Boxes As New List(Of String)
+
+    Public Sub New(ByVal program As ProgramFixture)
+        m_Program = program
+        ' As Main.MainLoop joins them after the log-in, for this test.
+        RemoveHandler crm.GlobalApp.OpenProductWindowEvent, AddressOf crm.GlobalFunctions.OpenProductWindow
+        AddHandler crm.GlobalApp.OpenProductWindowEvent, AddressOf crm.GlobalFunctions.OpenProductWindow
+        RemoveHandler crm.GlobalApp.ExecuteIntegrationEvent, AddressOf crm.GlobalFunctions.ExecuteIntegration
+        AddHandler crm.GlobalApp.ExecuteIntegrationEvent, AddressOf crm.GlobalFunctions.ExecuteIntegration
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        RemoveHandler crm.GlobalApp.OpenProductWindowEvent, AddressOf crm.GlobalFunctions.OpenProductWindow
+        RemoveHandler crm.GlobalApp.ExecuteIntegrationEvent, AddressOf crm.GlobalFunctions.ExecuteIntegration
+    End Sub
+
+#Region "Helpers"
+
+    ''' <summary>
+    ''' A new client, saved and loaded as the current client, as the new-client screen leaves it,
+    ''' with the smoker answer the integrations ask for.
+    ''' </summary>
+    Private Shared Function LoadNewClient(ByVal surname As String) As String
+        Dim clientRef As String = crm.GlobalApp.ClientData.CreateClient("Mr", "John", surname, "", "", "")
+        With crm.GlobalApp.ClientData.DB.Client(0)
+            .DOB_1 = New Date(1975, 4, 1)
+            .Smoker_1 = "No"
+            .PresentAddress_Line1_1 = "1 High Street"
+            .PresentAddress_PostCode_1 = "LS1 1AA"
+        End With
+        Assert.True(crm.GlobalApp.SaveClient(True))
+        Assert.True(crm.GlobalApp.LoadClient(clientRef))
+        Return clientRef
+    End Function
+
+    Private Shared Function MoveTo(Of T As crm.BaseScreen)(ByVal tag As String) As T
+        crm.Main.MoveToScreen(tag)
+        Application.DoEvents()
+        Return Assert.IsAssignableFrom(Of T)(crm.Main.CurrentScreen)
+    End Function
+
+    ''' <summary>
+    ''' Runs body while each window it opens is handed once to answer. A message box is answered
+    ''' Yes/OK when its text holds one of yesTo, else closed; its text is kept in m_Boxes.
+    ''' </summary>
+    Private Sub Answering(ByVal answer As Action(Of Form), ByVal body As Action, ByVal ParamArray yesTo As String())
+        ProgramFixture.Answering(Sub(f)
+                                     If f.GetType.Name.Contains("MessageBox") Then
+                                         Dim text As String = BoxText(f)
+                                         m_Boxes.Add(text)
+                                         If yesTo.Any(Function(y) text.Contains(y)) Then
+                                             Dim yes As Button = f.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Yes" OrElse b.Text = "OK")
+                                             f.BeginInvoke(New MethodInvoker(AddressOf yes.PerformClick))
+                                         Else
+                                             f.Close()
+                                         End If
+                                     Else
+                                         answer(f)
+                                     End If
+                                 End Sub, body)
+    End Sub
+
+    Private Shared Function BoxText(ByVal box As Form) As String
+        Dim field As Reflection.FieldInfo = box.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        If field Is Nothing Then Return box.Text
+        Return CStr(field.GetValue(box))
+    End Function
+
+    ''' <summary>
+    ''' Opens the case from the products screen's list, lets work fill it (other windows it opens
+    ''' go to others), then closes it with its Close button; a close the form refuses fails the test.
+    ''' A window still loading behind a message is left to be answered again.
+    ''' </summary>
+    Private Sub WithCase(ByVal id As String, ByVal work As Action(Of crm.ProductDetail), Optional ByVal others As Action(Of Form) = Nothing, Optional ByVal yesTo As String() = Nothing, Optional ByVal open As Action = Nothing)
+        If open Is Nothing Then
+            Dim screen As crm.ClientProducts = MoveTo(Of crm.ClientProducts)("ClientProducts")
+            Dim grid As DataGridView = screen.ProductList1.ProductGrid
+            Dim row As DataGridViewRow = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(CType(r.DataBoundItem, DataRowView)("ID")) = id)
+            grid.CurrentCell = row.Cells(0)
+            open = AddressOf screen.ProductList1.OpenProduct.PerformClick
+        End If
+        Dim worked As Boolean = False
+        Dim refused As String = Nothing
+        Answering(Sub(f)
+                      If Not f.Enabled Then Return
+                      Dim pd As crm.ProductDetail = TryCast(f, crm.ProductDetail)
+                      If pd Is Nothing Then
+                          If others IsNot Nothing Then others(f) Else f.Close()
+                      ElseIf worked Then
+                          ' Still open after its Close: the form refused, the case is left unsaved.
+                          refused = String.Join("; ", m_Boxes)
+                          pd.Dispose()
+                      Else
+                          worked = True
+                          work(pd)
+                          Click(pd, pd.CloseWindow)
+                      End If
+                  End Sub, open, If(yesTo, New String() {}))
+        Assert.True(refused Is Nothing, "The case did not close: " & refused)
+    End Sub
+
+    ''' <summary>
+    ''' A new mortgage of the client, with its basis, as the products screen's New menu adds it.
+    ''' </summary>
+    Private Function NewMortgage() As ClientDataSet.ClientProductsRow
+        Dim id As String = crm.GlobalApp.ClientData.CreateProduct("Mortgage")
+        WithCase(id, Sub(pd) pd.SubType.Text = "Purchase")
+        Return crm.GlobalApp.ClientData.DB.ClientProducts.FindByClientRefID(crm.GlobalApp.ClientData.ClientRef, id)
+    End Function
+
+    ''' <summary>
+    ''' The user may edit case accounts, a right given on the user's details.
+    ''' </summary>
+    Private Shared Sub AllowCaseAccounts()
+        crm.GlobalApp.CurrentUser.CanEditCaseAccounts = True
+    End Sub
+
+    Private Shared Sub ShowCaseFees(ByVal pd As crm.ProductDetail)
+        pd.tabs.SelectedTab = pd.MortTab
+        pd.MortTabCo.SelectedTab = pd.CaseFeesTab
+    End Sub
+
+    ''' <summary>
+    ''' Closes a window that is still open after its work (a refused entry), so the test ends.
+    ''' </summary>
+    Private Shared Sub CloseLater(ByVal form As Form)
+        Dim check As New Timer With {.Interval = 5000}
+        AddHandler check.Tick, Sub()
+                                   check.Dispose()
+                                   If Not form.IsDisposed AndAlso form.Visible Then form.Close()
+                               End Sub
+        check.Start()
+    End Sub
+
+    Private Shared Sub Click(ByVal form As Form, ByVal button As Button)
+        form.BeginInvoke(New MethodInvoker(AddressOf button.PerformClick))
+    End Sub
+
+#End Region
+
+    ''' <summary>
+    ''' J15: on the products screen a new mortgage is added through the product list's New menu;
+    ''' the amounts entered on the case are saved with it, and after the client is saved and loaded
+    ''' again the case opens (as from the case search) with its values and LTV.
+    ''' </summary>
+    <Fact>
+    Public Sub ProductCreatedForAClientIsListedAndReopenedWithItsValues()
+        LoadNewClient("Productsmith")
+        Dim screen As crm.ClientProducts = MoveTo(Of crm.ClientProducts)("ClientProducts")
+        Dim list As crm.ProductList = screen.ProductList1
+
+        Answering(Sub(f)
+                      Dim pd As crm.ProductDetail = TryCast(f, crm.ProductDetail)
+                      If pd Is Nothing Then f.Close() : Return
+                      If Not pd.Enabled Then Return
+                      pd.SubType.Text = "Purchase"
+                      pd.HouseAmount.Text = "200000"
+                      pd.LoanAmount.Text = "150000"
+                      pd.Term.Text = "25"
+                      ' The user leaves the boxes.
+                      pd.ValidateChildren()
+                      Click(pd, pd.CloseWindow)
+                  End Sub,
+                  Sub()
+                      list.NewProduct.PerformClick()
+                      list.NewProductMenu.Items.Cast(Of ToolStripItem).First(Function(i) i.Text = "Mortgage").PerformClick()
+                  End Sub)
+
+        Dim product As ClientDataSet.ClientProductsRow = crm.GlobalApp.ClientData.DB.ClientProducts(0)
+        Dim clientRef As String = product.ClientRef
+        Dim id As String = product.ID
+        Assert.True(crm.GlobalApp.SaveClient(True))
+        Assert.True(crm.GlobalApp.LoadClient(clientRef))
+
+        Dim listed As DataGridView = MoveTo(Of crm.ClientProducts)("ClientProducts").ProductList1.ProductGrid
+        Assert.Contains(listed.Rows.Cast(Of DataGridViewRow), Function(r) CStr(CType(r.DataBoundItem, DataRowView)("ID")) = id)
+        ' Opened as the case search and the diary open a case (GlobalApp.OpenProductWindow).
+        Dim shown As New Dictionary(Of String, String)
+        WithCase(id, Sub(pd)
+                         shown("Type") = pd.TypeList.Text
+                         shown("Basis") = pd.SubType.Text
+                         shown("Loan") = pd.LoanAmount.Text
+                         shown("LTV") = pd.LTV.Text
+                     End Sub, open:=Sub() crm.GlobalApp.OpenProductWindow(id))
+        Assert.Equal("Mortgage", shown("Type"))
+        Assert.Equal("Purchase", shown("Basis"))
+        Assert.Equal(150000D, CDec(shown("Loan")))
+        Assert.Equal(75D, CDec(shown("LTV")))
+    End Sub
+
+    ''' <summary>
+    ''' J16: a commission of 1000 with a network split of 10% of the gross nets 900; the advisor's
+    ''' 50% and the introducer's fixed 100 leave the firm 350, stored on the case with the totals.
+    ''' </summary>
+    <Fact>
+    Public Sub CommissionSplitsAreComputedFromTheEnteredAmounts()
+        LoadNewClient("Commissionsmith")
+        Dim product As ClientDataSet.ClientProductsRow = NewMortgage()
+        Dim net As Decimal
+        WithCase(product.ID,
+                 Sub(pd)
+                     pd.tabs.SelectedTab = pd.ComisTab
+                     pd.NewCom.PerformClick()
+                     pd.AdvisorSplit.Text = "50"
+                     pd.txtIntroAmount.Text = "100"
+                 End Sub,
+                 Sub(f)
+                     Dim com As crm.ComsDetail = TryCast(f, crm.ComsDetail)
+                     If com Is Nothing Then f.Close() : Return
+                     com.cboBasis.Text = "Procuration Fee"
+                     com.TextBoxGrossAmount.Text = "1000"
+                     com.chkProcessSplits.Checked = True
+                     com.btnAddSplit.PerformClick()
+                     Dim split As crm.CommissionSplitDetail = com.PanelSplits.Controls.OfType(Of crm.CommissionSplitDetail).Single()
+                     split.ComboBoxType.Text = "Network"
+                     split.ComboBoxSplitType.Text = "Gross Fee"
+                     split.TextboxPercentage.Text = "10"
+                     com.ValidateChildren()
+                     net = com.NetAmount.GetDecimal
+                     Click(com, com.btnOK)
+                 End Sub)
+
+        Assert.Equal(900D, net)
+        Assert.Equal(900D, CDec(product.CommissionAmount))
+        Assert.Equal(1000D, CDec(product.GrossCommission))
+        Assert.Equal(350D, CDec(product.Commission_Retained))
+    End Sub
+
+    ''' <summary>
+    ''' J17: a case fee entered on the case accounts is saved with the client; edited, its new
+    ''' amount is kept; deleted (confirmed), it is gone after the next save.
+    ''' </summary>
+    <Fact>
+    Public Sub CaseFeeIsSavedEditedAndDeleted()
+        Dim clientRef As String = LoadNewClient("Feesmith")
+        AllowCaseAccounts()
+        crm.GlobalApp.CurrentUser.Delete_Data = True
+        Dim product As ClientDataSet.ClientProductsRow = NewMortgage()
+        Dim id As String = product.ID
+        Dim fee As Action(Of Form, String) = Sub(f, amount)
+                                                  Dim frm As crm.CaseFees = TryCast(f, crm.CaseFees)
+                                                  If frm Is Nothing Then f.Close() : Return
+                                                  frm.PaidIn.Checked = True
+                                                  frm.cboType.Text = "Valuation Fee"
+                                                  frm.cboMethod.Text = "Cash"
+                                                  frm.txtAmount.Text = amount
+                                                  Click(frm, frm.btnOK)
+                                              End Sub
+        WithCase(id, Sub(pd)
+                              ShowCaseFees(pd)
+                              pd.btnNewCaseFee.PerformClick()
+                          End Sub, Sub(f) fee(f, "300"))
+        Assert.True(crm.GlobalApp.SaveClient(True))
+        Assert.True(crm.GlobalApp.LoadClient(clientRef))
+        Assert.Equal(1, crm.GlobalApp.ClientData.DB.ClientProductAcc.Count)
+        Dim saved As ClientDataSet.ClientProductAccRow = CType(crm.GlobalApp.ClientData.DB.ClientProductAcc.Rows(0), ClientDataSet.ClientProductAccRow)
+        Assert.Equal("Valuation Fee", saved.TransType)
+        Assert.Equal(300D, CDec(saved.CreditAmount))
+
+        WithCase(id, Sub(pd)
+                         ShowCaseFees(pd)
+                         pd.CaseAccGrid.CurrentCell = New DataGridCell(0, 1)
+                         pd.btnEditCaseFee.PerformClick()
+                     End Sub, Sub(f) fee(f, "350"))
+        Assert.Equal(350D, CDec(CType(crm.GlobalApp.ClientData.DB.ClientProductAcc.Rows(0), ClientDataSet.ClientProductAccRow).CreditAmount))
+
+        WithCase(id, Sub(pd)
+                         ShowCaseFees(pd)
+                         pd.CaseAccGrid.CurrentCell = New DataGridCell(0, 1)
+                         pd.btnDeleteCaseFee.PerformClick()
+                     End Sub, yesTo:={"Delete this case fee"})
+        Assert.True(crm.GlobalApp.SaveClient(True))
+        Assert.True(crm.GlobalApp.LoadClient(clientRef))
+        Assert.Equal(0, crm.GlobalApp.ClientData.DB.ClientProductAcc.Count)
+    End Sub
+
+    ''' <summary>
+    ''' J17 with J46: Take Card Payment on a case fee runs the card payment plug-in through the
+    ''' integration runner; the gateway (through the MI service) takes the payment and the fee shows
+    ''' the amount paid and the authorisation.
+    ''' </summary>
+    <Fact>
+    Public Sub CardPaymentThroughTheRunnerFillsTheCaseFee()
+        LoadNewClient("Cardsmith")
+        AllowCaseAccounts()
+        Dim product As ClientDataSet.ClientProductsRow = NewMortgage()
+        Using services As New ServicesServer
+            services.PointSetting(GetType(DalreFen.Main).Assembly, "DalreFen.My.MySettings", "GatewayTestSite")
+            services.PointSetting(GetType(DalreFen.Main).Assembly, "DalreFen.My.MySettings", "GatewaySite")
+            services.PointSetting(GetType(DataAccess).Assembly, "crmDBA.My.MySettings", "crmDBA_sollaVik_MI")
+            OfferIntegration(GalnoRix.Intergration.eIntegrationType.CardPayment, "DalreFen")
+            crm.GlobalApp.User.SetValue("MerchantNumber", "M100")
+            Dim notes As String = Nothing, amount As String = Nothing
+            WithCase(product.ID, Sub(pd)
+                              ShowCaseFees(pd)
+                              pd.btnNewCaseFee.PerformClick()
+                          End Sub,
+                     Sub(f)
+                         Dim frm As crm.CaseFees = TryCast(f, crm.CaseFees)
+                         If frm IsNot Nothing Then
+                             frm.cboType.Text = "Valuation Fee"
+                             frm.cboMethod.Text = "Credit Card"
+                             frm.txtAmount.Text = "250"
+                             frm.PaidIn.Checked = True
+                             frm.ButtonTakeCardPayment.PerformClick()
+                             notes = frm.txtNotes.Text
+                             amount = frm.txtAmount.Text
+                             frm.Close()
+                         ElseIf f.GetType Is GetType(DalreFen.CardDetailsForm) Then
+                             CType(f.Controls.Find("TextBoxCardNumber", True)(0), TextBox).Text = "4111 1111 1111 1111"
+                             CType(f.Controls.Find("TextBoxSecurityCode", True)(0), TextBox).Text = "123"
+                             CType(f.Controls.Find("ComboBoxExpMonth", True)(0), ComboBox).Text = "06"
+                             CType(f.Controls.Find("ComboBoxExpYear", True)(0), ComboBox).Text = (Today.Year + 2).ToString
+                             Click(f, CType(f.Controls.Find("ButtonMakePayment", True)(0), Button))
+                             CloseLater(f)
+                         Else
+                             f.Close()
+                         End If
+                     End Sub)
+            Assert.True(notes IsNot Nothing, String.Join("; ", m_Boxes))
+            Assert.StartsWith("AUTH", notes)
+            Assert.Contains("PaymentValue=250", notes)
+            Assert.Equal("250", amount)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' J18: a task added on the case's task list is completed in the task window; closing the work
+    ''' marks the case's new business complete and the task still outstanding as not required.
+    ''' </summary>
+    <Fact>
+    Public Sub TaskIsCompletedAndTheWorkClosed()
+        LoadNewClient("Tasksmith")
+        Dim product As ClientDataSet.ClientProductsRow = NewMortgage()
+        Dim descriptions As New Queue(Of String)({"Order valuation", "Chase offer"})
+        WithCase(product.ID,
+                 Sub(pd)
+                     pd.tabs.SelectedTab = pd.TasksTab
+                     pd.ViewTaskListAdmin1.ViewEditStrip1.btnNew.PerformClick()
+                     pd.ViewTaskListAdmin1.ViewEditStrip1.btnNew.PerformClick()
+                     pd.tabs.SelectedTab = pd.AdminTab
+                     pd.WorkList.Complete.PerformClick()
+                 End Sub,
+                 Sub(f)
+                     Dim task As crm.TaskDetail = TryCast(f, crm.TaskDetail)
+                     If task Is Nothing Then f.Close() : Return
+                     Dim description As String = descriptions.Dequeue()
+                     task.Description.Text = description
+                     If description = "Order valuation" Then task.StatusList.Text = "Complete"
+                     task.ValidateChildren()
+                     Click(task, task.CloseButton)
+                 End Sub, {"close this piece of work"})
+
+        Dim tasks As ClientDataSet.ClientTasksRow() = crm.GlobalApp.ClientData.DB.ClientTasks.Select("ProductID = " & DataAccess.dbS(product.ID), "Created_Date")
+        Assert.Equal(2, tasks.Length)
+        Dim done As ClientDataSet.ClientTasksRow = tasks.Single(Function(t) t.Description = "Order valuation")
+        Assert.Equal("Complete", done.Status)
+        Assert.Equal(Today, done.Complete.Date)
+        Assert.Equal("Not Required", tasks.Single(Function(t) t.Description = "Chase offer").Status)
+        Assert.False(product.IsNewBusinessCompleteNull)
+    End Sub
+
+    ''' <summary>
+    ''' J46 from the case: the household quote button of a new buildings and contents case runs the
+    ''' Elmelia plug-in against its service; the quote comes back as an insurance product of the
+    ''' client with its premium and insurer, and the case made only to launch it is removed.
+    ''' </summary>
+    <Fact>
+    Public Sub QuoteFromAPlugInIsStoredOnTheClient()
+        LoadNewClient("Quotesmith")
+        Dim id As String = crm.GlobalApp.ClientData.CreateProduct("Insurance")
+        Using services As New ServicesServer
+            services.PointSetting(GetType(GalnoRix.Integration.Elmelia.Main).Assembly, "GalnoRix.Integration.Elmelia.My.MySettings", "ElmeliaUrl")
+            OfferIntegration(GalnoRix.Intergration.eIntegrationType.Home, "Elmelia")
+            WithCase(id, Sub(pd)
+                             pd.SubType.Text = "Buildings/Contents"
+                             ' Mono's tab control leaves a page inserted at the selected index hidden
+                             ' until another page has been shown.
+                             pd.insurancesubtab.SelectedTab = pd.BCProp
+                             pd.insurancesubtab.SelectedTab = pd.houseTab
+                             pd.ButtonInsuranceHouseHoldQuote.PerformClick()
+                         End Sub)
+        End Using
+
+        Assert.Contains(m_Boxes, Function(b) b.Contains("1 Quote(s) imported"))
+        Dim products As ClientDataSet.ClientProductsRow() = crm.GlobalApp.ClientData.DB.ClientProducts.Select()
+        Dim quote As ClientDataSet.ClientProductsRow = Assert.Single(products)
+        Assert.NotEqual(id, quote.ID)
+        Assert.Equal("Insurance", quote.Type)
+        Assert.Equal("Proposed", quote.Status)
+        Assert.Equal("Buildings/Contents", quote.Basis)
+        Assert.True(quote.Payment > 0)
+        Assert.NotEqual("", quote.Provider)
+    End Sub
+
+    ''' <summary>
+    ''' The compliance file check when the application date is entered (ComplianceCheckWhen
+    ''' "Application"): with high-risk cases checked, an LTV over the set limit flags the case for
+    ''' audit with the reasons; a case under the limit is not flagged.
+    ''' </summary>
+    <Fact>
+    Public Sub ApplicationDateRunsTheComplianceFileCheck()
+        Dim settings As String() = {"ComplianceCheckWhen", "ComplianceMort1", "ComplianceMort1LTV", "ComplianceCheckAllHighRisk"}
+        crm.GlobalApp.User.SetValue("ComplianceCheckWhen", "Application")
+        crm.GlobalApp.User.SetValue("ComplianceMort1", "True")
+        crm.GlobalApp.User.SetValue("ComplianceMort1LTV", "80")
+        crm.GlobalApp.User.SetValue("ComplianceCheckAllHighRisk", "True")
+        Try
+            LoadNewClient("Compliancesmith")
+            Dim risky As ClientDataSet.ClientProductsRow = NewMortgage()
+            Dim safe As ClientDataSet.ClientProductsRow = NewMortgage()
+            Dim notes As String = Nothing
+            For Each product As ClientDataSet.ClientProductsRow In {risky, safe}
+                Dim loan As String = If(product Is risky, "90000", "70000")
+                WithCase(product.ID, Sub(pd)
+                                         pd.HouseAmount.Text = "100000"
+                                         pd.LoanAmount.Text = loan
+                                         pd.ValidateChildren()
+                                         pd.AppDate.DateValue = Today
+                                         If notes Is Nothing Then notes = pd.txtComplianceNotes.Text
+                                     End Sub)
+            Next
+
+            Assert.True(risky.Compliance_Flagged)
+            Assert.True(risky.HighRisk)
+            Assert.Contains("LTV over 80%", notes)
+            Assert.Contains("All High Risk cases must be checked", notes)
+            Assert.False(safe.Compliance_Flagged)
+            Assert.False(safe.HighRisk)
+        Finally
+            For Each name As String In settings
+                crm.GlobalApp.User.SetValue(name, "")
+            Next
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The status and access rules of the case: a held mortgage at "Current" keeps its ERC read-only
+    ''' until its status changes; without the case-accounts right the fee buttons are off; a client
+    ''' opened read-only keeps what is typed on its case out of the data.
+    ''' </summary>
+    <Fact>
+    Public Sub StatusAndReadOnlyRulesOfTheCase()
+        LoadNewClient("Rulesmith")
+        Dim held As String = crm.GlobalApp.ClientData.CreateProduct("Mortgage", True)
+        crm.GlobalApp.CurrentUser.CanEditCaseAccounts = False
+        Dim ercAtCurrent, ercAfterwards, feesAllowed As Boolean
+        WithCase(held, Sub(pd)
+                           pd.SubType.Text = "Remortgage"
+                           ercAtCurrent = pd.ERC.ReadOnly
+                           pd.StatusList.Text = "Redeemed"
+                           ercAfterwards = pd.ERC.ReadOnly
+                           feesAllowed = pd.btnNewCaseFee.Enabled
+                       End Sub)
+        Assert.True(ercAtCurrent)
+        Assert.False(ercAfterwards)
+        Assert.False(feesAllowed)
+
+        Dim product As ClientDataSet.ClientProductsRow = crm.GlobalApp.ClientData.DB.ClientProducts.FindByClientRefID(crm.GlobalApp.ClientData.ClientRef, held)
+        crm.GlobalApp.ClientData.ClientReadOnly = True
+        Try
+            Dim statusEnabled As Boolean = True
+            WithCase(held, Sub(pd)
+                               statusEnabled = pd.StatusList.Enabled
+                               pd.LoanAmount.Text = "123456"
+                           End Sub)
+            Assert.False(statusEnabled)
+            Dim mortgage As ClientDataSet.MortgageDetailsRow = crm.GlobalApp.ClientData.DB.MortgageDetails.FindByClientRefID(product.ClientRef, held)
+            Assert.NotEqual(123456D, CDec(mortgage.Loan_Amount))
+            Assert.Equal("Redeemed", product.Status)
+        Finally
+            crm.GlobalApp.ClientData.ClientReadOnly = False
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' J47: with the broker toolbox installed in the MBL folder (Links), mortgage sourcing from the
+    ''' case hands the client to the broker's application record (the MBL stand-ins) and runs the
+    ''' broker program, waiting for it to end.
+    ''' </summary>
+    <Fact>
+    Public Sub MortgageSourcingFromTheCaseHandsTheClientToTheBroker()
+        LoadNewClient("Sourcesmith")
+        Dim product As ClientDataSet.ClientProductsRow = NewMortgage()
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "mbl." & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(IO.Path.Combine(folder, "toolbox"))
+        IO.File.WriteAllText(IO.Path.Combine(folder, "toolbox", "Update.exe"), "")
+        ' The broker program: a plain program that ends after a moment.
+        IO.Directory.CreateDirectory(IO.Path.Combine(folder, "res"))
+        Dim broker As String = IO.Path.Combine(folder, "res", "MBBRO6.EXE")
+        IO.File.WriteAllText(broker, "#!/bin/sh" & vbLf & "sleep 1" & vbLf)
+        Process.Start("chmod", "+x """ & broker & """").WaitForExit()
+        Dim mblPath As String = crm.GlobalApp.Links.MBL_datapath
+        crm.GlobalApp.Links.MBL_datapath = folder
+        Try
+            Dim enabled As Boolean
+            WithCase(product.ID, Sub(pd)
+                                     enabled = pd.BMortgageSourcing.Enabled
+                                     pd.BMortgageSourcing.PerformClick()
+                                 End Sub,
+                     Sub(f)
+                         ' The wait for the broker ends with the program.
+                         If f.GetType.Name <> "FormWait" Then f.Close()
+                     End Sub)
+            Assert.True(enabled)
+            Dim application As Object = CreateObject("mblAppsTmp.mblApps")
+            Assert.Equal("Sourcesmith", CStr(application.GetEntry(4)))
+            Assert.DoesNotContain(m_Boxes, Function(b) b.Contains("did not start") OrElse b.Contains("not installed"))
+        Finally
+            crm.GlobalApp.Links.MBL_datapath = mblPath
+            IO.Directory.Delete(folder, True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The firm offers the integration (Setup, links: the integrations ticked for a type).
+    ''' </summary>
+    Private Shared Sub OfferIntegration(ByVal type As GalnoRix.Intergration.eIntegrationType, ByVal name As String)
+        Dim setup As New crm.Integrators
+        setup.SetUpList(type)
+        setup.lstIntegrations.SetItemChecked(setup.lstIntegrations.Items.IndexOf(name), True)
+        setup.Save()
+    End Sub
+
+End Class
