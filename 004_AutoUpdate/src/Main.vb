@@ -63,7 +63,7 @@ Class Main
             pw.ShowDialog()
         End If
         Try
-            System.Diagnostics.Process.Start(System.Windows.Forms.Application.StartupPath() & "\thekey.exe")
+            System.Diagnostics.Process.Start(Path.Combine(System.Windows.Forms.Application.StartupPath(), "thekey.exe"))
         Catch ex As Exception
             MsgBox("Error launching thekey.exe")
         End Try

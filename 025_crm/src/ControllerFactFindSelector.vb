@@ -434,10 +434,13 @@ Public Class ControllerFactFindSelector
     Private Sub m_ViewDetail_OnCreateReasonWhyLetter() Handles m_ViewDetail.OnCreateReasonWhyLetter
         'Make sure that the last edit is saved
         m_ViewDetail.GetData()
+        ' The letter stamps RWLcompleted on the sale while its windows are open; the view, refreshed
+        ' as they open and close (Mono refreshes the controls of a re-enabled form), must not save
+        ' its older dates over it.
+        m_IgnoreEditActivity = True
         'then create letter
         RWL.Processing.CreateRWLForSale(m_ViewList.SelectedRow.UID)
         'Finally, display the saved details
-        m_IgnoreEditActivity = True
         m_ViewDetail.SetData()
         m_IgnoreEditActivity = False
     End Sub

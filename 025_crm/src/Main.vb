@@ -69,8 +69,9 @@ Module Main
         Dim loginThread As System.Threading.Thread
 
         Dim thisAppPath As String = System.IO.Path.GetDirectoryName(Application.ExecutablePath)
-        Dim installAutoUpdatePath As String = thisAppPath & "\AutoUpdatenew.exe"
-        Dim currentAutoUpdatePath As String = thisAppPath & "\AutoUpdate.exe"
+        ' Joined with the system's separator: the started updater finds its libraries in the folder its path names.
+        Dim installAutoUpdatePath As String = IO.Path.Combine(thisAppPath, "AutoUpdatenew.exe")
+        Dim currentAutoUpdatePath As String = IO.Path.Combine(thisAppPath, "AutoUpdate.exe")
         If (IO.File.Exists(installAutoUpdatePath)) Then
             If (IO.File.GetLastWriteTime(installAutoUpdatePath) <> IO.File.GetLastWriteTime(currentAutoUpdatePath)) Then
                 crmDBA.DataAccess.ShellandWait(installAutoUpdatePath, "I")
@@ -984,11 +985,11 @@ startChecks:
             If a.UpdateRequired(Application.ProductVersion, GlobalApp.License.NetworkID) Then
                 If a.ForceUpdate Then
                     MsgBox("An update is required, press OK to continue", vbInformation, "The Key", False)
-                    Process.Start(Application.StartupPath & "\AutoUpdate.exe")
+                    Process.Start(IO.Path.Combine(Application.StartupPath, "AutoUpdate.exe"))
                     End
                 Else
                     If MsgBox("A new software update is available, Click OK to start the upgrade", MsgBoxStyle.OkCancel, "The Key", True) = MsgBoxResult.Ok Then
-                        Process.Start(Application.StartupPath & "\AutoUpdate.exe")
+                        Process.Start(IO.Path.Combine(Application.StartupPath, "AutoUpdate.exe"))
                         End
                     End If
                 End If
@@ -1102,7 +1103,7 @@ startChecks:
 
     Public Sub InstallFiles(ByVal LicenseKey As String)
         Try
-            Dim setupInfo As New ProcessStartInfo(Application.StartupPath & "\AutoUpdate.exe", "L " & LicenseKey)
+            Dim setupInfo As New ProcessStartInfo(IO.Path.Combine(Application.StartupPath, "AutoUpdate.exe"), "L " & LicenseKey)
             Process.Start(setupInfo)
             End
         Catch ex As Exception

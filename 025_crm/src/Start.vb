@@ -57,7 +57,6 @@ Public Class Start
             News2.Text = nr.Created_Date.ToShortDateString & " - " & nr.NewsTitle
             Newsitem2.Text = nr.NewsText
             News2.Tag = nr.UID
-            News2.Tag = nr.UID
         Else
             News2.Visible = False
         End If

@@ -177,15 +177,48 @@ Public Class AdminJobsTests
         Return found
     End Function
 
-    Private Shared Function Appointments() As DataTable
-        Return crm.GlobalApp.ClientData.GetSQLData("SELECT * FROM Appointments WHERE ClientRef = " & DataAccess.dbS(crm.GlobalApp.ClientData.ClientRef)).Tables(0)
+    ''' <summary>
+    ''' The diary reopened from the menu, with the logged-in user's diary picked and loaded.
+    ''' </summary>
+    Private Shared Function OpenDiary() As crm.DiaryScheduler
+        Dim diary As crm.DiaryScheduler = MoveTo(Of crm.AdminDiary)("AdminDiary", "diary").DiaryScheduler1
+        diary.DiaryOwner.SelectedItem = "Alex Admin"
+        Answer(Sub() diary.Go.PerformClick())
+        Assert.Empty(Messages)
+        Return diary
+    End Function
+
+    ''' <summary>
+    ''' Answers the client appointment window with an hour from start.
+    ''' </summary>
+    Private Shared Function Book(ByVal start As Date) As Func(Of Form, Boolean)
+        Return Function(f)
+                   Dim dialog As crm.ClientAppointment = TryCast(f, crm.ClientAppointment)
+                   If dialog Is Nothing Then Return False
+                   dialog.StartDateTime = start
+                   dialog.FinishDateTime = start.AddHours(1)
+                   dialog.btnOK.PerformClick()
+                   Return True
+               End Function
+    End Function
+
+    ''' <summary>
+    ''' The diary's appointments for the test's client.
+    ''' </summary>
+    Private Shared Function Booked(ByVal diary As crm.DiaryScheduler) As List(Of Infragistics.Win.UltraWinSchedule.Appointment)
+        Return diary.ultraCalendarInfo1.Appointments.Cast(Of Infragistics.Win.UltraWinSchedule.Appointment).Where(Function(a) a.Description.Contains("Client Name: Mr J Diaryappt")).ToList
+    End Function
+
+    Private Shared Function Tasks() As List(Of String)
+        Return crm.GlobalApp.ClientData.DB.ClientTasks.Rows.Cast(Of ClientDataSet.ClientTasksRow).Where(Function(t) t.RowState <> DataRowState.Deleted).Select(Function(t) t.Description).ToList
     End Function
 
     ''' <summary>
     ''' J27: an appointment made in the diary for the loaded client gets the task (due its days
-    ''' before the start) and the client's e-mail set up for a booked appointment, and is kept when
-    ''' the screen is left; cancelled in the reopened diary, it gets the cancelled task and is gone
-    ''' once saved.
+    ''' before the start) and the client's e-mail set up for a booked appointment, and is kept in
+    ''' the adviser's Exchange calendar when the screen is left; moved in the reopened diary, its
+    ''' task gives way to the re-scheduled one and the client is e-mailed the new time; cancelled,
+    ''' it gets the cancelled task and is gone once saved.
     ''' </summary>
     <Fact>
     Public Sub AppointmentIsMadeKeptAndCancelledWithItsTasks()
@@ -196,49 +229,78 @@ Public Class AdminJobsTests
         Dim booked As UserData.StatusActionsRow = crm.GlobalApp.User.CreateStatusAction("Task", "Advisor", "Appointment Booked For Client")
         booked.Description = "Confirm the appointment"
         booked.DueDays = -1
+        Dim moved As UserData.StatusActionsRow = crm.GlobalApp.User.CreateStatusAction("Task", "Advisor", "Appointment Re-Scheduled For Client")
+        moved.Description = "Confirm the new time"
         Dim cancelled As UserData.StatusActionsRow = crm.GlobalApp.User.CreateStatusAction("Task", "Advisor", "Appointment Cancelled For Client")
         cancelled.Description = "Rebook the appointment"
         Dim confirmation As UserData.StatusActionsRow = crm.GlobalApp.User.CreateStatusAction("Email", "Client", "Appointment Booked For Client")
         confirmation.EmailText = "We look forward to seeing you."
-        Try
-            BookAndCancel()
-        Finally
-            ' The appointment actions are the set-up of this test only.
-            For Each action As UserData.StatusActionsRow In {booked, cancelled, confirmation}
-                action.Delete()
-            Next
-            crm.GlobalApp.SaveSystemData()
-        End Try
+        Dim movedMail As UserData.StatusActionsRow = crm.GlobalApp.User.CreateStatusAction("Email", "Client", "Appointment Re-Scheduled For Client")
+        movedMail.EmailText = "Your appointment has moved."
+        ' The diary is kept in the Exchange calendar of the user, an adviser whose e-mail names
+        ' the mailbox (for this test only).
+        Dim adviser As UserData.UsersRow = crm.GlobalApp.User.db.Users.FindByUserRef(crm.GlobalApp.CurrentUser.UserRef)
+        Dim wasAdvisor As Boolean = adviser.Advisor, email As Object = adviser("Email")
+        Using exchange As New ExchangeCalendar("alex")
+            crm.GlobalApp.User.SetValue("UseExchangeServer", "True")
+            crm.GlobalApp.User.SetValue("ExchangeServerAddress", exchange.Address)
+            adviser.Advisor = True
+            adviser.Email = "alex@brokers.example"
+            Try
+                BookAndCancel()
+            Finally
+                crm.GlobalApp.User.SetValue("UseExchangeServer", "False")
+                adviser.Advisor = wasAdvisor
+                adviser("Email") = email
+                ' The appointment actions are the set-up of this test only.
+                For Each action As UserData.StatusActionsRow In {booked, moved, cancelled, confirmation, movedMail}
+                    action.Delete()
+                Next
+                crm.GlobalApp.SaveSystemData()
+            End Try
+        End Using
     End Sub
 
     Private Shared Sub BookAndCancel()
-        Dim diary As crm.DiaryScheduler = MoveTo(Of crm.AdminDiary)("AdminDiary", "diary").DiaryScheduler1
+        Dim start As Date = Today.AddDays(3).AddHours(10)
+        Dim diary As crm.DiaryScheduler = OpenDiary()
         Using services As New ServicesServer
             Dim mi As Object = crm.My.MySettings.Default("crmCommon_sollaVik_MI")
             services.PointSetting(GetType(crm.GlobalFunctions).Assembly, "crm.My.MySettings", "crmCommon_sollaVik_MI")
             Try
-                Answer(Sub() ClickTool(diary, "Add Appointment for"))
+                Answer(Sub() ClickTool(diary, "Add Appointment for"), Book(start))
+                Assert.Empty(Messages)
+                Dim mail As String = File.ReadAllText(Directory.GetFiles(Path.Combine(services.Folder, "mail")).Single)
+                Assert.Contains("To: diaryappt@example.com", mail)
+                Assert.Contains("We look forward to seeing you.", mail)
+                Dim task As ClientDataSet.ClientTasksRow = crm.GlobalApp.ClientData.DB.ClientTasks.Rows.Cast(Of ClientDataSet.ClientTasksRow).Single(Function(t) t.Description = "Confirm the appointment")
+                Assert.Equal(start.AddDays(-1), task.DateDue)
+                Assert.Equal(CStr(CType(Booked(diary).Single.BindingListObject, DataRowView)("UID")), task.AppointmentUID)
+
+                ' Opened in the reopened diary (as a double-click on it does) and moved a day on.
+                diary = OpenDiary()
+                Dim appointment As Infragistics.Win.UltraWinSchedule.Appointment = Booked(diary).Single
+                appointment.IsSelected = True
+                Answer(Sub() GetType(Infragistics.Win.UltraWinSchedule.UltraCalendarInfo).GetMethod("DisplayAppointmentDialog", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(diary.ultraCalendarInfo1, {appointment, Nothing}), Book(start.AddDays(1)))
+                Assert.Empty(Messages)
+                Assert.Equal(start.AddDays(1), appointment.StartDateTime)
+                Assert.DoesNotContain("Confirm the appointment", Tasks)
+                Assert.Contains("Confirm the new time", Tasks)
+                mail = String.Join("", Directory.GetFiles(Path.Combine(services.Folder, "mail")).Select(AddressOf File.ReadAllText))
+                Assert.Contains("Your appointment has moved.", mail)
             Finally
                 crm.My.MySettings.Default("crmCommon_sollaVik_MI") = mi
             End Try
-            Assert.Empty(Messages)
-            Dim mail As String = File.ReadAllText(Directory.GetFiles(Path.Combine(services.Folder, "mail")).Single)
-            Assert.Contains("To: diaryappt@example.com", mail)
-            Assert.Contains("We look forward to seeing you.", mail)
         End Using
-        Dim appointment As Infragistics.Win.UltraWinSchedule.Appointment = diary.ultraCalendarInfo1.Appointments(0)
-        Dim task As ClientDataSet.ClientTasksRow = crm.GlobalApp.ClientData.DB.ClientTasks.Rows.Cast(Of ClientDataSet.ClientTasksRow).Single(Function(t) t.Description = "Confirm the appointment")
-        Assert.Equal(appointment.StartDateTime.AddDays(-1), task.DateDue)
-        Assert.Equal(CStr(CType(appointment.BindingListObject, DataRowView)("UID")), task.AppointmentUID)
 
-        diary = MoveTo(Of crm.AdminDiary)("AdminDiary", "diary").DiaryScheduler1
-        Assert.Equal(1, Appointments.Rows.Count)
-        appointment = diary.ultraCalendarInfo1.Appointments.Cast(Of Infragistics.Win.UltraWinSchedule.Appointment).Single(Function(a) a.Subject = "New Appointment for Mr J Diaryappt")
-        appointment.IsSelected = True
+        diary = OpenDiary()
+        Dim kept As Infragistics.Win.UltraWinSchedule.Appointment = Booked(diary).Single
+        Assert.Equal(start.AddDays(1), kept.StartDateTime)
+        kept.IsSelected = True
         Answer(Sub() ClickTool(diary, "Cancel Appointment"), reply:=DialogResult.Yes)
-        Assert.Contains(crm.GlobalApp.ClientData.DB.ClientTasks.Rows.Cast(Of ClientDataSet.ClientTasksRow), Function(t) t.Description = "Rebook the appointment")
+        Assert.Contains("Rebook the appointment", Tasks)
         MoveTo(Of crm.Start)("Start")
-        Assert.Equal(0, Appointments.Rows.Count)
+        Assert.Empty(Booked(OpenDiary()))
     End Sub
 
     ''' <summary>

@@ -51,6 +51,17 @@ Public Class FactFindJobsTests
     End Function
 
     ''' <summary>
+    ''' A Word template of the firm (one paragraph a line) under its description; returns its ref.
+    ''' </summary>
+    Private Function AddTemplate(ByVal description As String, ByVal ParamArray lines As String()) As String
+        Dim doc As String = Path.Combine(m_Program.Folder, description & ".doc")
+        Dim body As String = String.Concat(lines.Select(Function(l) "<w:p><w:r><w:t>" & Security.SecurityElement.Escape(l) & "</w:t></w:r></w:p>"))
+        File.WriteAllText(doc, "<?xml version=""1.0""?><w:wordDocument xmlns:w=""http://schemas.microsoft.com/office/word/2003/wordml""><w:body>" & body & "</w:body></w:wordDocument>")
+        Assert.True(crm.GlobalApp.User.ImportDoc(doc, description, False))
+        Return crm.GlobalApp.User.FindDocByDescription(description).DocRef
+    End Function
+
+    ''' <summary>
     ''' A client added on the new-client screen, as the client jobs add one.
     ''' </summary>
     Private Shared Function AddClient(ByVal firstName As String, ByVal surname As String, Optional ByVal secondFirstName As String = "") As String
@@ -197,9 +208,7 @@ Public Class FactFindJobsTests
     ''' </summary>
     <Fact>
     Public Sub PrintPreviewMergesTheFactFindAndPreviousVersionsShowASnapshot()
-        Dim template As String = Path.Combine(m_Program.Folder, "FactFindTemplate.doc")
-        File.WriteAllText(template, "<?xml version=""1.0""?><w:wordDocument xmlns:w=""http://schemas.microsoft.com/office/word/2003/wordml""><w:body><w:p><w:r><w:t>Income &lt;&lt;CLIENT2.TOTALINCOMEPA&gt;&gt;</w:t></w:r></w:p></w:body></w:wordDocument>")
-        Assert.True(crm.GlobalApp.User.ImportDoc(template, "Mortgage fact find", False))
+        AddTemplate("Mortgage fact find", "Income <<CLIENT2.TOTALINCOMEPA>>")
         crm.GlobalApp.User.SetValue("FFMortTemplate", "Mortgage fact find")
         crm.GlobalApp.User.SetValue("FFsnapChanges", "True")
         crm.GlobalApp.SaveSystemData()
@@ -478,38 +487,101 @@ Public Class FactFindJobsTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Saves the document the program's Word window shows to the client, and closes it; returns its text.
+    ''' </summary>
+    Private Shared Function SaveDocument(ByVal view As crm.WordView) As String
+        Dim text As String = view.TXTextControl1.Text
+        view.SaveDoc.PerformClick()
+        view.CloseBtn.PerformClick()
+        Return text
+    End Function
+
+    ''' <summary>
+    ''' J14: the reason-why letter for a sale: the sale's new-business product is associated with a
+    ''' paragraph set, and the letter of its paragraphs, merged for the client and the product, is
+    ''' saved to the client's documents and stamped on the sale.
+    ''' </summary>
     <Fact>
-    Public Sub ExploreRwl()
-        Dim template As String = Path.Combine(m_Program.Folder, "Rwl.doc")
-        File.WriteAllText(template, "<?xml version=""1.0""?><w:wordDocument xmlns:w=""http://schemas.microsoft.com/office/word/2003/wordml""><w:body><w:p><w:r><w:t>Dear &lt;&lt;CLIENT.SURNAME_1&gt;&gt;</w:t></w:r></w:p></w:body></w:wordDocument>")
-        Assert.True(crm.GlobalApp.User.ImportDoc(template, "Reason why", False))
-        Dim ref As String = crm.GlobalApp.User.FindDocByDescription("Reason why").DocRef
-        crm.GlobalApp.User.SetValue("RWLTemplate", ref)
-        crm.GlobalApp.User.SetValue("RWLShow", "True")
+    Public Sub ReasonWhyLetterForASaleIsSavedToTheClient()
+        Dim user As SystemData = crm.GlobalApp.User
+        user.SetValue("RWLTemplate", AddTemplate("Sale reason why", "Dear <<CLIENT.SURNAME_1>>", "<<RWL>>"))
+        ' The firm shows the letter's button on its sales (Setup, General).
+        user.SetValue("RWLShow", "True")
+        Dim paragraph As DataRow = user.db.Tables("rwl").NewRow
+        paragraph("UID") = DataAccess.uniqueKey
+        paragraph("Seq") = 1
+        paragraph("ProductType") = "House purchase"
+        paragraph("GroupName") = "Lender"
+        paragraph("GroupSelectionRequired") = False
+        paragraph("TreeText") = "Lender"
+        paragraph("TreeType") = "print only"
+        paragraph("OutputText") = "We recommend <<PRODUCT.PROVIDER>>."
+        user.db.Tables("rwl").Rows.Add(paragraph)
+        Assert.True(crm.GlobalApp.SaveSystemData())
         AddClient("Rita", "Rwlsmith")
-        Dim id As String = crm.GlobalApp.ClientData.CreateProduct("Mortgage")
-        Dim product As ClientDataSet.ClientProductsRow = crm.GlobalApp.ClientData.GetProductByProductId(id)
+        Dim product As ClientDataSet.ClientProductsRow = crm.GlobalApp.ClientData.GetProductByProductId(crm.GlobalApp.ClientData.CreateProduct("Mortgage"))
         product.NewBusiness = True
         product.Provider = "Lender plc"
         product.SalesInfoUID = crm.GlobalApp.ClientData.CurrentSalesInfoUID
         Dim selector As crm.ClientFactFindSelector = MoveTo(Of crm.ClientFactFindSelector)("ClientFactfind")
-        Dim b As Button = Find(Of Button)(selector, "btnCreateReasonWhyLetter")
-        Console.WriteLine("RWL visible=" & b.Visible & " enabled=" & b.Enabled)
-        Dim titles As List(Of String) = ClickSale(selector, "btnCreateReasonWhyLetter", Sub(f)
-                                                                                         Console.WriteLine("RWL window " & f.GetType.FullName & " [" & f.Text & "]")
-                                                                                         For Each c As Control In f.Controls
-                                                                                             Console.WriteLine("RWL    " & c.GetType.Name & " " & c.Name & " '" & c.Text & "'")
-                                                                                         Next
-                                                                                         If TypeOf f Is crm.RWL.AssociateProductsWithRWL Then
-                                                                                             Dim g As DataGridView = Find(Of DataGridView)(f, "AssociateProductsView")
-                                                                                             Console.WriteLine("RWL rows=" & g.Rows.Count & " paras=" & Find(Of ComboBox)(f, "AssociateProductsView_RWLProductTypeList").Items.Count)
-                                                                                             Find(Of Button)(f, "SelectAll").PerformClick()
-                                                                                             Console.WriteLine("RWL ok enabled=" & Find(Of Button)(f, "Ok").Enabled)
-                                                                                             Find(Of Button)(f, "Ok").PerformClick()
-                                                                                         Else
-                                                                                             f.Close()
-                                                                                         End If
-                                                                                     End Sub)
+
+        Dim letter As String = Nothing
+        ClickSale(selector, "btnCreateReasonWhyLetter", Sub(f)
+                                                            Dim associate As crm.RWL.AssociateProductsWithRWL = TryCast(f, crm.RWL.AssociateProductsWithRWL)
+                                                            Dim sale As crm.RWL.CreateRWLForSale = TryCast(f, crm.RWL.CreateRWLForSale)
+                                                            Dim view As crm.WordView = TryCast(f, crm.WordView)
+                                                            If associate IsNot Nothing Then
+                                                                associate.SelectAll.PerformClick()
+                                                                If associate.Ok.Enabled Then associate.Ok.PerformClick() Else associate.Cancel.PerformClick()
+                                                            ElseIf sale IsNot Nothing Then
+                                                                f.BeginInvoke(New Action(Sub()
+                                                                                             sale.btnPreview.PerformClick()
+                                                                                             sale.Close()
+                                                                                         End Sub))
+                                                            ElseIf view IsNot Nothing Then
+                                                                letter = SaveDocument(view)
+                                                            Else
+                                                                f.Close()
+                                                            End If
+                                                        End Sub)
+        Assert.Contains("Dear Rwlsmith", letter)
+        Assert.Contains("We recommend Lender plc.", letter)
+        Assert.Contains(crm.GlobalApp.ClientData.DB.Documents.Cast(Of ClientDataSet.DocumentsRow), Function(d) d.Description = "Reason Why Letter (House purchase, Lender plc)")
+        Assert.False(crm.GlobalApp.ClientData.CurrentSalesInfoRow.IsRWLcompletedNull)
+        user.SetValue("RWLShow", "False")
+    End Sub
+
+    ''' <summary>
+    ''' J14 in the Lanvalor edition: a sale's fact find opens only once its client interview document
+    ''' (CID) is created; the CID is saved to the client's documents and stamped on the sale, and the
+    ''' edition's fact find then opens and closes.
+    ''' </summary>
+    <Fact>
+    Public Sub LanvalorSaleOpensItsFactFindOnlyOnceItsCidIsCreated()
+        Dim user As SystemData = crm.GlobalApp.User
+        user.SetValue("CIDTemplate", AddTemplate("Client interview", "Interview with <<CLIENT.SURNAME_1>>"))
+        AddClient("Cindy", "Cidsmith")
+        Dim edition As String = user.GetValue("CDversion", "")
+        user.SetValue("CDversion", CStr(CInt(SystemInfo.UserSettings.eCDversion.Lanvalor)))
+        Try
+            Dim selector As crm.ClientFactFindSelector = MoveTo(Of crm.ClientFactFindSelector)("ClientFactfind")
+            Assert.Equal(New String() {"You must address the following before you can view the fact find"}, ClickSale(selector, "cmdNext", AddressOf Ok))
+            Assert.IsType(Of crm.ClientFactFindSelector)(crm.Main.CurrentScreen)
+
+            Dim cid As String = Nothing
+            ClickSale(selector, "btnCreateCID", Sub(f)
+                                                    If TypeOf f Is crm.WordView Then cid = SaveDocument(DirectCast(f, crm.WordView)) Else f.Close()
+                                                End Sub)
+            Assert.Contains("Interview with Cidsmith", cid)
+            Assert.Contains(crm.GlobalApp.ClientData.DB.Documents.Cast(Of ClientDataSet.DocumentsRow), Function(d) d.Description = "Client interview")
+            Assert.False(crm.GlobalApp.ClientData.CurrentSalesInfoRow.IsCIDProducedNull)
+            OpenFactFind()
+            ' Leaving the edition's fact find, not yet complete, reminds of a follow-up meeting and closes it.
+            Assert.Equal(New String() {"The Key"}, Answered(AddressOf Ok, Sub() MoveTo(Of crm.ClientFactFindSelector)("ClientFactfind")))
+        Finally
+            user.SetValue("CDversion", edition)
+        End Try
     End Sub
 
 End Class

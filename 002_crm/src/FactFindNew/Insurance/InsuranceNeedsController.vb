@@ -115,8 +115,8 @@ Partial Public Class InsuranceNeedsController
 
     Private _objLife1OptionYesNoControl As OptionYesNo
     Private _objLife2OptionYesNoControl As OptionYesNo
-    Private _objCI1OptionYesNoControl As OptionYesNo
-    Private _objCI2OptionYesNoControl As OptionYesNo
+    Protected _objCI1OptionYesNoControl As OptionYesNo
+    Protected _objCI2OptionYesNoControl As OptionYesNo
     Private _objASU1OptionYesNoControl As OptionYesNo
     Private _objASU2OptionYesNoControl As OptionYesNo
     Private _objPMILabel As Label

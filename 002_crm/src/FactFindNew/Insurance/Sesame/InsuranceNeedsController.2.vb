@@ -20,8 +20,6 @@ Namespace FactFindNew.Insurance.Sesame
         Private _objBuildingsLabel As Label
         Private _objContentsLabel As Label
 
-        Private _objCI1OptionYesNoControl As OptionYesNo
-        Private _objCI2OptionYesNoControl As OptionYesNo
         Private _objCIGoodHealth1OptionMoreControl As OptMore
         Private _objCIGoodHealth2OptionMoreControl As OptMore
         Private _objCISmoker1OptionMoreControl As OptMore
