@@ -299,7 +299,7 @@ Public Class ControllerFactFindSelector
         Return True
     End Function
 
-    Private Sub m_ViewActionStrip_OnCopy() Handles m_ViewActionStrip.OnCopy
+    Private Sub m_ViewActionStrip_OnCopy() Handles m_ViewActionStrip.OnCopy, m_ViewList.OnCopy
         ' Both the property row and the source sale are captured before CheckExistingSaleIsClosed,
         ' because closing sales can make a different sale current.
         Dim NewPropertyRow As crmDBA.ClientDataSet.ffPropertyRow = GlobalApp.ClientData.PropertyFactFindRow.Clone

@@ -267,7 +267,9 @@ Public Class FactFindJobsTests
 
     ''' <summary>
     ''' J13 with J46: the life-cover quote on the Insurance tab, once the firm offers a life quote
-    ''' integration, saves the fact find and hands the integration runner a life request.
+    ''' integration, saves the fact find and hands the integration runner a life request; the
+    ''' mortgage sourcing button saves a snapshot of the fact find and hands it to the sourcing
+    ''' runner, which finds no sourcing application installed here.
     ''' </summary>
     <Fact>
     Public Sub LifeQuoteReachesTheIntegrationRunner()
@@ -280,9 +282,14 @@ Public Class FactFindJobsTests
                                                                                type = t
                                                                            End Sub
         AddHandler crm.GlobalApp.ExecuteIntegrationEvent, probe
+        ' The firm offers mortgage sourcing at any time (Setup, General), not only once the
+        ' mortgage tab is complete.
+        Dim sourcing As SystemInfo.UserSettings.eFFsourcingOption = crm.GlobalApp.User.UserSettings.FactFindMortgageSourcingAvailable
+        crm.GlobalApp.User.UserSettings.FactFindMortgageSourcingAvailable = SystemInfo.UserSettings.eFFsourcingOption.Always
         Try
             Dim screen As crm.FactFindNew.ClientFactFind = OpenFactFind()
             Dim factFind As Control = screen.FactFindPanel.Controls(0)
+            Find(Of CheckBox)(factFind, "chkMortgage").Checked = True
             Find(Of CheckBox)(factFind, "chkGI").Checked = True
             ShowTab(factFind, "TabInsure")
             Find(Of crm.OptionYesNo)(factFind, "optLife1").SetValue(True)
@@ -304,8 +311,12 @@ Public Class FactFindJobsTests
             Assert.Equal(150000D, request.InsuranceRequest.BenefitAmount)
             Assert.Equal(25, request.InsuranceRequest.Term)
             Assert.Equal("150000", crm.GlobalApp.ClientData.GetSalesRelatedValue("LifeTermCover").Replace(",", ""))
+
+            Assert.Equal(New String() {"The Key"}, Answered(AddressOf Ok, Sub() screen.btnMortgageLinks.PerformClick()))
+            Assert.Contains(crm.GlobalApp.ClientData.DB.Documents.Cast(Of ClientDataSet.DocumentsRow), Function(d) d.Description = "Fact Find Snapshot Mortgage sourcing launched")
         Finally
             RemoveHandler crm.GlobalApp.ExecuteIntegrationEvent, probe
+            crm.GlobalApp.User.UserSettings.FactFindMortgageSourcingAvailable = sourcing
             OfferIntegration(GalnoRix.Intergration.eIntegrationType.LifeInsurance, "TheExchange", False)
         End Try
     End Sub
@@ -320,12 +331,14 @@ Public Class FactFindJobsTests
     ''' <summary>
     ''' J14: a sale with no new-business product is closed (confirmed, as abandoned) and re-opened;
     ''' a new sale closes the open one first; a sale is deleted after the fact find was opened, and
-    ''' the sales list moves on to the sale left.
+    ''' the sales list moves on to the sale left; a copy of that sale is a new open sale with its
+    ''' fact-find type and property details.
     ''' </summary>
     <Fact>
     Public Sub SalesAreClosedReopenedStartedAndDeleted()
         AddClient("Sam", "Salesmith")
         crm.GlobalApp.User.SetValue("AllowReOpenSale", "True")
+        crm.GlobalApp.User.SetValue("AllowCopySale", "True")
         crm.GlobalApp.CurrentUser.Delete_Data = True
         Try
             Dim selector As crm.ClientFactFindSelector = MoveTo(Of crm.ClientFactFindSelector)("ClientFactfind")
@@ -336,7 +349,10 @@ Public Class FactFindJobsTests
 
             ClickSale(selector, "btnReOpen", AddressOf Ok)
             Assert.Equal("Open", first.Status)
-            Assert.IsType(Of crm.FactFindNew.ClientFactFind)(crm.Main.CurrentScreen)
+            Dim factFind As Control = Assert.IsType(Of crm.FactFindNew.ClientFactFind)(crm.Main.CurrentScreen).FactFindPanel.Controls(0)
+            Find(Of CheckBox)(factFind, "chkMortgage").Checked = True
+            ShowTab(factFind, "TabNewMort")
+            Find(Of ComboBox)(factFind, "cboTenure").SelectedItem = "Freehold"
 
             selector = MoveTo(Of crm.ClientFactFindSelector)("ClientFactfind")
             Assert.Equal(New String() {"Start New Sale", "Close Sale New Sale 1"}, ClickSale(selector, "btnNew", Sub(f) f.DialogResult = If(f.Text = "Start New Sale", DialogResult.Yes, DialogResult.OK)))
@@ -350,8 +366,18 @@ Public Class FactFindJobsTests
             Assert.Equal(1, crm.GlobalApp.ClientData.DB.SalesInfo.Select().Length)
             Assert.Same(first, selector.ViewSalesInfoList1.SelectedRow)
             Assert.Same(first, crm.GlobalApp.ClientData.CurrentSalesInfoRow)
+
+            Assert.Empty(ClickSale(selector, "btnCopy", AddressOf Ok))
+            Dim copy As ClientDataSet.SalesInfoRow = crm.GlobalApp.ClientData.CurrentSalesInfoRow
+            Assert.NotSame(first, copy)
+            Assert.Same(copy, selector.ViewSalesInfoList1.SelectedRow)
+            Assert.Equal("Open", copy.Status)
+            Assert.Equal("Abandoned", first.Status)
+            Assert.Equal("Mortgage", copy.FactFindType)
+            Assert.Equal("Freehold", crm.GlobalApp.ClientData.PropertyFactFindRow.Tenure)
         Finally
             crm.GlobalApp.User.SetValue("AllowReOpenSale", "False")
+            crm.GlobalApp.User.SetValue("AllowCopySale", "False")
             crm.GlobalApp.CurrentUser.Delete_Data = False
         End Try
     End Sub
