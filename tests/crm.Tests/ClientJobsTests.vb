@@ -1,5 +1,6 @@
 Imports System.IO
 Imports crmDBA
+Imports crm.Tests.ProgramFixture
 
 ''' <summary>
 ''' The client jobs run from the program's menu after the start: search clients and cases, add a
@@ -14,15 +15,6 @@ Public Class ClientJobsTests
     Public Sub New(ByVal program As ProgramFixture)
         m_Program = program
     End Sub
-
-    ''' <summary>
-    ''' Opens the screen of the menu's tag, as a click in the menu tree does.
-    ''' </summary>
-    Private Shared Function MoveTo(Of T As crm.BaseScreen)(ByVal tag As String, Optional ByVal options As String = "") As T
-        crm.Main.MoveToScreen(tag, options)
-        Application.DoEvents()
-        Return Assert.IsAssignableFrom(Of T)(crm.Main.CurrentScreen)
-    End Function
 
     ''' <summary>
     ''' Runs body, answering each window the program opens on its way (its message boxes and

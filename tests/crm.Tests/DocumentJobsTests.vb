@@ -2,6 +2,7 @@ Imports System.IO
 Imports System.Net
 Imports System.Net.Sockets
 Imports crmDBA
+Imports crm.Tests.ProgramFixture
 
 ''' <summary>
 ''' The document jobs (J19) and the Outlook and Exchange ones (J48): letters merged from templates
@@ -23,12 +24,6 @@ Public Class DocumentJobsTests
     Public Sub Dispose() Implements IDisposable.Dispose
         crm.GlobalApp.Links.OUTLOOK_enabled = False
     End Sub
-
-    Private Shared Function MoveTo(Of T As crm.BaseScreen)(ByVal tag As String) As T
-        crm.Main.MoveToScreen(tag, "")
-        Application.DoEvents()
-        Return Assert.IsAssignableFrom(Of T)(crm.Main.CurrentScreen)
-    End Function
 
     Private Shared Function AddClient(ByVal title As String, ByVal firstName As String, ByVal surname As String) As String
         Dim screen As crm.NewClient = MoveTo(Of crm.NewClient)("NewClient")

@@ -1,5 +1,6 @@
 Imports System.IO
 Imports crmDBA
+Imports crm.Tests.ProgramFixture
 
 ''' <summary>
 ''' The fact-find jobs run from a client after the start: the sales of a client (J14) and the fact
@@ -19,15 +20,6 @@ Public Class FactFindJobsTests
     End Sub
 
     ''' <summary>
-    ''' Opens the screen of the menu's tag, as a click in the menu tree does.
-    ''' </summary>
-    Private Shared Function MoveTo(Of T As crm.BaseScreen)(ByVal tag As String, Optional ByVal options As String = "") As T
-        crm.Main.MoveToScreen(tag, options)
-        Application.DoEvents()
-        Return Assert.IsAssignableFrom(Of T)(crm.Main.CurrentScreen)
-    End Function
-
-    ''' <summary>
     ''' Runs body, answering each window the program opens on its way with answer; returns the
     ''' titles of the windows it answered.
     ''' </summary>
@@ -45,10 +37,6 @@ Public Class FactFindJobsTests
     Private Shared Sub Ok(ByVal f As Form)
         f.DialogResult = DialogResult.OK
     End Sub
-
-    Private Shared Function Find(Of T As Control)(ByVal parent As Control, ByVal name As String) As T
-        Return DirectCast(parent.Controls.Find(name, True)(0), T)
-    End Function
 
     ''' <summary>
     ''' A Word template of the firm (one paragraph a line) under its description; returns its ref.

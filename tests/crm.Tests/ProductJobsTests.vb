@@ -1,4 +1,5 @@
 Imports crmDBA
+Imports crm.Tests.ProgramFixture
 
 ''' <summary>
 ''' The jobs of a client's case: recording a product sale on the products screen, its commission,
@@ -44,12 +45,6 @@ Public Class ProductJobsTests
         Assert.True(crm.GlobalApp.SaveClient(True))
         Assert.True(crm.GlobalApp.LoadClient(clientRef))
         Return clientRef
-    End Function
-
-    Private Shared Function MoveTo(Of T As crm.BaseScreen)(ByVal tag As String) As T
-        crm.Main.MoveToScreen(tag)
-        Application.DoEvents()
-        Return Assert.IsAssignableFrom(Of T)(crm.Main.CurrentScreen)
     End Function
 
     ''' <summary>

@@ -169,6 +169,22 @@ Public Class ProgramFixture
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Opens the screen of the menu's tag, as a click in the menu tree does.
+    ''' </summary>
+    Public Shared Function MoveTo(Of T As crm.BaseScreen)(ByVal tag As String, Optional ByVal options As String = "") As T
+        crm.Main.MoveToScreen(tag, options)
+        Application.DoEvents()
+        Return Assert.IsAssignableFrom(Of T)(crm.Main.CurrentScreen)
+    End Function
+
+    ''' <summary>
+    ''' The control of that name anywhere under parent.
+    ''' </summary>
+    Public Shared Function Find(Of T As Control)(ByVal parent As Control, ByVal name As String) As T
+        Return DirectCast(parent.Controls.Find(name, True)(0), T)
+    End Function
+
     Public Shared Function Find(Of T As Control)(ByVal parent As Control) As T
         For Each child As Control In parent.Controls
             If TypeOf child Is T Then Return DirectCast(child, T)

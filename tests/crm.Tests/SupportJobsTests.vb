@@ -1,6 +1,7 @@
 Imports System.Configuration
 Imports System.IO
 Imports System.Reflection
+Imports crm.Tests.ProgramFixture
 
 ''' <summary>
 ''' Support and diagnostics in the program (J50): the start screen's support panel with its Debug
@@ -14,10 +15,6 @@ Public Class SupportJobsTests
     Public Sub New(ByVal program As ProgramFixture)
         m_Program = program
     End Sub
-
-    Private Shared Function Find(Of T As Control)(ByVal parent As Control, ByVal name As String) As T
-        Return DirectCast(parent.Controls.Find(name, True)(0), T)
-    End Function
 
     ''' <summary>
     ''' A support user (T3Support.txt in the user's temp folder) gets the support panel on the
