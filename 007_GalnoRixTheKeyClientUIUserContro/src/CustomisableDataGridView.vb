@@ -80,6 +80,9 @@ Public Class CustomisableDataGridView
             .AllowUserToAddRows = False
             .AllowUserToDeleteRows = False
             .MultiSelect = False
+            ' A click selects the whole row, which SelectedRows (GetValueFromGrid and the
+            ' callers) reads; the clicked row stays selected after the mouse is released.
+            .SelectionMode = DataGridViewSelectionMode.FullRowSelect
             .AllowUserToResizeRows = False
             .ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.AutoSize
         End With
@@ -600,8 +603,8 @@ Public Class CustomisableDataGridView
 
     Private Sub _MyDataGridView_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles _MyDataGridView.CellClick
         If e.RowIndex > -1 Then
-            ' Clicking a cell selects only that cell in the default selection mode. Selecting
-            ' the row makes SelectedRows hold it, which GetValueFromGrid depends on.
+            ' The row is selected whole (SelectionMode), so SelectedRows holds it, which
+            ' GetValueFromGrid depends on.
             Me._MyDataGridView.Rows(e.RowIndex).Selected = True
             ' RowIndex is -1 for the header row, which is ignored. .Row is late-bound; it
             ' works because rows bound to a DataTable have a DataRowView as their

@@ -225,6 +225,23 @@ Public Class ClientJobsTests
     End Function
 
     ''' <summary>
+    ''' Clicks a row of the results grid in the panel: the left mouse button pressed and released
+    ''' on its first cell shown, as the grid's window gets them from the display.
+    ''' </summary>
+    Private Shared Function ClickRow(ByVal results As Panel, ByVal row As Integer) As DataGridView
+        Dim grid As DataGridView = results.Controls.OfType(Of DataGridView).Single
+        Dim first As DataGridViewColumn = grid.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).First
+        Dim cell As Rectangle = grid.GetCellDisplayRectangle(first.Index, row, True)
+        Dim at As New IntPtr((cell.Y + cell.Height \ 2) << 16 Or (cell.X + cell.Width \ 2))
+        Dim wndProc As Reflection.MethodInfo = GetType(DataGridView).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        ' WM_LBUTTONDOWN (button held), then WM_LBUTTONUP.
+        wndProc.Invoke(grid, New Object() {Message.Create(grid.Handle, &H201, New IntPtr(1), at)})
+        wndProc.Invoke(grid, New Object() {Message.Create(grid.Handle, &H202, IntPtr.Zero, at)})
+        Application.DoEvents()
+        Return grid
+    End Function
+
+    ''' <summary>
     ''' Invokes a link label's handler on the screen, as a click on the link does.
     ''' </summary>
     Private Shared Sub ClickLink(ByVal screen As Control, ByVal handler As String)
@@ -297,6 +314,22 @@ Public Class ClientJobsTests
         Assert.Empty(Answered(AddressOf Ok, Sub() ClickLink(list, "btnLockClient_LinkClicked")))
         Assert.IsAssignableFrom(Of crm.ClientContactAH)(crm.Main.CurrentScreen)
         Assert.False(crm.GlobalApp.ClientData.ClientReadOnly)
+    End Sub
+
+    ''' <summary>
+    ''' J8: of two clients found, the one clicked in the results is the one Open Client opens.
+    ''' </summary>
+    <Fact>
+    Public Sub ClientClickedInTheResultsIsTheOneOpened()
+        Dim clients As String() = {AddClient("Mr", "Carl", "Clicksmith"), AddClient("Ms", "Cora", "Clicksmith")}
+        Dim list As crm.ClientList2 = MoveTo(Of crm.ClientList2)("ClientList")
+        list.SearchSurname.Text = "Clicksm"
+        Assert.Equal(2, SearchClients(list).Rows.Count)
+        Dim clicked As String = CStr(ClickRow(list.ClientSearchResultsPanel, 1).Rows(1).Cells("ClientRef").Value)
+        Assert.Contains(clicked, clients)
+        Assert.Empty(Answered(AddressOf Ok, Sub() list.Open.PerformClick()))
+        Assert.IsAssignableFrom(Of crm.ClientContactAH)(crm.Main.CurrentScreen)
+        Assert.Equal(clicked, crm.GlobalApp.ClientData.ClientRef)
     End Sub
 
     ''' <summary>
