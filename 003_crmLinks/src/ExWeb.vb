@@ -19,7 +19,7 @@ Public Class ExWeb
       Password = user.GetUserLogin("Exchange").LoginPassWord
       ' A leading "~" marks an encrypted password. Only the text after it is decrypted.
       If Password.IndexOf("~") = 0 Then
-        Password = EncryptionRC2.StringDecrypt(Password.Substring(1, Password.Length - 1))
+        Password = crmDBA.EncryptionRC2.StringDecrypt(Password.Substring(1, Password.Length - 1))
       End If
     Catch ex As Exception
       MsgBox("Unable to start ExWeb, No Exchange login details have been provided for you", MsgBoxStyle.Information, "The Key")

@@ -267,7 +267,7 @@ Public NotInheritable Class Integrations
 
             'decrypt 
             If ClientInfo.Password.IndexOf("~") = 0 Then
-                ClientInfo.Password = EncryptionRC2.StringDecrypt(ClientInfo.Password.Substring(1, ClientInfo.Password.Length - 1))
+                ClientInfo.Password = crmDBA.EncryptionRC2.StringDecrypt(ClientInfo.Password.Substring(1, ClientInfo.Password.Length - 1))
             End If
         End If
 

@@ -220,7 +220,7 @@ Public Class LG2
 
             ' A leading "~" marks an encrypted value. The marker is stripped before decrypting.
             If GIagency.IndexOf("~") = 0 Then
-                GIagency = EncryptionRC2.StringDecrypt(GIagency.Substring(1, GIagency.Length - 1))
+                GIagency = crmDBA.EncryptionRC2.StringDecrypt(GIagency.Substring(1, GIagency.Length - 1))
             End If
 
         Catch ex As Exception

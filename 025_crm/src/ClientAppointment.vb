@@ -327,7 +327,7 @@ Public Class ClientAppointment
         ' A leading "~" marks an encrypted password; it is stripped before decrypting, and any
         ' other value is used as plain text.
         If tempPass.IndexOf("~") = 0 Then
-          pass = EncryptionRC2.StringDecrypt(tempPass.Substring(1))
+          pass = crmDBA.EncryptionRC2.StringDecrypt(tempPass.Substring(1))
         Else
           pass = tempPass
         End If

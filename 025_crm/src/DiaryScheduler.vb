@@ -147,7 +147,7 @@ Public Class DiaryScheduler
                 Dim encryptedPassword As String = GlobalApp.User.GetValue("NetworkCredentialPassword", "")
                 Dim decryptedPassword As String = Nothing
                 If encryptedPassword.IndexOf("~") = 0 Then
-                    decryptedPassword = EncryptionRC2.StringDecrypt(encryptedPassword.Substring(1))
+                    decryptedPassword = crmDBA.EncryptionRC2.StringDecrypt(encryptedPassword.Substring(1))
                 Else
                     decryptedPassword = encryptedPassword
                 End If

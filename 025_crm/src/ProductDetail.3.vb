@@ -781,17 +781,21 @@ Partial Public Class ProductDetail
         Dim advisor As crmDBA.UserData.UsersRow = GlobalApp.User.db.Users.FindByUserRef(m_ProductRec.Advisor)
         If advisor Is Nothing Then advisor = GlobalApp.CurrentUser
         Dim caseIntegration As New crmLinks.Integrations(integration, m_ProductRec, GlobalApp.User, m_MortgageRec, m_InsuranceRec, GlobalApp.License.SiteRef, advisor, GlobalApp.GlobalVars)
-        Dim info As GalnoRix.Intergration.ClientInformation = caseIntegration.GetClientInfoFromProduct(GlobalApp.ClientData, Holder)
-        info.mode = mode
-        If Not GlobalApp.ValidateIntegration(GlobalApp.ClientData, info, type) Then Exit Sub
-
-        Cursor.Current = Cursors.WaitCursor
+        ' The request's property and the imported quotes' address: the case's property, for this
+        ' run only.
+        crmLinks.Integrations.PropertyDetails = If(m_MortgageRec IsNot Nothing, MortProperty, InsurePropertyDetails).GetPropertyDetails()
         Try
+            Dim info As GalnoRix.Intergration.ClientInformation = caseIntegration.GetClientInfoFromProduct(GlobalApp.ClientData, Holder)
+            info.mode = mode
+            If Not GlobalApp.ValidateIntegration(GlobalApp.ClientData, info, type) Then Exit Sub
+
+            Cursor.Current = Cursors.WaitCursor
             If Not caseIntegration.ExecuteFromProduct(GlobalApp.ClientData, info, integration) AndAlso caseIntegration.LastError <> "" Then
                 GlobalFunctions.LogError(name & ": " & caseIntegration.LastError, False, True)
             End If
         Finally
             Cursor.Current = Cursors.Default
+            crmLinks.Integrations.PropertyDetails = Nothing
         End Try
         DocView.RefreshDocs()
     End Sub

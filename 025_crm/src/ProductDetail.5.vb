@@ -447,7 +447,7 @@ Partial Public Class ProductDetail
             mtePassword = GlobalApp.User.GetUserLogin("MTE").LoginPassWord
             ' A leading "~" marks a stored encrypted password. The marker is stripped before
             ' decrypting, e.g. "~xyz" decrypts "xyz".
-            If mtePassword.IndexOf("~") = 0 Then mtePassword = EncryptionRC2.StringDecrypt(mtePassword.Substring(1, mtePassword.Length - 1))
+            If mtePassword.IndexOf("~") = 0 Then mtePassword = crmDBA.EncryptionRC2.StringDecrypt(mtePassword.Substring(1, mtePassword.Length - 1))
         Catch ex As Exception
         End Try
 

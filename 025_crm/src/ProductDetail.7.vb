@@ -383,12 +383,14 @@ Partial Public Class ProductDetail
     End Function
 
     ''' <summary>
-    ''' A new product whose form saw further products appear (an integration started from it
-    ''' imported its results as products) was only made to launch that integration; the closing
-    ''' code deletes it instead of validating it.
+    ''' A new insurance case with no premium of its own whose form saw further products appear (an
+    ''' integration started from it imported its quotes as insurance products) was only made to
+    ''' launch that integration; the closing code deletes it instead of validating it. Any other
+    ''' case that launched a quote (a mortgage case, a recorded policy) stays.
     ''' </summary>
     Private Function isProductJustBeingUsedToLaunchAnIntegration() As Boolean
         If m_ProductRec.RowState <> DataRowState.Added Then Return False
+        If TypeList.Text <> "Insurance" OrElse InsSum.Premium.ValueAsDouble <> 0 Then Return False
         ' The integration's results arrive as products of their own, which raises the count.
         Return ClientD.DB.ClientProducts.Count > _ProductCountWhenFormLoaded
     End Function

@@ -88,7 +88,7 @@ Public Class SetupIntegrations
         ' shown as stored, so a plain-text password still loads, and the next save writes it back
         ' encrypted.
         If passwordString.IndexOf("~") = 0 Then
-            decryptedPassword = EncryptionRC2.StringDecrypt(passwordString.Substring(1))
+            decryptedPassword = crmDBA.EncryptionRC2.StringDecrypt(passwordString.Substring(1))
         Else
             decryptedPassword = passwordString
         End If
@@ -152,7 +152,7 @@ Public Class SetupIntegrations
             GlobalApp.User.SetValue("NetworkCredentialUsername", NetworkCredentialUsername.Text)
             ' The "~" prefix is always added, even for an empty password, so the load code always
             ' takes the decrypt branch for values saved here.
-            Dim encryptedPassword As String = "~" & EncryptionRC2.StringEncrypt(NetworkCredentialPassword.Text)
+            Dim encryptedPassword As String = "~" & crmDBA.EncryptionRC2.StringEncrypt(NetworkCredentialPassword.Text)
             GlobalApp.User.SetValue("NetworkCredentialPassword", encryptedPassword)
             GlobalApp.User.SetValue("NetworkCredentialDomain", NetworkCredentialDomain.Text)
             GlobalApp.User.SetValue("ExchangeMailboxFormat", ExchangeMailboxFormat.Checked)

@@ -35,7 +35,7 @@ Public Class UserLogin
             UserLoginsDetailForm.AccountName = rec.AccountName
             UserLoginsDetailForm.txtUserName.Text = rec.UserName
             If rec.LoginPassWord.IndexOf("~") = 0 Then
-                UserLoginsDetailForm.txtPassword.Text = EncryptionRC2.StringDecrypt(rec.LoginPassWord.Substring(1, rec.LoginPassWord.Length - 1))
+                UserLoginsDetailForm.txtPassword.Text = crmDBA.EncryptionRC2.StringDecrypt(rec.LoginPassWord.Substring(1, rec.LoginPassWord.Length - 1))
             Else
                 UserLoginsDetailForm.txtPassword.Text = rec.LoginPassWord
             End If
@@ -57,7 +57,7 @@ Public Class UserLogin
 
         crmDBA.DataAccess.updateString(rec, "AccountName", UserLoginsDetailForm.AccountName)
         crmDBA.DataAccess.updateString(rec, "UserName", UserLoginsDetailForm.txtUserName.Text)
-        crmDBA.DataAccess.updateString(rec, "LoginPassWord", "~" & EncryptionRC2.StringEncrypt(UserLoginsDetailForm.txtPassword.Text))
+        crmDBA.DataAccess.updateString(rec, "LoginPassWord", "~" & crmDBA.EncryptionRC2.StringEncrypt(UserLoginsDetailForm.txtPassword.Text))
         crmDBA.DataAccess.updateString(rec, "Notes", UserLoginsDetailForm.txtNotes.Text)
         crmDBA.DataAccess.updateString(rec, "OtherData", UserLoginsDetailForm.txtOther.Text)
         If NewRecord = True Then

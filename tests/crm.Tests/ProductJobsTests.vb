@@ -402,6 +402,38 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
+    ''' J46 from a mortgage case: its household quote is for the case's property, whose address
+    ''' the quote and the imported product carry; the quote opens at its status "Proposed", and the
+    ''' mortgage case, not saved yet, stays and takes a status of the submission ("Ready for
+    ''' submission") from its list.
+    ''' </summary>
+    <Fact>
+    Public Sub QuoteFromAMortgageCaseIsForItsPropertyAndKeepsTheCase()
+        LoadNewClient("Homesmith")
+        Dim mortgage As ClientDataSet.ClientProductsRow = NewMortgage()
+        Dim quoteStatus As String = Nothing
+        Using services As New ServicesServer
+            services.PointSetting(GetType(GalnoRix.Integration.Elmelia.Main).Assembly, "GalnoRix.Integration.Elmelia.My.MySettings", "ElmeliaUrl")
+            OfferIntegration(GalnoRix.Intergration.eIntegrationType.Home, "Elmelia")
+            WithCase(mortgage.ID, Sub(pd)
+                                      pd.MortProperty.pAddress.Line1.Text = "1 Abbey Road"
+                                      pd.MortProperty.pAddress.PostCode = "NW8 9AY"
+                                      pd.ButtonMortgageBCQuote.PerformClick()
+                                      pd.StatusList.Text = "Ready for submission"
+                                  End Sub)
+        End Using
+
+        Assert.Contains(m_Boxes, Function(b) b.Contains("1 Quote(s) imported"))
+        Assert.Equal(DataRowState.Added, mortgage.RowState)
+        Assert.Equal("Ready for submission", mortgage.Status)
+        Dim quote As ClientDataSet.ClientProductsRow = Assert.Single(crm.GlobalApp.ClientData.DB.ClientProducts.Select("Type = 'Insurance'"))
+        Assert.EndsWith(" for 1 Abbey Road, NW8 9AY", quote.Description)
+        Assert.Equal("NW8 9AY", crm.GlobalApp.ClientData.DB.InsuranceDetails.FindByClientRefID(quote.ClientRef, quote.ID).Address_PostCode)
+        WithCase(quote.ID, Sub(pd) quoteStatus = pd.StatusList.Text)
+        Assert.Equal("Proposed", quoteStatus)
+    End Sub
+
+    ''' <summary>
     ''' The compliance file check when the application date is entered (ComplianceCheckWhen
     ''' "Application"): with high-risk cases checked, an LTV over the set limit flags the case for
     ''' audit with the reasons; a case under the limit is not flagged.

@@ -500,7 +500,8 @@ Public Class SetupJobsTests
 
     ''' <summary>
     ''' J41: a login to an outside service added on one's own logins tab of the users screen is
-    ''' stored with the system data (its password not as typed) and shown again when opened.
+    ''' stored with the system data (its password not as typed), read by the integrations and shown
+    ''' again when opened.
     ''' </summary>
     <Fact>
     Public Sub IntegrationLoginIsStoredAndShownAgain()
@@ -520,6 +521,10 @@ Public Class SetupJobsTests
         Dim stored As UserData.UserLoginsRow = crm.GlobalApp.User.db.UserLogins.FindByUserRefAccountName(crm.GlobalApp.CurrentUser.UserRef, "Exchange")
         Assert.Equal("jbloggs", stored.UserName)
         Assert.DoesNotContain("pw1", stored.LoginPassWord)
+        ' The integrations read it for a quote (TheExchange's login is Exchange's).
+        Dim request As New GalnoRix.Intergration.ClientInformation
+        crmLinks.Integrations.GetLogginDetails(request, crm.GlobalApp.User, "TheExchange")
+        Assert.Equal("jbloggs pw1", request.UserName & " " & request.Password)
         Assert.Empty(Open("SetupUsers"))
         screen = Assert.IsType(Of crm.SetupUsers)(crm.Main.CurrentScreen)
         Control(Of TabControl)(screen, "TabControl1").SelectedTab = Control(Of TabPage)(screen, "TabLogins")

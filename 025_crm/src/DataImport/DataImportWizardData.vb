@@ -136,7 +136,7 @@ Public Class DataImportWizardData
             Case DataImportWizardDataSource.Access
                 writer.WriteElementString("MSAccessFileName", Me.MSAccessSettings.FileName)
                 writer.WriteElementString("MSAccessUserName", Me.MSAccessSettings.UserName)
-                writer.WriteElementString("MSAccessPassWord", "~" + EncryptionRC2.StringEncrypt(Me.MSAccessSettings.Password))
+                writer.WriteElementString("MSAccessPassWord", "~" + crmDBA.EncryptionRC2.StringEncrypt(Me.MSAccessSettings.Password))
                 writer.WriteElementString("MSAccessUseQuery", Me.MSAccessSettings.UseQuery.ToString)
                 writer.WriteElementString("MSAccessQueryText", Me.MSAccessSettings.QueryText)
 
@@ -145,7 +145,7 @@ Public Class DataImportWizardData
                 writer.WriteElementString("SQLIntegratedSecurity", Me.SQLSettings.IntergratedSecurity.ToString)
                 If Me.SQLSettings.IntergratedSecurity = False Then
                     writer.WriteElementString("SQLUserName", Me.SQLSettings.UserName)
-                    writer.WriteElementString("SQLPassword", "~" + EncryptionRC2.StringEncrypt(Me.SQLSettings.Password))
+                    writer.WriteElementString("SQLPassword", "~" + crmDBA.EncryptionRC2.StringEncrypt(Me.SQLSettings.Password))
 
                 End If
                 writer.WriteElementString("SQLDatabase", Me.SQLSettings.DataBase)
@@ -206,7 +206,7 @@ Public Class DataImportWizardData
 
                 If AccessPassword.IndexOf("~") = 0 Then
                     ' Then decrypt the characters following the tilde
-                    Me.MSAccessSettings.Password = EncryptionRC2.StringDecrypt(AccessPassword.Substring(1, AccessPassword.Length - 1))
+                    Me.MSAccessSettings.Password = crmDBA.EncryptionRC2.StringDecrypt(AccessPassword.Substring(1, AccessPassword.Length - 1))
                 Else
                     ' Otherwise, just load the password as clear text
                     Me.MSAccessSettings.Password = AccessPassword
@@ -237,7 +237,7 @@ Public Class DataImportWizardData
 
                     If SQLPassword.IndexOf("~") = 0 Then
                         ' Then decrypt the characters following the tilde
-                        Me.SQLSettings.Password = EncryptionRC2.StringDecrypt(SQLPassword.Substring(1, SQLPassword.Length - 1))
+                        Me.SQLSettings.Password = crmDBA.EncryptionRC2.StringDecrypt(SQLPassword.Substring(1, SQLPassword.Length - 1))
                     Else
                         ' Otherwise, just load the password as clear text
                         Me.SQLSettings.Password = SQLPassword
