@@ -42,7 +42,7 @@ Public Class AutoUpdate
         Try
             For Each FilePath As String In _
                 Directory.GetFiles(Application.StartupPath & "\" & _
-                "config")
+                "Config")
 
                 Dim strConfig As String = FileLocations.ConfigFilePath & System.IO.Path.GetFileName(FilePath)
                 Try
@@ -56,8 +56,8 @@ Public Class AutoUpdate
             Throw ex
         End Try
 
-        If Directory.Exists(Application.StartupPath & "\" & "data") Then
-            For Each DataFilePath As String In Directory.GetFiles(Application.StartupPath & "\" & "data")
+        If Directory.Exists(Application.StartupPath & "\" & "Data") Then
+            For Each DataFilePath As String In Directory.GetFiles(Application.StartupPath & "\" & "Data")
 
                 Dim canCopy As Boolean = True
                 For Each fileToKeep As String In filesToKeep

@@ -106,7 +106,7 @@ Partial Class ViewCorporateProductDetailEdit
         'ViewCorporateProductDetailEdit
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Inherit
         Me.Controls.Add(Me.cbxRepaymentType)
         Me.Controls.Add(Me.cbxGIProduct)
         Me.Controls.Add(Me.cbxActive)

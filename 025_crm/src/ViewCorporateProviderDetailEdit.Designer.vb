@@ -128,7 +128,7 @@ Partial Class ViewCorporateProviderDetailEdit
         'ViewCorporateProviderDetailEdit
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Inherit
         Me.Controls.Add(Me.cbxGINetwork)
         Me.Controls.Add(Me.cbxPackager)
         Me.Controls.Add(Me.cbxInsurer)

@@ -110,6 +110,7 @@ Partial Class ViewSalesActionStrip
         Me.SaleActionsFlowLayoutPanel.Controls.Add(Me.btnClose)
         Me.SaleActionsFlowLayoutPanel.Controls.Add(Me.btnReOpen)
         Me.SaleActionsFlowLayoutPanel.Controls.Add(Me.btnDelete)
+        Me.SaleActionsFlowLayoutPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.SaleActionsFlowLayoutPanel.FlowDirection = System.Windows.Forms.FlowDirection.RightToLeft
         Me.SaleActionsFlowLayoutPanel.Location = New System.Drawing.Point(3, -1)
         Me.SaleActionsFlowLayoutPanel.Name = "SaleActionsFlowLayoutPanel"
@@ -119,7 +120,7 @@ Partial Class ViewSalesActionStrip
         'ViewSalesActionStrip
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Inherit
         Me.Controls.Add(Me.SaleActionsFlowLayoutPanel)
         Me.Name = "ViewSalesActionStrip"
         Me.Size = New System.Drawing.Size(563, 29)

@@ -88,7 +88,7 @@ Partial Class ViewSourcingSystemProviderDetailEdit
         'ViewSourcingSystemProviderDetailEdit
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Inherit
         Me.Controls.Add(Me.txtProviderCode)
         Me.Controls.Add(Me.txtProviderDescription)
         Me.Controls.Add(Me.Label3)

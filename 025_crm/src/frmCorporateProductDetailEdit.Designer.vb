@@ -55,6 +55,7 @@ Partial Class frmCorporateProductDetailEdit
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoSize = True
         Me.ClientSize = New System.Drawing.Size(342, 172)
         Me.ControlBox = False
         Me.Controls.Add(Me.EditStrip)

@@ -75,6 +75,7 @@ Partial Class frmCorporateProviderMapper
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoSize = True
         Me.ClientSize = New System.Drawing.Size(353, 358)
         Me.ControlBox = False
         Me.Controls.Add(Me.lblLine)

@@ -35,7 +35,8 @@ Public Class CrmDatabase
     ''' Tables that no typed DataSet describes: RWL (loadUser3 sends it as an extra table; its
     ''' columns are those of the upgrade that made it), the audit rows the client inserts, the
     ''' tokens this server hands out, the saved ad-hoc reports (crmReports' KeyReporting) and the
-    ''' corporate submission states with their fixed IDs (crmDBA's upgrade makes them).
+    ''' corporate submission states with their fixed IDs (crmDBA's upgrade makes them), then the
+    ''' sourcing systems that the same upgrade writes into dsCorporate's SourcingSystem table.
     ''' </summary>
     Private Shared ReadOnly ExtraTables As String() = {
         "CREATE TABLE IF NOT EXISTS [RWL] ([UID] TEXT COLLATE NOCASE, [Last_Modified_Date] DATETIME, [Last_Modified_By] TEXT COLLATE NOCASE, [Created_Date] DATETIME, [Created_By] TEXT COLLATE NOCASE, [Seq] FLOAT, [ProductType] TEXT COLLATE NOCASE, [GroupName] TEXT COLLATE NOCASE, [GroupSelectionRequired] BIT, [TreeText] TEXT COLLATE NOCASE, [TreeType] TEXT COLLATE NOCASE, [OutputText] TEXT COLLATE NOCASE, [FormatOptions] TEXT COLLATE NOCASE, [SelectWhere] TEXT COLLATE NOCASE)",
@@ -43,7 +44,8 @@ Public Class CrmDatabase
         "CREATE TABLE IF NOT EXISTS [WSTokens] ([Token] TEXT PRIMARY KEY, [UserRef] TEXT, [Issued] DATETIME)",
         "CREATE TABLE IF NOT EXISTS [AdHockReports] ([id] INTEGER PRIMARY KEY, [Name] TEXT COLLATE NOCASE, [ReportXml] TEXT, [Branch] TEXT COLLATE NOCASE, [UserName] TEXT COLLATE NOCASE, [Type] TEXT COLLATE NOCASE)",
         "CREATE TABLE IF NOT EXISTS [CorporateSubmissionStatusCode] ([ID] INT PRIMARY KEY, [Description] TEXT COLLATE NOCASE)",
-        "INSERT OR IGNORE INTO [CorporateSubmissionStatusCode] ([ID], [Description]) VALUES (-2, 'Ready to Submit'), (-1, 'Submitted'), (0, 'Error'), (1, 'Success')"}
+        "INSERT OR IGNORE INTO [CorporateSubmissionStatusCode] ([ID], [Description]) VALUES (-2, 'Ready to Submit'), (-1, 'Submitted'), (0, 'Error'), (1, 'Success')",
+        "INSERT OR IGNORE INTO [SourcingSystem] ([ID], [Description]) VALUES (1, 'GalnoRix'), (2, 'AssureWeb'), (3, 'PaymentShield')"}
 
     ''' <summary>
     ''' Columns of the VEx tables that VExData's SQL writes and reads besides those of its typed

@@ -48,15 +48,16 @@ Public Class AutoUpdateSiteTests
     End Function
 
     ''' <summary>
-    ''' Puts the manifest of a release on the site, with its zip (a program file and a config file).
+    ''' Puts the manifest of a release on the site, with its zip (a program file and a file of its Config
+    ''' folder, named as the build names it).
     ''' </summary>
     Private Sub PublishRelease(ByVal Version As String)
         Dim Updates As String = Path.Combine(Server.Folder, "site", "updates")
         Dim Release As String = Path.Combine(Server.Folder, "release" & Version)
-        Directory.CreateDirectory(Path.Combine(Release, "config"))
+        Directory.CreateDirectory(Path.Combine(Release, "Config"))
         Directory.CreateDirectory(Path.Combine(Updates, NetworkVersion))
         File.WriteAllText(Path.Combine(Release, "notes.txt"), "release " & Version)
-        File.WriteAllText(Path.Combine(Release, "config", "links.xml"), "<links version=""" & Version & """ />")
+        File.WriteAllText(Path.Combine(Release, "Config", "links.xml"), "<links version=""" & Version & """ />")
         Compression.ZipFile.CreateFromDirectory(Release, Path.Combine(Updates, NetworkVersion, Version & ".zip"))
         File.WriteAllText(Path.Combine(Updates, "version" & NetworkVersion & ".xml"), "<ReleaseData><Version>" & Version & "</Version><ForceUpdate>false</ForceUpdate></ReleaseData>")
     End Sub

@@ -320,7 +320,7 @@ Public Class FactFindJobsTests
     ''' J14: a sale with no new-business product is closed (confirmed, as abandoned) and re-opened;
     ''' a new sale closes the open one first; a sale is deleted after the fact find was opened, and
     ''' the sales list moves on to the sale left; a copy of that sale is a new open sale with its
-    ''' fact-find type and property details.
+    ''' fact-find type and property details. Each of the six buttons of the sales strip is seen whole.
     ''' </summary>
     <Fact>
     Public Sub SalesAreClosedReopenedStartedAndDeleted()
@@ -330,6 +330,7 @@ Public Class FactFindJobsTests
         crm.GlobalApp.CurrentUser.Delete_Data = True
         Try
             Dim selector As crm.ClientFactFindSelector = MoveTo(Of crm.ClientFactFindSelector)("ClientFactfind")
+            Assert.Empty(selector.ViewSalesActionStrip1.SaleActionsFlowLayoutPanel.Controls.Cast(Of Button).Where(Function(b) Not b.Visible OrElse Not SeenWhole(b)).Select(Function(b) b.Text))
             Dim first As ClientDataSet.SalesInfoRow = crm.GlobalApp.ClientData.CurrentSalesInfoRow
             Assert.Equal(New String() {"Close Sale New Sale 1"}, ClickSale(selector, "btnClose", AddressOf Ok))
             Assert.Equal("Abandoned", first.Status)

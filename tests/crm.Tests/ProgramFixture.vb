@@ -194,6 +194,19 @@ Public Class ProgramFixture
         Return Nothing
     End Function
 
+    ''' <summary>
+    ''' Whether a shown control is seen whole: inside each control that holds it, up to its window.
+    ''' </summary>
+    Public Shared Function SeenWhole(ByVal c As Control) As Boolean
+        Dim seen As Rectangle = c.Parent.RectangleToScreen(c.Bounds)
+        Dim holder As Control = c.Parent
+        While holder IsNot Nothing
+            If Not holder.RectangleToScreen(holder.ClientRectangle).Contains(seen) Then Return False
+            holder = holder.Parent
+        End While
+        Return True
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         If crm.Main.MenuForm IsNot Nothing Then crm.Main.MenuForm.Dispose()
         Server.Dispose()

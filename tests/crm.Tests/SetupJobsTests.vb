@@ -317,16 +317,20 @@ Public Class SetupJobsTests
 
     ''' <summary>
     ''' J44: a provider added on the corporate maintenance screen (its dialog: the code,
-    ''' name and role, Save) is stored and listed.
+    ''' name and role, Save) is stored and listed; New Mapping maps a code of one of the sourcing
+    ''' systems a new database holds to it. Each dialog, the product's too, is seen whole.
     ''' </summary>
     <Fact>
-    Public Sub CorporateProviderAddedIsStoredAndListed()
+    Public Sub CorporateProviderAddedIsStoredListedAndMapped()
         Assert.Empty(Open("SetupCorporateMaintenance"))
         Dim screen As crm.CorporateMaintenance = Assert.IsType(Of crm.CorporateMaintenance)(crm.Main.CurrentScreen)
+        Dim cut As New List(Of String)
+        Dim uncut As Action(Of Form, String()) = Sub(f, names) cut.AddRange(names.Where(Function(n) Not ProgramFixture.SeenWhole(Control(Of Control)(f, n))))
         Assert.Empty(Driving(Of crm.frmCorporateProviderDetailEdit)(Sub(f)
                                                                          Control(Of TextBox)(f, "txtCode").Text = "NWB"
                                                                          Control(Of TextBox)(f, "txtDescription").Text = "Northern Building Society"
                                                                          Control(Of CheckBox)(f, "cbxLender").Checked = True
+                                                                         uncut(f, {"cbxGINetwork", "cbxActive", "btnSave", "btnCancel"})
                                                                          Control(Of Button)(f, "btnSave").PerformClick()
                                                                      End Sub, Sub() Control(Of Button)(screen, "NewProvider").PerformClick()))
         Dim list As crm.ViewCorporateProviderList = Control(Of crm.ViewCorporateProviderList)(screen, "ProviderList")
@@ -336,6 +340,28 @@ Public Class SetupJobsTests
         Assert.Equal("Northern Building Society", row("Description"))
         Assert.True(CBool(row("Lender")))
         Assert.Equal(list.SelectedRow.ID, CInt(row("ID")))
+
+        Dim systems As String() = Nothing
+        Assert.Empty(Driving(Of crm.frmCorporateProviderMapper)(Sub(f)
+                                                                     Dim system As ComboBox = Control(Of ComboBox)(f, "cboSourcingSystem")
+                                                                     systems = system.Items.Cast(Of Object).Select(Function(i) system.GetItemText(i)).ToArray
+                                                                     system.SelectedIndex = Array.IndexOf(systems, "AssureWeb")
+                                                                     Control(Of TextBox)(f, "txtProviderCode").Text = "NBS01"
+                                                                     uncut(f, {"cboDescription", "txtProviderCode", "btnSave", "btnCancel"})
+                                                                     Control(Of Button)(f, "btnSave").PerformClick()
+                                                                     If f.DialogResult <> DialogResult.OK Then f.Close()
+                                                                 End Sub, Sub() Control(Of Button)(screen, "NewMapping").PerformClick()))
+        Assert.Equal(New String() {"GalnoRix", "AssureWeb", "PaymentShield"}, systems)
+        row = Assert.Single(DataAccess.GetDataSet("Select * From SourcingSystemProvider", crm.GlobalApp.DBsettings, "").Tables(0).Rows.Cast(Of DataRow))
+        Assert.Equal("NBS01", row("SourcingProviderCode"))
+        Assert.Equal(2, CInt(row("SourcingSystemID")))
+        Assert.Equal(list.SelectedRow.ID, CInt(row("CorporateProviderID")))
+
+        Assert.Empty(Driving(Of crm.frmCorporateProductDetailEdit)(Sub(f)
+                                                                        uncut(f, {"cbxRepaymentType", "btnSave", "btnCancel"})
+                                                                        f.Close()
+                                                                    End Sub, Sub() Control(Of Button)(screen, "NewProduct").PerformClick()))
+        Assert.Empty(cut)
     End Sub
 
 
