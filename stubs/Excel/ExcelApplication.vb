@@ -1,8 +1,9 @@
 ' Stand-in for the Excel program (a host program, not rebuilt), reached by late binding through
 ' CreateObject("Excel.Application") from 013_crmReports' ExcelReport. It holds only the members
 ' ExcelReport calls: workbooks of named sheets whose cells take values and formulas; SaveAs writes
-' the workbook as an XML Spreadsheet 2003 file. Formats, column widths, filters and the window
-' are accepted and not drawn.
+' the workbook as an XML Spreadsheet 2003 file. Made visible, it shows each sheet's cells as a grid
+' in a plain window; closing the window quits it. Formats, column widths and filters are accepted
+' and not drawn.
 Imports System.Collections.Generic
 Imports System.Globalization
 Imports System.Runtime.InteropServices
@@ -14,10 +15,38 @@ Namespace Excel
     Public Class Application
         Public DisplayAlerts As Boolean = True
         Public ScreenUpdating As Boolean = True
-        Public Visible As Boolean
         Public UserControl As Boolean
         Public WindowState As Integer
         Private ReadOnly _Workbooks As New Workbooks
+        Private _Window As Form
+
+        ''' <summary>
+        ''' Made visible, Excel shows its workbooks in a window, a tab a sheet in tab order, and
+        ''' leaves the program to go on; closing the window quits Excel.
+        ''' </summary>
+        Public Property Visible() As Boolean
+            Get
+                Return _Window IsNot Nothing
+            End Get
+            Set(ByVal value As Boolean)
+                If Not value OrElse _Window IsNot Nothing Then Return
+                _Window = New Form With {.Text = "Book1 - Excel", .Size = New System.Drawing.Size(800, 560)}
+                Dim tabs As New TabControl With {.Dock = DockStyle.Fill}
+                For Each book As Workbook In _Workbooks.Items
+                    For Each sheet As Worksheet In book.Worksheets.Items
+                        Dim page As New TabPage(sheet.Name)
+                        page.Controls.Add(sheet.Grid())
+                        tabs.TabPages.Add(page)
+                    Next
+                Next
+                _Window.Controls.Add(tabs)
+                AddHandler _Window.FormClosed, Sub()
+                                                   _Window = Nothing
+                                                   Quit()
+                                               End Sub
+                _Window.Show()
+            End Set
+        End Property
 
         Public ReadOnly Property Workbooks() As Workbooks
             Get
@@ -205,6 +234,37 @@ Namespace Excel
                 Return New Range(Me, firstRow, c1, lastRow, c2)
             End Get
         End Property
+
+        ''' <summary>
+        ''' The cells from A1 to the last row and column that hold a value, as a read-only grid
+        ''' headed by the column letters and row numbers.
+        ''' </summary>
+        Friend Function Grid() As DataGridView
+            Dim view As New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .RowHeadersWidth = 60}
+            Dim lastCol As Integer = 1
+            For Each cells As SortedDictionary(Of Integer, Object) In Rows.Values
+                lastCol = Math.Max(lastCol, cells.Keys.Last)
+            Next
+            For col As Integer = 1 To lastCol
+                Dim letters As String = ""
+                Dim rest As Integer = col
+                While rest > 0
+                    letters = ChrW(AscW("A"c) + (rest - 1) Mod 26) & letters
+                    rest = (rest - 1) \ 26
+                End While
+                view.Columns.Add(letters, letters)
+            Next
+            view.Rows.Add(If(Rows.Count = 0, 1, Rows.Keys.Last))
+            For Each row As DataGridViewRow In view.Rows
+                row.HeaderCell.Value = (row.Index + 1).ToString
+            Next
+            For Each row As KeyValuePair(Of Integer, SortedDictionary(Of Integer, Object)) In Rows
+                For Each cell As KeyValuePair(Of Integer, Object) In row.Value
+                    view.Rows(row.Key - 1).Cells(cell.Key - 1).Value = Convert.ToString(cell.Value)
+                Next
+            Next
+            Return view
+        End Function
 
         Friend Function GetValue(ByVal row As Integer, ByVal col As Integer) As Object
             Dim cells As SortedDictionary(Of Integer, Object) = Nothing

@@ -2,8 +2,8 @@
 ' CreateObject("Word.Application") from MSWordModule (open a document to show or print it) and
 ' 025_crm's IDDdoc (build the IDD document and save it). It holds only the members they call.
 ' SaveAs writes a Word 2003 XML document (WordprocessingML) with the text, its formatting, tables
-' and pictures; Open reads the text of a Word XML, .docx, RTF or text file. It has no window: made
-' visible, it closes its documents at once, as there is no one to work in them.
+' and pictures; Open reads the text of a Word XML, .docx, RTF or text file. Made visible, it shows
+' each open document's text in a plain window; closing the window closes the document.
 Imports System.Collections.Generic
 Imports System.Drawing
 Imports System.Drawing.Printing
@@ -27,13 +27,16 @@ Namespace Word
             End Get
         End Property
 
+        ''' <summary>
+        ''' Made visible, Word shows its documents until the user closes them, and ends.
+        ''' </summary>
         Public Property Visible As Boolean
             Get
                 Return m_Visible
             End Get
             Set(ByVal value As Boolean)
                 m_Visible = value
-                If value Then m_Documents.CloseAll()
+                If value Then m_Documents.ShowAll() : m_Visible = False
             End Set
         End Property
 
@@ -58,6 +61,22 @@ Namespace Word
             m_Open.Add(doc)
             Return doc
         End Function
+
+        ''' <summary>
+        ''' Each open document's text in a window of its own, one after another. The program waits
+        ''' on Word, so each window is modal; closing it closes its document.
+        ''' </summary>
+        Friend Sub ShowAll()
+            For Each doc As Document In m_Open.ToArray
+                Using window As New Form With {.Text = Path.GetFileName(doc.FullName) & " - Word", .Size = New Size(640, 560)}
+                    window.Controls.Add(New TextBox With {.Name = "Text", .Multiline = True, .ReadOnly = True, .ScrollBars = ScrollBars.Vertical, .Dock = DockStyle.Fill, _
+                                                         .Text = doc.Content.Text.TrimEnd(ControlChars.Cr).Replace(ControlChars.Cr, vbCrLf)})
+                    window.ShowDialog()
+                End Using
+                doc.Close()
+            Next
+            m_Open.Clear()
+        End Sub
 
         Friend Sub CloseAll()
             For Each doc As Document In m_Open.ToArray

@@ -345,8 +345,7 @@ Public Class AdminJobsTests
 
     ''' <summary>
     ''' J33: an ad-hoc report picked from the client record views, with the fields chosen, runs
-    ''' its query and writes the rows entered (a case with its provider) to its results file; the
-    ''' fixed reports of a Reports section run to Excel without an error.
+    ''' its query and writes the rows entered (a case with its provider) to its results file.
     ''' </summary>
     <Fact>
     Public Sub ReportQueryReturnsTheRowsEntered()
@@ -372,11 +371,32 @@ Public Class AdminJobsTests
         Answer(Sub() Named(Of Button)(control, "ButtonRun").PerformClick())
         Dim lines As String() = File.ReadAllLines(results)
         Assert.Contains(lines, Function(l) l.Contains("Mr J Reportsmith") AndAlso l.Contains("Halifax"))
+    End Sub
+
+    ''' <summary>
+    ''' J33: a fixed report of a Reports section, with no Crystal file, runs to Excel, whose window
+    ''' shows a row for each client's new-business case.
+    ''' </summary>
+    <Fact>
+    Public Sub FixedReportShowsEachClientsCaseInExcel()
+        For Each surname As String In New String() {"Sheetley", "Sheetman"}
+            Dim c As Client = NewClient(surname)
+            c.DB.ClientProducts(0).Provider = "Halifax"
+            c.DB.ClientProducts(0).NewBusiness = True
+            c.DB.ClientProducts(0).Application_Date = Today
+            Assert.True(c.Save(False, "", False), c.m_lastError)
+        Next
 
         Dim section As crm.ReportsSection = MoveTo(Of crm.ReportsSection)("ReportsSection2")
         section.rList.SelectedItem = section.rList.Items.Cast(Of crmReports.crmReports.Report).First(Function(r) r.Description = "New business written")
-        Answer(Sub() section.btnExcel.PerformClick())
+        Answer(Sub() section.btnExcel.PerformClick(), Function(f) f.Text.EndsWith(" - Excel"))
         Assert.Empty(Messages)
+        Dim excel As Form = Application.OpenForms.Cast(Of Form).Single(Function(f) f.Text.EndsWith(" - Excel"))
+        Dim surnames As List(Of String) = Column(GridIn(excel), "B")
+        excel.Close()
+        Assert.Equal("Surname", surnames(0))
+        Assert.Contains("Sheetley", surnames)
+        Assert.Contains("Sheetman", surnames)
     End Sub
 
     ''' <summary>

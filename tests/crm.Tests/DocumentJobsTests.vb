@@ -78,10 +78,11 @@ Public Class DocumentJobsTests
 
     ''' <summary>
     ''' J19: a letter made on the client's documents screen from a template is merged with the
-    ''' client's details, saved to the client when its window is closed, and listed there.
+    ''' client's details, saved to the client when its window is closed, and listed there; Open
+    ''' on it shows its merged text in Word.
     ''' </summary>
     <Fact>
-    Public Sub LetterFromATemplateHoldsTheClientsNameAndIsListedInTheClientsDocuments()
+    Public Sub LetterFromATemplateHoldsTheClientsNameAndOpensFromTheClientsDocuments()
         AddTemplate("Letterby welcome letter", "Dear <<CLIENT.TITLE_1>> <<CLIENT.SURNAME_1>>", "Thank you.")
         AddClient("Mrs", "Ann", "Letterby")
         Dim screen As crm.ClientDocs = MoveTo(Of crm.ClientDocs)("ClientDocs")
@@ -104,6 +105,13 @@ Public Class DocumentJobsTests
         Assert.Equal("Letterby welcome letter", listed.Rows(0)("Description"))
         Dim stored As String = crm.GlobalApp.DBsettings.TempFilePath & CStr(listed.Rows(0)("DocRef")) & ".DOC"
         Assert.Contains("Dear Mrs Letterby", IO.File.ReadAllText(stored))
+
+        Dim shown As String = Nothing
+        ProgramFixture.Answering(Sub(f)
+                                     If f.Text.EndsWith(" - Word") Then shown = ProgramFixture.Find(Of TextBox)(f).Text
+                                     f.Close()
+                                 End Sub, Sub() screen.DocView.btnOpen.PerformClick())
+        Assert.Contains("Dear Mrs Letterby" & vbCrLf & "Thank you.", shown)
     End Sub
 
     ''' <summary>
