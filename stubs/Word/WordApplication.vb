@@ -69,7 +69,7 @@ Namespace Word
         Friend Sub ShowAll()
             For Each doc As Document In m_Open.ToArray
                 Using window As New Form With {.Text = Path.GetFileName(doc.FullName) & " - Word", .Size = New Size(640, 560)}
-                    window.Controls.Add(New TextBox With {.Name = "Text", .Multiline = True, .ReadOnly = True, .ScrollBars = ScrollBars.Vertical, .Dock = DockStyle.Fill, _
+                    window.Controls.Add(New TextBox With {.Name = "Text", .Multiline = True, .ReadOnly = True, .TabStop = False, .BackColor = Color.White, .ScrollBars = ScrollBars.Vertical, .Dock = DockStyle.Fill, _
                                                          .Text = doc.Content.Text.TrimEnd(ControlChars.Cr).Replace(ControlChars.Cr, vbCrLf)})
                     window.ShowDialog()
                 End Using
