@@ -250,11 +250,15 @@ Public Class AdminJobsTests
                 BookAndCancel()
             Finally
                 crm.GlobalApp.User.SetValue("UseExchangeServer", "False")
+                ' Leaving a screen that saves the set-up (the diary opened from the reports) reloads
+                ' the user data, so the rows are found again in it.
+                Dim db As UserData = crm.GlobalApp.User.db
+                adviser = db.Users.FindByUserRef(crm.GlobalApp.CurrentUser.UserRef)
                 adviser.Advisor = wasAdvisor
                 adviser("Email") = email
                 ' The appointment actions are the set-up of this test only.
                 For Each action As UserData.StatusActionsRow In {booked, moved, cancelled, confirmation, movedMail}
-                    action.Delete()
+                    db.StatusActions.FindByUID(action.UID).Delete()
                 Next
                 crm.GlobalApp.SaveSystemData()
             End Try
