@@ -33,16 +33,9 @@ Public Class AutoUpdateSiteTests
 
         Dim Config As New XmlDocument
         Config.Load(Path.Combine(Built, "AutoUpdate.exe.config"))
-        Dim Sections As XmlDocumentFragment = Config.CreateDocumentFragment
-        Sections.InnerXml = "<configSections><sectionGroup name=""applicationSettings"" type=""System.Configuration.ApplicationSettingsGroup, System, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089"">" &
-            "<section name=""AutoUpdate.My.MySettings"" type=""System.Configuration.ClientSettingsSection, System, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089"" requirePermission=""false"" /></sectionGroup></configSections>"
-        Config.DocumentElement.PrependChild(Sections)
-        Dim Settings As XmlDocumentFragment = Config.CreateDocumentFragment
-        Settings.InnerXml = String.Format("<applicationSettings><AutoUpdate.My.MySettings>" &
-            "<setting name=""UpdateURL1"" serializeAs=""String""><value>{0}updates/</value></setting>" &
-            "<setting name=""UpdateURL2"" serializeAs=""String""><value>{0}Default/Updates/</value></setting>" &
-            "</AutoUpdate.My.MySettings></applicationSettings>", Server.BaseUrl)
-        Config.DocumentElement.AppendChild(Settings)
+        For Each Setting As XmlElement In Config.SelectNodes("/configuration/applicationSettings/AutoUpdate.My.MySettings/setting")
+            Setting("value").InnerText = Setting("value").InnerText.Replace("http://127.0.0.1:8091/", Server.BaseUrl)
+        Next
         Config.Save(Path.Combine(Install, "AutoUpdate.exe.config"))
         Return FileVersionInfo.GetVersionInfo(Path.Combine(Install, "thekey.exe")).FileVersion
     End Function

@@ -63,16 +63,9 @@ Public Class StartTests
         If updateSite <> "" Then
             Dim config As New XmlDocument
             config.Load(Path.Combine(install, "thekey.exe.config"))
-            Dim sections As XmlDocumentFragment = config.CreateDocumentFragment
-            sections.InnerXml = "<configSections><sectionGroup name=""applicationSettings"" type=""System.Configuration.ApplicationSettingsGroup, System, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089"">" &
-                "<section name=""crm.My.MySettings"" type=""System.Configuration.ClientSettingsSection, System, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089"" requirePermission=""false"" /></sectionGroup></configSections>"
-            config.DocumentElement.PrependChild(sections)
-            Dim settings As XmlDocumentFragment = config.CreateDocumentFragment
-            settings.InnerXml = String.Format("<applicationSettings><crm.My.MySettings>" &
-                "<setting name=""UpdateURL1"" serializeAs=""String""><value>{0}updates/</value></setting>" &
-                "<setting name=""UpdateURL2"" serializeAs=""String""><value>{0}Default/Updates/</value></setting>" &
-                "</crm.My.MySettings></applicationSettings>", updateSite)
-            config.DocumentElement.AppendChild(settings)
+            For Each setting As XmlElement In config.SelectNodes("/configuration/applicationSettings/crm.My.MySettings/setting[starts-with(@name, 'UpdateURL')]")
+                setting("value").InnerText = setting("value").InnerText.Replace("http://127.0.0.1:8091/", updateSite)
+            Next
             config.Save(Path.Combine(install, "thekey.exe.config"))
         End If
         Return install
