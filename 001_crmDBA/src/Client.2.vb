@@ -391,6 +391,9 @@ Partial Public Class Client
         End Get
         Set(ByVal value As UserData)
             m_UserData = value
+            ' The settings were loaded again (a setup screen saved them): SystemData is made anew
+            ' from them when next asked for, so the client reads the settings as saved.
+            _SystemData = Nothing
         End Set
     End Property
 

@@ -461,6 +461,8 @@ Partial Public Class Client
         NewComplaintRec.ClientRef = m_ClientRef
         NewComplaintRec.Status = "Open"
         NewComplaintRec.RefferedToFOS = False
+        NewComplaintRec.Created_Date = Now
+        NewComplaintRec.Last_Modified_Date = Now
 
         DB.Complaint.AddComplaintRow(NewComplaintRec)
         ' The UID is the handle callers use to find this complaint.

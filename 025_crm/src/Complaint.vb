@@ -83,8 +83,9 @@ Public Class Complaint
                 NewItem.Visible = True
                 If FilterComplaint.SelectedIndex > 0 Then
                     ' This filters the loaded client's table in memory, not the database.
-                    Dim rows As ComplaintRow() = GlobalApp.ClientData.DB.Complaint.Select("Status='" & FilterComplaint.Text & "'")
-                    ComGrid1.DataSource = New BindingSource(rows, Nothing)
+                    ' A view of the rows, as the whole table is bound below: the typed rows' accessors
+                    ' throw on the values a complaint leaves empty.
+                    ComGrid1.DataSource = New BindingSource(New DataView(GlobalApp.ClientData.DB.Complaint, "Status='" & FilterComplaint.Text & "'", "", DataViewRowState.CurrentRows), Nothing)
                 Else
                     ComGrid1.DataSource = New BindingSource(GlobalApp.ClientData.DB.Complaint, Nothing)
                 End If
@@ -113,6 +114,11 @@ Public Class Complaint
         Dim frm As New ComplaintDetail(clientRef, UID)
         frm.ShowDialog()
         frm = Nothing
+        ' The list of every client's complaints is read from the database, so the change is saved
+        ' first, as a delete is.
+        If m_ClientRef = "" AndAlso Not SaveClient(False) Then
+            LogError("Save client failed, Please check error log for more details", False, True)
+        End If
         ' The grid is refreshed after the dialog closes so that edits appear in the list.
         refreshGrid()
     End Sub

@@ -62,7 +62,7 @@ Public Class DiaryScheduler
             ' Syncronise Outlook Calendar
             Try
                 ' Only syncronize outlook if the we are display the current logged in users diary
-                If String.Compare(GlobalApp.CurrentUser.User_Name, Me.PreviousSelectedDiaryOwner) = 0 Then
+                If String.Compare(GlobalApp.User.FindUserByFullName(Me.PreviousSelectedDiaryOwner), GlobalApp.CurrentUser.UserRef, True) = 0 Then
                     Dim outlook As New crmLinks.OutlookLinks
                     outlook.SyncronizeCalendar(Me.DiaryAdapter.DiaryDataSet, Me.ultraCalendarInfo1.Appointments)
                 End If
@@ -804,6 +804,10 @@ Public Class DiaryScheduler
                         Dim userRef As String = rowAppointment.UserRef
                         Dim appointmentUID As String = rowAppointment.UID
                         Dim productId As String = rowAppointment.ProductId
+                        ' Read while the appointment is still in the diary: removing a new one
+                        ' takes its row away.
+                        Dim startDateTime As DateTime = appointment.StartDateTime
+                        Dim location As String = appointment.Location
                         If appointment.IsSelected AndAlso (ClientRef.Length > 0 OrElse Not Me.UseExchangeServer) Then
                             appointment.IsRemoved = True
                         End If
@@ -813,7 +817,7 @@ Public Class DiaryScheduler
                             ' client.
                             If GlobalApp.ClientData.Load(ClientRef, Nothing) Then
                                 Dim usersRow As crmDBA.UserData.UsersRow = GlobalApp.User.GetUser(userRef)
-                                GlobalFunctions.SendAppointmentCancellationEmails(usersRow, GlobalApp.ClientData.DB.Client(0), GlobalApp.User.GetListRowByLocation(appointment.Location), appointment.StartDateTime, "Cancellation of appointment for " & appointment.StartDateTime.ToString)
+                                GlobalFunctions.SendAppointmentCancellationEmails(usersRow, GlobalApp.ClientData.DB.Client(0), GlobalApp.User.GetListRowByLocation(location), startDateTime, "Cancellation of appointment for " & startDateTime.ToString)
                                 If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.SolteDex Then
 
                                     Dim task As crmDBA.ClientDataSet.ClientProductsRow = GlobalApp.ClientData.GetProductByProductId(productId)
@@ -1195,9 +1199,9 @@ Public Class DiaryScheduler
         ' From here on the picked owner counts as current, so later calls to SaveDiary and the
         ' Outlook sync act on this diary.
         Me.PreviousSelectedDiaryOwner = CStr(Me.DiaryOwner.SelectedItem)
-        ' Appointment actions are allowed only on the logged-in user's own diary. This comparison
-        ' is case-sensitive, unlike the owner check above.
-        If Me.PreviousSelectedDiaryOwner = GlobalApp.CurrentUser.User_Name Then
+        ' Appointment actions are allowed only on the logged-in user's own diary. The owner box
+        ' lists full names, so the owner is found by name and compared by user reference.
+        If String.Compare(GlobalApp.User.FindUserByFullName(Me.PreviousSelectedDiaryOwner), GlobalApp.CurrentUser.UserRef, True) = 0 Then
             '   need to determine if we are looking at other users diary.
             '   watch out this could get nasting, bearing in mind we
             '   do not want to save changes to appointments for other users.

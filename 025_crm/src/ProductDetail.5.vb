@@ -565,6 +565,9 @@ Partial Public Class ProductDetail
 
             m_Quitnosave = True
         End If
+        ' The window closes once the question is answered, so its closing checks find the rows
+        ' already deleted.
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
 #End Region

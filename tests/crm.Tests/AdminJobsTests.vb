@@ -304,8 +304,31 @@ Public Class AdminJobsTests
     End Sub
 
     ''' <summary>
-    ''' J30: a complaint added on the client's admin screen is saved with the client; the
-    ''' complaints list of all clients shows it, and opening it there shows what was entered.
+    ''' J27: in his own diary (the owner box names him in full, not by his log-in name) the user may
+    ''' work on appointments; one booked and cancelled before the diary is saved is gone, with the
+    ''' question the only message.
+    ''' </summary>
+    <Fact>
+    Public Sub NewAppointmentInOwnDiaryIsCancelledBeforeItIsSaved()
+        Assert.True(crm.GlobalApp.LoadClient(NewClient("Diarynew").ClientRef))
+        Dim diary As crm.DiaryScheduler = OpenDiary()
+        Assert.NotEqual("Alex Admin", crm.GlobalApp.CurrentUser.User_Name)
+        Assert.True(diary.ultraCalendarInfo1.AppointmentActionsEnabled)
+        Answer(Sub() ClickTool(diary, "Add Appointment for"), Book(Today.AddDays(2).AddHours(9)))
+        Assert.Empty(Messages)
+        Dim isNew As Func(Of Infragistics.Win.UltraWinSchedule.Appointment, Boolean) = Function(a) a.Subject.Contains("Mr J Diarynew")
+        diary.ultraCalendarInfo1.Appointments.Cast(Of Infragistics.Win.UltraWinSchedule.Appointment).Single(isNew).IsSelected = True
+        Answer(Sub() ClickTool(diary, "Cancel Appointment"), reply:=DialogResult.Yes)
+        Assert.Equal({"Are you sure you wish to cancel the selected appointment(s)?"}, Messages)
+        Assert.Empty(diary.ultraCalendarInfo1.Appointments.Cast(Of Infragistics.Win.UltraWinSchedule.Appointment).Where(isNew))
+        MoveTo(Of crm.Start)("Start")
+        Assert.Empty(OpenDiary().ultraCalendarInfo1.Appointments.Cast(Of Infragistics.Win.UltraWinSchedule.Appointment).Where(isNew))
+    End Sub
+
+    ''' <summary>
+    ''' J30: a complaint added on the client's admin screen is listed there with its dates and saved
+    ''' with the client; the complaints list of all clients shows it, opening it there shows what
+    ''' was entered, and closed there it leaves the list of open complaints.
     ''' </summary>
     <Fact>
     Public Sub ComplaintIsSavedAndReopened()
@@ -323,6 +346,9 @@ Public Class AdminJobsTests
                                                                   Return True
                                                               End Function)
         Assert.Empty(Messages)
+        ' Every cell of the new complaint is read, as the grid paints it.
+        Dim cells As List(Of Object) = admin.Complaint1.ComGrid1.Rows(0).Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value).ToList
+        Assert.Equal(Today, CDate(cells(admin.Complaint1.ComGrid1.Columns("Created_Date").Index)).Date)
 
         Dim list As crm.AdminComplaints = MoveTo(Of crm.AdminComplaints)("AdminComplaints")
         Dim grid As DataGridView = list.Complaint1.ComGrid1
@@ -335,12 +361,14 @@ Public Class AdminJobsTests
                                                                    If detail Is Nothing Then Return False
                                                                    shown = detail.Detail.Text
                                                                    type = detail.cboCompType.Text
+                                                                   detail.Status.SelectedItem = "Closed"
                                                                    detail.CloseWin.PerformClick()
                                                                    Return True
                                                                End Function)
         Assert.Empty(Messages)
         Assert.Equal("The advice was not explained", shown)
         Assert.Equal("Misleading advice", type)
+        Assert.DoesNotContain("Mr J Complainer", Column(grid, "Salutation"))
     End Sub
 
     ''' <summary>
@@ -381,8 +409,8 @@ Public Class AdminJobsTests
 
     ''' <summary>
     ''' J34: a receipt entered for a provider lists the commission due from it; allocated in full
-    ''' to that commission and reconciled, it leaves the receipts to reconcile and is listed with
-    ''' the month's reconciled receipts.
+    ''' to that commission (full payment received, as ticked) and reconciled, it leaves the receipts to reconcile
+    ''' and is listed with the month's reconciled receipts, and the commission is no longer due.
     ''' </summary>
     <Fact>
     Public Sub CommissionReceiptIsAllocatedAndReconciled()
@@ -416,6 +444,7 @@ Public Class AdminJobsTests
         Answer(Sub() screen.ReconcileReceipt.PerformClick())
         Assert.Empty(Messages)
         Assert.Equal(0, screen.ReceiptsGrid.Rows.Count)
+        Assert.DoesNotContain(screen.DueGrid.Rows.Cast(Of DataGridViewRow), Function(r) DataAccess.dbnonull(r.Cells(screen.colDueSurname.Index).Value) = "Paysmith")
 
         Dim reconciled As crm.CommissionReconciled = MoveTo(Of crm.CommissionReconciled)("CommissionReconciled")
         reconciled.btnShow.PerformClick()

@@ -197,6 +197,42 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
+    ''' J15: Delete on a new case added from the New menu asks once and deletes it; it is not
+    ''' listed, nor stored when the client is saved.
+    ''' </summary>
+    <Fact>
+    Public Sub DeleteOnANewCaseAsksOnceAndRemovesIt()
+        Dim clientRef As String = LoadNewClient("Deletesmith")
+        Dim list As crm.ProductList = MoveTo(Of crm.ClientProducts)("ClientProducts").ProductList1
+        Dim stayed As Boolean = False
+        Answering(Sub(f)
+                      Dim pd As crm.ProductDetail = TryCast(f, crm.ProductDetail)
+                      If pd Is Nothing Then f.Close() : Return
+                      If Not pd.Enabled Then Return
+                      If pd.DescriptionTextBox.Text <> "" Then
+                          ' Still open after its Delete.
+                          stayed = True
+                          pd.Dispose()
+                          Return
+                      End If
+                      pd.DescriptionTextBox.Text = "Second home"
+                      Click(pd, pd.cmdCancel)
+                  End Sub,
+                  Sub()
+                      list.NewProduct.PerformClick()
+                      list.NewProductMenu.Items.Cast(Of ToolStripItem).First(Function(i) i.Text = "Mortgage").PerformClick()
+                  End Sub, "exit without saving")
+
+        Assert.False(stayed)
+        Assert.Single(m_Boxes, Function(b) b.Contains("exit without saving"))
+        Assert.Equal(0, crm.GlobalApp.ClientData.DB.ClientProducts.Count)
+        Assert.Equal(0, list.ProductGrid.Rows.Count)
+        Assert.True(crm.GlobalApp.SaveClient(True))
+        Assert.True(crm.GlobalApp.LoadClient(clientRef))
+        Assert.Equal(0, crm.GlobalApp.ClientData.DB.ClientProducts.Count)
+    End Sub
+
+    ''' <summary>
     ''' J16: a commission of 1000 with a network split of 10% of the gross nets 900; the advisor's
     ''' 50% and the introducer's fixed 100 leave the firm 350, stored on the case with the totals.
     ''' </summary>

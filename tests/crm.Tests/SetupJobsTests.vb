@@ -181,37 +181,45 @@ Public Class SetupJobsTests
     End Sub
 
     ''' <summary>
-    ''' J38: a work-list template made on the workflow screen (for mortgages, two tasks) is saved
-    ''' when the screen is left, and a case given it gets its items, the first with its task.
+    ''' J38: work-list templates made on the workflow screen (for mortgages, two tasks) are saved
+    ''' when the screen is left, and without a restart the case's work list offers the last one and
+    ''' gives the case its items, the first with its task.
     ''' </summary>
     <Fact>
     Public Sub WorkflowTemplateCreatesItsTasksOnACase()
-        Assert.Empty(Open("SetupWorkflow"))
-        Dim list As crm.Config.Workflow.Worklist.WorkFlowList = StartTests.Find(Of crm.Config.Workflow.Worklist.WorkFlowList)(crm.Main.CurrentScreen)
+        Dim client As crmDBA.Client = crm.GlobalApp.ClientData
+        client.CreateClient("Mr", "Tom", "Workflow", "", "", "")
+        Dim productID As String = client.CreateProduct("Mortgage")
+        ' The client's settings are read (as the case window asks whether the fact find is done).
+        Assert.False(client.FactFindCompleted)
         Dim tasks As String() = {"Order valuation", "Chase offer"}
-        Dim added As Integer = 0
-        Dim messages As List(Of String) = Driving(
-            Function(f)
-                If TypeOf f Is crm.Config.Workflow.Worklist.WorkListDetail Then
-                    Control(Of ComboBox)(f, "ComboBoxTypeList").SelectedItem = "Mortgage"
-                    ' The template's own description, not its task panel's.
-                    f.Controls.Find("TextBoxDescription", True).Single(Function(c) c.Parent.Text = "Workflow List Details").Text = "New purchase"
-                    For Each task As String In tasks
-                        Control(Of Button)(f, "ButtonTaskAdd").PerformClick()
-                    Next
-                    Control(Of Button)(f, "ButtonOk").PerformClick()
-                ElseIf TypeOf f Is crm.Config.Workflow.Worklist.WorkListTaskDetaiDisplay Then
-                    Control(Of TextBox)(f, "TextBoxDescription").Text = tasks(added)
-                    added += 1
-                    Control(Of RadioButton)(f, "RadioButtonTaskForAdvisor").Checked = True
-                    Control(Of Button)(f, "ButtonOk").PerformClick()
-                Else
-                    Return False
-                End If
-                Return True
-            End Function, Sub() Control(Of Button)(list, "ButtonAdd").PerformClick())
-        Assert.Empty(messages)
-        Assert.Empty(Open("Start"))
+        For Each name As String In {"Remortgage checks", "New purchase"}
+            Assert.Empty(Open("SetupWorkflow"))
+            Dim list As crm.Config.Workflow.Worklist.WorkFlowList = StartTests.Find(Of crm.Config.Workflow.Worklist.WorkFlowList)(crm.Main.CurrentScreen)
+            Dim added As Integer = 0
+            Dim messages As List(Of String) = Driving(
+                Function(f)
+                    If TypeOf f Is crm.Config.Workflow.Worklist.WorkListDetail Then
+                        Control(Of ComboBox)(f, "ComboBoxTypeList").SelectedItem = "Mortgage"
+                        ' The template's own description, not its task panel's.
+                        f.Controls.Find("TextBoxDescription", True).Single(Function(c) c.Parent.Text = "Workflow List Details").Text = name
+                        For Each task As String In tasks
+                            Control(Of Button)(f, "ButtonTaskAdd").PerformClick()
+                        Next
+                        Control(Of Button)(f, "ButtonOk").PerformClick()
+                    ElseIf TypeOf f Is crm.Config.Workflow.Worklist.WorkListTaskDetaiDisplay Then
+                        Control(Of TextBox)(f, "TextBoxDescription").Text = tasks(added)
+                        added += 1
+                        Control(Of RadioButton)(f, "RadioButtonTaskForAdvisor").Checked = True
+                        Control(Of Button)(f, "ButtonOk").PerformClick()
+                    Else
+                        Return False
+                    End If
+                    Return True
+                End Function, Sub() Control(Of Button)(list, "ButtonAdd").PerformClick())
+            Assert.Empty(messages)
+            Assert.Empty(Open("Start"))
+        Next
 
         ' The saved template, as a new log-in reads it.
         Dim reloaded As New SystemData(crm.GlobalApp.DBsettings, CrmWSServer.UserName, CrmWSServer.Password, "")
@@ -219,10 +227,11 @@ Public Class SetupJobsTests
         Assert.Equal("Mortgage", template.Product_Type)
         Assert.Equal(2, reloaded.db.AdminTemplateItems.Cast(Of UserData.AdminTemplateItemsRow).Count(Function(i) i.TemplateID = template.UID))
 
-        Dim client As crmDBA.Client = crm.GlobalApp.ClientData
-        client.CreateClient("Mr", "Tom", "Workflow", "", "", "")
-        Dim productID As String = client.CreateProduct("Mortgage")
-        Assert.True(client.CreateAdminItems(productID, "New purchase"))
+        ' The case's work list (its Admin tab) offers the template; Create makes its items.
+        Dim work As New crm.WorkList With {.ProductID = productID}
+        Assert.Contains("New purchase", work.TempleList.Items.Cast(Of String))
+        work.TempleList.Text = "New purchase"
+        Assert.Empty(Driving(Function(f) False, AddressOf work.CreateFromTemplate.PerformClick))
         Dim items As ClientDataSet.ClientAdminRow() = client.GetAdminByProduct(productID, False)
         Assert.Equal(tasks, items.Select(Function(i) i.Description).ToArray)
         Assert.NotEqual("", items(0).TaskID)
