@@ -149,6 +149,9 @@ Public Class ClientContactAH
             Label2.Visible = False
             DPA.Visible = False
             DPAform = New DataProtectionAct(_ClientRow)
+            ' Asked as the screen opens (a check that loads the screen unseen passes no sender)
+            ' until all are answered; OK writes the answers into the client row.
+            If sender IsNot Nothing AndAlso Not DPAform.isCompleted Then DPAform.ShowDialog()
             DPAform = Nothing
         End If
 

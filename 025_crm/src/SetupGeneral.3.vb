@@ -261,6 +261,10 @@ Partial Public Class SetupGeneral
     End Sub
 
     Private Sub btnRWL_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRWL.Click
+        ' Stored at once, not only as the screen is left: the button is enabled with standard
+        ' paragraphs unticked, and the set-up shows RWL.Processing.ParagraphsDataSet, which reads
+        ' this setting, so it shows the firm's own paragraphs that it edits.
+        GlobalApp.User.SetValue("RWLStandard", chkRWLstandard.Checked)
 
         Dim frm As crm.RWL.SetUpDetail
         frm = New crm.RWL.SetUpDetail

@@ -57,4 +57,11 @@ Public Class TidyProviders
         LoadProviders()
     End Sub
 
+    ''' <summary>
+    ''' The window is shown modeless, where a DialogResult alone does not close it.
+    ''' </summary>
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+        Close()
+    End Sub
+
 End Class

@@ -33,13 +33,14 @@ Public Class CrmDatabase
 
     ''' <summary>
     ''' Tables that no typed DataSet describes: RWL (loadUser3 sends it as an extra table; its
-    ''' columns are those of the upgrade that made it), the audit rows the client inserts, the
-    ''' tokens this server hands out, the saved ad-hoc reports (crmReports' KeyReporting) and the
-    ''' corporate submission states with their fixed IDs (crmDBA's upgrade makes them).
+    ''' columns are those of the upgrade that made it), the audit rows the client inserts (numbered
+    ''' by the [id] that View Audit Data selects), the tokens this server hands out, the saved ad-hoc
+    ''' reports (crmReports' KeyReporting) and the corporate submission states with their fixed IDs
+    ''' (crmDBA's upgrade makes them).
     ''' </summary>
     Private Shared ReadOnly ExtraTables As String() = {
         "CREATE TABLE IF NOT EXISTS [RWL] ([UID] TEXT COLLATE NOCASE, [Last_Modified_Date] DATETIME, [Last_Modified_By] TEXT COLLATE NOCASE, [Created_Date] DATETIME, [Created_By] TEXT COLLATE NOCASE, [Seq] FLOAT, [ProductType] TEXT COLLATE NOCASE, [GroupName] TEXT COLLATE NOCASE, [GroupSelectionRequired] BIT, [TreeText] TEXT COLLATE NOCASE, [TreeType] TEXT COLLATE NOCASE, [OutputText] TEXT COLLATE NOCASE, [FormatOptions] TEXT COLLATE NOCASE, [SelectWhere] TEXT COLLATE NOCASE)",
-        "CREATE TABLE IF NOT EXISTS [SystemAudit] ([Type] TEXT COLLATE NOCASE, [BatchId] TEXT COLLATE NOCASE, [CreatedDateTime] DATETIME, [Amending_User] TEXT COLLATE NOCASE, [ItemChanged] TEXT COLLATE NOCASE, [Field] TEXT COLLATE NOCASE, [OriginalValue] TEXT COLLATE NOCASE, [NewValue] TEXT COLLATE NOCASE, [RecordState] TEXT COLLATE NOCASE)",
+        "CREATE TABLE IF NOT EXISTS [SystemAudit] ([id] INTEGER PRIMARY KEY, [Type] TEXT COLLATE NOCASE, [BatchId] TEXT COLLATE NOCASE, [CreatedDateTime] DATETIME, [Amending_User] TEXT COLLATE NOCASE, [ItemChanged] TEXT COLLATE NOCASE, [Field] TEXT COLLATE NOCASE, [OriginalValue] TEXT COLLATE NOCASE, [NewValue] TEXT COLLATE NOCASE, [RecordState] TEXT COLLATE NOCASE)",
         "CREATE TABLE IF NOT EXISTS [WSTokens] ([Token] TEXT PRIMARY KEY, [UserRef] TEXT, [Issued] DATETIME)",
         "CREATE TABLE IF NOT EXISTS [AdHockReports] ([id] INTEGER PRIMARY KEY, [Name] TEXT COLLATE NOCASE, [ReportXml] TEXT, [Branch] TEXT COLLATE NOCASE, [UserName] TEXT COLLATE NOCASE, [Type] TEXT COLLATE NOCASE)",
         "CREATE TABLE IF NOT EXISTS [CorporateSubmissionStatusCode] ([ID] INT PRIMARY KEY, [Description] TEXT COLLATE NOCASE)",

@@ -18,8 +18,8 @@ Module Main
     End Function
 
     ''' <summary>
-    ''' Makes the tables, the firm's settings row and the first user, who may edit the settings and the users; the
-    ''' program's own screens do the rest. An existing database is left alone.
+    ''' Makes the tables, the firm's settings (online fact finds off) and the first user, who may edit the settings
+    ''' and the users; the program's own screens do the rest. An existing database is left alone.
     ''' </summary>
     Private Function Setup(ByVal dbFile As String, ByVal userName As String, ByVal password As String) As Integer
         If File.Exists(dbFile) Then
@@ -57,6 +57,8 @@ Module Main
         settings.Last_Modified_Date = Now
         settings.Last_Modified_By = "1"
         users.SystemSettings.AddSystemSettingsRow(settings)
+        ' Online fact finds start off: on, the general setup screen saves only with a tab chosen for them.
+        users.SetupValues.AddSetupValuesRow(DataAccess.uniqueKey(), "OnlineFFEnabled", "False", Now, "1", Now, "1")
         db.SaveChanges(users)
         ' The default grid layouts a new database holds (crmDBA's upgrade inserts them from its
         ' resources, UpgradeCheck.GenerateGridConfigInsertSQL); those the resources have.

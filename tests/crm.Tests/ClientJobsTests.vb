@@ -397,6 +397,43 @@ Public Class ClientJobsTests
     End Sub
 
     ''' <summary>
+    ''' With the firm's data protection questions on and due before the fact find, the contact
+    ''' screen asks them as it opens; once they are answered, the fact find opens.
+    ''' </summary>
+    <Fact>
+    Public Sub DataProtectionQuestionsAreAnsweredOnTheContactScreen()
+        Dim user As SystemData = crm.GlobalApp.User
+        Dim settings As String() = {"DPAEnabled", "DPAQuestionMustBeCompleted", "IDDmustComplete"}
+        Dim before As String() = settings.Select(Function(s) user.GetValue(s)).ToArray
+        user.SetValue("DPAEnabled", "True")
+        user.SetValue("DPAQuestionMustBeCompleted", "True")
+        user.SetValue("IDDmustComplete", "False")
+        Try
+            Dim screen As crm.NewClient = MoveTo(Of crm.NewClient)("NewClient")
+            screen.Surname1.Text = "Dpasmith"
+            Dim titles As List(Of String) = Answered(Sub(f)
+                                                         Dim dpa As crm.DataProtectionAct = TryCast(f, crm.DataProtectionAct)
+                                                         If dpa Is Nothing Then
+                                                             Ok(f)
+                                                             Return
+                                                         End If
+                                                         For Each answer As crm.OptionYesNo In {dpa.OptionYesNoEmail, dpa.OptionYesNoMail, dpa.OptionYesNoTelephone, dpa.OptionYesNoSms, dpa.OptionYesNoOCEmail, dpa.OptionYesNoOcMail, dpa.OptionYesNoOCTelephone, dpa.OptionYesNoOCSms}
+                                                             answer.SetValue(True)
+                                                         Next
+                                                         dpa.ButtonOk.PerformClick()
+                                                     End Sub, Sub() screen.btnCreate.PerformClick())
+            Assert.Contains("Data Protection Act", titles)
+            Assert.IsAssignableFrom(Of crm.ClientContactAH)(crm.Main.CurrentScreen)
+            Answered(Sub(f) f.Close(), Sub() crm.Main.MoveToScreen("ClientFactfind"))
+            Assert.IsType(Of crm.ClientFactFindSelector)(crm.Main.CurrentScreen)
+        Finally
+            For i As Integer = 0 To settings.Length - 1
+                user.SetValue(settings(i), before(i))
+            Next
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' J11: the client's initial position and property status chosen on the services screen are
     ''' kept; a purchase needs the property status before Next is offered.
     ''' </summary>

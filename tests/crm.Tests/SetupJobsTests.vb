@@ -85,7 +85,7 @@ Public Class SetupJobsTests
         Control(Of TextBox)(screen, "txtFirmName").Text = "Acme Mortgages"
         Control(Of TextBox)(screen, "txtFSAnumber").Text = "123456"
         Control(Of NumericUpDown)(screen, "NumericUpDownPmaxLen").Value = 12
-        ' Online fact finds are on unless turned off, and then need a tab.
+        ' The tab chosen for online fact finds is kept with the rest.
         Control(Of CheckedListBox)(screen, "chklstOnlineFFscreens").SetItemChecked(0, True)
         Assert.Empty(Open("Start"))
         ' In force at once; the settings the screen sets after its save are stored as the program
@@ -120,6 +120,81 @@ Public Class SetupJobsTests
         Assert.Single(messages)
         Assert.Contains("minimum length cannot be greater", messages(0))
         Assert.Equal(before, crm.GlobalApp.User.GetValue("PasswordMinLength", ""))
+    End Sub
+
+    ''' <summary>
+    ''' A new install's general settings pass the screen's own checks: a change is saved as the
+    ''' screen is left, with no tab chosen for online fact finds.
+    ''' </summary>
+    <Fact>
+    Public Sub NewInstallGeneralSettingsAreSavedAsTheyStand()
+        Assert.Empty(Open("SetupGeneral"))
+        Control(Of TextBox)(crm.Main.CurrentScreen, "txtContactDetails").Text = "Call 01234 567890"
+        Assert.Empty(Open("Start"))
+        Assert.Equal("Call 01234 567890", crm.GlobalApp.User.GetValue("MainMenuContactDetails"))
+    End Sub
+
+    ''' <summary>
+    ''' The general screen's View Audit Data lists the audited changes its Search finds: a firm
+    ''' added in compliance is there.
+    ''' </summary>
+    <Fact>
+    Public Sub AuditDataSearchListsAnAddedFirm()
+        Dim firm As ComplianceData.FirmsRow = crm.GlobalFunctions.g_Compliance.CreateFirm("")
+        firm.CompanyName = "Audited Firm Ltd"
+        Assert.True(crm.GlobalFunctions.g_Compliance.SaveBranch())
+        Assert.Empty(Open("SetupGeneral"))
+        Control(Of TabControl)(crm.Main.CurrentScreen, "TabControl1").SelectedTab = Control(Of TabPage)(crm.Main.CurrentScreen, "TabGen")
+        Dim changed As New List(Of String)
+        Assert.Empty(Driving(Of crm.SystemAuditData)(Sub(f)
+                                                         Control(Of Button)(f, "Search").PerformClick()
+                                                         For Each row As DataGridViewRow In Control(Of DataGridView)(f, "AuditGridView").Rows
+                                                             changed.Add(CStr(DirectCast(row.DataBoundItem, DataRowView)("ItemChanged")))
+                                                         Next
+                                                         f.Close.PerformClick()
+                                                     End Sub, Sub() Control(Of Button)(crm.Main.CurrentScreen, "ViewAuditData").PerformClick()))
+        Assert.Contains("Audited Firm Ltd", changed)
+        Assert.Empty(Open("Start"))
+    End Sub
+
+    ''' <summary>
+    ''' Reason-why letter paragraphs: with standard paragraphs unticked, the set-up window edits the
+    ''' firm's own; a product type added shows its first paragraph, and a paragraph added to it
+    ''' shows as the second; the standard ones are there to copy.
+    ''' </summary>
+    <Fact>
+    Public Sub AddedRwlParagraphIsShown()
+        ' Standard paragraphs are on until unticked, as the screen's first save stores them.
+        Assert.Empty(Open("SetupGeneral"))
+        Assert.Empty(Open("Start"))
+        Assert.Empty(Open("SetupGeneral"))
+        Dim screen As crm.SetupGeneral = Assert.IsType(Of crm.SetupGeneral)(crm.Main.CurrentScreen)
+        Control(Of TabControl)(screen, "TabControl1").SelectedTab = Control(Of TabPage)(screen, "TabIDD")
+        Control(Of CheckBox)(screen, "chkRWLstandard").Checked = False
+        Dim shown As Integer = 0
+        Assert.Empty(Driving(Function(f)
+                                 If TypeOf f Is crm.RWL.SetUpDetail Then
+                                     Control(Of Button)(f, "ButtonAddProduct").PerformClick()
+                                     Control(Of Button)(f, "btnAdd").PerformClick()
+                                     shown = Control(Of TreeView)(f, "Tree1").Nodes.Cast(Of TreeNode).Sum(Function(group) group.Nodes.Count)
+                                     ' The standard paragraphs, which the copy offers, are read from the install's Config.
+                                     Control(Of Button)(f, "CopyButton").PerformClick()
+                                     f.Close()
+                                 ElseIf TypeOf f Is crm.RWL.CopyParagraphs Then
+                                     f.Close()
+                                 ElseIf TypeOf f Is crm.AddNewProductType Then
+                                     Control(Of TextBox)(f, "TextBox1").Text = "Rwl setup"
+                                     Control(Of Button)(f, "OK_Button").PerformClick()
+                                 ElseIf TypeOf f Is crm.RWL.ParagraphDetail Then
+                                     Control(Of TextBox)(f, "TreeText").Text = "Lowest rate"
+                                     Control(Of Button)(f, "ButtonSave").PerformClick()
+                                 Else
+                                     Return False
+                                 End If
+                                 Return True
+                             End Function, Sub() Control(Of Button)(screen, "btnRWL").PerformClick()))
+        Assert.Equal(2, shown)
+        Assert.Empty(Open("Start"))
     End Sub
 
     ''' <summary>
@@ -417,7 +492,6 @@ Public Class SetupJobsTests
     Public Sub AdvancedSettingsOpenWithThePasswordAndKeepTheirValues()
         Assert.Empty(Open("SetupGeneral"))
         Dim screen As crm.SetupGeneral = Assert.IsType(Of crm.SetupGeneral)(crm.Main.CurrentScreen)
-        Control(Of CheckedListBox)(screen, "chklstOnlineFFscreens").SetItemChecked(0, True)
         Dim title As Label = Control(Of Label)(Control(Of crm.Header)(screen, "header"), "TitleText")
         Dim clickTitle As Action = Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(title, {EventArgs.Empty})
         Dim password As String = "guess"
@@ -584,7 +658,8 @@ Public Class SetupJobsTests
 
     ''' <summary>
     ''' J37's provider tidying: a misspelt provider picked on the general screen's tidy window is
-    ''' changed to the right name on every case, and kept as the renaming rule for later cases.
+    ''' changed to the right name on every case, and kept as the renaming rule for later cases; the
+    ''' window's Close closes it.
     ''' </summary>
     <Fact>
     Public Sub TidiedProviderNameIsChangedOnEveryCase()
@@ -596,7 +671,6 @@ Public Class SetupJobsTests
 
         Assert.Empty(Open("SetupGeneral"))
         Dim screen As crm.SetupGeneral = Assert.IsType(Of crm.SetupGeneral)(crm.Main.CurrentScreen)
-        Control(Of CheckedListBox)(screen, "chklstOnlineFFscreens").SetItemChecked(0, True)
         Control(Of Button)(screen, "btpn").PerformClick()
         Using tidy As crm.TidyProviders = Application.OpenForms.OfType(Of crm.TidyProviders).Single
             Dim names As ListBox = Control(Of ListBox)(tidy, "lstProviders")
@@ -612,6 +686,8 @@ Public Class SetupJobsTests
                                  End Function, Sub() Control(Of Button)(tidy, "btnRename").PerformClick()))
             Assert.Equal("Change ""Nationwde"" to ""Nationwide"" on every case?", asked)
             Assert.DoesNotContain("Nationwde", names.Items.Cast(Of String))
+            Control(Of Button)(tidy, "btnClose").PerformClick()
+            Assert.Empty(Application.OpenForms.OfType(Of crm.TidyProviders))
         End Using
         Dim stored As DataSet = DataAccess.GetDataSet("SELECT Provider FROM ClientProducts WHERE ClientRef = " & DataAccess.dbS(clientRef), crm.GlobalApp.DBsettings)
         Assert.Equal("Nationwide", stored.Tables(0).Rows(0)("Provider"))

@@ -56,10 +56,9 @@ Public Class ParagraphDetail
         If Not Me.RwlParagraphDetail1.IsValid() Then
             Exit Sub
         End If
-        ' On a modal form, setting DialogResult closes it only after this handler returns, so
-        ' _isSaving is already True when FormClosing runs.
-        Me.DialogResult = Windows.Forms.DialogResult.OK
+        ' Set first: under Mono, setting DialogResult on a modal form runs FormClosing at once.
         _isSaving = True
+        Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 
 
