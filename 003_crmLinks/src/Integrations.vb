@@ -144,6 +144,8 @@ Public NotInheritable Class Integrations
         End If
 
 
+        If isLegalAndGeneral(Integration) Then Return QuoteLegalAndGeneral(client, _Product.ID, ClientInfo, Integration)
+
         If ClientInfo.mode <> 2 Then
             If objClass.Start(Integration) Then
                 IntegrationsDiagnostics.DisplayReturnDataForDebugging(objClass.QuoteInfo)
@@ -199,6 +201,8 @@ Public NotInheritable Class Integrations
             Return True
         End If
 
+
+        If isLegalAndGeneral(Integration) Then Return QuoteLegalAndGeneral(Client, "", ClientInfo, Integration)
 
         ' Same flow as ExecuteFromProduct: mode 2 starts the call but imports nothing and reports
         ' success.
@@ -313,6 +317,38 @@ Public NotInheritable Class Integrations
         Return Integration
 
     End Function
+    ''' <summary>
+    ''' Legal &amp; General (the name LG2 stores its login and its quotes under) quotes through its
+    ''' own quote engine, LG2, rather than a plug-in that the runner loads.
+    ''' </summary>
+    Private Shared Function isLegalAndGeneral(ByVal Integration As IntegrationDetail) As Boolean
+        Return Integration.IntegrationName = "Legal & General"
+    End Function
+
+    ''' <summary>
+    ''' Runs the L&amp;G quote engine for the property of the request: home insurance as Home
+    ''' Insurance Choices, any other type as Protection Choices. LG2 adds what comes back to the
+    ''' client (a quoted case holding the quote, LG_QAT_QUOTE, that its L and G Apply reads) and
+    ''' reports its own errors, so True is returned.
+    ''' </summary>
+    Private Shared Function QuoteLegalAndGeneral(ByVal Client As crmDBA.Client, ByVal ProductID As String, ByVal ClientInfo As ClientInformation, ByVal Integration As IntegrationDetail) As Boolean
+        Dim LG As New LG2
+        LG.Client = Client
+        LG.sysData = _SystemData
+        With ClientInfo.Mortgage.PropertyAddress
+            LG.Address.Addr1 = .Line1
+            LG.Address.Addr2 = .Line2
+            LG.Address.Addr3 = .Line3
+            LG.Address.Addr4 = .Line4
+            LG.Address.AddrPC = .PostCode
+            LG.Address.ConstructionYear = .ConstructionYear
+            LG.Address.NumberBedrooms = .NumberBedrooms
+            LG.Address.PropertyType = .PropertyType
+        End With
+        LG.Quote(If(Integration.IntegrationType = eIntegrationType.Home, LG2.Mode.HIC, LG2.Mode.PC), ProductID)
+        Return True
+    End Function
+
     Public Shared Function HasIntegrations(ByVal IntegrationType As eIntegrationType, ByVal systemdata As crmDBA.SystemData) As Boolean
         Return systemdata.GetList(IntegrationType).Count > 0
     End Function
@@ -1272,16 +1308,17 @@ Public NotInheritable Class Integrations
 
     ''' <summary>
     ''' The integration name is taken from the current shared integration, not from the returned
-    ''' data.
+    ''' data, and is kept on every quoted case (it offers the case's Apply and Review); the
+    ''' references are kept when the quote brings them.
     ''' </summary>
     Private Shared Sub ProcessReturnData(ByVal Quote As ApplicationData, ByRef InsData As crmDBA.InsuranceData)
+        InsData.Product.ApplicationData_Integration = _Integration.IntegrationName
         If IsNothing(Quote) Then
             Exit Sub
         End If
 
         With Quote
             InsData.Product.ApplicationData_ComparisonRef = .ComparisonRef
-            InsData.Product.ApplicationData_Integration = _Integration.IntegrationName
             InsData.Product.ApplicationData_ProductID = .ProductID
             InsData.Product.ApplicationData_QuoteRef = .QuoteRef
 

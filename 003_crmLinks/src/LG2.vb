@@ -24,7 +24,8 @@ Public Class LG2
     End Enum
 
     'quotestuff
-    Const QUOTEFILE As String = "C:\DQE_Response.xml"
+    ' The copy of the stored quote that an apply hands the engine, kept in the temp folder.
+    ReadOnly QUOTEFILE As String = DataAccess.getTempFolder & "DQE_Response.xml"
     Dim m_ApplyResponseXML As ClientDataSet.DocumentsRow
     Dim m_ApplySDFXML As ClientDataSet.DocumentsRow
 
@@ -52,7 +53,7 @@ Public Class LG2
         ' stored SDF file.
         m_ApplySDFXML = ApplySDFXML
         'Check for existing application
-        Dim tmpDocs As ClientDataSet = Client.GetDocsByProduct(ProductID, "", False, True)
+        Dim tmpDocs As DataSet = Client.GetDocsByProduct(ProductID, "", False, True)
 
         ' A stored APPLYXML resumes a part-complete application. A stored APPLYNBM switches the
         ' run to TRANSMIT. When both exist, both effects apply.

@@ -25,6 +25,8 @@ Partial Class SetupIntegrations
     Friend WithEvents CheckBoxDebug As System.Windows.Forms.CheckBox
     Friend WithEvents ChkEnableReminders As System.Windows.Forms.CheckBox
     Friend WithEvents IgConveyancer As Integrators
+    Friend WithEvents TabApplications As System.Windows.Forms.TabPage
+    Friend WithEvents IgApplication As Integrators
 
     'Form overrides dispose to clean up the component list.
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
@@ -157,6 +159,8 @@ Partial Class SetupIntegrations
         Me.LbMerchantNumber = New System.Windows.Forms.Label()
         Me.TextBoxMerchantNumber = New System.Windows.Forms.TextBox()
         Me.Igcard = New crm.Integrators()
+        Me.TabApplications = New System.Windows.Forms.TabPage()
+        Me.IgApplication = New crm.Integrators()
         Me.HelpProvider1 = New System.Windows.Forms.HelpProvider()
         Me.Header1 = New crm.Header()
         Me.Tab1.SuspendLayout()
@@ -169,6 +173,7 @@ Partial Class SetupIntegrations
         Me.TabConveyancing.SuspendLayout()
         Me.TabExchangeServer.SuspendLayout()
         Me.TabCardPayment.SuspendLayout()
+        Me.TabApplications.SuspendLayout()
         Me.SuspendLayout()
         '
         'Label2
@@ -335,6 +340,7 @@ Partial Class SetupIntegrations
         Me.Tab1.Controls.Add(Me.TabConveyancing)
         Me.Tab1.Controls.Add(Me.TabExchangeServer)
         Me.Tab1.Controls.Add(Me.TabCardPayment)
+        Me.Tab1.Controls.Add(Me.TabApplications)
         Me.Tab1.Location = New System.Drawing.Point(8, 64)
         Me.Tab1.Name = "Tab1"
         Me.Tab1.SelectedIndex = 0
@@ -624,6 +630,26 @@ Partial Class SetupIntegrations
         Me.IgConveyancer.Size = New System.Drawing.Size(202, 377)
         Me.IgConveyancer.TabIndex = 20
         '
+        'TabApplications
+        '
+        Me.TabApplications.Controls.Add(Me.IgApplication)
+        Me.TabApplications.Location = New System.Drawing.Point(4, 22)
+        Me.TabApplications.Name = "TabApplications"
+        Me.TabApplications.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabApplications.Size = New System.Drawing.Size(939, 452)
+        Me.TabApplications.TabIndex = 8
+        Me.TabApplications.Text = "Applications"
+        Me.TabApplications.UseVisualStyleBackColor = True
+        '
+        'IgApplication
+        '
+        Me.IgApplication.BackColor = System.Drawing.SystemColors.ControlLight
+        Me.IgApplication.ButtonLabel = ""
+        Me.IgApplication.Location = New System.Drawing.Point(6, 6)
+        Me.IgApplication.Name = "IgApplication"
+        Me.IgApplication.Size = New System.Drawing.Size(202, 377)
+        Me.IgApplication.TabIndex = 0
+        '
         'TabExchangeServer
         '
         Me.TabExchangeServer.Controls.Add(Me.ChkEnableReminders)
@@ -847,6 +873,7 @@ Partial Class SetupIntegrations
         Me.TabExchangeServer.PerformLayout()
         Me.TabCardPayment.ResumeLayout(False)
         Me.TabCardPayment.PerformLayout()
+        Me.TabApplications.ResumeLayout(False)
         Me.ResumeLayout(False)
 
     End Sub

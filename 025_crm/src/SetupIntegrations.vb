@@ -125,6 +125,8 @@ Public Class SetupIntegrations
         'cards
         Igcard.SetUpList(eIntegrationType.Cards)
         IntegratorsSecuredLoans.SetUpList(eIntegrationType.SecureL)
+        ' What the insurance (application) quote buttons offer (IntegrationPicker).
+        IgApplication.SetUpList(eIntegrationType.Application)
 
     End Sub
 
@@ -176,6 +178,7 @@ Public Class SetupIntegrations
         IntegratorsSecuredLoans.Save()
         Insurance1.IgIncomeprotection.Save()
         Igcard.Save()
+        IgApplication.Save()
     End Sub
 
     Private Sub OutlookTrack_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OutlookTrack.CheckedChanged

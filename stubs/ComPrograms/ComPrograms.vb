@@ -3,8 +3,9 @@
 ' (TrigoldCR), the L&G quote engine (LegalAndGeneral.QATInterface), Protection Choices (Choices32)
 ' and Internet Explorer. Each holds only the members the program calls. The MBL application record
 ' and client database live in memory for the process; the programs' own data (MTE's Access
-' database, the document archive, Trigold cases, the quote engines) is not here, so those calls
-' answer "not found" or "not installed" and no window is shown.
+' database, the document archive, Trigold cases, Protection Choices' quotes) is not here, so those
+' calls answer "not found" or "not installed" and no window is shown. The L&G engine works on the
+' request files it is handed and answers with files beside its answer.
 Imports System.Collections.Generic
 Imports System.Runtime.InteropServices
 
@@ -153,20 +154,81 @@ End Namespace
 
 Namespace LegalAndGeneral.QATInterface
     ''' <summary>
-    ''' The L&amp;G quote engine, which is not installed here.
+    ''' The L&amp;G quote engine. It reads the request file (qat_request_message) and writes its
+    ''' answer (qat_response_message) with the files it names beside the answer file. A quote needs
+    ''' the adviser's agency numbers; a home insurance quote (mode HIC) is priced from the
+    ''' property's bedrooms and age and carries its figures (hic_detail); a protection quote (PC)
+    ''' has only its documents. An apply of a stored quote completes the application at once (its
+    ''' SDF and its new-business message, NBM); a transmit of an NBM is accepted.
     ''' </summary>
     <ProgId("LegalAndGeneral.QATInterface.QATInterface")> _
     Public Class QATInterface
         Public Sub Quote(ByVal engine As Object, ByVal inputFile As String, ByVal outputFile As String)
-            Throw New COMException("the L&G quote engine is not installed")
+            Dim request As Xml.XmlDocument = Load(inputFile)
+            If Value(request, "metadata/adviser/life_agency") = "" OrElse Value(request, "metadata/adviser/gi_agency") = "" Then
+                Throw New COMException("no agency numbers were given")
+            End If
+            Dim bedrooms As Integer = Math.Max(1, Math.Min(9, CInt(Val(Value(request, "fact_find/property_bedrooms")))))
+            Dim built As Integer = CInt(Val(Value(request, "fact_find/property_year_built")))
+            Dim monthly As Decimal = Math.Round((12D + 3D * bedrooms) * If(built > 0 AndAlso built < 1920, 1.2D, 1D), 2)
+            Dim address As String = Value(request, "fact_find/property_address_line_1") & ", " & Value(request, "fact_find/property_postcode")
+
+            Dim document As String = outputFile & ".quote.txt"
+            Dim data As String = outputFile & ".quote.xml"
+            IO.File.WriteAllText(document, "Legal & General quote for " & address & ": " & monthly.ToString("0.00") & " a month")
+            IO.File.WriteAllText(data, "<quote><address>" & Security.SecurityElement.Escape(address) & "</address><monthly>" & monthly.ToString("0.00") & "</monthly></quote>")
+            Dim detail As String = ""
+            If Value(request, "metadata/application/mode") = "HIC" Then
+                detail = "<management_information><hic_detail><buildings_cover>Yes</buildings_cover><contents_cover>Yes</contents_cover>" &
+                    "<buildings_accidental_damage>No</buildings_accidental_damage><buildings_sum_assured>" & bedrooms & "</buildings_sum_assured>" &
+                    "<contents_sum_assured>" & bedrooms * 10000 & "</contents_sum_assured><family_legal_protection_cover>No</family_legal_protection_cover>" &
+                    "<total_premium_monthly>" & monthly.ToString("0.00") & "</total_premium_monthly><total_premium_yearly>" & (monthly * 12).ToString("0.00") & "</total_premium_yearly></hic_detail></management_information>"
+            End If
+            IO.File.WriteAllText(outputFile, "<qat_response_message><quote><quote_pdf>" & document & "</quote_pdf><quote_xml>" & data & "</quote_xml>" & detail & "</quote></qat_response_message>")
         End Sub
 
         Public Sub Apply(ByVal engine As Object, ByVal inputFile As String, ByVal outputFile As String)
-            Throw New COMException("the L&G quote engine is not installed")
+            Dim request As Xml.XmlDocument = Load(inputFile)
+            Dim quote As String = Read(Value(request, "quote_xml"))
+            If quote = "" Then Throw New COMException("there is no quote to apply for")
+            Dim sdf As String = outputFile & ".sdf"
+            Dim nbm As String = outputFile & ".nbm.xml"
+            Dim pacId As String = "PAC" & DateTime.Now.Ticks
+            IO.File.WriteAllText(sdf, "<application><pac_id>" & pacId & "</pac_id>" & quote & "</application>")
+            IO.File.WriteAllText(nbm, "<new_business><pac_id>" & pacId & "</pac_id></new_business>")
+            IO.File.WriteAllText(outputFile, "<qat_response_message><metadata><application_info><status>COMPLETE</status><pac_id>" & pacId & "</pac_id></application_info></metadata>" &
+                "<application><apply_sdf>" & sdf & "</apply_sdf><apply_nbm>" & nbm & "</apply_nbm></application></qat_response_message>")
         End Sub
 
         Public Function Transmit(ByVal engine As Object, ByVal inputFile As String) As Boolean
-            Return False
+            Dim request As Xml.XmlDocument = Load(inputFile)
+            Return request.DocumentElement.GetAttribute("type") = "TRANSMIT" AndAlso Read(Value(request, "transmit_nbm")).Contains("<pac_id>")
+        End Function
+
+        ''' <summary>
+        ''' The text of a file the request names, "" when there is none.
+        ''' </summary>
+        Private Shared Function Read(ByVal file As String) As String
+            Try
+                Return IO.File.ReadAllText(file)
+            Catch ex As Exception
+                Return ""
+            End Try
+        End Function
+
+        Private Shared Function Load(ByVal file As String) As Xml.XmlDocument
+            Dim document As New Xml.XmlDocument
+            document.Load(file)
+            Return document
+        End Function
+
+        ''' <summary>
+        ''' The text of the element at the path under the message, "" when it is absent (the program
+        ''' leaves empty elements out).
+        ''' </summary>
+        Private Shared Function Value(ByVal request As Xml.XmlDocument, ByVal path As String) As String
+            Dim node As Xml.XmlNode = request.DocumentElement.SelectSingleNode(path)
+            Return If(node Is Nothing, "", node.InnerText.Trim)
         End Function
     End Class
 End Namespace

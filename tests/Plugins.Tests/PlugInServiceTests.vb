@@ -197,13 +197,7 @@ Public Class PlugInServiceTests
     Private Function CardPayment(ByVal CardNumber As String, Optional ByVal MiDown As Boolean = False) As Core
         Server.PointSetting(GetType(DalreFen.Main).Assembly, "DalreFen.My.MySettings", "GatewayTestSite")
         Server.PointSetting(GetType(crmDBA.DataAccess).Assembly, "crmDBA.My.MySettings", "crmDBA_sollaVik_MI")
-        If MiDown Then
-            Dim Free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-            Free.Start()
-            Dim Settings As Configuration.ApplicationSettingsBase = CType(GetType(crmDBA.DataAccess).Assembly.GetType("crmDBA.My.MySettings").GetProperty("Default").GetValue(Nothing), Configuration.ApplicationSettingsBase)
-            Settings("crmDBA_sollaVik_MI") = "http://127.0.0.1:" & CType(Free.LocalEndpoint, Net.IPEndPoint).Port & "/Central/Mi.asmx"
-            Free.Stop()
-        End If
+        If MiDown Then ServicesServer.PointSetting(GetType(crmDBA.DataAccess).Assembly, "crmDBA.My.MySettings", "crmDBA_sollaVik_MI", ServicesServer.Nowhere())
         Dim Info As ClientInformation = NewClientInfo()
         Info.Advisor.FirstName = "Ann"
         Info.Advisor.LastName = "Adviser"

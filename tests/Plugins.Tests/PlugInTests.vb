@@ -6,10 +6,25 @@ Imports GalnoRix.Intergration
 Imports GalnoRix.IntergrationSDK
 
 ''' <summary>
-''' The integration plug-ins run as far as they get on this machine, where their outside services
-''' and programs are not running (nothing answers on 127.0.0.1, INERTIA is not installed).
+''' The integration plug-ins run as far as they get without their outside services and programs
+''' (their settings point where nothing answers, INERTIA is not installed).
 ''' </summary>
 Public Class PlugInTests
+
+    ''' <summary>
+    ''' The plug-ins' services are pointed at a port of this machine where nothing answers, so that
+    ''' a server on their default port (the README's Services stand-in) changes nothing here.
+    ''' </summary>
+    Public Sub New()
+        Dim Down As String = ServicesServer.Nowhere()
+        For Each Setting As String In {"thekeywebService_QuotePersist", "ExchangePreviewUrl", "errorws_MI"}
+            ServicesServer.PointSetting(GetType(ExchangeIntegration).Assembly, "My.MySettings", Setting, Down)
+        Next
+        For Each Setting As String In {"GalnoRix_Integration_Exchange2_Quotepersist2_QuotePersist2", "ExchangePreviewUrl", "Errorws_MI"}
+            ServicesServer.PointSetting(GetType(Exchange.Integration).Assembly, "My.MySettings", Setting, Down)
+        Next
+        ServicesServer.PointSetting(GetType(GalnoRix.Integration.Elmelia.Main).Assembly, "GalnoRix.Integration.Elmelia.My.MySettings", "ElmeliaUrl", Down)
+    End Sub
 
     ''' <summary>
     ''' A case as the program hands it to a plug-in: two applicants and the mortgaged property.

@@ -27,10 +27,7 @@ Public Class ServicesServer
             root = Path.GetDirectoryName(root)
             If root Is Nothing Then Throw New Exception("stubs/Services/start.sh not found above the test assembly")
         End While
-        Dim listener As New TcpListener(IPAddress.Loopback, 0)
-        listener.Start()
-        Dim port As Integer = CType(listener.LocalEndpoint, IPEndPoint).Port
-        listener.Stop()
+        Dim port As Integer = FreePort()
         Folder = Path.Combine(Path.GetTempPath(), "Services.Tests." & Guid.NewGuid.ToString("N"))
 
         Dim start As New ProcessStartInfo("bash", String.Format("""{0}"" {1} ""{2}""", Path.Combine(root, "stubs", "Services", "start.sh"), port, Folder))
@@ -50,9 +47,33 @@ Public Class ServicesServer
     ''' the address is the server's with the setting's own path.
     ''' </summary>
     Public Sub PointSetting(ByVal Part As Assembly, ByVal SettingsType As String, ByVal Name As String)
-        Dim Settings As ApplicationSettingsBase = CType(Part.GetType(SettingsType).GetProperty("Default").GetValue(Nothing), ApplicationSettingsBase)
-        Settings(Name) = BaseUrl & New Uri(CStr(Settings.Properties(Name).DefaultValue)).PathAndQuery.TrimStart("/"c)
+        PointSetting(Part, SettingsType, Name, BaseUrl)
     End Sub
+
+    ''' <summary>
+    ''' Points the setting at the server of Address (ending with "/"), with the setting's own path.
+    ''' </summary>
+    Public Shared Sub PointSetting(ByVal Part As Assembly, ByVal SettingsType As String, ByVal Name As String, ByVal Address As String)
+        Dim Settings As ApplicationSettingsBase = CType(Part.GetType(SettingsType).GetProperty("Default").GetValue(Nothing), ApplicationSettingsBase)
+        Settings(Name) = Address & New Uri(CStr(Settings.Properties(Name).DefaultValue)).PathAndQuery.TrimStart("/"c)
+    End Sub
+
+    ''' <summary>
+    ''' An address of this machine where nothing answers (a port just freed), ending with "/", for a
+    ''' test that wants a service down whatever else runs here: the settings' default port is the
+    ''' README's Services stand-in.
+    ''' </summary>
+    Public Shared Function Nowhere() As String
+        Return "http://127.0.0.1:" & FreePort() & "/"
+    End Function
+
+    Private Shared Function FreePort() As Integer
+        Dim listener As New TcpListener(IPAddress.Loopback, 0)
+        listener.Start()
+        Dim port As Integer = CType(listener.LocalEndpoint, IPEndPoint).Port
+        listener.Stop()
+        Return port
+    End Function
 
     ''' <summary>
     ''' What the server logged: one line a request.

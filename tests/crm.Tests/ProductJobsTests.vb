@@ -521,12 +521,150 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
+    ''' J46: each plug-in of InsuranceConfig.xml offered in Setup runs from beside the program
+    ''' through the runner when chosen at a case's quote button: with their services down the two
+    ''' Exchange plug-ins answer with their own errors, and Inertia writes the case for INERTIA.
+    ''' </summary>
+    <Fact>
+    Public Sub PlugInsChosenAtTheQuoteButtonsRunFromBesideTheProgram()
+        LoadNewClient("Pluginsmith")
+        Dim down As String = ServicesServer.Nowhere()
+        For Each setting As String In {"thekeywebService_QuotePersist", "errorws_MI"}
+            ServicesServer.PointSetting(GetType(ExchangeIntegration).Assembly, "My.MySettings", setting, down)
+        Next
+        ServicesServer.PointSetting(GetType(Exchange.Integration).Assembly, "My.MySettings", "GalnoRix_Integration_Exchange2_Quotepersist2_QuotePersist2", down)
+        Dim offers As New Dictionary(Of String, GalnoRix.Intergration.eIntegrationType) From {
+            {"Exchange", GalnoRix.Intergration.eIntegrationType.Life}, {"TheExchange", GalnoRix.Intergration.eIntegrationType.Life},
+            {"Inertia", GalnoRix.Intergration.eIntegrationType.Home}, {"Elmelia", GalnoRix.Intergration.eIntegrationType.Home}}
+        For Each offer As KeyValuePair(Of String, GalnoRix.Intergration.eIntegrationType) In offers
+            OfferIntegration(offer.Value, offer.Key)
+        Next
+        Dim interfaceFile As String = IO.Path.Combine(IO.Path.GetTempPath, "i2.xml")
+        If IO.File.Exists(interfaceFile) Then IO.File.Delete(interfaceFile)
+
+        Dim id As String = crm.GlobalApp.ClientData.CreateProduct("Insurance")
+        For Each provider As String In {"Exchange", "TheExchange", "Inertia"}
+            WithCase(id, Sub(pd)
+                             If provider = "Inertia" Then
+                                 QuoteHousehold(pd)
+                             Else
+                                 pd.SubType.Text = "Level Term Assurance"
+                                 pd.sumAssured.Text = "100000"
+                                 pd.InsuranceTerm.Text = "25"
+                                 pd.ValidateChildren()
+                                 pd.ButtonInsuranceTermQuote.PerformClick()
+                             End If
+                         End Sub, Sub(f) Choose(provider, f))
+        Next
+        For Each offer As KeyValuePair(Of String, GalnoRix.Intergration.eIntegrationType) In offers
+            OfferIntegration(offer.Value, offer.Key, False)
+        Next
+
+        Assert.Contains(m_Boxes, Function(b) b.StartsWith("Exchange: web service not running"))
+        Assert.Contains(m_Boxes, Function(b) b.StartsWith("TheExchange: The WebService isnt avaliable"))
+        Assert.True(IO.File.Exists(interfaceFile), String.Join("; ", m_Boxes))
+        Assert.DoesNotContain(m_Boxes, Function(b) b.Contains("Invalid Image") OrElse b.Contains("IntegratorStartup"))
+    End Sub
+
+    ''' <summary>
+    ''' J46 with L&amp;G: Legal &amp; General chosen at a household quote goes to its quote engine
+    ''' (LG2) with the adviser's agency login; the case it quotes holds the quote, so its L and G
+    ''' Apply applies with it, and a second Apply transmits the completed application.
+    ''' </summary>
+    <Fact>
+    Public Sub LegalAndGeneralQuoteIsAppliedForAndTransmittedFromItsCase()
+        LoadNewClient("Landgsmith")
+        OfferIntegration(GalnoRix.Intergration.eIntegrationType.Home, "Elmelia")
+        OfferIntegration(GalnoRix.Intergration.eIntegrationType.Home, "Legal & General")
+        Dim login As UserData.UserLoginsRow = crm.GlobalApp.User.db.UserLogins.NewUserLoginsRow
+        login.UID = DataAccess.uniqueKey
+        login.UserRef = crm.GlobalApp.CurrentUser.UserRef
+        login.AccountName = "Legal & General"
+        login.UserName = "LIFE100"
+        login.LoginPassWord = "GI200"
+        crm.GlobalApp.User.db.UserLogins.AddUserLoginsRow(login)
+        Try
+            Dim id As String = crm.GlobalApp.ClientData.CreateProduct("Insurance")
+            WithCase(id, AddressOf QuoteHousehold, Sub(f) Choose("Legal & General", f))
+            Assert.Contains("1 Product(s) added to client file", m_Boxes)
+            Dim quoted As ClientDataSet.ClientProductsRow = crm.GlobalApp.ClientData.DB.ClientProducts.Select("Provider = 'Legal & General'").Cast(Of ClientDataSet.ClientProductsRow).Single()
+            Assert.True(quoted.Payment > 0)
+            Assert.NotNull(crm.GlobalApp.ClientData.GetDocRec(quoted.ID, "LG_QAT_QUOTE"))
+
+            Dim shown As Boolean
+            For Each apply As Integer In {1, 2}
+                WithCase(quoted.ID, Sub(pd)
+                                        pd.StatusList.Text = "Enquiry"
+                                        shown = pd.button_LandG_InsuanceApply.Visible
+                                        pd.button_LandG_InsuanceApply.PerformClick()
+                                    End Sub, yesTo:={"transmit this business"})
+                Assert.True(shown)
+            Next
+            Assert.NotNull(crm.GlobalApp.ClientData.GetDocRec(quoted.ID, "LG_QAT_APPLYSDF"))
+            Assert.NotNull(crm.GlobalApp.ClientData.GetDocRec(quoted.ID, "LG_QAT_APPLYNBM"))
+            Assert.Contains("The transmission was successful", m_Boxes)
+        Finally
+            login.Delete()
+            OfferIntegration(GalnoRix.Intergration.eIntegrationType.Home, "Elmelia", False)
+            OfferIntegration(GalnoRix.Intergration.eIntegrationType.Home, "Legal & General", False)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' J46: a case quoted through a plug-in records the plug-in, so it offers Apply and Review, and
+    ''' Review runs the plug-in again from the case: a new quote comes back.
+    ''' </summary>
+    <Fact>
+    Public Sub CaseQuotedThroughAPlugInOffersApplyAndReviewThroughIt()
+        LoadNewClient("Reviewsmith")
+        Dim id As String = crm.GlobalApp.ClientData.CreateProduct("Insurance")
+        Using services As New ServicesServer
+            services.PointSetting(GetType(GalnoRix.Integration.Elmelia.Main).Assembly, "GalnoRix.Integration.Elmelia.My.MySettings", "ElmeliaUrl")
+            OfferIntegration(GalnoRix.Intergration.eIntegrationType.Home, "Elmelia")
+            WithCase(id, AddressOf QuoteHousehold, Sub(f) Choose("Elmelia", f))
+            Dim quoted As ClientDataSet.ClientProductsRow = crm.GlobalApp.ClientData.DB.ClientProducts.Select("Provider = 'Elmelia'").Cast(Of ClientDataSet.ClientProductsRow).Single()
+            Assert.Equal("Elmelia", quoted.ApplicationData_Integration)
+
+            Dim offered As Boolean
+            WithCase(quoted.ID, Sub(pd)
+                                    pd.StatusList.Text = "Enquiry"
+                                    offered = pd.ButtonApply.Visible AndAlso pd.ButtonReview.Visible
+                                    pd.ButtonReview.PerformClick()
+                                End Sub)
+            Assert.True(offered)
+            OfferIntegration(GalnoRix.Intergration.eIntegrationType.Home, "Elmelia", False)
+        End Using
+        Assert.Equal(2, m_Boxes.Where(Function(b) b.Contains("1 Quote(s) imported")).Count)
+    End Sub
+
+    ''' <summary>
+    ''' The household quote of a buildings and contents case. Mono's tab control leaves a page
+    ''' inserted at the selected index hidden until another page has been shown.
+    ''' </summary>
+    Private Shared Sub QuoteHousehold(ByVal pd As crm.ProductDetail)
+        pd.SubType.Text = "Buildings/Contents"
+        pd.insurancesubtab.SelectedTab = pd.BCProp
+        pd.insurancesubtab.SelectedTab = pd.houseTab
+        pd.ButtonInsuranceHouseHoldQuote.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Answers a quote button's provider picker with the provider named; other windows are closed.
+    ''' </summary>
+    Private Shared Sub Choose(ByVal provider As String, ByVal f As Form)
+        Dim picker As crm.InsurancePicker = TryCast(f, crm.InsurancePicker)
+        If picker Is Nothing Then f.Close() : Return
+        picker.lstProvider.SelectedItem = provider
+        Click(picker, picker.btnOK)
+    End Sub
+
+    ''' <summary>
     ''' The firm offers the integration (Setup, links: the integrations ticked for a type).
     ''' </summary>
-    Private Shared Sub OfferIntegration(ByVal type As GalnoRix.Intergration.eIntegrationType, ByVal name As String)
+    Private Shared Sub OfferIntegration(ByVal type As GalnoRix.Intergration.eIntegrationType, ByVal name As String, Optional ByVal offered As Boolean = True)
         Dim setup As New crm.Integrators
         setup.SetUpList(type)
-        setup.lstIntegrations.SetItemChecked(setup.lstIntegrations.Items.IndexOf(name), True)
+        setup.lstIntegrations.SetItemChecked(setup.lstIntegrations.Items.IndexOf(name), offered)
         setup.Save()
     End Sub
 

@@ -499,6 +499,46 @@ Public Class SetupJobsTests
 
 
     ''' <summary>
+    ''' J40: the links screen's Applications tab lists the application integrations of
+    ''' InsuranceConfig.xml; WebCapture ticked there is what the insurance (application) quote
+    ''' buttons offer, and a quote through it opens its capture form from the runner.
+    ''' </summary>
+    <Fact>
+    Public Sub ApplicationIntegrationTickedOnTheLinksScreenIsOffered()
+        Assert.Empty(Open("SetupLinks"))
+        Dim screen As crm.SetupIntegrations = Assert.IsType(Of crm.SetupIntegrations)(crm.Main.CurrentScreen)
+        Control(Of TabControl)(screen, "Tab1").SelectedTab = Control(Of TabPage)(screen, "TabApplications")
+        Dim applications As CheckedListBox = Control(Of CheckedListBox)(Control(Of crm.Integrators)(screen, "IgApplication"), "lstIntegrations")
+        Assert.Equal({"WebCapture"}, applications.Items.Cast(Of String).ToArray)
+        applications.SetItemChecked(0, True)
+        Assert.Empty(Open("Start"))
+        Assert.Equal("WebCapture", New crm.IntegrationPicker(GalnoRix.Intergration.eIntegrationType.Insurance).GetProvider())
+
+        Dim clientRef As String = crm.GlobalApp.ClientData.CreateClient("Mrs", "Ann", "Capturesmith", "", "", "")
+        Assert.True(crm.GlobalApp.SaveClient(True))
+        Assert.True(crm.GlobalApp.LoadClient(clientRef))
+        ' The program reports an error of a window and goes on (Main joins its handler); Mono's browser
+        ' control has no ActiveX browser to hand the capture form as it loads.
+        Dim errors As New List(Of String)
+        Dim report As Threading.ThreadExceptionEventHandler = Sub(sender, e) errors.Add(e.Exception.Message)
+        AddHandler Application.ThreadException, report
+        Dim capture As String = Nothing
+        Try
+            Driving(Function(f)
+                        If f.GetType.FullName <> "WebCapture.frmMain" Then Return False
+                        capture = Control(Of Label)(f, "lblIntegration").Text
+                        f.Close()
+                        Return True
+                    End Function, Sub() crm.GlobalFunctions.ExecuteIntegration(crm.GlobalApp.ClientData, crmLinks.Integrations.CreateClients(crm.GlobalApp.ClientData, GalnoRix.Intergration.eClientInfoHolderInfo.First), GalnoRix.Intergration.eIntegrationType.Insurance))
+        Finally
+            RemoveHandler Application.ThreadException, report
+        End Try
+        Assert.Equal("Integration type: Application", capture)
+        crm.GlobalApp.User.DeleteValue("INTL:Application:WebCapture")
+        Assert.Empty(Open("Start"))
+    End Sub
+
+    ''' <summary>
     ''' J41: a login to an outside service added on one's own logins tab of the users screen is
     ''' stored with the system data (its password not as typed) and shown again when opened.
     ''' </summary>
