@@ -362,7 +362,8 @@ Try_again:
         If Not LoadContact(fromContactRef) Then Return False
         If ContactDataSet.Contacts.Rows.Count = 0 Then Return False
 
-        Dim fromContact As ContactData.ContactsRow = ContactDataSet.Contacts(0)
+        ' The data set may also hold contacts created since it was loaded: copy the one asked for.
+        Dim fromContact As ContactData.ContactsRow = ContactDataSet.Contacts.FindByContactRef(fromContactRef)
 
         Dim toContact As ContactData.ContactsRow = CreateContact(fromContact.Type)
         toContact.Address_Line1 = fromContact.Address_Line1

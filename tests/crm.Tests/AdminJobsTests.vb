@@ -558,6 +558,36 @@ Public Class AdminJobsTests
     End Sub
 
     ''' <summary>
+    ''' J31: Copy in the contacts directory copies the contact chosen in the results, also when
+    ''' that is the last of two contacts added in a row.
+    ''' </summary>
+    <Fact>
+    Public Sub ContactChosenInTheDirectoryIsTheOneCopied()
+        Dim screen As crm.AdminContacts = MoveTo(Of crm.AdminContacts)("AdminContacts")
+        Dim directory As crm.ContactSelection = screen.ContactSelection1
+        For Each name As String In {"Copyco Alpha", "Copyco Beta"}
+            Answer(Sub() directory.NewContact.PerformClick(), Function(f)
+                                                                   Dim detail As crm.ContactDetail = TryCast(f, crm.ContactDetail)
+                                                                   If detail Is Nothing Then Return False
+                                                                   detail.TypeList.SelectedItem = "Solicitor"
+                                                                   detail.CompName.Text = name
+                                                                   detail.Contact_Name.Text = "Sol " & name
+                                                                   detail.OKButton.PerformClick()
+                                                                   Return True
+                                                               End Function)
+        Next
+        directory.CompanyNameSearch.Text = "Copyco"
+        directory.Search.PerformClick()
+        Dim grid As DataGridView = GridIn(directory.ContactsResultsPanel)
+        grid.Rows(Column(grid, "Company_Name").IndexOf("Copyco Beta")).Selected = True
+        Answer(Sub() directory.CopyContact.PerformClick(), reply:=DialogResult.Yes)
+        directory.Search.PerformClick()
+        Dim companies As List(Of String) = Column(GridIn(directory.ContactsResultsPanel), "Company_Name")
+        companies.Sort()
+        Assert.Equal({"Copyco Alpha", "Copyco Beta", "Copyco Beta"}, companies)
+    End Sub
+
+    ''' <summary>
     ''' J32: a firm added on the compliance screen is kept with its branch; an advisor audit
     ''' raised on it is listed among the open audits.
     ''' </summary>
