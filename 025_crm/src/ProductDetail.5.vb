@@ -213,13 +213,13 @@ Partial Public Class ProductDetail
 
 
                     Case "Buildings/Contents"
+                        ' The house page goes in first, so it is the page shown (Mono shows no page
+                        ' inserted at the selected index); the main page follows the property page.
+                        insurancesubtab.TabPages.Insert(0, houseTab)
+                        insurancesubtab.TabPages.Insert(1, BCProp)
                         If Not insurancesubtab.TabPages.Contains(InsuranceMain) Then
                             insurancesubtab.TabPages.Add(InsuranceMain)
                         End If
-                        ' Positions 0 and 1 put the house and property pages ahead of the main
-                        ' page added above.
-                        insurancesubtab.TabPages.Insert(0, houseTab)
-                        insurancesubtab.TabPages.Insert(1, BCProp)
                         insurancesubtab.SelectedTab = houseTab
                         ' Address and property columns go through dbnonull so a null column does
                         ' not fail the text assignment.

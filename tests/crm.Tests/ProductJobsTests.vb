@@ -405,9 +405,10 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
-    ''' J46 from the case: the household quote button of a new buildings and contents case runs the
-    ''' Elmelia plug-in against its service; the quote comes back as an insurance product of the
-    ''' client with its premium and insurer, and the case made only to launch it is removed.
+    ''' J46 from the case: the household quote button, on the page that the sub type
+    ''' Buildings/Contents shows first, runs the Elmelia plug-in against its service; the quote comes
+    ''' back as an insurance product of the client with its premium and insurer, and the case made
+    ''' only to launch it is removed.
     ''' </summary>
     <Fact>
     Public Sub QuoteFromAPlugInIsStoredOnTheClient()
@@ -416,14 +417,7 @@ Public Class ProductJobsTests
         Using services As New ServicesServer
             services.PointSetting(GetType(GalnoRix.Integration.Elmelia.Main).Assembly, "GalnoRix.Integration.Elmelia.My.MySettings", "ElmeliaUrl")
             OfferIntegration(GalnoRix.Intergration.eIntegrationType.Home, "Elmelia")
-            WithCase(id, Sub(pd)
-                             pd.SubType.Text = "Buildings/Contents"
-                             ' Mono's tab control leaves a page inserted at the selected index hidden
-                             ' until another page has been shown.
-                             pd.insurancesubtab.SelectedTab = pd.BCProp
-                             pd.insurancesubtab.SelectedTab = pd.houseTab
-                             pd.ButtonInsuranceHouseHoldQuote.PerformClick()
-                         End Sub)
+            WithCase(id, AddressOf QuoteHousehold)
         End Using
 
         Assert.Contains(m_Boxes, Function(b) b.Contains("1 Quote(s) imported"))
@@ -637,7 +631,8 @@ Public Class ProductJobsTests
     ''' <summary>
     ''' J46 with L&amp;G: Legal &amp; General chosen at a household quote goes to its quote engine
     ''' (LG2) with the adviser's agency login; the case it quotes holds the quote, so its L and G
-    ''' Apply applies with it, and a second Apply transmits the completed application.
+    ''' Apply (on its Other Details page) applies with it, and a second Apply transmits the
+    ''' completed application.
     ''' </summary>
     <Fact>
     Public Sub LegalAndGeneralQuoteIsAppliedForAndTransmittedFromItsCase()
@@ -663,6 +658,7 @@ Public Class ProductJobsTests
             For Each apply As Integer In {1, 2}
                 WithCase(quoted.ID, Sub(pd)
                                         pd.StatusList.Text = "Enquiry"
+                                        pd.insurancesubtab.SelectedTab = pd.InsuranceMain
                                         shown = pd.button_LandG_InsuanceApply.Visible
                                         pd.button_LandG_InsuanceApply.PerformClick()
                                     End Sub, yesTo:={"transmit this business"})
@@ -706,13 +702,11 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
-    ''' The household quote of a buildings and contents case. Mono's tab control leaves a page
-    ''' inserted at the selected index hidden until another page has been shown.
+    ''' The household quote of a buildings and contents case, from the page the sub type shows
+    ''' (a hidden button does not click).
     ''' </summary>
     Private Shared Sub QuoteHousehold(ByVal pd As crm.ProductDetail)
         pd.SubType.Text = "Buildings/Contents"
-        pd.insurancesubtab.SelectedTab = pd.BCProp
-        pd.insurancesubtab.SelectedTab = pd.houseTab
         pd.ButtonInsuranceHouseHoldQuote.PerformClick()
     End Sub
 
