@@ -417,6 +417,7 @@ Partial Class ReportsSection
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.rList)
         Me.Controls.Add(Me.Header1)
+        Me.AutoScrollMinSize = New System.Drawing.Size(0, 756)
         Me.Name = "ReportsSection"
         Me.Size = New System.Drawing.Size(936, 756)
         Me.GroupBox1.ResumeLayout(False)

@@ -98,7 +98,7 @@ Partial Class UserLogin
         'UserLogin
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Inherit
         Me.Controls.Add(Me.OpenLogin)
         Me.Controls.Add(Me.NewLogin)
         Me.Controls.Add(Me.LoginsGrid)

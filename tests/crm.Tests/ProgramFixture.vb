@@ -195,14 +195,19 @@ Public Class ProgramFixture
     End Function
 
     ''' <summary>
-    ''' Whether a shown control is seen whole: inside each control that holds it, up to its window.
+    ''' Whether a shown control is seen whole: inside each control that holds it, up to its window,
+    ''' and under no shown control in front of it.
     ''' </summary>
     Public Shared Function SeenWhole(ByVal c As Control) As Boolean
         Dim seen As Rectangle = c.Parent.RectangleToScreen(c.Bounds)
-        Dim holder As Control = c.Parent
-        While holder IsNot Nothing
+        Dim held As Control = c
+        While held.Parent IsNot Nothing
+            Dim holder As Control = held.Parent
             If Not holder.RectangleToScreen(holder.ClientRectangle).Contains(seen) Then Return False
-            holder = holder.Parent
+            For Each front As Control In holder.Controls.Cast(Of Control).Take(holder.Controls.GetChildIndex(held))
+                If front.Visible AndAlso holder.RectangleToScreen(front.Bounds).IntersectsWith(seen) Then Return False
+            Next
+            held = holder
         End While
         Return True
     End Function

@@ -187,7 +187,8 @@ Public Class StartJobsTests
     ''' <summary>
     ''' The menu tree: each node opens its screen in the main menu (a client's screens the client
     ''' list while no client is open); a node that makes no screen (a refused one, or Logins, which
-    ''' only shows the user's details) leaves the screen that was open.
+    ''' only shows the user's details) leaves the screen that was open. A report screen's Open In
+    ''' Excel, scrolled down to, and the My Logins tab's New and Open are seen whole.
     ''' </summary>
     <Fact>
     Public Sub EveryMenuNodeOpensItsScreen()
@@ -219,6 +220,17 @@ Public Class StartJobsTests
                 Assert.Equal(left, screen.Name)
             Else
                 Assert.Equal(tag, screen.Name)
+            End If
+            If TypeOf screen Is crm.ReportsSection Then
+                Dim excel As Button = DirectCast(screen, crm.ReportsSection).btnExcel
+                screen.AutoScrollPosition = New Point(0, screen.DisplayRectangle.Height)
+                Assert.True(ProgramFixture.SeenWhole(excel), tag)
+            ElseIf TypeOf screen Is crm.SetupUsers Then
+                Dim users As crm.SetupUsers = DirectCast(screen, crm.SetupUsers)
+                users.TabControl1.SelectedTab = users.TabLogins
+                Application.DoEvents()
+                Assert.True(ProgramFixture.SeenWhole(users.SetupUserLogin1.UserLogin1.NewLogin), tag)
+                Assert.True(ProgramFixture.SeenWhole(users.SetupUserLogin1.UserLogin1.OpenLogin), tag)
             End If
         Next
     End Sub
