@@ -62,7 +62,7 @@ Public Class DiaryScheduler
             ' Syncronise Outlook Calendar
             Try
                 ' Only syncronize outlook if the we are display the current logged in users diary
-                If String.Compare(GlobalApp.User.FindUserByFullName(Me.PreviousSelectedDiaryOwner), GlobalApp.CurrentUser.UserRef, True) = 0 Then
+                If IsOwnDiary() Then
                     Dim outlook As New crmLinks.OutlookLinks
                     outlook.SyncronizeCalendar(Me.DiaryAdapter.DiaryDataSet, Me.ultraCalendarInfo1.Appointments)
                 End If
@@ -1122,6 +1122,14 @@ Public Class DiaryScheduler
     Private _previousSelectedDiaryOwner As String
 
     ''' <summary>
+    ''' Whether the diary shown is the logged-in user's: the owner box lists full names, so the
+    ''' owner is found by name and compared by user reference.
+    ''' </summary>
+    Private Function IsOwnDiary() As Boolean
+        Return String.Compare(GlobalApp.User.FindUserByFullName(Me.PreviousSelectedDiaryOwner), GlobalApp.CurrentUser.UserRef, True) = 0
+    End Function
+
+    ''' <summary>
     ''' Does nothing when the picked owner matches the last one, compared case-insensitively. Under
     ''' Exchange the previous owner's appointments are pushed to their mailbox first. Only then is
     ''' the table unbound, cleared and refilled from the new owner's mailbox, and bound again.
@@ -1199,9 +1207,8 @@ Public Class DiaryScheduler
         ' From here on the picked owner counts as current, so later calls to SaveDiary and the
         ' Outlook sync act on this diary.
         Me.PreviousSelectedDiaryOwner = CStr(Me.DiaryOwner.SelectedItem)
-        ' Appointment actions are allowed only on the logged-in user's own diary. The owner box
-        ' lists full names, so the owner is found by name and compared by user reference.
-        If String.Compare(GlobalApp.User.FindUserByFullName(Me.PreviousSelectedDiaryOwner), GlobalApp.CurrentUser.UserRef, True) = 0 Then
+        ' Appointment actions are allowed only on the logged-in user's own diary.
+        If IsOwnDiary() Then
             '   need to determine if we are looking at other users diary.
             '   watch out this could get nasting, bearing in mind we
             '   do not want to save changes to appointments for other users.
