@@ -16,7 +16,8 @@ Public Class ReportsWSTests
 
     ''' <summary>
     ''' A report of the Products view, with two of its fields and a filter on one, lists the
-    ''' case entered for a client and not the case of another provider.
+    ''' case entered for a client and not the case of another provider; a holder's name with a
+    ''' comma stays in its own column.
     ''' </summary>
     <Fact>
     Public Sub ViewReportReturnsTheRowsEntered()
@@ -38,6 +39,7 @@ Public Class ReportsWSTests
         Dim fields As List(Of KeyReporting.Field) = report.AvaliableFields.GetFields
         report.SelectedFields.Add(fields.Single(Function(f) f.Name = "Salutation"))
         report.SelectedFields.Add(fields.Single(Function(f) f.Name = "Provider"))
+        report.SelectedFields.Add(fields.Single(Function(f) f.Name = "Holder"))
         report.Filters.Add(New KeyReporting.Filter("Halifax", "Equals", "Provider"))
         Dim results As String = Path.Combine(Path.GetTempPath, "rep" & Guid.NewGuid.ToString("N") & ".csv")
         Try
@@ -50,6 +52,7 @@ Public Class ReportsWSTests
         Dim rows As String() = File.ReadAllLines(results)
         Assert.Contains(rows, Function(l) l.Contains("Mrs A Viewsmith") AndAlso l.Contains("Halifax"))
         Assert.DoesNotContain(rows, Function(l) l.Contains("Nationwide"))
+        Assert.All(rows, Sub(l) Assert.Equal(rows(0).Split(","c).Length, l.Split(","c).Length))
         File.Delete(results)
     End Sub
 

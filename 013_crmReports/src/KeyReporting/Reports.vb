@@ -539,13 +539,13 @@ Namespace KeyReporting
                         sb.Append(",")
                     Else
                         Select Case f.Type
-                            Case EType.Boolean, EType.String
+                            Case EType.Boolean
                                 sb.Append(dr(indx).ToString).Append(",")
                             Case EType.Date
                                 sb.Append(dr(indx).ToString).Append(",")
                             Case EType.Numeric
                                 sb.Append(dr(indx).ToString).Append(",")
-                            Case EType.Image, EType.Text
+                            Case EType.Image, EType.Text, EType.String
                                 'remove the commas as this can 
                                 sb.Append(dr(indx).ToString.Replace(",", " ").Replace(System.Environment.NewLine, " ")).Append(",")
                         End Select
