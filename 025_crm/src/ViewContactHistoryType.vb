@@ -72,15 +72,10 @@ Public Class ViewContactHistoryType
                     lists = .GetListRowsInSequence(.GetListRowsByStatus(.GetListRowsByGroupName("ContactHistoryType"), "Active"))
                 End With
                 If Not lists Is Nothing Then
-                    Dim itemIsMeeting As Boolean
                     For Each oValueRow As crmDBA.UserData.ListsRow In lists
-                        ' A row without a usable IsMeeting value is treated as not a meeting.
-                        Try
-                            itemIsMeeting = oValueRow("IsMeeting")
-                        Catch ex As Exception
-                            itemIsMeeting = False
-                        End Try
-                        cbo.Items.Add(New ContactHistory(oValueRow.ItemValue, itemIsMeeting))
+                        ' "Is a meeting" is kept in the row's XmlData as Setup's list writes it: the
+                        ' check box's state, 1 when ticked. A row without it is not a meeting.
+                        cbo.Items.Add(New ContactHistory(oValueRow.ItemValue, oValueRow.XmlDataValue("IsMeeting") = "1"))
                     Next
                 End If
             End If

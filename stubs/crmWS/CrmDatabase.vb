@@ -37,7 +37,8 @@ Public Class CrmDatabase
     ''' by the [id] that View Audit Data selects), the tokens this server hands out, the saved ad-hoc
     ''' reports (crmReports' KeyReporting) and the corporate submission states with their fixed IDs
     ''' (crmDBA's upgrade makes them), then the sourcing systems that the same upgrade writes into
-    ''' dsCorporate's SourcingSystem table.
+    ''' dsCorporate's SourcingSystem table, and the setup values and NPWStatus list items of its
+    ''' UpgradeCheck.Upgrade340 (each once: a value or item the database holds stays as it is).
     ''' </summary>
     Private Shared ReadOnly ExtraTables As String() = {
         "CREATE TABLE IF NOT EXISTS [RWL] ([UID] TEXT COLLATE NOCASE, [Last_Modified_Date] DATETIME, [Last_Modified_By] TEXT COLLATE NOCASE, [Created_Date] DATETIME, [Created_By] TEXT COLLATE NOCASE, [Seq] FLOAT, [ProductType] TEXT COLLATE NOCASE, [GroupName] TEXT COLLATE NOCASE, [GroupSelectionRequired] BIT, [TreeText] TEXT COLLATE NOCASE, [TreeType] TEXT COLLATE NOCASE, [OutputText] TEXT COLLATE NOCASE, [FormatOptions] TEXT COLLATE NOCASE, [SelectWhere] TEXT COLLATE NOCASE)",
@@ -46,7 +47,14 @@ Public Class CrmDatabase
         "CREATE TABLE IF NOT EXISTS [AdHockReports] ([id] INTEGER PRIMARY KEY, [Name] TEXT COLLATE NOCASE, [ReportXml] TEXT, [Branch] TEXT COLLATE NOCASE, [UserName] TEXT COLLATE NOCASE, [Type] TEXT COLLATE NOCASE)",
         "CREATE TABLE IF NOT EXISTS [CorporateSubmissionStatusCode] ([ID] INT PRIMARY KEY, [Description] TEXT COLLATE NOCASE)",
         "INSERT OR IGNORE INTO [CorporateSubmissionStatusCode] ([ID], [Description]) VALUES (-2, 'Ready to Submit'), (-1, 'Submitted'), (0, 'Error'), (1, 'Success')",
-        "INSERT OR IGNORE INTO [SourcingSystem] ([ID], [Description]) VALUES (1, 'GalnoRix'), (2, 'AssureWeb'), (3, 'PaymentShield')"}
+        "INSERT OR IGNORE INTO [SourcingSystem] ([ID], [Description]) VALUES (1, 'GalnoRix'), (2, 'AssureWeb'), (3, 'PaymentShield')",
+        "INSERT INTO [SetupValues] ([UID], [FieldName], [FieldValue], [Last_Modified_Date], [Last_Modified_By], [Created_Date], [Created_By]) " &
+            "SELECT hex(randomblob(8)), v.column1, 'True', datetime('now','localtime'), '1', datetime('now','localtime'), '1' " &
+            "FROM (VALUES ('AllowSnapshotEditing'), ('AllowCopySale'), ('AllowReOpenSale')) v WHERE NOT EXISTS (SELECT 1 FROM [SetupValues] WHERE [FieldName] = v.column1)",
+        "INSERT INTO [Lists] ([UID], [GroupName], [ItemValue], [Created_Date], [Created_By]) " &
+            "SELECT hex(randomblob(8)), 'NPWStatus', v.column1, datetime('now','localtime'), '1' " &
+            "FROM (VALUES ('Not proceeded with'), ('Declined'), ('Declined by Client'), ('Declined by Lender'), ('Uncontactable'), ('No Immediate Need'), ('Research Only')) v " &
+            "WHERE NOT EXISTS (SELECT 1 FROM [Lists] WHERE [GroupName] = 'NPWStatus' AND [ItemValue] = v.column1)"}
 
     ''' <summary>
     ''' Columns of the VEx tables that VExData's SQL writes and reads besides those of its typed

@@ -320,13 +320,12 @@ Public Class FactFindJobsTests
     ''' J14: a sale with no new-business product is closed (confirmed, as abandoned) and re-opened;
     ''' a new sale closes the open one first; a sale is deleted after the fact find was opened, and
     ''' the sales list moves on to the sale left; a copy of that sale is a new open sale with its
-    ''' fact-find type and property details. Each of the six buttons of the sales strip is seen whole.
+    ''' fact-find type and property details. Each of the six buttons of the sales strip, Copy and
+    ''' Re-open as a new database allows them, is seen whole.
     ''' </summary>
     <Fact>
     Public Sub SalesAreClosedReopenedStartedAndDeleted()
         AddClient("Sam", "Salesmith")
-        crm.GlobalApp.User.SetValue("AllowReOpenSale", "True")
-        crm.GlobalApp.User.SetValue("AllowCopySale", "True")
         crm.GlobalApp.CurrentUser.Delete_Data = True
         Try
             Dim selector As crm.ClientFactFindSelector = MoveTo(Of crm.ClientFactFindSelector)("ClientFactfind")
@@ -365,8 +364,6 @@ Public Class FactFindJobsTests
             Assert.Equal("Mortgage", copy.FactFindType)
             Assert.Equal("Freehold", crm.GlobalApp.ClientData.PropertyFactFindRow.Tenure)
         Finally
-            crm.GlobalApp.User.SetValue("AllowReOpenSale", "False")
-            crm.GlobalApp.User.SetValue("AllowCopySale", "False")
             crm.GlobalApp.CurrentUser.Delete_Data = False
         End Try
     End Sub

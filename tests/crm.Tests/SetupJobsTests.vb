@@ -775,5 +775,41 @@ Public Class SetupJobsTests
         Assert.Empty(Open("Start"))
     End Sub
 
+    ''' <summary>
+    ''' J37's lists: a contact type added on the general screen's Lists (Client Contact History Type)
+    ''' with "Is a meeting" ticked lets a contact history of that type take a meeting outcome.
+    ''' </summary>
+    <Fact>
+    Public Sub ContactTypeSavedAsAMeetingTakesAMeetingOutcome()
+        Assert.Empty(Open("SetupGeneral"))
+        Dim lists As crm.ViewConfigurableListSelectValuesList = Control(Of crm.ViewConfigurableListSelectValuesList)(crm.Main.CurrentScreen, "ViewConfigurableLists")
+        Dim page As TabPage = Control(Of TabPage)(crm.Main.CurrentScreen, "Lists")
+        DirectCast(page.Parent, TabControl).SelectedTab = page
+        Dim list As ComboBox = Control(Of ComboBox)(Control(Of Control)(lists, "ViewConfigurableList1"), "cbo")
+        list.SelectedIndex = list.FindStringExact("Client Contact History Type")
+        Assert.Empty(Driving(Of crm.frmConfigurableListDetail)(Sub(f)
+                                                                    Dim detail As crm.ConfigurableListDetail = crm.ConfigurableListFactory.ConfigurableListDetailBeingEdited
+                                                                    detail.GetFieldByScreenLabelText("Contact Type").ScreenControl.Text = "Video call"
+                                                                    DirectCast(detail.GetFieldByScreenLabelText("Is a meeting").ScreenControl, CheckBox).Checked = True
+                                                                    Control(Of Button)(f, "btnOK").PerformClick()
+                                                                End Sub, Sub() Control(Of Button)(lists, "btnNew").PerformClick()))
+        Assert.Empty(Open("Start"))
+
+        ' A new contact history, as the diary's prompt for a past appointment opens it.
+        Dim contact As ClientDataSet.ContactHistoryRow = crm.GlobalApp.ClientData.DB.ContactHistory.NewContactHistoryRow
+        contact.UID = DataAccess.uniqueKey()
+        contact.ContactDateTime = Now
+        Dim outcomeEnabled As Boolean
+        Using dialog As New crm.frmContactHistoryDetail
+            Assert.Empty(Driving(Of crm.frmContactHistoryDetail)(Sub(f)
+                                                                      Dim types As ComboBox = Control(Of ComboBox)(Control(Of Control)(f, "ContactType"), "cbo")
+                                                                      types.SelectedIndex = types.FindStringExact("Video call")
+                                                                      outcomeEnabled = Control(Of Control)(f, "MeetingOutcome").Enabled
+                                                                      f.Close()
+                                                                  End Sub, Sub() DirectCast(dialog, crm.IFormContactHistoryDetail).Display(contact)))
+        End Using
+        Assert.True(outcomeEnabled)
+    End Sub
+
 
 End Class
