@@ -1,8 +1,10 @@
 ' Stand-in for the Elmelia home-insurance quote service that the Elmelia plug-in (017) posts to (its
 ' setting ElmeliaUrl, a path under /Elmelia/). A <quote> request (the applicants and the property's
-' address) is priced as buildings and contents cover and kept under a new quote number; an <enquiry>
-' for a quote number answers with that quote again. The answer is the plug-in's own
-' IntergrationReturnedData as XML; an enquiry for an unknown quote answers with no quotes.
+' address) is priced as buildings and contents cover and kept under a new quote number, which the
+' quote carries as its Reference and as ApplicationData.QuoteRef (what the program keeps on the case
+' and sends back for a Review); an <enquiry> for a quote number answers with that quote again. The
+' answer is the plug-in's own IntergrationReturnedData as XML; an enquiry for an unknown quote
+' answers with no quotes.
 Imports System.Net
 Imports System.Xml
 Imports GalnoRix.Intergration
@@ -63,6 +65,7 @@ Public Class ElmeliaService
         quote.PremiumFrequency = eInsuranceQuotePremiumFrequency.Monthly
         quote.BuildingsContentsQuote = New BuildingsContentsDetail With {.BuildingsCover = True, .ContentsCover = True, .BuildingsVoluntaryExcess = 100}
         quote.Premium = Math.Round(14.5D * areaFactor * ageFactor + 7.2D * areaFactor * ageFactor * If(joint, 1.1D, 1D), 2)
+        quote.ApplicationData = New ApplicationData With {.QuoteRef = quote.Reference}
         quote.Notes = String.Format("Quote {0} for {1}, {2}", quote.Reference, ExchangeService.NodeText(request, "/quote/address/line1"), postcode)
         Return quote
     End Function

@@ -675,8 +675,9 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
-    ''' J46: a case quoted through a plug-in records the plug-in, so it offers Apply and Review, and
-    ''' Review runs the plug-in again from the case: a new quote comes back.
+    ''' J46: a case quoted through a plug-in records the plug-in and the insurer's quote number, so
+    ''' it offers Apply and Review, and Review runs the plug-in again from the case as an enquiry
+    ''' about that quote: the same quote comes back, not a new one.
     ''' </summary>
     <Fact>
     Public Sub CaseQuotedThroughAPlugInOffersApplyAndReviewThroughIt()
@@ -697,6 +698,9 @@ Public Class ProductJobsTests
                                 End Sub)
             Assert.True(offered)
             OfferIntegration(GalnoRix.Intergration.eIntegrationType.Home, "Elmelia", False)
+            Assert.NotEqual("", quoted.ApplicationData_QuoteRef)
+            Assert.All(crm.GlobalApp.ClientData.DB.ClientProducts.Select("Provider = 'Elmelia'").Cast(Of ClientDataSet.ClientProductsRow),
+                       Sub(p) Assert.Equal(quoted.ApplicationData_QuoteRef, p.ApplicationData_QuoteRef))
         End Using
         Assert.Equal(2, m_Boxes.Where(Function(b) b.Contains("1 Quote(s) imported")).Count)
     End Sub
