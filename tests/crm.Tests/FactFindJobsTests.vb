@@ -247,6 +247,37 @@ Public Class FactFindJobsTests
     End Sub
 
     ''' <summary>
+    ''' J13: with the standard templates (Setup > General's "Use Standard paragraphs", ticked on a
+    ''' new install), the print preview of a mortgage fact find merges the client's names and
+    ''' figures into the mortgage template shipped in the Config folder.
+    ''' </summary>
+    <Fact>
+    Public Sub PrintPreviewWithTheStandardTemplatesShowsTheClientsFactFind()
+        crm.GlobalApp.User.SetValue("FactFindStandard", "True")
+        Try
+            AddClient("Stella", "Standards")
+            Dim screen As crm.FactFindNew.ClientFactFind = OpenFactFind()
+            Dim factFind As Control = screen.FactFindPanel.Controls(0)
+            Find(Of CheckBox)(factFind, "chkMortgage").Checked = True
+            Find(Of crm.NumberBox)(factFind, "numGrossIncome1").Text = "52000"
+            ShowTab(factFind, "TabNewMort")
+            Find(Of crm.NumberBox)(factFind, "numLoanAmount").Text = "180000"
+
+            Dim merged As String = Nothing
+            Answered(Sub(f)
+                         Dim view As crm.WordView = TryCast(f, crm.WordView)
+                         If view IsNot Nothing Then merged = view.TXTextControl1.Text
+                         f.Close()
+                     End Sub, Sub() screen.btnPrintPreview.PerformClick())
+            Assert.Contains("Applicant 1: Mr Stella Standards", merged)
+            Assert.Contains("Gross annual income: 52000", merged)
+            Assert.Contains("Loan amount: 180000", merged)
+        Finally
+            crm.GlobalApp.User.SetValue("FactFindStandard", "")
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' A click on the link, as the link label raises it.
     ''' </summary>
     Private Shared Sub ClickLink(ByVal link As LinkLabel)
