@@ -745,6 +745,9 @@ openMoveToScreen:
                 Case "ClientNotes"
                     If GlobalApp.ClientData.DB.Client.Rows.Count = 0 Then name = "ClientList" : GoTo openMoveToScreen
                     Screen = New ClientNotes
+                Case "ClientContactHistory"
+                    If GlobalApp.ClientData.DB.Client.Rows.Count = 0 Then name = "ClientList" : GoTo openMoveToScreen
+                    Screen = New ClientContactHistory
                 Case "ClientAdmin"
                     If GlobalApp.ClientData.DB.Client.Rows.Count = 0 Then name = "ClientList" : GoTo openMoveToScreen
                     Screen = New ClientAdmin

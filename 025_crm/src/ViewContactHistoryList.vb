@@ -96,7 +96,10 @@ Public Class ViewContactHistoryList
 
 #Region " Event Handlers "
 
-    Private Sub bs_CurrentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles bs.CurrentChanged
+    ''' <summary>
+    ''' Mono raises only PositionChanged when the first row added becomes current.
+    ''' </summary>
+    Private Sub bs_CurrentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles bs.CurrentChanged, bs.PositionChanged
         RaiseEvent OnRowSelected()
     End Sub
 #Region " Grid Formatting "

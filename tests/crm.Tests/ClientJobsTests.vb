@@ -591,6 +591,31 @@ Public Class ClientJobsTests
     End Sub
 
     ''' <summary>
+    ''' The client's Contact History, opened from the client's menu: New opens the detail, and the
+    ''' contact typed there, a meeting signed up, is listed and kept with the client.
+    ''' </summary>
+    <Fact>
+    Public Sub ContactHistoryIsAddedThroughNew()
+        Dim clientRef As String = AddClient("Mr", "Carl", "Historysmith")
+        Dim node As TreeNode = crm.Main.MenuForm.TreeView1.Nodes("Clients").Nodes("Contact History")
+        Dim admin As crm.ViewContactHistoryAdmin = Find(Of crm.ViewContactHistoryAdmin)(MoveTo(Of crm.BaseScreen)(CStr(node.Tag)))
+        Answered(Sub(f)
+                     Find(Of crm.ViewContactHistoryType)(f, "ContactType").Value = "Meeting - Branch"
+                     Find(Of crm.ViewContactHistoryMeetingOutcome)(f, "MeetingOutcome").Value = "Sign up"
+                     Find(Of TextBox)(f, "txtPurpose").Text = "Signed the application"
+                     Find(Of Button)(f, "btnSave").PerformClick()
+                 End Sub, Sub() admin.ViewEditStrip1.btnNew.PerformClick())
+        Assert.Contains("Signed the application", ControlTexts(admin.ViewContactHistoryList1))
+        Assert.True(admin.ViewEditStrip1.btnEdit.Enabled)
+        Dim saved As ClientDataSet.ContactHistoryDataTable = Reload(clientRef).DB.ContactHistory
+        Assert.Equal(1, saved.Count)
+        With saved(0)
+            Assert.Equal("Meeting - Branch", .ContactType)
+            Assert.Equal("Sign up", .MeetingOutcome)
+        End With
+    End Sub
+
+    ''' <summary>
     ''' J21: the overview lists the client's products; the admin screen saves the advisor, the
     ''' dates and the business source, and changes the client's status through its rules.
     ''' </summary>

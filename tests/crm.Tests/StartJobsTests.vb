@@ -192,7 +192,7 @@ Public Class StartJobsTests
     ''' </summary>
     <Fact>
     Public Sub EveryMenuNodeOpensItsScreen()
-        Dim clientTags As String() = {"ClientContact", "OurServices", "ClientOverview", "ClientFactfind", "ClientPersonal", "ClientProducts", "ClientDocs", "ClientNotes", "ClientAdmin", "MBUSubmission"}
+        Dim clientTags As String() = {"ClientContact", "OurServices", "ClientOverview", "ClientFactfind", "ClientPersonal", "ClientProducts", "ClientDocs", "ClientNotes", "ClientContactHistory", "ClientAdmin", "MBUSubmission"}
         Dim noScreen As String() = {"Logins", "ReportDataQ"}
         ' A user who may see compliance and reports and edit letter templates, with no client open.
         crm.GlobalApp.CurrentUser.View_Complance = True
