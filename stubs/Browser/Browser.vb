@@ -2,8 +2,10 @@
 ' AxSHDocVw and mshtml, with only the members the integration plug-ins (011, 018, 006) call. The
 ' browser holds one page: it finds the elements named in it, and a form's submit posts the form's
 ' fields to its action address, whose answer becomes the page (an error text when the address
-' can't be reached). Visible shows the page's text in a plain window; the user closing that window
-' raises Closed. Nothing is rendered and no script runs.
+' can't be reached). Visible shows the page's text in a window of its own program (stubs/
+' BrowserWindow), as Internet Explorer is a program of its own: a modal dialog of the caller leaves
+' it usable. The user closing that window raises Closed on the thread that made the browser
+' visible. Nothing is rendered and no script runs.
 Imports System.Collections.Specialized
 Imports System.Text.RegularExpressions
 
@@ -31,8 +33,9 @@ Namespace SHDocVw
 
         Private mDocument As New mshtml.HTMLDocument(Me)
         Private mUrl As String = "about:blank"
-        Private WithEvents mWindow As Form
-        Private mPage As TextBox
+        Private WithEvents mWindow As Process
+        ''' <summary>The window's end is handed to the thread that made the browser visible.</summary>
+        Private mCaller As Control
         Private mVisible As Boolean
 
         Public Property AddressBar As Boolean = True
@@ -56,14 +59,16 @@ Namespace SHDocVw
             Set(ByVal value As Boolean)
                 mVisible = value
                 If value AndAlso mWindow Is Nothing Then
-                    mWindow = New Form
-                    mPage = New TextBox With {.Multiline = True, .ReadOnly = True, .ScrollBars = ScrollBars.Both, .Dock = DockStyle.Fill}
-                    mWindow.Controls.Add(mPage)
-                    mWindow.StartPosition = FormStartPosition.Manual
-                    mWindow.Bounds = New Drawing.Rectangle(Left, Top, Width, Height)
+                    If mCaller Is Nothing Then
+                        mCaller = New Control
+                        mCaller.CreateControl()
+                    End If
+                    Dim Program As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(InternetExplorerClass).Assembly.Location), "BrowserWindow.exe")
+                    Dim Start As New ProcessStartInfo(Program, String.Join(" ", Left, Top, Width, Height)) With {.UseShellExecute = False, .RedirectStandardInput = True}
+                    mWindow = New Process With {.StartInfo = Start, .EnableRaisingEvents = True, .SynchronizingObject = mCaller}
+                    mWindow.Start()
                     ShowPage()
                 End If
-                If mWindow IsNot Nothing Then mWindow.Visible = value
             End Set
         End Property
 
@@ -124,20 +129,37 @@ Namespace SHDocVw
             RaiseEvent NavigateComplete(Url)
         End Sub
 
+        ''' <summary>
+        ''' Hands the page to the window: the address and the text, one line.
+        ''' </summary>
         Private Sub ShowPage()
             If mWindow Is Nothing Then Return
-            mWindow.Text = mUrl
-            mPage.Text = mDocument.body.innerText
+            Try
+                mWindow.StandardInput.WriteLine(Encode(mUrl) & " " & Encode(mDocument.body.innerText))
+                mWindow.StandardInput.Flush()
+            Catch ex As IO.IOException
+                ' The user has just closed the window: its Closed is on its way.
+            End Try
         End Sub
 
+        Private Shared Function Encode(ByVal Value As String) As String
+            Return Convert.ToBase64String(Text.Encoding.UTF8.GetBytes(Value))
+        End Function
+
+        ''' <summary>
+        ''' Closes the window, which ends when its input does, without raising Closed.
+        ''' </summary>
         Public Sub Quit()
             If mWindow Is Nothing Then Return
-            Dim Window As Form = mWindow
+            Dim Window As Process = mWindow
             mWindow = Nothing
-            Window.Close()
+            Try
+                Window.StandardInput.Close()
+            Catch ex As IO.IOException
+            End Try
         End Sub
 
-        Private Sub mWindow_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles mWindow.FormClosed
+        Private Sub mWindow_Exited(ByVal sender As Object, ByVal e As EventArgs) Handles mWindow.Exited
             mWindow = Nothing
             RaiseEvent Closed()
         End Sub

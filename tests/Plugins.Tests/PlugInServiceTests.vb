@@ -40,9 +40,9 @@ Public Class PlugInServiceTests
     End Function
 
     ''' <summary>
-    ''' Plays the user while a plug-in runs: closes the browser window once its page is loaded (the
-    ''' plug-ins then fetch the quotes), answers message boxes, and on the card form presses Make
-    ''' Payment once, then closes it.
+    ''' Plays the user while a plug-in runs: closes the browser's window by its close box once its
+    ''' page is loaded (the plug-ins then fetch the quotes), answers message boxes, and on the card
+    ''' form presses Make Payment once, then closes it.
     ''' </summary>
     Private NotInheritable Class User
         Implements IDisposable
@@ -57,13 +57,8 @@ Public Class PlugInServiceTests
                 Box.Close()
                 Return
             End If
+            Desktop.CloseWindows("http")
             For Each Window As Form In Open
-                If Window.GetType Is GetType(Form) Then
-                    ' The browser stand-in's window is a form of this process, which the plug-in's
-                    ' modal wait dialog disables; the real browser stays usable.
-                    Window.Enabled = True
-                    Window.Close()
-                End If
                 If Window.GetType Is GetType(DalreFen.CardDetailsForm) Then
                     If Paid Then
                         Window.Close()

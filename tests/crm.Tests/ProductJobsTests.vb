@@ -464,6 +464,53 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
+    ''' J46 with Exchange from a mortgage case: its Life quote opens the portal's page in the
+    ''' browser and waits; the user closes the page window by its close box while the wait dialog
+    ''' is up (pressing Cancel if it stays open), and the portal's quotes come back onto the client.
+    ''' </summary>
+    <Fact>
+    Public Sub ExchangeQuoteFromAMortgageCaseReturnsWhenThePageIsClosed()
+        LoadNewClient("Exchangesmith")
+        Dim mortgage As ClientDataSet.ClientProductsRow = NewMortgage()
+        Dim login As UserData.UserLoginsRow = crm.GlobalApp.User.db.UserLogins.NewUserLoginsRow
+        login.UID = DataAccess.uniqueKey
+        login.UserRef = crm.GlobalApp.CurrentUser.UserRef
+        login.AccountName = "Exchange"
+        login.UserName = "broker"
+        login.LoginPassWord = "secret"
+        crm.GlobalApp.User.db.UserLogins.AddUserLoginsRow(login)
+        Using services As New ServicesServer
+            For Each setting As String In {"thekeywebService_QuotePersist", "ExchangeUrl", "errorws_MI"}
+                services.PointSetting(GetType(ExchangeIntegration).Assembly, "My.MySettings", setting)
+            Next
+            OfferIntegration(GalnoRix.Intergration.eIntegrationType.Life, "Exchange")
+            Try
+                WithCase(mortgage.ID, Sub(pd)
+                                          pd.LoanAmount.Text = "150000"
+                                          pd.Term.Text = "25"
+                                          pd.ValidateChildren()
+                                          pd.ButtonMortgageProtection.PerformClick()
+                                      End Sub,
+                         Sub(f)
+                             If TypeOf f IsNot FrmWaitFormExchange Then Choose("Exchange", f) : Return
+                             Desktop.CloseWindows(services.BaseUrl)
+                             Dim cancel As New Timer With {.Interval = 10000, .Enabled = True}
+                             AddHandler cancel.Tick, Sub()
+                                                         cancel.Dispose()
+                                                         If Not f.IsDisposed Then Click(f, CType(f.Controls.Find("ButtonCancel", True)(0), Button))
+                                                     End Sub
+                         End Sub)
+            Finally
+                login.Delete()
+                OfferIntegration(GalnoRix.Intergration.eIntegrationType.Life, "Exchange", False)
+            End Try
+        End Using
+
+        Assert.Contains(m_Boxes, Function(b) b.Contains("3 Quote(s) imported"))
+        Assert.Equal(3, crm.GlobalApp.ClientData.DB.ClientProducts.Select("Type = 'Insurance' AND Payment > 0").Length)
+    End Sub
+
+    ''' <summary>
     ''' The compliance file check when the application date is entered (ComplianceCheckWhen
     ''' "Application"): with high-risk cases checked, an LTV over the set limit flags the case for
     ''' audit with the reasons; a case under the limit is not flagged.
