@@ -578,7 +578,9 @@ Partial Public Class ProductDetail
     ''' <summary>
     ''' An application date entered for the first time is when firms that check case files on
     ''' application (ComplianceCheckWhen) run the file check; CloseWork does it on completion.
-    ''' The check runs once for the date held in tempApplicationDate.
+    ''' The check runs once for the date held in tempApplicationDate. With Setup > General's
+    ''' EnableMultiProductClosing, the sale's other open products of the same type and basis are
+    ''' then offered for closing in CloseProducts.
     ''' </summary>
     Private Sub AppDate_Changed(ByVal sender As Object) Handles AppDate.Changed
         If isloading OrElse m_ProductRec Is Nothing Then Exit Sub
@@ -588,6 +590,18 @@ Partial Public Class ProductDetail
         If GlobalApp.User.GetValue("ComplianceCheckWhen", "") = "Application" Then
             If ProductDetail_Func.DoFlagCheck(TypeList.Text, m_ProductRec, Me, True) Then
                 MarkProductforAudit()
+            End If
+        End If
+        If GlobalApp.User.GetValue("EnableMultiProductClosing", "") = "True" Then
+            Dim products As DataSet = GlobalApp.ClientData.GetProductsForClosure(TypeList.Text, SubType.Text, dbnonull(m_ProductRec("SalesInfoUID")))
+            ' This case has no application date saved yet, so it is among them.
+            For Each row As DataRow In products.Tables(0).Select("ID = " & dbS(m_ProductRec.ID))
+                products.Tables(0).Rows.Remove(row)
+            Next
+            If products.Tables(0).Rows.Count > 0 Then
+                Using closing As New CloseProducts(products)
+                    closing.ShowDialog(Me)
+                End Using
             End If
         End If
     End Sub
