@@ -592,7 +592,7 @@ Partial Public Class ProductDetail
                 MarkProductforAudit()
             End If
         End If
-        If GlobalApp.User.GetValue("EnableMultiProductClosing", "") = "True" Then
+        If GlobalApp.User.GetValue("EnableMultiProductClosing", "True") = "True" Then
             Dim products As DataSet = GlobalApp.ClientData.GetProductsForClosure(TypeList.Text, SubType.Text, dbnonull(m_ProductRec("SalesInfoUID")))
             ' This case has no application date saved yet, so it is among them.
             For Each row As DataRow In products.Tables(0).Select("ID = " & dbS(m_ProductRec.ID))

@@ -553,37 +553,30 @@ Public Class ProductJobsTests
 
     ''' <summary>
     ''' With Setup > General's "Close all other products of same type when entering application
-    ''' date", the application date entered on one of the sale's two mortgages offers the other in
-    ''' CloseProducts, and OK closes it with the NPW status and reason chosen.
+    ''' date" (ticked on a new install), the application date entered on one of the sale's two
+    ''' mortgages offers the other in CloseProducts, and OK closes it with an NPW status of the new
+    ''' database and the reason chosen.
     ''' </summary>
     <Fact>
     Public Sub ApplicationDateOffersTheSalesOtherCaseForClosing()
-        crm.GlobalApp.User.SetValue("EnableMultiProductClosing", "True")
-        ' An NPW status of the firm's list (Setup > Lists), as the user's data holds it.
-        Dim npw As UserData.ListsRow = crm.GlobalApp.User.db.Lists.AddListsRow(DataAccess.uniqueKey, "NPWStatus", "Declined", Now, "", Now, "", "", "", "", "", "", 0, "", "Active", "")
-        Try
-            LoadNewClient("Closesmith")
-            Dim applied As ClientDataSet.ClientProductsRow = NewMortgage()
-            Dim other As ClientDataSet.ClientProductsRow = NewMortgage()
-            Dim offered As String() = Nothing
-            WithCase(applied.ID, Sub(pd) pd.AppDate.DateValue = Today,
-                     Sub(f)
-                         Dim closing As crm.CloseProducts = TryCast(f, crm.CloseProducts)
-                         If closing Is Nothing Then f.Close() : Return
-                         offered = closing.ProductsView.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(closing.ProductsView_ID.Name).Value)).ToArray
-                         closing.Status.Text = "Declined"
-                         closing.Reason.Text = "Went with the other lender"
-                         Click(closing, closing.Ok)
-                     End Sub, yesTo:={"close the selected product"})
+        LoadNewClient("Closesmith")
+        Dim applied As ClientDataSet.ClientProductsRow = NewMortgage()
+        Dim other As ClientDataSet.ClientProductsRow = NewMortgage()
+        Dim offered As String() = Nothing
+        WithCase(applied.ID, Sub(pd) pd.AppDate.DateValue = Today,
+                 Sub(f)
+                     Dim closing As crm.CloseProducts = TryCast(f, crm.CloseProducts)
+                     If closing Is Nothing Then f.Close() : Return
+                     offered = closing.ProductsView.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(closing.ProductsView_ID.Name).Value)).ToArray
+                     closing.Status.Text = "Declined"
+                     closing.Reason.Text = "Went with the other lender"
+                     Click(closing, closing.Ok)
+                 End Sub, yesTo:={"close the selected product"})
 
-            Assert.Equal({other.ID}, offered)
-            Assert.Equal("Declined", other.Status)
-            Assert.Equal("Went with the other lender", other.ReasonForClosing)
-            Assert.False(other.IsNotTakenUpDateNull)
-        Finally
-            crm.GlobalApp.User.SetValue("EnableMultiProductClosing", "")
-            npw.Delete()
-        End Try
+        Assert.Equal({other.ID}, offered)
+        Assert.Equal("Declined", other.Status)
+        Assert.Equal("Went with the other lender", other.ReasonForClosing)
+        Assert.False(other.IsNotTakenUpDateNull)
     End Sub
 
     ''' <summary>
