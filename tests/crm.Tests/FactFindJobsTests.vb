@@ -78,6 +78,19 @@ Public Class FactFindJobsTests
     End Function
 
     ''' <summary>
+    ''' The fact find's Print Preview: the text of the merged document the Word viewer shows.
+    ''' </summary>
+    Private Shared Function PrintPreview(ByVal screen As crm.FactFindNew.ClientFactFind) As String
+        Dim merged As String = Nothing
+        Answered(Sub(f)
+                     Dim view As crm.WordView = TryCast(f, crm.WordView)
+                     If view IsNot Nothing Then merged = view.TXTextControl1.Text
+                     f.Close()
+                 End Sub, Sub() screen.btnPrintPreview.PerformClick())
+        Return merged
+    End Function
+
+    ''' <summary>
     ''' Shows a tab of the fact find, as a click on it does (its buttons work only once shown).
     ''' </summary>
     Private Shared Sub ShowTab(ByVal factFind As Control, ByVal page As String)
@@ -212,12 +225,7 @@ Public Class FactFindJobsTests
             factFind = screen.FactFindPanel.Controls(0)
             Find(Of crm.NumberBox)(factFind, "numGrossIncome1").Text = "40000"
 
-            Dim merged As String = Nothing
-            Answered(Sub(f)
-                         Dim view As crm.WordView = TryCast(f, crm.WordView)
-                         If view IsNot Nothing Then merged = view.TXTextControl1.Text
-                         f.Close()
-                     End Sub, Sub() screen.btnPrintPreview.PerformClick())
+            Dim merged As String = PrintPreview(screen)
             Assert.Contains("Income 40000", merged)
 
             Dim snapshot As String = Nothing
@@ -263,12 +271,7 @@ Public Class FactFindJobsTests
             ShowTab(factFind, "TabNewMort")
             Find(Of crm.NumberBox)(factFind, "numLoanAmount").Text = "180000"
 
-            Dim merged As String = Nothing
-            Answered(Sub(f)
-                         Dim view As crm.WordView = TryCast(f, crm.WordView)
-                         If view IsNot Nothing Then merged = view.TXTextControl1.Text
-                         f.Close()
-                     End Sub, Sub() screen.btnPrintPreview.PerformClick())
+            Dim merged As String = PrintPreview(screen)
             Assert.Contains("Applicant 1: Mr Stella Standards", merged)
             Assert.Contains("Gross annual income: 52000", merged)
             Assert.Contains("Loan amount: 180000", merged)

@@ -472,13 +472,7 @@ Public Class ProductJobsTests
     Public Sub ExchangeQuoteFromAMortgageCaseReturnsWhenThePageIsClosed()
         LoadNewClient("Exchangesmith")
         Dim mortgage As ClientDataSet.ClientProductsRow = NewMortgage()
-        Dim login As UserData.UserLoginsRow = crm.GlobalApp.User.db.UserLogins.NewUserLoginsRow
-        login.UID = DataAccess.uniqueKey
-        login.UserRef = crm.GlobalApp.CurrentUser.UserRef
-        login.AccountName = "Exchange"
-        login.UserName = "broker"
-        login.LoginPassWord = "secret"
-        crm.GlobalApp.User.db.UserLogins.AddUserLoginsRow(login)
+        Dim login As UserData.UserLoginsRow = AddLogin("Exchange", "broker", "secret")
         Using services As New ServicesServer
             For Each setting As String In {"thekeywebService_QuotePersist", "ExchangeUrl", "errorws_MI"}
                 services.PointSetting(GetType(ExchangeIntegration).Assembly, "My.MySettings", setting)
@@ -714,13 +708,7 @@ Public Class ProductJobsTests
         LoadNewClient("Landgsmith")
         OfferIntegration(GalnoRix.Intergration.eIntegrationType.Home, "Elmelia")
         OfferIntegration(GalnoRix.Intergration.eIntegrationType.Home, "Legal & General")
-        Dim login As UserData.UserLoginsRow = crm.GlobalApp.User.db.UserLogins.NewUserLoginsRow
-        login.UID = DataAccess.uniqueKey
-        login.UserRef = crm.GlobalApp.CurrentUser.UserRef
-        login.AccountName = "Legal & General"
-        login.UserName = "LIFE100"
-        login.LoginPassWord = "GI200"
-        crm.GlobalApp.User.db.UserLogins.AddUserLoginsRow(login)
+        Dim login As UserData.UserLoginsRow = AddLogin("Legal & General", "LIFE100", "GI200")
         Try
             Dim id As String = crm.GlobalApp.ClientData.CreateProduct("Insurance")
             WithCase(id, AddressOf QuoteHousehold, Sub(f) Choose("Legal & General", f))
@@ -798,6 +786,20 @@ Public Class ProductJobsTests
         picker.lstProvider.SelectedItem = provider
         Click(picker, picker.btnOK)
     End Sub
+
+    ''' <summary>
+    ''' The user's login to an outside service (Setup, My Logins), as the user's data holds it.
+    ''' </summary>
+    Private Shared Function AddLogin(ByVal accountName As String, ByVal userName As String, ByVal password As String) As UserData.UserLoginsRow
+        Dim login As UserData.UserLoginsRow = crm.GlobalApp.User.db.UserLogins.NewUserLoginsRow
+        login.UID = DataAccess.uniqueKey
+        login.UserRef = crm.GlobalApp.CurrentUser.UserRef
+        login.AccountName = accountName
+        login.UserName = userName
+        login.LoginPassWord = password
+        crm.GlobalApp.User.db.UserLogins.AddUserLoginsRow(login)
+        Return login
+    End Function
 
     ''' <summary>
     ''' The firm offers the integration (Setup, links: the integrations ticked for a type).
