@@ -84,42 +84,187 @@ End Namespace
 
 Namespace mblMTEData
     ''' <summary>
-    ''' MTE's mailing database (an Access file, which cannot be opened here).
+    ''' MTE's mailing database, IQ2\Data\mte.mdb (an Access file in MTE itself): the stand-in MTE
+    ''' (stubs/MBL/MTE) keeps its table of mailings, with their types, as a DataSet file beside it,
+    ''' mte.xml, and each mailing's documents in the folder Data\&lt;MainId&gt;.
     ''' </summary>
     <ProgId("mblMTEData.Data")> _
     Public Class Data
         Public ReadOnly Grid As New MteGrid
     End Class
 
+    ''' <summary>
+    ''' The mailings in client order, read at Connect, and the one the grid is on.
+    ''' </summary>
     Public Class MteGrid
         Public ErrorDesc As String = ""
-        Public ReadOnly EOF As Boolean = True
+        Private m_Folder As String
+        Private m_Rows As DataRow() = {}
+        Private m_Position As Integer
+
+        Public ReadOnly Property EOF() As Boolean
+            Get
+                Return m_Position >= m_Rows.Length
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' The mailing the grid is on.
+        ''' </summary>
+        Public ReadOnly Property Data() As Mailing
+            Get
+                If EOF Then Throw New COMException("There is no current mailing")
+                Return New Mailing(m_Rows(m_Position))
+            End Get
+        End Property
 
         Public Function Connect(ByVal databasePath As String) As Boolean
-            ErrorDesc = " - the MTE database " & databasePath & " cannot be opened"
-            Return False
+            Dim file As String = IO.Path.ChangeExtension(databasePath, ".xml")
+            If Not IO.File.Exists(file) Then
+                ErrorDesc = " - the MTE database " & databasePath & " was not found"
+                Return False
+            End If
+            Dim database As New DataSet
+            database.ReadXml(file)
+            m_Rows = database.Tables("Mailing").Rows.Cast(Of DataRow).OrderBy(Function(r) r("ClientId")).ToArray
+            m_Folder = IO.Path.GetDirectoryName(file)
+            m_Position = 0
+            Return True
         End Function
 
+        ''' <summary>
+        ''' Moves to the first mailing whose field holds the value; False (and at the end) when none does.
+        ''' </summary>
         Public Function Find(ByVal value As String, ByVal field As String) As Boolean
-            Return False
+            m_Position = 0
+            While Not EOF AndAlso Convert.ToString(m_Rows(m_Position)(field)) <> value
+                m_Position += 1
+            End While
+            Return Not EOF
         End Function
 
         Public Sub MoveNext()
+            m_Position += 1
         End Sub
 
+        ''' <summary>
+        ''' Copies the current mailing's documents that match the pattern into the folder; False when it
+        ''' has none.
+        ''' </summary>
         Public Function GetDataFile(ByVal folder As String, ByVal pattern As String) As Boolean
-            Return False
+            Dim documents As String = IO.Path.Combine(m_Folder, Data.MainId)
+            Dim files As String() = If(IO.Directory.Exists(documents), IO.Directory.GetFiles(documents, pattern), New String() {})
+            If files.Length = 0 Then
+                ErrorDesc = " - mailing " & Data.MainId & " has no " & pattern & " document"
+                Return False
+            End If
+            For Each file As String In files
+                IO.File.Copy(file, IO.Path.Combine(folder, IO.Path.GetFileName(file)), True)
+            Next
+            Return True
         End Function
+    End Class
+
+    ''' <summary>
+    ''' One mailing: AppType 1 AIP, 2 FAF (full application), 3 KFI; Status the form's,
+    ''' TransmissionStatus its sending's, Description the lender's; CaseId the lender's reference.
+    ''' </summary>
+    Public Class Mailing
+        Private ReadOnly m_Row As DataRow
+
+        Friend Sub New(ByVal row As DataRow)
+            m_Row = row
+        End Sub
+
+        Public ReadOnly Property ClientId() As Integer
+            Get
+                Return CInt(m_Row("ClientId"))
+            End Get
+        End Property
+
+        Public ReadOnly Property AppType() As Integer
+            Get
+                Return CInt(m_Row("AppType"))
+            End Get
+        End Property
+
+        Public ReadOnly Property MainId() As String
+            Get
+                Return CStr(m_Row("MainId"))
+            End Get
+        End Property
+
+        Public ReadOnly Property LenderName() As String
+            Get
+                Return CStr(m_Row("LenderName"))
+            End Get
+        End Property
+
+        Public ReadOnly Property DateTime() As Date
+            Get
+                Return CDate(m_Row("DateTime"))
+            End Get
+        End Property
+
+        Public ReadOnly Property Status() As String
+            Get
+                Return CStr(m_Row("Status"))
+            End Get
+        End Property
+
+        Public ReadOnly Property TransmissionStatus() As String
+            Get
+                Return CStr(m_Row("TransmissionStatus"))
+            End Get
+        End Property
+
+        Public ReadOnly Property Description() As String
+            Get
+                Return CStr(m_Row("Description"))
+            End Get
+        End Property
+
+        Public ReadOnly Property CaseId() As String
+            Get
+                Return CStr(m_Row("CaseId"))
+            End Get
+        End Property
     End Class
 End Namespace
 
 Namespace mblMTEForms
     ''' <summary>
-    ''' The lenders' MTE forms; none are installed.
+    ''' MTE's lender forms, by form id, with their type: KFI, AIP (a decision in principle) or FAF (a
+    ''' full application). Which lender offers which form is listed in MBL's RES\MTELINK.MST;
+    ''' the stand-in MTE (stubs/MBL/MTE) sends these forms. Items count from 1.
     ''' </summary>
     <ProgId("mblMTEForms.MTEForms")> _
     Public Class MTEForms
-        Public ReadOnly Count As Integer = 0
+        Private Shared ReadOnly Forms As MTEForm() = {
+            New MTEForm(11, "KFI"), New MTEForm(12, "AIP"), New MTEForm(13, "FAF"),
+            New MTEForm(21, "KFI"), New MTEForm(22, "AIP"), New MTEForm(23, "FAF")}
+
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Forms.Length
+            End Get
+        End Property
+
+        Default Public ReadOnly Property Item(ByVal index As Integer) As MTEForm
+            Get
+                Return Forms(index - 1)
+            End Get
+        End Property
+    End Class
+
+    Public Class MTEForm
+        Public ReadOnly ID As Integer
+        Public ReadOnly formtype As String
+
+        Friend Sub New(ByVal id As Integer, ByVal formtype As String)
+            Me.ID = id
+            Me.formtype = formtype
+        End Sub
     End Class
 End Namespace
 

@@ -52,8 +52,9 @@ Public NotInheritable Class Integration
 		DontUseClientID
 		CreateNewClientBrokerNextNumber
 		CreateNewClientKeyNextNumber
-		' The name the products screen uses: the case keeps the client it has, no new number is made.
-		UseExisting = DontUseClientID
+		' The name the products screen uses for MTE: a client number from AppsTemp's mteClientID counter,
+		' which MTE records on its forms and by which they are found again (MTE.PullBackMTEdata).
+		UseExisting = CreateNewClientKeyNextNumber
 	End Enum
 	Private Function NewClientNextNumerOption(ByRef cd As crmDBA.Client) As ClientIDOptions
 		Select Case cd.SystemData.UserSettings.GetCDversion

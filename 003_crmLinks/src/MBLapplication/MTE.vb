@@ -55,7 +55,7 @@ Public Class MTE
     ''' The leading backslash is joined straight onto MBL_datapath, so the path must not end in a
     ''' separator.
     ''' </summary>
-    Const MTE_EXE = "\IQ2\mbiqu32.exe "
+    Const MTE_EXE = "\IQ2\mbiqu32.exe"
 
     ReadOnly Property QuoteInformation() As MortgageQuote
         Get
