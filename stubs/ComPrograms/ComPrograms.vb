@@ -2,30 +2,53 @@
 ' broker toolbox (mblAppsTmp, MBLCDBinterface, mblMTEData, mblMTEForms, MBarcAPI), Trigold
 ' (TrigoldCR), the L&G quote engine (LegalAndGeneral.QATInterface), Protection Choices (Choices32)
 ' and Internet Explorer. Each holds only the members the program calls. The MBL application record
-' and client database live in memory for the process; the programs' own data (MTE's Access
-' database, the document archive, Trigold cases, Protection Choices' quotes) is not here, so those
-' calls answer "not found" or "not installed" and no window is shown. The L&G engine works on the
-' request files it is handed and answers with files beside its answer.
+' is kept in a file of the user's, where the broker's programs (stubs/MBL) read it; the client
+' database lives in memory for the process; the document archive is the folder the broker program
+' files in. The other programs' own data (MTE's Access database, Trigold cases, Protection Choices'
+' quotes) is not here, so those calls answer "not found" or "not installed" and no window is shown.
+' The L&G engine works on the request files it is handed and answers with files beside its answer.
 Imports System.Collections.Generic
 Imports System.Runtime.InteropServices
 
 Namespace mblAppsTmp
     ''' <summary>
-    ''' The current loan application: numbered entries.
+    ''' The current loan application: numbered entries, kept in the user's AppsTmp.xml (local
+    ''' application data, MBL folder), where the broker's programs read it in their own processes
+    ''' (OpenFile, GetEntry).
     ''' </summary>
     <ProgId("mblAppsTmp.mblApps")> _
     Public Class mblApps
         Friend Shared Current As Dictionary(Of Integer, Object)
 
+        Private Shared ReadOnly Property FileName() As String
+            Get
+                Return IO.Path.Combine(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "MBL"), "AppsTmp.xml")
+            End Get
+        End Property
+
         Public Sub NewApp()
             Current = New Dictionary(Of Integer, Object)
+            Save()
         End Sub
 
         ''' <summary>
-        ''' False when there is no application to open.
+        ''' Reads the application from its file; False when there is no application to open.
         ''' </summary>
         Public Function OpenFile() As Boolean
-            Return Current IsNot Nothing
+            If Not IO.File.Exists(FileName) Then Return False
+            Dim file As New Xml.XmlDocument
+            file.Load(FileName)
+            Dim entries As New Dictionary(Of Integer, Object)
+            For Each entry As Xml.XmlElement In file.DocumentElement.ChildNodes
+                Dim value As Object = entry.InnerText
+                Try
+                    value = Convert.ChangeType(value, Type.GetType(entry.GetAttribute("type")), Globalization.CultureInfo.InvariantCulture)
+                Catch ex As Exception
+                End Try
+                entries(CInt(entry.GetAttribute("n"))) = value
+            Next
+            Current = entries
+            Return True
         End Function
 
         Public Sub CloseFile()
@@ -34,15 +57,34 @@ Namespace mblAppsTmp
         Public Sub SetEntry(ByVal entry As Integer, ByVal value As Object)
             If Current Is Nothing Then Throw New COMException("No application is open")
             Current(entry) = value
+            Save()
         End Sub
 
         ''' <summary>
         ''' The entry's value, "" when it was never set.
         ''' </summary>
         Public Function GetEntry(ByVal entry As Integer) As Object
+            If Current Is Nothing Then OpenFile()
             If Current IsNot Nothing AndAlso Current.ContainsKey(entry) Then Return Current(entry)
             Return ""
         End Function
+
+        ''' <summary>
+        ''' Writes the current application to its file, each entry with its value's type.
+        ''' </summary>
+        Friend Shared Sub Save()
+            Dim file As New Xml.XmlDocument
+            file.AppendChild(file.CreateElement("AppsTmp"))
+            For Each entry As KeyValuePair(Of Integer, Object) In Current
+                Dim element As Xml.XmlElement = file.CreateElement("Entry")
+                element.SetAttribute("n", entry.Key.ToString)
+                If entry.Value IsNot Nothing Then element.SetAttribute("type", entry.Value.GetType.FullName)
+                element.InnerText = Convert.ToString(entry.Value, Globalization.CultureInfo.InvariantCulture)
+                file.DocumentElement.AppendChild(element)
+            Next
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(FileName))
+            file.Save(FileName)
+        End Sub
     End Class
 End Namespace
 
@@ -76,6 +118,7 @@ Namespace MBLCDBinterface
                     Return 1
                 End If
                 mblAppsTmp.mblApps.Current = New Dictionary(Of Integer, Object)(Clients(clientId))
+                mblAppsTmp.mblApps.Save()
             End SyncLock
             Return 0
         End Function
@@ -125,17 +168,56 @@ End Namespace
 
 Namespace MBarcAPI
     ''' <summary>
-    ''' The MBL document archive; it holds no documents here.
+    ''' The MBL document archive: the folder the broker program files its documents in and names in
+    ''' the toolbox's settings (MBL-Toolbox, Archive, Folder). Each document is a zip, &lt;key&gt;.zip,
+    ''' beside its record &lt;key&gt;.xml: a DOCUMENT element with its ArchiverKey, DocumentType,
+    ''' DocumentDate and the values it is searched by (firstapplicant, clientid).
     ''' </summary>
     <ProgId("MBarcAPI.clsMBarcAPI")> _
     Public Class clsMBarcAPI
-        Public Function MBFindDocument(ByVal request As String, ByRef result As String) As Boolean
-            result = "<DOCUMENTS />"
-            Return False
+        Private Shared Function Folder() As String
+            Return GetSetting("MBL-Toolbox", "Archive", "Folder", "")
         End Function
 
+        ''' <summary>
+        ''' Lists in result, oldest first, the documents that match every CRITERIA of the search
+        ''' request and are dated from its FROMDOCUMENTDATE on; False when there is none.
+        ''' </summary>
+        Public Function MBFindDocument(ByVal request As String, ByRef result As String) As Boolean
+            Dim search As New Xml.XmlDocument
+            search.LoadXml(request)
+            Dim fromDate As Date = Date.MinValue
+            Dim dates As Xml.XmlNode = search.SelectSingleNode("/REQUEST/DATES/FROMDOCUMENTDATE")
+            If dates IsNot Nothing Then fromDate = Date.Parse(dates.InnerText, Globalization.CultureInfo.InvariantCulture)
+            Dim found As New SortedList(Of String, String)
+            If Folder() <> "" AndAlso IO.Directory.Exists(Folder()) Then
+                For Each file As String In IO.Directory.GetFiles(Folder(), "*.xml")
+                    Dim record As New Xml.XmlDocument
+                    record.Load(file)
+                    Dim document As Xml.XmlElement = record.DocumentElement
+                    Dim matches As Boolean = Date.Parse(document.GetAttribute("DocumentDate"), Globalization.CultureInfo.InvariantCulture) >= fromDate
+                    For Each criteria As Xml.XmlElement In search.SelectNodes("/REQUEST/CRITERIAS/CRITERIA")
+                        matches = matches AndAlso String.Equals(document.GetAttribute(criteria.GetAttribute("param")), criteria.GetAttribute("value"), StringComparison.OrdinalIgnoreCase)
+                    Next
+                    If matches Then found.Add(document.GetAttribute("DocumentDate") & document.GetAttribute("ArchiverKey"), document.OuterXml)
+                Next
+            End If
+            result = "<DOCUMENTS>" & String.Concat(found.Values) & "</DOCUMENTS>"
+            Return found.Count > 0
+        End Function
+
+        ''' <summary>
+        ''' Copies the document's zip to &lt;EXTRACTPATH&gt;&lt;ARCHIVERKEY&gt;.zip; False when the archive
+        ''' has no such document.
+        ''' </summary>
         Public Function MBRetrieveDocument(ByVal request As String) As Boolean
-            Return False
+            Dim retrieve As New Xml.XmlDocument
+            retrieve.LoadXml(request)
+            Dim key As String = retrieve.SelectSingleNode("/REQUEST/ARCHIVERKEY").InnerText
+            Dim zip As String = IO.Path.Combine(Folder(), key & ".zip")
+            If Folder() = "" OrElse key = "" OrElse Not IO.File.Exists(zip) Then Return False
+            IO.File.Copy(zip, IO.Path.Combine(retrieve.SelectSingleNode("/REQUEST/EXTRACTPATH").InnerText, key & ".zip"), True)
+            Return True
         End Function
     End Class
 End Namespace

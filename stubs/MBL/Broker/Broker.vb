@@ -1,0 +1,122 @@
+' Stand-in for MBL's mortgage broker program (res\MBBRO67.exe, named in res\BROVERS.txt), which the
+' link starts in res\ and waits for. No window is shown: it reads the application the link handed
+' over (mblApps: first applicant, loan, value, term, repayment method), prices a few products by
+' the repayment formula and files each quote in the archive folder (archive\ beside res\) as the
+' archiver keeps a document: <key>.zip holding the quote (merge.xml, root MERGE.TMP) and its KFI
+' (mcri_ils.pdf), beside its record <key>.xml. The folder is kept in the toolbox's settings
+' (MBL-Toolbox, Archive, Folder), where the archiver (stubs/ComPrograms' clsMBarcAPI) finds it.
+Imports System.Globalization
+Imports System.IO
+Imports System.Text
+
+Module Broker
+
+    ''' <summary>
+    ''' The products on offer: lender, lender number, product, loan type, rate in per cent for loans
+    ''' up to 60% of the value, arrangement fee, years the initial rate and its early repayment
+    ''' charge (1% of the loan a year) last.
+    ''' </summary>
+    Private ReadOnly Products As Object()() = {
+        New Object() {"Northgate Building Society", 1201, "2 year fixed rate", "fixed", 4.19D, 999D, 2},
+        New Object() {"Harbour Bank", 1344, "Lifetime tracker", "tracker", 4.64D, 0D, 0},
+        New Object() {"Fenwick Mutual", 1410, "3 year discounted variable rate", "discount", 4.39D, 495D, 3}}
+
+    Sub Main()
+        Dim application As New mblAppsTmp.mblApps
+        If Not application.OpenFile() Then Return
+        Dim loan As Decimal = CDec(Val(application.GetEntry(32)))
+        Dim value As Decimal = CDec(Val(application.GetEntry(34)))
+        Dim years As Integer = CInt(Val(application.GetEntry(31)))
+        If loan <= 0 OrElse value <= 0 OrElse years <= 0 OrElse loan > value * 0.95D Then Return
+        ' The part paid by interest only: all of it (method 1), entry 471 when part and part (5).
+        Dim interestOnly As Decimal = 0
+        Select Case CInt(Val(application.GetEntry(43)))
+            Case 1 : interestOnly = loan
+            Case 5 : interestOnly = Math.Min(loan, CDec(Val(application.GetEntry(471))))
+        End Select
+        Dim ltv As Decimal = Math.Round(loan * 100 / value, 1)
+        ' 0.35% more for each band the loan passes: 60%, 75%, 85% and 90% of the value.
+        Dim loading As Decimal = 0.35D * {60, 75, 85, 90}.Count(Function(band) ltv > band)
+
+        Dim folder As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "archive"))
+        Directory.CreateDirectory(folder)
+        SaveSetting("MBL-Toolbox", "Archive", "Folder", folder)
+        Dim applicant As String = application.GetEntry(5) & " " & application.GetEntry(4)
+        For Each product As Object() In Products
+            Dim rate As Decimal = CDec(product(4)) + loading
+            Dim monthly As Decimal = Payment(loan - interestOnly, rate, years) + Math.Round(interestOnly * rate / 1200, 2)
+            Dim total As Decimal = monthly * years * 12 + CDec(product(5)) + interestOnly
+            Dim quote As New Dictionary(Of String, String) From {
+                {"TotalBorrowing", loan.ToString("0")}, {"Repaymentbasis", If(interestOnly = 0, "Repayment", If(interestOnly = loan, "Interest only", "Part and part"))},
+                {"Loantype", CStr(product(3))}, {"InitialRate", rate.ToString("0.00")}, {"ERCMax", (loan * CInt(product(6)) / 100).ToString("0")},
+                {"Applicant1", applicant}, {"Lender", CStr(product(0))}, {"LenderNo", CStr(product(1))}, {"Description", CStr(product(2))},
+                {"Advance", loan.ToString("0")}, {"LTV", ltv.ToString("0.0")}, {"Term", years.ToString}, {"InitialPayment", monthly.ToString("0.00")},
+                {"Arrangementfee", CDec(product(5)).ToString("0")},
+                {"Notes1", rate.ToString("0.00") & "% " & product(3) & If(CInt(product(6)) > 0, " for " & product(6) & " years", " for the term")},
+                {"Notes2", "Total amount payable £" & total.ToString("#,##0.00")}}
+            Archive(folder, applicant, CInt(Val(application.GetEntry(1))), quote)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The monthly payment that repays the loan with interest over the term.
+    ''' </summary>
+    Private Function Payment(ByVal loan As Decimal, ByVal rate As Decimal, ByVal years As Integer) As Decimal
+        If loan <= 0 Then Return 0
+        Dim monthlyRate As Double = rate / 1200
+        Return CDec(Math.Round(loan * monthlyRate / (1 - Math.Pow(1 + monthlyRate, -years * 12)), 2))
+    End Function
+
+    ''' <summary>
+    ''' Files the quote: its zip (merge.xml and the KFI) and then the record the archiver searches.
+    ''' </summary>
+    Private Sub Archive(ByVal folder As String, ByVal applicant As String, ByVal clientId As Integer, ByVal quote As Dictionary(Of String, String))
+        Dim key As String = Guid.NewGuid.ToString("N")
+        Dim merge As New Xml.XmlDocument
+        merge.AppendChild(merge.CreateElement("MERGE.TMP"))
+        Dim kfi As New List(Of String) From {"Key Facts Illustration", ""}
+        For Each field As KeyValuePair(Of String, String) In quote
+            merge.DocumentElement.AppendChild(merge.CreateElement(field.Key)).InnerText = field.Value
+            kfi.Add(field.Key & ": " & field.Value)
+        Next
+        Using zip As New Ionic.Zip.ZipFile
+            zip.AddEntry("merge.xml", Encoding.UTF8.GetBytes(merge.OuterXml))
+            zip.AddEntry("mcri_ils.pdf", Pdf(kfi))
+            zip.Save(Path.Combine(folder, key & ".zip"))
+        End Using
+        Dim record As New Xml.XmlDocument
+        Dim document As Xml.XmlElement = CType(record.AppendChild(record.CreateElement("DOCUMENT")), Xml.XmlElement)
+        document.SetAttribute("ArchiverKey", key)
+        document.SetAttribute("DocumentType", "KFI")
+        document.SetAttribute("DocumentDate", Now.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture))
+        document.SetAttribute("firstapplicant", applicant)
+        document.SetAttribute("clientid", clientId.ToString)
+        record.Save(Path.Combine(folder, key & ".xml"))
+    End Sub
+
+    ''' <summary>
+    ''' A one-page PDF of the lines in 10-point Helvetica.
+    ''' </summary>
+    Private Function Pdf(ByVal lines As List(Of String)) As Byte()
+        Dim text As New StringBuilder("BT /F1 10 Tf 12 TL 50 790 Td")
+        For Each line As String In lines
+            text.Append(" (").Append(line.Replace("\", "\\").Replace("(", "\(").Replace(")", "\)")).Append(") Tj T*")
+        Next
+        text.Append(" ET")
+        Dim objects As String() = {"<< /Type /Catalog /Pages 2 0 R >>", "<< /Type /Pages /Kids [3 0 R] /Count 1 >>",
+            "<< /Type /Page /Parent 2 0 R /MediaBox [0 0 595 842] /Resources << /Font << /F1 4 0 R >> >> /Contents 5 0 R >>",
+            "<< /Type /Font /Subtype /Type1 /BaseFont /Helvetica /Encoding /WinAnsiEncoding >>",
+            "<< /Length " & text.Length & " >>" & vbLf & "stream" & vbLf & text.ToString & vbLf & "endstream"}
+        Dim latin1 As Encoding = Encoding.GetEncoding(1252)
+        Dim file As New StringBuilder("%PDF-1.4" & vbLf)
+        Dim xref As New StringBuilder("xref" & vbLf & "0 " & (objects.Length + 1) & vbLf & "0000000000 65535 f " & vbLf)
+        For index As Integer = 0 To objects.Length - 1
+            xref.Append(latin1.GetByteCount(file.ToString).ToString("0000000000")).Append(" 00000 n " & vbLf)
+            file.Append(index + 1).Append(" 0 obj" & vbLf).Append(objects(index)).Append(vbLf & "endobj" & vbLf)
+        Next
+        Dim start As Integer = latin1.GetByteCount(file.ToString)
+        file.Append(xref).Append("trailer << /Size ").Append(objects.Length + 1).Append(" /Root 1 0 R >>" & vbLf & "startxref" & vbLf).Append(start).Append(vbLf & "%%EOF" & vbLf)
+        Return latin1.GetBytes(file.ToString)
+    End Function
+
+End Module
