@@ -27,6 +27,24 @@ Public NotInheritable Class MortgageSourcingIntegration
             crmDBA.DataAccess.MsgBox("Mortgage sourcing did not start" & vbCrLf & Sourcing.LastError, MsgBoxStyle.Information, "The Key")
             Return SourcingIntegration.None
         End If
+        ' Each quote becomes a mortgage case of the client's sale, with its documents (the KFI ...).
+        For Each Quote As MortgageQuote In Sourcing.QuoteInformation
+            Dim productId As String = ClientData.CreateProduct("Mortgage", False, True, "Enquiry")
+            Dim dbcp As crmDBA.ClientDataSet.ClientProductsRow = ClientData.DB.ClientProducts.FindByClientRefID(ClientData.ClientRef, productId)
+            dbcp.Description = Quote.Description
+            dbcp.Payment = Quote.InitialCost
+            dbcp.Provider = Quote.Lender
+            Dim dbr As crmDBA.ClientDataSet.MortgageDetailsRow = ClientData.DB.MortgageDetails.FindByClientRefID(ClientData.ClientRef, ClientData.CreateMort(productId))
+            dbr.Loan_Amount = Quote.Loan_Amount
+            dbr.Term = Quote.Term
+            dbr.ERP_Details = Quote.ERC
+            dbr.RateType = Quote.RateType
+            dbr.CurrentRate = Quote.Rate
+            dbr.Portable = Quote.Portable
+            For Each Doc As Document In Quote.Documents
+                ClientData.ImportDoc(Doc.LocalFileLocation, Doc.Description, productId, "", Not Doc.KeepFile)
+            Next
+        Next
         isQuoteOnly = Sourcing.QuoteInformation.Count > 0
     End Function
 
