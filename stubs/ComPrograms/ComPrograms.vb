@@ -4,8 +4,9 @@
 ' and Internet Explorer. Each holds only the members the program calls. The MBL application record
 ' is kept in a file of the user's, where the broker's programs (stubs/MBL) read it; the client
 ' database lives in memory for the process; the document archive is the folder the broker program
-' files in. The other programs' own data (MTE's Access database, Trigold cases, Protection Choices'
-' quotes) is not here, so those calls answer "not found" or "not installed" and no window is shown.
+' files in; MTE's mailing database is the file the MTE stand-in writes (stubs/MBL/MTE). The other
+' programs' own data (Trigold cases, Protection Choices' quotes) is not here, so those calls answer
+' "not found" or "not installed" and no window is shown.
 ' The L&G engine works on the request files it is handed and answers with files beside its answer.
 Imports System.Collections.Generic
 Imports System.Runtime.InteropServices
@@ -162,7 +163,7 @@ Namespace mblMTEData
         End Property
 
         Public Function Connect(ByVal databasePath As String) As Boolean
-            Dim file As String = IO.Path.ChangeExtension(databasePath, ".xml")
+            Dim file As String = IO.Path.ChangeExtension(databasePath.Replace("\"c, IO.Path.DirectorySeparatorChar), ".xml")
             If Not IO.File.Exists(file) Then
                 ErrorDesc = " - the MTE database " & databasePath & " was not found"
                 Return False
@@ -196,7 +197,9 @@ Namespace mblMTEData
         ''' </summary>
         Public Function GetDataFile(ByVal folder As String, ByVal pattern As String) As Boolean
             Dim documents As String = IO.Path.Combine(m_Folder, Data.MainId)
-            Dim files As String() = If(IO.Directory.Exists(documents), IO.Directory.GetFiles(documents, pattern), New String() {})
+            ' The pattern matches names in any case, as on Windows.
+            Dim files As String() = If(IO.Directory.Exists(documents), IO.Directory.GetFiles(documents), New String() {}) _
+                .Where(Function(f) IO.Path.GetFileName(f).ToUpperInvariant Like pattern.ToUpperInvariant).ToArray
             If files.Length = 0 Then
                 ErrorDesc = " - mailing " & Data.MainId & " has no " & pattern & " document"
                 Return False

@@ -652,6 +652,67 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
+    ''' J47 MTE: with MTE in the MBL folder (the stand-in layout, stubs/MBL) and the user's MTE login, the
+    ''' case's MTE link sends the lender's form for the case; when MTE ends the case holds the form's
+    ''' PDF, lists the form with its status, reads AppMethod "MTE" and the lender's reference. Track All
+    ''' brings the lender's acknowledgement, and Open Form sends the listed form again.
+    ''' </summary>
+    <Fact>
+    Public Sub MteLinkSendsTheCaseFormAndBringsItBack()
+        LoadNewClient("Mtesmith")
+        Dim product As ClientDataSet.ClientProductsRow = NewMortgage()
+        Dim root As String = IO.Path.GetDirectoryName(GetType(ProductJobsTests).Assembly.Location)
+        While Not IO.Directory.Exists(IO.Path.Combine(root, "stubs", "MBL"))
+            root = IO.Path.GetDirectoryName(root)
+        End While
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "mbl." & Guid.NewGuid.ToString("N"))
+        Process.Start("cp", String.Format("-r ""{0}"" ""{1}""", IO.Path.Combine(root, "stubs", "MBL", "bin", Environment.GetEnvironmentVariable("BUILD_SLOT") & "", "MBL"), folder)).WaitForExit()
+        Dim login As UserData.UserLoginsRow = AddLogin("MTE", "broker", "secret")
+        Dim mblPath As String = crm.GlobalApp.Links.MBL_datapath
+        crm.GlobalApp.Links.MBL_datapath = folder
+        Dim offered As Boolean, method As String = "", reference As String = ""
+        ' The case's MTE forms, as its MTE list shows them: form, name, application, transmission, lender.
+        Dim listed As Func(Of String()) = Function() crm.GlobalApp.ClientData.DB.MTE.Select("ProductID = '" & product.ID & "'").Cast(Of ClientDataSet.MTERow) _
+            .SelectMany(Function(r) {r.FormType, r.FormName, r.ApplicationStatus, r.TransmissionStatus, r.LenderStatus}).ToArray
+        Dim sent, tracked, again As String()
+        Try
+            WithCase(product.ID, Sub(pd)
+                                     pd.tabs.SelectedTab = pd.MortTab
+                                     pd.MortTabCo.SelectedTab = pd.TabMortApplication
+                                     offered = pd.btnMTEKFI.Visible AndAlso pd.btnMTEAIP.Visible AndAlso pd.btnMTEFAF.Visible
+                                     pd.MortTabCo.SelectedTab = pd.MortMaintab
+                                     pd.MTELink.PerformClick()
+                                     method = pd.AppMethod.Text
+                                     reference = pd.SubmisRef.Text
+                                     sent = listed()
+                                     pd.MortTabCo.SelectedTab = pd.TabPage1
+                                     pd.Mte1.TrackAll1.PerformClick()
+                                     tracked = listed()
+                                     pd.Mte1.OpenForm1.PerformClick()
+                                     again = listed()
+                                 End Sub,
+                     Sub(f)
+                         ' The wait for MTE ends with the program.
+                         If f.GetType.Name <> "FormWait" Then f.Close()
+                     End Sub)
+        Finally
+            login.Delete()
+            crm.GlobalApp.Links.MBL_datapath = mblPath
+            IO.Directory.Delete(folder, True)
+        End Try
+
+        Assert.True(offered)
+        Assert.Equal("MTE", method)
+        Assert.Equal("MTE000001", reference)
+        Assert.Equal({"KFI", "Northgate Building Society", "Complete", "Sent", "KFI sent to Northgate Building Society"}, sent)
+        Assert.Equal({"KFI", "Northgate Building Society", "Complete", "Delivered", "KFI received by Northgate Building Society"}, tracked)
+        Assert.Equal(sent, again)
+        ' The form's PDF, from the link and again from Open Form.
+        Assert.Equal(2, crm.GlobalApp.ClientData.DB.Documents.Select("ProductID = '" & product.ID & "' AND ext = 'PDF' AND Description = 'KFI sent to Northgate Building Society'").Length)
+        Assert.DoesNotContain(m_Boxes, Function(b) b.Contains("MTE"))
+    End Sub
+
+    ''' <summary>
     ''' J46: each plug-in of InsuranceConfig.xml offered in Setup runs from beside the program
     ''' through the runner when chosen at a case's quote button: with their services down the two
     ''' Exchange plug-ins answer with their own errors, and Inertia writes the case for INERTIA.
@@ -759,7 +820,7 @@ Public Class ProductJobsTests
                                     offered = pd.ButtonApply.Visible AndAlso pd.ButtonReview.Visible
                                     pd.ButtonReview.PerformClick()
                                 End Sub)
-            Assert.True(offered)
+        Assert.True(offered)
             OfferIntegration(GalnoRix.Intergration.eIntegrationType.Home, "Elmelia", False)
             Assert.NotEqual("", quoted.ApplicationData_QuoteRef)
             Assert.All(crm.GlobalApp.ClientData.DB.ClientProducts.Select("Provider = 'Elmelia'").Cast(Of ClientDataSet.ClientProductsRow),
