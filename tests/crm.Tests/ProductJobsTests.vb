@@ -613,22 +613,26 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
-    ''' J47: with the broker toolbox installed in the MBL folder (Links), mortgage sourcing from the
-    ''' case hands the client to the broker's application record (the MBL stand-ins) and runs the
-    ''' broker program, waiting for it to end.
+    ''' J47: with the broker toolbox installed in the MBL folder (Links; the stand-in built from
+    ''' stubs/MBL), mortgage sourcing from the case hands the client's fact find to the broker program,
+    ''' waits for it to end and brings each quote it filed in the archive back as a mortgage case of
+    ''' the client with its KFI.
     ''' </summary>
     <Fact>
-    Public Sub MortgageSourcingFromTheCaseHandsTheClientToTheBroker()
+    Public Sub MortgageSourcingFromTheCaseBringsTheBrokersQuotesBackAsCases()
         LoadNewClient("Sourcesmith")
+        With crm.GlobalApp.ClientData.MortgageFactFindRow
+            .Loan_Amount = 150000
+            .Purchase_Price = 200000
+            .Term = 25
+        End With
         Dim product As ClientDataSet.ClientProductsRow = NewMortgage()
+        Dim root As String = IO.Path.GetDirectoryName(GetType(ProductJobsTests).Assembly.Location)
+        While Not IO.Directory.Exists(IO.Path.Combine(root, "stubs", "MBL"))
+            root = IO.Path.GetDirectoryName(root)
+        End While
         Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "mbl." & Guid.NewGuid.ToString("N"))
-        IO.Directory.CreateDirectory(IO.Path.Combine(folder, "toolbox"))
-        IO.File.WriteAllText(IO.Path.Combine(folder, "toolbox", "Update.exe"), "")
-        ' The broker program: a plain program that ends after a moment.
-        IO.Directory.CreateDirectory(IO.Path.Combine(folder, "res"))
-        Dim broker As String = IO.Path.Combine(folder, "res", "MBBRO6.EXE")
-        IO.File.WriteAllText(broker, "#!/bin/sh" & vbLf & "sleep 1" & vbLf)
-        Process.Start("chmod", "+x """ & broker & """").WaitForExit()
+        FileIO.FileSystem.CopyDirectory(IO.Path.Combine(root, "stubs", "MBL", "bin", "MBL"), folder)
         Dim mblPath As String = crm.GlobalApp.Links.MBL_datapath
         crm.GlobalApp.Links.MBL_datapath = folder
         Try
@@ -642,9 +646,15 @@ Public Class ProductJobsTests
                          If f.GetType.Name <> "FormWait" Then f.Close()
                      End Sub)
             Assert.True(enabled)
-            Dim application As Object = CreateObject("mblAppsTmp.mblApps")
-            Assert.Equal("Sourcesmith", CStr(application.GetEntry(4)))
             Assert.DoesNotContain(m_Boxes, Function(b) b.Contains("did not start") OrElse b.Contains("not installed"))
+            Dim client As crmDBA.Client = crm.GlobalApp.ClientData
+            Dim quotes As List(Of ClientDataSet.ClientProductsRow) = client.DB.ClientProducts.Cast(Of ClientDataSet.ClientProductsRow).Where(Function(p) p.ID <> product.ID AndAlso p.Type = "Mortgage").ToList
+            Assert.Equal({"Fenwick Mutual", "Harbour Bank", "Northgate Building Society"}, quotes.Select(Function(p) p.Provider).OrderBy(Function(p) p))
+            For Each quote As ClientDataSet.ClientProductsRow In quotes
+                Assert.True(quote.Payment > 0)
+                Assert.Equal(150000D, CDec(client.DB.MortgageDetails.FindByClientRefID(client.ClientRef, quote.ID).Loan_Amount))
+                Assert.Contains(client.DB.Documents.Cast(Of ClientDataSet.DocumentsRow), Function(d) d.ProductID = quote.ID AndAlso d.Description.StartsWith("KFI " & quote.Provider))
+            Next
         Finally
             crm.GlobalApp.Links.MBL_datapath = mblPath
             IO.Directory.Delete(folder, True)

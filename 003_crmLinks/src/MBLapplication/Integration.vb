@@ -146,7 +146,9 @@ Public NotInheritable Class Integration
 		Dim MBL_Proc As System.Diagnostics.Process
 
 		MBL_pProcessInfo.WindowStyle = ProcessWindowStyle.Normal
-		MBL_pProcessInfo.WorkingDirectory = dataPath & "\res\"
+		' Joined by Path.Combine: under Mono a working folder written with backslashes is not found
+		' and the broker never starts.
+		MBL_pProcessInfo.WorkingDirectory = IO.Path.Combine(dataPath, "res")
 		MBL_pProcessInfo.FileName = getFilename(dataPath)
 
 		Dim waitText As String = "Waiting for Mortgage Broker to finish"

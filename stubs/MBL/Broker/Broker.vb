@@ -21,7 +21,19 @@ Module Broker
         New Object() {"Harbour Bank", 1344, "Lifetime tracker", "tracker", 4.64D, 0D, 0},
         New Object() {"Fenwick Mutual", 1410, "3 year discounted variable rate", "discount", 4.39D, 495D, 3}}
 
+    ''' <summary>
+    ''' This program's folder. Started by its Windows path (...\res\MBBRO67.exe), Mono keeps the
+    ''' backslashes in the program's path and finds no assembly beside it: they are loaded from here.
+    ''' </summary>
+    Private ReadOnly Folder As String = Path.GetDirectoryName(Reflection.Assembly.GetEntryAssembly.Location.Replace("\"c, Path.DirectorySeparatorChar))
+
     Sub Main()
+        AddHandler AppDomain.CurrentDomain.AssemblyResolve, Function(sender, e) Reflection.Assembly.LoadFrom(Path.Combine(Folder, New Reflection.AssemblyName(e.Name).Name & ".dll"))
+        Price()
+    End Sub
+
+    <Runtime.CompilerServices.MethodImpl(Runtime.CompilerServices.MethodImplOptions.NoInlining)>
+    Private Sub Price()
         Dim application As New mblAppsTmp.mblApps
         If Not application.OpenFile() Then Return
         Dim loan As Decimal = CDec(Val(application.GetEntry(32)))
@@ -38,9 +50,9 @@ Module Broker
         ' 0.35% more for each band the loan passes: 60%, 75%, 85% and 90% of the value.
         Dim loading As Decimal = 0.35D * {60, 75, 85, 90}.Count(Function(band) ltv > band)
 
-        Dim folder As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "archive"))
-        Directory.CreateDirectory(folder)
-        SaveSetting("MBL-Toolbox", "Archive", "Folder", folder)
+        Dim archive As String = Path.GetFullPath(Path.Combine(Folder, "..", "archive"))
+        Directory.CreateDirectory(archive)
+        SaveSetting("MBL-Toolbox", "Archive", "Folder", archive)
         Dim applicant As String = application.GetEntry(5) & " " & application.GetEntry(4)
         For Each product As Object() In Products
             Dim rate As Decimal = CDec(product(4)) + loading
@@ -54,7 +66,7 @@ Module Broker
                 {"Arrangementfee", CDec(product(5)).ToString("0")},
                 {"Notes1", rate.ToString("0.00") & "% " & product(3) & If(CInt(product(6)) > 0, " for " & product(6) & " years", " for the term")},
                 {"Notes2", "Total amount payable £" & total.ToString("#,##0.00")}}
-            Archive(folder, applicant, CInt(Val(application.GetEntry(1))), quote)
+            FileQuote(archive, applicant, CInt(Val(application.GetEntry(1))), quote)
         Next
     End Sub
 
@@ -70,7 +82,7 @@ Module Broker
     ''' <summary>
     ''' Files the quote: its zip (merge.xml and the KFI) and then the record the archiver searches.
     ''' </summary>
-    Private Sub Archive(ByVal folder As String, ByVal applicant As String, ByVal clientId As Integer, ByVal quote As Dictionary(Of String, String))
+    Private Sub FileQuote(ByVal folder As String, ByVal applicant As String, ByVal clientId As Integer, ByVal quote As Dictionary(Of String, String))
         Dim key As String = Guid.NewGuid.ToString("N")
         Dim merge As New Xml.XmlDocument
         merge.AppendChild(merge.CreateElement("MERGE.TMP"))

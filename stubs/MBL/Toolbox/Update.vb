@@ -4,7 +4,8 @@
 Module Update
 
     Sub Main(ByVal args As String())
-        Dim folder As String = AppDomain.CurrentDomain.BaseDirectory
+        ' Started by its Windows path (...\toolbox\Update.exe), Mono keeps the backslashes in it.
+        Dim folder As String = IO.Path.GetDirectoryName(Reflection.Assembly.GetEntryAssembly.Location.Replace("\"c, IO.Path.DirectorySeparatorChar))
         Dim info As New Xml.XmlDocument
         info.AppendChild(info.CreateElement("USERINFO"))
         info.DocumentElement.SetAttribute("user", Environment.UserName)
