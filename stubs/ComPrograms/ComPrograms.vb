@@ -216,65 +216,18 @@ Namespace mblMTEData
     ''' TransmissionStatus its sending's, Description the lender's; CaseId the lender's reference.
     ''' </summary>
     Public Class Mailing
-        Private ReadOnly m_Row As DataRow
+        Public ClientId, AppType As Integer
+        Public MainId, LenderName, Status, TransmissionStatus, Description, CaseId As String
+        Public DateTime As Date
 
+        ''' <summary>
+        ''' Each field takes the column of its name.
+        ''' </summary>
         Friend Sub New(ByVal row As DataRow)
-            m_Row = row
+            For Each field As Reflection.FieldInfo In GetType(Mailing).GetFields
+                field.SetValue(Me, row(field.Name))
+            Next
         End Sub
-
-        Public ReadOnly Property ClientId() As Integer
-            Get
-                Return CInt(m_Row("ClientId"))
-            End Get
-        End Property
-
-        Public ReadOnly Property AppType() As Integer
-            Get
-                Return CInt(m_Row("AppType"))
-            End Get
-        End Property
-
-        Public ReadOnly Property MainId() As String
-            Get
-                Return CStr(m_Row("MainId"))
-            End Get
-        End Property
-
-        Public ReadOnly Property LenderName() As String
-            Get
-                Return CStr(m_Row("LenderName"))
-            End Get
-        End Property
-
-        Public ReadOnly Property DateTime() As Date
-            Get
-                Return CDate(m_Row("DateTime"))
-            End Get
-        End Property
-
-        Public ReadOnly Property Status() As String
-            Get
-                Return CStr(m_Row("Status"))
-            End Get
-        End Property
-
-        Public ReadOnly Property TransmissionStatus() As String
-            Get
-                Return CStr(m_Row("TransmissionStatus"))
-            End Get
-        End Property
-
-        Public ReadOnly Property Description() As String
-            Get
-                Return CStr(m_Row("Description"))
-            End Get
-        End Property
-
-        Public ReadOnly Property CaseId() As String
-            Get
-                Return CStr(m_Row("CaseId"))
-            End Get
-        End Property
     End Class
 End Namespace
 

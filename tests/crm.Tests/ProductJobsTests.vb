@@ -144,6 +144,20 @@ Public Class ProductJobsTests
         form.BeginInvoke(New MethodInvoker(AddressOf button.PerformClick))
     End Sub
 
+    ''' <summary>
+    ''' A copy of the MBL folder stand-in as built (stubs/MBL/bin/MBL), for Links' MBL path. Copied by cp:
+    ''' Mono's CopyDirectory leaves its RES empty beside res.
+    ''' </summary>
+    Private Shared Function CopyOfMblFolder() As String
+        Dim root As String = IO.Path.GetDirectoryName(GetType(ProductJobsTests).Assembly.Location)
+        While Not IO.Directory.Exists(IO.Path.Combine(root, "stubs", "MBL"))
+            root = IO.Path.GetDirectoryName(root)
+        End While
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "mbl." & Guid.NewGuid.ToString("N"))
+        Process.Start("cp", String.Format("-r ""{0}"" ""{1}""", IO.Path.Combine(root, "stubs", "MBL", "bin", Environment.GetEnvironmentVariable("BUILD_SLOT") & "", "MBL"), folder)).WaitForExit()
+        Return folder
+    End Function
+
 #End Region
 
     ''' <summary>
@@ -627,12 +641,7 @@ Public Class ProductJobsTests
             .Term = 25
         End With
         Dim product As ClientDataSet.ClientProductsRow = NewMortgage()
-        Dim root As String = IO.Path.GetDirectoryName(GetType(ProductJobsTests).Assembly.Location)
-        While Not IO.Directory.Exists(IO.Path.Combine(root, "stubs", "MBL"))
-            root = IO.Path.GetDirectoryName(root)
-        End While
-        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "mbl." & Guid.NewGuid.ToString("N"))
-        FileIO.FileSystem.CopyDirectory(IO.Path.Combine(root, "stubs", "MBL", "bin", "MBL"), folder)
+        Dim folder As String = CopyOfMblFolder()
         Dim mblPath As String = crm.GlobalApp.Links.MBL_datapath
         crm.GlobalApp.Links.MBL_datapath = folder
         Try
@@ -671,12 +680,7 @@ Public Class ProductJobsTests
     Public Sub MteLinkSendsTheCaseFormAndBringsItBack()
         LoadNewClient("Mtesmith")
         Dim product As ClientDataSet.ClientProductsRow = NewMortgage()
-        Dim root As String = IO.Path.GetDirectoryName(GetType(ProductJobsTests).Assembly.Location)
-        While Not IO.Directory.Exists(IO.Path.Combine(root, "stubs", "MBL"))
-            root = IO.Path.GetDirectoryName(root)
-        End While
-        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "mbl." & Guid.NewGuid.ToString("N"))
-        Process.Start("cp", String.Format("-r ""{0}"" ""{1}""", IO.Path.Combine(root, "stubs", "MBL", "bin", Environment.GetEnvironmentVariable("BUILD_SLOT") & "", "MBL"), folder)).WaitForExit()
+        Dim folder As String = CopyOfMblFolder()
         Dim login As UserData.UserLoginsRow = AddLogin("MTE", "broker", "secret")
         Dim mblPath As String = crm.GlobalApp.Links.MBL_datapath
         crm.GlobalApp.Links.MBL_datapath = folder
