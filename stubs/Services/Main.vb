@@ -9,6 +9,7 @@
 '   ta_sms.asmx                    the TextAnywhere SMS service (SmsService)
 '   addresslist.pce, addresslookup.pce   the AFD postcode lookup (AddressLookup)
 '   VEx.asmx                       the VEx valuation exchange (VExService)
+'   webservices/Service1.asmx      the Brarator service of 012's client (BraratorService)
 ' Any other GET is the update site: the file of that path under <folder>/site, except the licence
 ' server's keys and setups (paths with /keys/ or /setups/), which are always refused.
 ' The services keep what they are sent in <folder> (see each service).
@@ -23,6 +24,7 @@ Module Main
     Private m_QuotePersist2 As SoapService
     Private m_Sms As SoapService
     Private m_VEx As SoapService
+    Private m_Brarator As SoapService
     Private m_Exchange As ExchangeService
     Private m_Elmelia As ElmeliaService
     Private m_Gateway As CardGateway
@@ -43,6 +45,7 @@ Module Main
         m_QuotePersist2 = New SoapService(New QuotePersist2(m_Exchange), "http://exchange.co.uk/")
         m_Sms = New SoapService(New SmsService(m_Folder), "http://ws.textanywhere.net/TA_WS")
         m_VEx = New SoapService(New VExService(m_Folder), "http://tempuri.org/")
+        m_Brarator = New SoapService(New BraratorService, "http://brarator.co.uk/webservices/")
         m_Elmelia = New ElmeliaService
         m_Gateway = New CardGateway
         m_Addresses = New AddressLookup(Path.Combine(m_Folder, "addresses.txt"))
@@ -90,6 +93,8 @@ Module Main
                 m_Sms.Handle(context)
             ElseIf name = "vex.asmx" Then
                 m_VEx.Handle(context)
+            ElseIf name = "service1.asmx" Then
+                m_Brarator.Handle(context)
             ElseIf name = "addresslist.pce" Then
                 SendText(context, 200, "text/xml", m_Addresses.List(request.QueryString("postcode")))
             ElseIf name = "addresslookup.pce" Then
