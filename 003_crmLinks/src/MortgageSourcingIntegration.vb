@@ -42,7 +42,7 @@ Public NotInheritable Class MortgageSourcingIntegration
             dbr.CurrentRate = Quote.Rate
             dbr.Portable = Quote.Portable
             For Each Doc As Document In Quote.Documents
-                ClientData.ImportDoc(Doc.LocalFileLocation, Doc.Description, productId, "", Not Doc.KeepFile)
+                ClientData.ImportDoc(Doc.LocalFileLocation, Doc.Description, productId)
             Next
         Next
         isQuoteOnly = Sourcing.QuoteInformation.Count > 0
