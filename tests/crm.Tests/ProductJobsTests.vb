@@ -769,6 +769,63 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
+    ''' J47 with Trigold's Prospector installed (HKLM\SOFTWARE\Trigold\Prospector: the stand-in,
+    ''' stubs/Trigold, put back afterwards): mortgage sourcing from the case hands Prospector the
+    ''' client's fact find, and each product it prices becomes a mortgage case of the sale with its KFI.
+    ''' </summary>
+    <Fact>
+    Public Sub MortgageSourcingWithTrigoldBringsTheQuotesBackAsCases()
+        LoadNewClient("Trigoldsmith")
+        With crm.GlobalApp.ClientData.MortgageFactFindRow
+            .Loan_Amount = 180000
+            .Purchase_Price = 240000
+            .Term = 25
+        End With
+        Dim product As ClientDataSet.ClientProductsRow = NewMortgage()
+        Dim data As String = IO.Path.Combine(IO.Path.GetTempPath(), "trigold." & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(IO.Path.Combine(data, "thekey"))
+        Dim program As String = IO.Path.GetDirectoryName(GetType(ProductJobsTests).Assembly.Location)
+        While Not IO.Directory.Exists(IO.Path.Combine(program, "stubs", "Trigold"))
+            program = IO.Path.GetDirectoryName(program)
+        End While
+        program = IO.Path.Combine(program, "stubs", "Trigold", "bin", If(Environment.GetEnvironmentVariable("BUILD_SLOT"), ""), "Debug")
+        Dim wasInstalled As Boolean = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Trigold\Prospector") IsNot Nothing
+        Dim key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\Trigold\Prospector")
+        Dim installed As Object() = {key.GetValue("ProgramDataPath"), key.GetValue("ProgramFilesPath")}
+        key.SetValue("ProgramDataPath", data)
+        key.SetValue("ProgramFilesPath", program)
+        key.Flush()
+        ' Setup > Links finds Prospector by the registry (auto-configuration): its data folder.
+        Dim trigoldPath As String = crm.GlobalApp.Links.TRIGOLD_datapath
+        crm.GlobalApp.Links.TRIGOLD_datapath = data
+        Try
+            ' The wait for Prospector ends when it has written its quotes.
+            WithCase(product.ID, Sub(pd) pd.BMortgageSourcing.PerformClick(), Sub(f) If f.GetType.Name <> "FormWait" Then f.Close())
+        Finally
+            crm.GlobalApp.Links.TRIGOLD_datapath = trigoldPath
+            For Each name As String In {"ProgramDataPath", "ProgramFilesPath"}
+                Dim value As Object = installed(If(name = "ProgramDataPath", 0, 1))
+                If value IsNot Nothing Then key.SetValue(name, value) Else key.DeleteValue(name)
+            Next
+            key.Close()
+            If Not wasInstalled Then Microsoft.Win32.Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE\Trigold\Prospector")
+            IO.Directory.Delete(data, True)
+        End Try
+
+        Assert.Equal(4, crm.GlobalApp.ClientData.DB.ClientProducts.Select("Type = 'Mortgage'").Length)
+        Dim quoted As ClientDataSet.ClientProductsRow = Assert.Single(crm.GlobalApp.ClientData.DB.ClientProducts.Select("Provider = 'Harbour Bank'").Cast(Of ClientDataSet.ClientProductsRow))
+        Assert.Equal("5 Year Fixed", quoted.Description)
+        ' 180,000 over 25 years at 4.49% (up to 75% of the value).
+        Assert.Equal(999.48, quoted.Payment)
+        Dim mortgage As ClientDataSet.MortgageDetailsRow = crm.GlobalApp.ClientData.DB.MortgageDetails.FindByClientRefID(quoted.ClientRef, quoted.ID)
+        Assert.Equal({180000, 25}, {mortgage.Loan_Amount, mortgage.Term})
+        Assert.Equal("Fixed", mortgage.RateType)
+        Assert.Equal(4.49F, mortgage.CurrentRate)
+        Assert.Equal("Yes", mortgage.Portable)
+        Assert.Contains(crm.GlobalApp.ClientData.DB.Documents.Cast(Of ClientDataSet.DocumentsRow), Function(d) d.ProductID = quoted.ID AndAlso d.Description = "KFI Harbour Bank 5 Year Fixed")
+    End Sub
+
+    ''' <summary>
     ''' The household quote of a buildings and contents case, from the page the sub type shows
     ''' (a hidden button does not click).
     ''' </summary>
