@@ -117,6 +117,19 @@ Public Class ProductJobsTests
     End Function
 
     ''' <summary>
+    ''' A new client whose mortgage fact find asks for the loan on the price over 25 years, and its mortgage case.
+    ''' </summary>
+    Private Function NewSourcingCase(ByVal surname As String, ByVal loan As Decimal, ByVal price As Decimal) As ClientDataSet.ClientProductsRow
+        LoadNewClient(surname)
+        With crm.GlobalApp.ClientData.MortgageFactFindRow
+            .Loan_Amount = loan
+            .Purchase_Price = price
+            .Term = 25
+        End With
+        Return NewMortgage()
+    End Function
+
+    ''' <summary>
     ''' The user may edit case accounts, a right given on the user's details.
     ''' </summary>
     Private Shared Sub AllowCaseAccounts()
@@ -634,13 +647,7 @@ Public Class ProductJobsTests
     ''' </summary>
     <Fact>
     Public Sub MortgageSourcingFromTheCaseBringsTheBrokersQuotesBackAsCases()
-        LoadNewClient("Sourcesmith")
-        With crm.GlobalApp.ClientData.MortgageFactFindRow
-            .Loan_Amount = 150000
-            .Purchase_Price = 200000
-            .Term = 25
-        End With
-        Dim product As ClientDataSet.ClientProductsRow = NewMortgage()
+        Dim product As ClientDataSet.ClientProductsRow = NewSourcingCase("Sourcesmith", 150000, 200000)
         Dim folder As String = CopyOfMblFolder()
         Dim mblPath As String = crm.GlobalApp.Links.MBL_datapath
         crm.GlobalApp.Links.MBL_datapath = folder
@@ -850,13 +857,7 @@ Public Class ProductJobsTests
     ''' </summary>
     <Fact>
     Public Sub MortgageSourcingWithTrigoldBringsTheQuotesBackAsCases()
-        LoadNewClient("Trigoldsmith")
-        With crm.GlobalApp.ClientData.MortgageFactFindRow
-            .Loan_Amount = 180000
-            .Purchase_Price = 240000
-            .Term = 25
-        End With
-        Dim product As ClientDataSet.ClientProductsRow = NewMortgage()
+        Dim product As ClientDataSet.ClientProductsRow = NewSourcingCase("Trigoldsmith", 180000, 240000)
         Dim data As String = IO.Path.Combine(IO.Path.GetTempPath(), "trigold." & Guid.NewGuid.ToString("N"))
         IO.Directory.CreateDirectory(IO.Path.Combine(data, "thekey"))
         Dim program As String = IO.Path.GetDirectoryName(GetType(ProductJobsTests).Assembly.Location)

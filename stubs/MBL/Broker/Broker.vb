@@ -21,14 +21,8 @@ Module Broker
         New Object() {"Harbour Bank", 1344, "Lifetime tracker", "tracker", 4.64D, 0D, 0},
         New Object() {"Fenwick Mutual", 1410, "3 year discounted variable rate", "discount", 4.39D, 495D, 3}}
 
-    ''' <summary>
-    ''' This program's folder. Started by its Windows path (...\res\MBBRO67.exe), Mono keeps the
-    ''' backslashes in the program's path and finds no assembly beside it: they are loaded from here.
-    ''' </summary>
-    Private ReadOnly Folder As String = Path.GetDirectoryName(Reflection.Assembly.GetEntryAssembly.Location.Replace("\"c, Path.DirectorySeparatorChar))
-
     Sub Main()
-        AddHandler AppDomain.CurrentDomain.AssemblyResolve, Function(sender, e) Reflection.Assembly.LoadFrom(Path.Combine(Folder, New Reflection.AssemblyName(e.Name).Name & ".dll"))
+        LoadLibrariesBeside()
         Price()
     End Sub
 
@@ -50,7 +44,7 @@ Module Broker
         ' 0.35% more for each band the loan passes: 60%, 75%, 85% and 90% of the value.
         Dim loading As Decimal = 0.35D * {60, 75, 85, 90}.Count(Function(band) ltv > band)
 
-        Dim archive As String = Path.GetFullPath(Path.Combine(Folder, "..", "archive"))
+        Dim archive As String = Path.GetFullPath(Path.Combine(Folder(), "..", "archive"))
         Directory.CreateDirectory(archive)
         SaveSetting("MBL-Toolbox", "Archive", "Folder", archive)
         Dim applicant As String = application.GetEntry(5) & " " & application.GetEntry(4)
@@ -105,30 +99,5 @@ Module Broker
         document.SetAttribute("clientid", clientId.ToString)
         record.Save(Path.Combine(folder, key & ".xml"))
     End Sub
-
-    ''' <summary>
-    ''' A one-page PDF of the lines in 10-point Helvetica.
-    ''' </summary>
-    Private Function Pdf(ByVal lines As List(Of String)) As Byte()
-        Dim text As New StringBuilder("BT /F1 10 Tf 12 TL 50 790 Td")
-        For Each line As String In lines
-            text.Append(" (").Append(line.Replace("\", "\\").Replace("(", "\(").Replace(")", "\)")).Append(") Tj T*")
-        Next
-        text.Append(" ET")
-        Dim objects As String() = {"<< /Type /Catalog /Pages 2 0 R >>", "<< /Type /Pages /Kids [3 0 R] /Count 1 >>",
-            "<< /Type /Page /Parent 2 0 R /MediaBox [0 0 595 842] /Resources << /Font << /F1 4 0 R >> >> /Contents 5 0 R >>",
-            "<< /Type /Font /Subtype /Type1 /BaseFont /Helvetica /Encoding /WinAnsiEncoding >>",
-            "<< /Length " & text.Length & " >>" & vbLf & "stream" & vbLf & text.ToString & vbLf & "endstream"}
-        Dim latin1 As Encoding = Encoding.GetEncoding(1252)
-        Dim file As New StringBuilder("%PDF-1.4" & vbLf)
-        Dim xref As New StringBuilder("xref" & vbLf & "0 " & (objects.Length + 1) & vbLf & "0000000000 65535 f " & vbLf)
-        For index As Integer = 0 To objects.Length - 1
-            xref.Append(latin1.GetByteCount(file.ToString).ToString("0000000000")).Append(" 00000 n " & vbLf)
-            file.Append(index + 1).Append(" 0 obj" & vbLf).Append(objects(index)).Append(vbLf & "endobj" & vbLf)
-        Next
-        Dim start As Integer = latin1.GetByteCount(file.ToString)
-        file.Append(xref).Append("trailer << /Size ").Append(objects.Length + 1).Append(" /Root 1 0 R >>" & vbLf & "startxref" & vbLf).Append(start).Append(vbLf & "%%EOF" & vbLf)
-        Return latin1.GetBytes(file.ToString)
-    End Function
 
 End Module
