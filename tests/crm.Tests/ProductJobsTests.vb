@@ -162,13 +162,20 @@ Public Class ProductJobsTests
     ''' Mono's CopyDirectory leaves its RES empty beside res.
     ''' </summary>
     Private Shared Function CopyOfMblFolder() As String
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "mbl." & Guid.NewGuid.ToString("N"))
+        Process.Start("cp", String.Format("-r ""{0}"" ""{1}""", StubBuild("MBL", "MBL"), folder)).WaitForExit()
+        Return folder
+    End Function
+
+    ''' <summary>
+    ''' A stand-in's build folder, stubs/&lt;stub&gt;/bin/[BUILD_SLOT/]&lt;folder&gt; of the checkout the tests run from.
+    ''' </summary>
+    Private Shared Function StubBuild(ByVal stub As String, ByVal folder As String) As String
         Dim root As String = IO.Path.GetDirectoryName(GetType(ProductJobsTests).Assembly.Location)
-        While Not IO.Directory.Exists(IO.Path.Combine(root, "stubs", "MBL"))
+        While Not IO.Directory.Exists(IO.Path.Combine(root, "stubs", stub))
             root = IO.Path.GetDirectoryName(root)
         End While
-        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "mbl." & Guid.NewGuid.ToString("N"))
-        Process.Start("cp", String.Format("-r ""{0}"" ""{1}""", IO.Path.Combine(root, "stubs", "MBL", "bin", Environment.GetEnvironmentVariable("BUILD_SLOT") & "", "MBL"), folder)).WaitForExit()
-        Return folder
+        Return IO.Path.Combine(root, "stubs", stub, "bin", Environment.GetEnvironmentVariable("BUILD_SLOT") & "", folder)
     End Function
 
 #End Region
@@ -860,16 +867,12 @@ Public Class ProductJobsTests
         Dim product As ClientDataSet.ClientProductsRow = NewSourcingCase("Trigoldsmith", 180000, 240000)
         Dim data As String = IO.Path.Combine(IO.Path.GetTempPath(), "trigold." & Guid.NewGuid.ToString("N"))
         IO.Directory.CreateDirectory(IO.Path.Combine(data, "thekey"))
-        Dim program As String = IO.Path.GetDirectoryName(GetType(ProductJobsTests).Assembly.Location)
-        While Not IO.Directory.Exists(IO.Path.Combine(program, "stubs", "Trigold"))
-            program = IO.Path.GetDirectoryName(program)
-        End While
-        program = IO.Path.Combine(program, "stubs", "Trigold", "bin", If(Environment.GetEnvironmentVariable("BUILD_SLOT"), ""), "Debug")
         Dim wasInstalled As Boolean = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Trigold\Prospector") IsNot Nothing
         Dim key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\Trigold\Prospector")
-        Dim installed As Object() = {key.GetValue("ProgramDataPath"), key.GetValue("ProgramFilesPath")}
-        key.SetValue("ProgramDataPath", data)
-        key.SetValue("ProgramFilesPath", program)
+        Dim names As String() = {"ProgramDataPath", "ProgramFilesPath"}
+        Dim installed As Object() = names.Select(Function(name) key.GetValue(name)).ToArray
+        key.SetValue(names(0), data)
+        key.SetValue(names(1), StubBuild("Trigold", "Debug"))
         key.Flush()
         ' Setup > Links finds Prospector by the registry (auto-configuration): its data folder.
         Dim trigoldPath As String = crm.GlobalApp.Links.TRIGOLD_datapath
@@ -879,9 +882,8 @@ Public Class ProductJobsTests
             WithCase(product.ID, Sub(pd) pd.BMortgageSourcing.PerformClick(), Sub(f) If f.GetType.Name <> "FormWait" Then f.Close())
         Finally
             crm.GlobalApp.Links.TRIGOLD_datapath = trigoldPath
-            For Each name As String In {"ProgramDataPath", "ProgramFilesPath"}
-                Dim value As Object = installed(If(name = "ProgramDataPath", 0, 1))
-                If value IsNot Nothing Then key.SetValue(name, value) Else key.DeleteValue(name)
+            For i As Integer = 0 To names.Length - 1
+                If installed(i) IsNot Nothing Then key.SetValue(names(i), installed(i)) Else key.DeleteValue(names(i))
             Next
             key.Close()
             If Not wasInstalled Then Microsoft.Win32.Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE\Trigold\Prospector")

@@ -4,14 +4,12 @@
 Module Update
 
     Sub Main(ByVal args As String())
-        ' Started by its Windows path (...\toolbox\Update.exe), Mono keeps the backslashes in it.
-        Dim folder As String = IO.Path.GetDirectoryName(Reflection.Assembly.GetEntryAssembly.Location.Replace("\"c, IO.Path.DirectorySeparatorChar))
         Dim info As New Xml.XmlDocument
         info.AppendChild(info.CreateElement("USERINFO"))
         info.DocumentElement.SetAttribute("user", Environment.UserName)
         info.DocumentElement.SetAttribute("updated", Now.ToString("yyyy-MM-dd HH:mm:ss"))
         info.DocumentElement.SetAttribute("mode", String.Join(" ", args))
-        info.Save(IO.Path.Combine(folder, "userinfo.xml"))
+        info.Save(Folder() & "userinfo.xml")
     End Sub
 
 End Module
