@@ -128,9 +128,11 @@ Partial Public Class FormWait
 
     ''' <summary>
     ''' Closing can be requested from a process or watcher thread. BeginInvoke re-enters this method
-    ''' on the UI thread without blocking the caller.
+    ''' on the UI thread without blocking the caller. A dialog already closed (Cancel) has no
+    ''' window left to close.
     ''' </summary>
     Public Sub CloseForm()
+        If Not Me.IsHandleCreated Then Return
         If Me.InvokeRequired = True Then
             Dim D As MergeThreadsClose = New MergeThreadsClose(AddressOf Me.CloseForm)
             Me.BeginInvoke(D)

@@ -6,7 +6,8 @@ Public NotInheritable Class MortgageSourcingIntegration
 
     ''' <summary>
     ''' Returns the route that ran, or None when no sourcing application is installed or it failed
-    ''' to start (the reason is shown). isQuoteOnly is True when the run brought quotes back.
+    ''' to start (the reason is shown). isQuoteOnly is True when the run brought quotes back; when
+    ''' it brought none, the reason is shown too.
     ''' </summary>
     Public Shared Function Execute(ByRef ClientData As crmDBA.Client, ByVal LinkInfo As Links, ByRef isQuoteOnly As Boolean, ByVal applicantOption As SourcingApplicantOption) As SourcingIntegration
         Dim Sourcing As iMortgageSourcingIntegrationInterface
@@ -46,6 +47,7 @@ Public NotInheritable Class MortgageSourcingIntegration
             Next
         Next
         isQuoteOnly = Sourcing.QuoteInformation.Count > 0
+        If Not isQuoteOnly Then crmDBA.DataAccess.MsgBox("Mortgage sourcing brought back no quotes" & vbCrLf & Sourcing.LastError, MsgBoxStyle.Information, "The Key")
     End Function
 
 End Class

@@ -158,10 +158,11 @@ Partial Public Class NewMortgage
 
         cboLoanType.Text = m_ffMort.Loan_Purpose
 
-        'Loan Purpose dropdown hidden for fearless
+        'Loan Purpose dropdown hidden for fearless, and disabled: a hidden field is not mandatory
         If CDbl(crm.GlobalApp.User.UserSettings().GetCDversion()) = 100 Then
             Label12.Visible = False
             cboLoanType.Visible = False
+            cboLoanType.Enabled = False
         End If
 
 

@@ -169,6 +169,8 @@ Namespace TrigoldApplication
             If (rd.GetResults(QuotesXmlFilePath, MortgageDetails)) Then
                 ' The quotes list is replaced only on success; otherwise the previous list stays.
                 _MortgageQuotes = rd.MortgageQuotes
+                ' A read that finds no illustration succeeds; its message tells why.
+                _LastError = rd.LastError
                 Return True
             Else
                 ' Replaces rather than appends, so earlier messages are lost when reading the
