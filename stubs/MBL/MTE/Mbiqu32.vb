@@ -1,7 +1,7 @@
 ' Stand-in for MBL's MTE (IQ2\mbiqu32.exe), the program that fills a lender's form (KFI, AIP or full
 ' application) from the application the link hands over (mblApps) and sends it to the lender. There
 ' are no lenders here and no window is shown: it "sends" the form at once and ends, recording the
-' mailing in MTE's mailing database (IQ2\Data\mte.xml, which stubs/ComPrograms' mblMTEData reads) with
+' mailing in MTE's mailing database (IQ2\Data\mte.xml, installed empty, which ComPrograms' mblMTEData reads) with
 ' a PDF of what was sent, Data\<MainId>\0000.pdf. Its command line is the link's: -U user -M password,
 ' -Q the form (else the first of RES\MTELINK's list), -E a mailing to send again, -DI the decision in
 ' principle a full application carries on, -CR MTE's client number (else the application's, entry 1);
