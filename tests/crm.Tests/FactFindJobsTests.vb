@@ -344,6 +344,38 @@ Public Class FactFindJobsTests
     End Sub
 
     ''' <summary>
+    ''' J13 with J47 on a new install (Standard, which hides the loan purpose; the sourcing button
+    ''' waits for a complete mortgage tab): once the New Mortgage tab and its Property page are
+    ''' filled, leaving the tab enables "Mortgage Sourcing &gt;&gt;".
+    ''' </summary>
+    <Fact>
+    Public Sub FilledMortgageTabOfANewInstallEnablesMortgageSourcing()
+        Assert.Equal(SystemInfo.UserSettings.eCDversion.Standard, crm.GlobalApp.User.UserSettings.GetCDversion)
+        Assert.Equal(SystemInfo.UserSettings.eFFsourcingOption.MortgageTabComplete, crm.GlobalApp.User.UserSettings.FactFindMortgageSourcingAvailable)
+        AddClient("Simon", "Sourcesmith")
+        Dim screen As crm.FactFindNew.ClientFactFind = OpenFactFind()
+        Dim factFind As Control = screen.FactFindPanel.Controls(0)
+        Find(Of CheckBox)(factFind, "chkMortgage").Checked = True
+        Assert.False(screen.btnMortgageLinks.Enabled)
+        ShowTab(factFind, "TabNewMort")
+        Dim mortgage As Control = Find(Of Control)(factFind, "NewProperty1")
+        ' The Mortgage page, then the Property page (address, year built, bedrooms, type, tenure).
+        Dim fields As New Dictionary(Of String, String) From {
+            {"numHouseAmount", "240000"}, {"numLoanAmount", "180000"}, {"numTerm", "25"}, {"numDeposit", "60000"}, {"txtDepsitSource", "Savings"},
+            {"Line1", "2 Mill Lane"}, {"Line2", "Leeds"}, {"TxtPostCode", "LS2 2BB"}, {"YearBuilt", "1990"}, {"Bedrooms", "3"},
+            {"PropType", "House Detached"}, {"cboTenure", "Freehold"}}
+        For Each field As KeyValuePair(Of String, String) In fields
+            Find(Of Control)(mortgage, field.Key).Text = field.Value
+        Next
+        For Each answer As String In {"optAddBorrow", "OptPropNonStd", "optSharedOwner"}
+            Find(Of crm.OptionYesNo)(mortgage, answer).SetValue(False)
+        Next
+        Find(Of crm.OptionYesNo)(mortgage, "optOnlyProp").SetValue(True)
+        ShowTab(factFind, "TabMortPref")
+        Assert.True(screen.btnMortgageLinks.Enabled)
+    End Sub
+
+    ''' <summary>
     ''' Clicks a button of the sales screen (the action strip's buttons are its own).
     ''' </summary>
     Private Shared Function ClickSale(ByVal selector As crm.ClientFactFindSelector, ByVal button As String, ByVal answer As Action(Of Form)) As List(Of String)

@@ -858,13 +858,10 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
-    ''' J47 with Trigold's Prospector installed (HKLM\SOFTWARE\Trigold\Prospector: the stand-in,
-    ''' stubs/Trigold, put back afterwards): mortgage sourcing from the case hands Prospector the
-    ''' client's fact find, and each product it prices becomes a mortgage case of the sale with its KFI.
+    ''' Mortgage sourcing from the case, with Trigold's Prospector installed (HKLM\SOFTWARE\Trigold\Prospector:
+    ''' the stand-in, stubs/Trigold, put back afterwards).
     ''' </summary>
-    <Fact>
-    Public Sub MortgageSourcingWithTrigoldBringsTheQuotesBackAsCases()
-        Dim product As ClientDataSet.ClientProductsRow = NewSourcingCase("Trigoldsmith", 180000, 240000)
+    Private Sub SourceWithTrigold(ByVal id As String)
         Dim data As String = IO.Path.Combine(IO.Path.GetTempPath(), "trigold." & Guid.NewGuid.ToString("N"))
         IO.Directory.CreateDirectory(IO.Path.Combine(data, "thekey"))
         Dim wasInstalled As Boolean = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Trigold\Prospector") IsNot Nothing
@@ -879,7 +876,7 @@ Public Class ProductJobsTests
         crm.GlobalApp.Links.TRIGOLD_datapath = data
         Try
             ' The wait for Prospector ends when it has written its quotes.
-            WithCase(product.ID, Sub(pd) pd.BMortgageSourcing.PerformClick(), Sub(f) If f.GetType.Name <> "FormWait" Then f.Close())
+            WithCase(id, Sub(pd) pd.BMortgageSourcing.PerformClick(), Sub(f) If f.GetType.Name <> "FormWait" Then f.Close())
         Finally
             crm.GlobalApp.Links.TRIGOLD_datapath = trigoldPath
             For i As Integer = 0 To names.Length - 1
@@ -889,7 +886,16 @@ Public Class ProductJobsTests
             If Not wasInstalled Then Microsoft.Win32.Registry.LocalMachine.DeleteSubKeyTree("SOFTWARE\Trigold\Prospector")
             IO.Directory.Delete(data, True)
         End Try
+    End Sub
 
+    ''' <summary>
+    ''' J47 with Trigold's Prospector installed: mortgage sourcing from the case hands Prospector the
+    ''' client's fact find, and each product it prices becomes a mortgage case of the sale with its KFI.
+    ''' </summary>
+    <Fact>
+    Public Sub MortgageSourcingWithTrigoldBringsTheQuotesBackAsCases()
+        Dim product As ClientDataSet.ClientProductsRow = NewSourcingCase("Trigoldsmith", 180000, 240000)
+        SourceWithTrigold(product.ID)
         Assert.Equal(4, crm.GlobalApp.ClientData.DB.ClientProducts.Select("Type = 'Mortgage'").Length)
         Dim quoted As ClientDataSet.ClientProductsRow = Assert.Single(crm.GlobalApp.ClientData.DB.ClientProducts.Select("Provider = 'Harbour Bank'").Cast(Of ClientDataSet.ClientProductsRow))
         Assert.Equal("5 Year Fixed", quoted.Description)
@@ -901,6 +907,38 @@ Public Class ProductJobsTests
         Assert.Equal(4.49F, mortgage.CurrentRate)
         Assert.Equal("Yes", mortgage.Portable)
         Assert.Contains(crm.GlobalApp.ClientData.DB.Documents.Cast(Of ClientDataSet.DocumentsRow), Function(d) d.ProductID = quoted.ID AndAlso d.Description = "KFI Harbour Bank 5 Year Fixed")
+    End Sub
+
+    ''' <summary>
+    ''' J47 with Trigold: a fact find with no loan or term brings no product back from Prospector,
+    ''' and the sourcing says why instead of ending with no word.
+    ''' </summary>
+    <Fact>
+    Public Sub MortgageSourcingWithTrigoldThatBringsNoQuoteSaysWhy()
+        LoadNewClient("Noquotesmith")
+        SourceWithTrigold(NewMortgage().ID)
+        Assert.Single(crm.GlobalApp.ClientData.DB.ClientProducts.Select("Type = 'Mortgage'"))
+        Assert.Contains(m_Boxes, Function(b) b.Contains("No illustration found"))
+    End Sub
+
+    ''' <summary>
+    ''' J47: the wait for the broker's program, cancelled while the program runs, returns Cancel to
+    ''' its caller; the program's exit afterwards, handed to the closed dialog from a worker thread
+    ''' as the process's Exited event hands it, throws nothing (it would end the program).
+    ''' </summary>
+    <Fact>
+    Public Sub WaitCancelledWhileItsProgramRunsIgnoresTheProgramsExit()
+        Using program As Process = Process.Start("sleep", "2")
+            Dim wait As New crmLinks.FormWait("Waiting for Mortgage Broker to finish", program)
+            ' Handed below instead, where an exception is caught rather than ending the test run.
+            RemoveHandler program.Exited, AddressOf wait.ProcessExit
+            Dim result As DialogResult
+            Answering(Sub(f) If f Is wait Then Find(Of Button)(f, "Bclose").PerformClick() Else f.Close(), Sub() result = wait.ShowDialog())
+            Assert.Equal(DialogResult.Cancel, result)
+            Assert.False(program.HasExited)
+            program.WaitForExit()
+            Assert.Null(Record.Exception(Sub() Threading.Tasks.Task.Run(Sub() wait.ProcessExit(program, EventArgs.Empty)).GetAwaiter().GetResult()))
+        End Using
     End Sub
 
     ''' <summary>
