@@ -166,16 +166,15 @@ Namespace TrigoldApplication
 
         Private Function getReturndata(ByVal MortgageDetails As MortgageSourcingInfo) As Boolean
             Dim rd As New GetReturnData()
-            If (rd.GetResults(QuotesXmlFilePath, MortgageDetails)) Then
+            Dim read As Boolean = rd.GetResults(QuotesXmlFilePath, MortgageDetails)
+            ' Replaces rather than appends, so earlier messages are lost. A read that finds no
+            ' illustration succeeds, and its message tells why.
+            _LastError = rd.LastError
+            If read Then
                 ' The quotes list is replaced only on success; otherwise the previous list stays.
                 _MortgageQuotes = rd.MortgageQuotes
-                ' A read that finds no illustration succeeds; its message tells why.
-                _LastError = rd.LastError
                 Return True
             Else
-                ' Replaces rather than appends, so earlier messages are lost when reading the
-                ' quotes fails.
-                _LastError = rd.LastError
                 Return False
             End If
         End Function

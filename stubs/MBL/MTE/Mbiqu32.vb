@@ -100,27 +100,12 @@ Module Mbiqu32
     End Function
 
     ''' <summary>
-    ''' The mailings recorded so far, or a new table of them.
+    ''' The mailings recorded so far, in MTE's database (installed empty, with its table's schema).
     ''' </summary>
     Private Function Load(ByVal database As String) As DataTable
-        Dim data As New DataSet("MTE")
-        If File.Exists(database) Then
-            data.ReadXml(database)
-            Return data.Tables("Mailing")
-        End If
-        Directory.CreateDirectory(Path.GetDirectoryName(database))
-        Dim mailings As DataTable = data.Tables.Add("Mailing")
-        mailings.Columns.Add("MainId", GetType(String))
-        mailings.Columns.Add("ClientId", GetType(Integer))
-        mailings.Columns.Add("FormId", GetType(Integer))
-        mailings.Columns.Add("AppType", GetType(Integer))
-        mailings.Columns.Add("LenderName", GetType(String))
-        mailings.Columns.Add("DateTime", GetType(Date))
-        mailings.Columns.Add("Status", GetType(String))
-        mailings.Columns.Add("TransmissionStatus", GetType(String))
-        mailings.Columns.Add("Description", GetType(String))
-        mailings.Columns.Add("CaseId", GetType(String))
-        Return mailings
+        Dim data As New DataSet
+        data.ReadXml(database)
+        Return data.Tables("Mailing")
     End Function
 
     ''' <summary>
