@@ -216,7 +216,8 @@ namespace SourceLibrary
         public static string NegateBool(string aBool, ReturnFormat returnFormat)
         {
             string returnString = "";
-            if (aBool.ToLower() == "true")
+            if (aBool.ToLower() == "true" || aBool.ToLower() == "t" ||
+               aBool.ToLower() == "yes" || aBool.ToLower() == "y")
             {
                 switch (returnFormat)
                 {

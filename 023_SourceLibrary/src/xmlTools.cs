@@ -388,7 +388,7 @@ namespace SourceLibrary
         }
 
         /// <summary>
-        /// Inverts an XML boolean value: "true" becomes "false", any other value becomes "true".
+        /// Inverts an XML boolean value: True/T/Yes/Y becomes "false", any other value becomes "true".
         /// </summary>
         /// <param name="NodePath">The xPath of the Node to be inverted.</param>
         /// <param name="NodeName">The actual Name of the node to be replaced.</param>
