@@ -2,8 +2,8 @@ Option Strict Off
 Option Explicit On
 
 ' The ClientRow members of the Client columns from EmployedTime_Months_2 to Negotiator, and the null
-' tests of UID, Created_Date, Created_By and Last_Modified_Date, as InitClass (ClientDataSet.10.Designer.vb)
-' defines the columns.
+' tests of UID, Created_Date, Created_By and Last_Modified_Date, as InitClass
+' (ClientDataSet.ClientDataTable.InitClass.Designer.vb) defines the columns.
 Partial Public Class ClientDataSet
     Inherits Global.System.Data.DataSet
     
