@@ -1644,7 +1644,7 @@ Public Class SystemData
         ' BtnSave inside Panel1. The hidden list is read again at each level of the recursion.
         SetupValuesHidden.AddRange( _
             Array.ConvertAll( _
-                CType(db.SetupValues.Select("FieldName LIKE 'HD:*'"), DataRow()), _
+                db.SetupValues.Select("FieldName LIKE 'HD:*'"), _
                     New Converter(Of DataRow, String)(AddressOf ConvertGetDataRowName)))
 
         For Each c As Control In container.Controls
