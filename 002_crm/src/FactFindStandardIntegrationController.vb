@@ -59,7 +59,7 @@ Public Class FactFindStandardIntegrationController
             ' life-only quote.
             If MyClientData.GetSalesRelatedBoolean("CombineCI") = True Then
                 .InsuranceRequest.isCriticalIllness = True
-                .InsuranceRequest.CISumassured = CDec(MyClientData.GetSalesRelatedDecimal("CITermCover"))
+                .InsuranceRequest.CISumassured = MyClientData.GetSalesRelatedDecimal("CITermCover")
             Else
                 .InsuranceRequest.isCriticalIllness = False
                 .InsuranceRequest.CISumassured = 0D

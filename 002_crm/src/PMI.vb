@@ -58,7 +58,7 @@ Public Class PMI
 
         'Decide whether to enable the dependants
         Dim isReadOnly As Boolean = m_ClientData.ClientReadOnly Or m_ClientData.IsCurrentSaleReadOnly()
-        If CBool([value]) = True Then
+        If [value] = True Then
             PanelExcess.Visible = True
             ' When read-only, accepted excess details stay visible but the panel is disabled so
             ' they cannot be edited.

@@ -269,9 +269,9 @@ Namespace FactFindNew.Lanvalor
 
 			'---save all the controls on this form
 			dr = Me.m_ffMort
-			Call updateNumeric(dr, "EquityAvailable", CType(Me.txtEquitySavingsAvailable.Text, String))
+			Call updateNumeric(dr, "EquityAvailable", Me.txtEquitySavingsAvailable.Text)
 			dr = Me.m_ffMort
-			Call updateNumeric(dr, "CostOfMoving", CType(Me.txtCostOfMoving.Text, String))
+			Call updateNumeric(dr, "CostOfMoving", Me.txtCostOfMoving.Text)
 
 			dr = Me.m_ffProp
 			Me.opt40PercentQuestion.SaveValue(dr, "FortyPercentOccupationBTL")
