@@ -126,7 +126,7 @@ Public NotInheritable Class Integrations
     Public Function ExecuteFromProduct(ByRef client As crmDBA.Client, ByRef ClientInfo As ClientInformation, ByRef Integration As IntegrationDetail) As Boolean
         Dim objClass As New Core
 
-        objClass.ClientInfo = CType(ClientInfo, Intergration.ClientInformation)
+        objClass.ClientInfo = ClientInfo
 
         'Used for testing
         IntegrationsDiagnostics.DisplayClientInfoForDebugging(ClientInfo)

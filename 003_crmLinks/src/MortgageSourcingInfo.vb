@@ -297,7 +297,7 @@ Public Class MortgageSourcingInfo
         ' Calculate Shared Ownership
         If Me.Shared_Ownership Then
             If Not Me.Valuation.Equals(Decimal.Zero) Then
-                Me.SharedOwnershipValue = CInt(Me.Valuation / 100 * CInt(Me.SharedOwnershipPercentage))
+                Me.SharedOwnershipValue = CInt(Me.Valuation / 100 * Me.SharedOwnershipPercentage)
             End If
         End If
     End Sub

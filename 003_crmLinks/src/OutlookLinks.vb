@@ -426,7 +426,7 @@ Public Class OutlookLinks
                                 drAppt.AllDayEvent = outlookAppointment.AllDayEvent
                             End If
 
-                            If CBool(outlookAppointment.ReminderSet) <> drAppt.ReminderEnabled Then
+                            If outlookAppointment.ReminderSet <> drAppt.ReminderEnabled Then
                                 'the appointment has been edited in outlook
                                 drAppt.ReminderEnabled = outlookAppointment.ReminderSet
                             End If
