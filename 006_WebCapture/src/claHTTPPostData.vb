@@ -396,7 +396,7 @@ Imports System.Reflection
                                 Dim rInsuranceTypeNumber As Integer
                                 If Integer.TryParse(sInsuranceTypeNumber, rInsuranceTypeNumber) Then
                                     If rInsuranceTypeNumber <= Settings.LinkTypes.Count Then
-                                        sValue = CType(Settings.LinkTypes.Item(rInsuranceTypeNumber - 1).eInsuranceType, eIntegrationType).ToString
+                                        sValue = Settings.LinkTypes.Item(rInsuranceTypeNumber - 1).eInsuranceType.ToString
                                     Else
                                         sValue = String.Empty
                                     End If
