@@ -26,8 +26,8 @@ Public Class CustomGridXmlGenerator
             xmlw.WriteStartDocument()
             xmlw.WriteStartElement("GridColumns")
             ' resultId is the enum's numeric value and resultType is its member name.
-            xmlw.WriteAttributeString("resultId", Convert.ToInt32(CType(resultType, CustomGridResultType)))
-            xmlw.WriteAttributeString("resultType", CType(resultType, CustomGridResultType).ToString())
+            xmlw.WriteAttributeString("resultId", Convert.ToInt32(resultType))
+            xmlw.WriteAttributeString("resultType", resultType.ToString())
             xmlw.WriteStartElement("HiddenColumns")
 
             For Each dataColumn As DataColumn In resultPrimaryKeyColumn
