@@ -100,7 +100,7 @@ Partial Public Class Address
             'this uses the provider variable as an indicator to lookup method ie list it returns boolean
             Dim newLookupAddress As New crmLinks.LookupAddress(User)
 
-            If newLookupAddress.Find(CType(PAFprovider, crmLinks.LookupAddress.Provider), Line1.Text, TxtPostCode.Text) = True Then
+            If newLookupAddress.Find(PAFprovider, Line1.Text, TxtPostCode.Text) = True Then
                 'assimilate data from lookup engine, picking up from the LookupAddress class
                 Line1.Text = newLookupAddress.PAFengine.AddessLine1
                 Line2.Text = newLookupAddress.PAFengine.AddessLine2

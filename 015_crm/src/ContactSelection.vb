@@ -217,11 +217,11 @@ Public Class ContactSelection
 
                 m_ContactName = ""
                 Try
-                    m_ContactName = crmDBA.DataAccess.dbnonull(CStr(CustomContactsGridView.GetValueFromGrid(Of String)("contact_branch"))) + vbCrLf
+                    m_ContactName = crmDBA.DataAccess.dbnonull(CustomContactsGridView.GetValueFromGrid(Of String)("contact_branch")) + vbCrLf
                 Catch e As InvalidCastException
                     'No branch
                 End Try
-                m_ContactName += crmDBA.DataAccess.dbnonull(CStr(CustomContactsGridView.GetValueFromGrid(Of String)("Contact_Name")))
+                m_ContactName += crmDBA.DataAccess.dbnonull(CustomContactsGridView.GetValueFromGrid(Of String)("Contact_Name"))
                 RaiseEvent ContactSelected()
             Else
                 ViewContact(m_ContactRef, CanEditContact())

@@ -96,8 +96,8 @@ Public Class ContactView
         If frm.ContactRef <> "" Then
             ' The name must be stored before ContactRef is assigned, because the ContactRef setter
             ' runs RefreshData, which copies m_ContactName into NameLabel.
-            m_ContactName = CStr(frm.ContactName)
-            Me.ContactRef = CStr(frm.ContactRef)
+            m_ContactName = frm.ContactName
+            Me.ContactRef = frm.ContactRef
             RaiseEvent Contact_Changed()
         End If
         frm = Nothing

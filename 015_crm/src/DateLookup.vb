@@ -209,9 +209,9 @@ Public Class DateLookup
         Set(ByVal Value As DateTime)
             Try
                 If Me.DisplayTime Then
-                    txtDate.Text = CDate(Value).ToString("dd/MM/yyyy HH:mm")
+                    txtDate.Text = Value.ToString("dd/MM/yyyy HH:mm")
                 Else
-                    txtDate.Text = CDate(Value).Date.ToShortDateString
+                    txtDate.Text = Value.Date.ToShortDateString
                 End If
                 ' m_OrigValue is the baseline for the past and future checks in Validating.
                 m_OrigValue = txtDate.Text

@@ -38,7 +38,7 @@ Imports System.drawing
     End Sub
 
     Private _maxvalue As Decimal
-    <DefaultValue(CStr("#,##0")), Description("The display format excluding decimal places")> _
+    <DefaultValue("#,##0"), Description("The display format excluding decimal places")> _
     Public Property LostFocusFormat() As String
         Get
             Return mLostFocusFormatProperty
@@ -103,7 +103,7 @@ Imports System.drawing
             mAllowZero = Value
         End Set
     End Property
-    <DefaultValue(CStr("Please enter a value greater than 0"))> _
+    <DefaultValue("Please enter a value greater than 0")> _
     Public Property ZeroValueMessage() As String
         Get
             Return mZeroValueMessage
