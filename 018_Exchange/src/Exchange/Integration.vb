@@ -111,7 +111,7 @@ Public NotInheritable Class Integration
 
             If IsDebug Then
                 dataPost = New PostData
-                Dim ds As DiagnosticsForm = CType(DebugForm, DiagnosticsForm)
+                Dim ds As DiagnosticsForm = DebugForm
                 dataPost.DebugForm = ds
             Else
                 dataPost = New PostData
