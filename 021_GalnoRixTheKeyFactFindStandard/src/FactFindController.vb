@@ -710,7 +710,7 @@ Public Class FactFindController
         Dim objClientCols As IFieldBinding
         For Each objClientCols In Me.FieldBindingClients
             ' Is this the control that called us?
-            If Not CType(sender, Object) Is CType(objClientCols, Object) Then
+            If Not sender Is objClientCols Then
                 objClientCols.BindField(sender, pobjFieldBinding, pintApplicant, pobjValue, pobjValueType)
             End If
         Next

@@ -759,7 +759,7 @@ Namespace Insurance
         .BenefitRate = eBenefitRate.BenefitRateNone
         ' Only the exact, case-sensitive type text "Acc & Sick" is quoted as critical illness, and
         ' terminal illness follows that flag.
-        .isCriticalIllness = CBool(ASU1Control.cboASUtype.Text.Equals("Acc & Sick"))
+        .isCriticalIllness = ASU1Control.cboASUtype.Text.Equals("Acc & Sick")
         .IncludeTerminalIllness = .isCriticalIllness
       End With
       Return Client
@@ -775,7 +775,7 @@ Namespace Insurance
         .MonthlyPayment = ASU1Control.numASUBenefit2.GetDecimal
         .BenefitBasis = eBenefitBasis.BenefitBasisMonthly
         .BenefitRate = eBenefitRate.BenefitRateNone
-        .isCriticalIllness = CBool(ASU1Control.cboASUType2.Text.Equals("Acc & Sick"))
+        .isCriticalIllness = ASU1Control.cboASUType2.Text.Equals("Acc & Sick")
         .IncludeTerminalIllness = .isCriticalIllness
       End With
       Return Client
