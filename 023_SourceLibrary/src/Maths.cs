@@ -17,7 +17,7 @@ namespace SourceLibrary
                 float diffInValues = newValue - oldValue;
                 // Only whole days count; partial days are dropped.
                 int diffInDays = newDate.Subtract(oldDate).Days;
-                proRataValue = (float)((float)diffInDays / 365);
+                proRataValue = (float)diffInDays / 365;
                 proRataValue = 1 - proRataValue;
                 proRataValue *= diffInValues;
     	    }
