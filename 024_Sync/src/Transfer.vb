@@ -188,14 +188,14 @@ Public Class Transfer
                         sda.SelectCommand = New OleDbCommand(sqlcmd, DataConn)
                         sda.Fill(dsChecked3, m_tableList(X))
                     Catch ex As Exception
-                        lasterror = "Error reading table " & CStr(m_tableList(X)) & ex.ToString
-                        DataAccess.ShowError(ex, "Error reading table " & CStr(m_tableList(X)))
+                        lasterror = "Error reading table " & m_tableList(X) & ex.ToString
+                        DataAccess.ShowError(ex, "Error reading table " & m_tableList(X))
                         GoTo syncfailed
                     End Try
 
                     Dim dsChecked2 As DataSet = New DataSet()
                     Try
-                        Dim tblname As String = CStr(m_tableList(X))
+                        Dim tblname As String = m_tableList(X)
                         If X <= LASTSYSTABLE Then
                             tblname = tblname & "*" 'add * for system tables
                         End If
@@ -205,8 +205,8 @@ Public Class Transfer
                             Throw New Exception(lasterror)
                         End If
                     Catch ex As Exception
-                        lasterror = "Error in sync.checkRows table " & CStr(m_tableList(X)) & ex.ToString
-                        DataAccess.ShowError(ex, "Error in sync.checkRows table " & CStr(m_tableList(X)))
+                        lasterror = "Error in sync.checkRows table " & m_tableList(X) & ex.ToString
+                        DataAccess.ShowError(ex, "Error in sync.checkRows table " & m_tableList(X))
                         GoTo syncfailed
                     End Try
 
@@ -295,8 +295,8 @@ Public Class Transfer
                                 properUpdate(dsChecked2, m_tableList(X), DBSettingClient)
                                 downloadCount = downloadCount + dsChecked2.Tables(0).Rows.Count
                             Catch ex2 As Exception
-                                lasterror = "Error saving sync data to Table " & CStr(m_tableList(X)) & ex2.ToString
-                                DataAccess.ShowError(ex2, "Error saving sync data to Table " & CStr(m_tableList(X)))
+                                lasterror = "Error saving sync data to Table " & m_tableList(X) & ex2.ToString
+                                DataAccess.ShowError(ex2, "Error saving sync data to Table " & m_tableList(X))
                                 syncDatabase = False
                                 GoTo syncfailed
                             End Try
