@@ -270,7 +270,7 @@ Public Class AdminDiary
                 Dim row As crmDBA.ClientDataSet.ClientTasksRow
 
                 ' The row is found in the loaded client's data set, not in the grid's data.
-                row = DirectCast(GlobalApp.ClientData.DB.ClientTasks.FindByClientRefProductIDTaskID(GlobalApp.ClientData.ClientRef, prodID, taskID), crmDBA.ClientDataSet.ClientTasksRow)
+                row = GlobalApp.ClientData.DB.ClientTasks.FindByClientRefProductIDTaskID(GlobalApp.ClientData.ClientRef, prodID, taskID)
 
                 If row Is Nothing Then
                     GlobalFunctions.MsgBox("Error opening taskID " & taskID, MsgBoxStyle.Information, "The Key", False)
@@ -412,7 +412,7 @@ Public Class AdminDiary
         If IsNothing(CType(CustomAdminDiaryTasksGridView.CustomisedDataView, DataGridView).DataSource) Then
             Exit Sub
         End If
-        GridStyles.SetGridStyle(CType(CustomAdminDiaryTasksGridView.CustomisedDataView, Object))
+        GridStyles.SetGridStyle(CustomAdminDiaryTasksGridView.CustomisedDataView)
         DiaryTimer.Enabled = False
     End Sub
 End Class

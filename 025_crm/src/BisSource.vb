@@ -114,7 +114,7 @@ Public Class BisSource
 
         ' The code/ref panel is hidden for Introducer. Hiding the parent panel makes
         ' cboBisCode.Visible False, so the completeness checks then skip the code.
-        Me.PanelBis.Visible = CBool(cboSource.Text <> "Introducer")
+        Me.PanelBis.Visible = cboSource.Text <> "Introducer"
         ' Free text is allowed unless configured codes exist for this source.
         cboBisCode.DropDownStyle = ComboBoxStyle.DropDown
 

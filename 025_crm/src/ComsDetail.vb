@@ -84,7 +84,7 @@ Public Class ComsDetail
     ''' the splits before it left, and shows what remains as the net.
     ''' </summary>
     Public Sub UpdateSplitControlsGrossAmount()
-        NetAmount.Value = CDbl(NetForGross(CDec(TextBoxGrossAmount.GetDecimal)))
+        NetAmount.Value = CDbl(NetForGross(TextBoxGrossAmount.GetDecimal))
     End Sub
 
     Private Function NetForGross(ByVal gross As Decimal) As Decimal

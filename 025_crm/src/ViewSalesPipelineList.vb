@@ -75,7 +75,7 @@ Public Class ViewSalesPipelineList
         Get
             ' The exact type must match, so a subclass of DataGridView counts as 0 sales.
             If Me.CustomAdminPipelineSalesGridView.CustomisedDataView.GetType Is GetType(DataGridView) Then
-                Return DirectCast(CObj(Me.CustomAdminPipelineSalesGridView.CustomisedDataView), DataGridView).RowCount
+                Return DirectCast(Me.CustomAdminPipelineSalesGridView.CustomisedDataView, DataGridView).RowCount
             End If
             Return 0
         End Get

@@ -27,7 +27,7 @@ Public Class ViewSourcingSystemProviderDetailEdit
                     If Not mSourcingSystemItems Is Nothing Then
                         ' The row's SourcingSystemID is only overwritten when a system is
                         ' selected. Otherwise it keeps its earlier value.
-                        If Not mSourcingSystemItems.SelectedItem Is Nothing Then .SourcingSystemID = CType(mSourcingSystemItems.SelectedItem, ComboBoxItem).Id
+                        If Not mSourcingSystemItems.SelectedItem Is Nothing Then .SourcingSystemID = mSourcingSystemItems.SelectedItem.Id
                     End If
 
                     .SourcingProviderCode = txtProviderCode.Text.Trim

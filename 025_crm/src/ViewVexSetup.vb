@@ -25,12 +25,12 @@ Public Class ViewVexSetup
     Dim mDataLoaded As Boolean = False
 
     Public Sub LoadData()
-        txtInstructionURL.Text = CStr(User.GetValue("VExInstructionURL", ""))
-        txtUsername.Text = CStr(User.GetValue("VExInstructionUsername", ""))
-        txtPassword.Text = CStr(User.GetValue("VExInstructionPassword", ""))
-        txtSourceGUID.Text = CStr(User.GetValue("VExInstructionSourceGUID", ""))
+        txtInstructionURL.Text = User.GetValue("VExInstructionURL", "")
+        txtUsername.Text = User.GetValue("VExInstructionUsername", "")
+        txtPassword.Text = User.GetValue("VExInstructionPassword", "")
+        txtSourceGUID.Text = User.GetValue("VExInstructionSourceGUID", "")
 
-        txtInformationURL.Text = CStr(User.GetValue("VExInformationURL", ""))
+        txtInformationURL.Text = User.GetValue("VExInformationURL", "")
 
         Me.cboRetainInstructions_Populate()
         Me.cboRetainStatusNotifications_Populate()

@@ -344,9 +344,9 @@ Public Class frmConfigurableListDetail
         ' disposed, so field controls stay usable by their list detail.
         For i As Integer = Me.Controls.Count - 1 To 0 Step -1
             Select Case True
-                Case CType(Me.Controls(i), Control) Is btnOK
-                Case CType(Me.Controls(i), Control) Is btnCancel
-                Case CType(Me.Controls(i), Control) Is cbxBatchMode
+                Case Me.Controls(i) Is btnOK
+                Case Me.Controls(i) Is btnCancel
+                Case Me.Controls(i) Is cbxBatchMode
                 Case Else
                     Me.Controls.Remove(Me.Controls(i))
             End Select

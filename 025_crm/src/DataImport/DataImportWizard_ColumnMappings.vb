@@ -264,7 +264,7 @@ Public Class DataImportWizard_ColumnMappings
         If Not Me.DestinationColumnNames.Items.Contains(value) Then
           ' remove the item from the list of possible items when the control is hidden since it is 
           Me.DestinationColumnNames.Items.Add(value)
-          Me._destinationColumnNameToRemoveOnHide = CStr(value)
+          Me._destinationColumnNameToRemoveOnHide = value
         End If
 
         Me.DestinationColumnNames.Text = value

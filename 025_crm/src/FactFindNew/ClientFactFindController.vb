@@ -112,7 +112,7 @@ Public Class ClientFactFindController : Implements IDisposable
             FactFindSummaryButton = Me._objClientFactFind.btnFactFindSummary
             ' The summary button is shown only when a FactFindSummaryTemplate setting exists. Its
             ' click handler opens that same reference.
-            FactFindSummaryButton.Visible = CBool(GlobalApp.User.GetValue("FactFindSummaryTemplate", "") <> String.Empty)
+            FactFindSummaryButton.Visible = GlobalApp.User.GetValue("FactFindSummaryTemplate", "") <> String.Empty
             NextButton = Me._objClientFactFind.btnNext
             PreviousLinkLabelControl = Me._objClientFactFind.lnkPrevoius
             NotesControl = Me._objClientFactFind.Notes1
@@ -220,7 +220,7 @@ Public Class ClientFactFindController : Implements IDisposable
             If Not ClientData.FactFindCompleted Then
                 GlobalFunctions.MsgBox("The Fact Find is not completed. Please ensure you book a follow up meeting with your client.", MsgBoxStyle.Information, "The Key", False)
                 ' Automaticly create a task of type Meeting Outcome
-                GlobalApp.ClientData.CreateTask("", "", "Meeting Outcome", "", 0, CDate(Now).AddHours(24).ToString, GlobalApp.ClientData.DB.Client(0).Advisor, "", "Normal", "Outstanding", Nothing, Nothing, Nothing, Nothing)
+                GlobalApp.ClientData.CreateTask("", "", "Meeting Outcome", "", 0, Now.AddHours(24).ToString, GlobalApp.ClientData.DB.Client(0).Advisor, "", "Normal", "Outstanding", Nothing, Nothing, Nothing, Nothing)
             End If
         End If
 
@@ -256,7 +256,7 @@ Public Class ClientFactFindController : Implements IDisposable
     Friend Sub ClientFactFindLoadHandler(ByVal sender As Object, ByVal e As EventArgs)
         ' Print preview is offered when a mortgage template path is set or the standard templates
         ' are switched on. These are the two branches of the click handler.
-        PrintPreviewButton.Visible = CBool(GlobalApp.User.GetValue("FFMortTemplate", "") <> "") Or GlobalApp.User.GetValue("FactFindStandard", "") = "True"
+        PrintPreviewButton.Visible = GlobalApp.User.GetValue("FFMortTemplate", "") <> "" Or GlobalApp.User.GetValue("FactFindStandard", "") = "True"
         ' Earlier versions cannot be opened from inside the snapshot viewer.
         Me.ClientFactFind.lnkPrevoius.Visible = Not _objContainerForm.GetType Is GetType(SnapShotViewer)
         FactFindControl.ShowIntegrationButtons = _ShowIntegrationButtons

@@ -107,7 +107,7 @@ Namespace Mailshot
                     For Each ChkAdvisor In advisorlist.CheckedItems
                         AdvisorFilter.Append("'")
                         ' Single quotes are doubled so a ref cannot end the quoted literal.
-                        AdvisorFilter.Append(Replace(CStr(ChkAdvisor.Ref), "'", "''"))
+                        AdvisorFilter.Append(Replace(ChkAdvisor.Ref, "'", "''"))
                         AdvisorFilter.Append("',")
                     Next
                 Else
@@ -116,7 +116,7 @@ Namespace Mailshot
                     For Each Advisor In advisorlist.Items
                         If advisorlist.CheckedItems.Contains(Advisor) = False Then
                             AdvisorFilter.Append("'")
-                            AdvisorFilter.Append(Replace(CStr(Advisor.Ref), "'", "''"))
+                            AdvisorFilter.Append(Replace(Advisor.Ref, "'", "''"))
                             AdvisorFilter.Append("',")
                         End If
                     Next
