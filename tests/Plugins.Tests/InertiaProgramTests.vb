@@ -58,7 +58,7 @@ Public Class InertiaProgramTests
                                Assert.True(q.Premium > 0)
                                Assert.Equal("CMP-7", q.ApplicationData.ComparisonRef)
                            End Sub)
-        Dim Summary As Document = CType(Runner.QuoteInfo.Documents(0), Document)
+        Dim Summary As Document = Runner.QuoteInfo.Documents(0)
         Assert.Contains("Harbour Home Buildings and Contents", File.ReadAllText(Summary.LocalFileLocation))
     End Sub
 

@@ -174,13 +174,13 @@ Public Class PlugInServiceTests
         Dim Info As ClientInformation = NewClientInfo()
         Dim Runner As New Core With {.ClientInfo = Info}
         Assert.True(Runner.Start(Detail("GalnoRixIntegrationElmelia.dll")), Runner.LastError)
-        Dim Quote As InsuranceQuote = CType(Runner.QuoteInfo.InsuranceQuotes(0), InsuranceQuote)
+        Dim Quote As InsuranceQuote = Runner.QuoteInfo.InsuranceQuotes(0)
         Assert.True(Quote.Premium > 0)
         Assert.Contains("LS1 1AA", Quote.Notes)
 
         Info.ApplicationData.QuoteRef = Quote.Reference
         Assert.True(Runner.Start(Detail("GalnoRixIntegrationElmelia.dll")), Runner.LastError)
-        Dim Again As InsuranceQuote = CType(Runner.QuoteInfo.InsuranceQuotes(0), InsuranceQuote)
+        Dim Again As InsuranceQuote = Runner.QuoteInfo.InsuranceQuotes(0)
         Assert.Equal(Quote.Reference, Again.Reference)
         Assert.Equal(Quote.Premium, Again.Premium)
     End Sub

@@ -300,7 +300,7 @@ Public Class ProductJobsTests
 
         Assert.Equal(900D, net)
         Assert.Equal(900D, CDec(product.CommissionAmount))
-        Assert.Equal(1000D, CDec(product.GrossCommission))
+        Assert.Equal(1000D, product.GrossCommission)
         Assert.Equal(350D, CDec(product.Commission_Retained))
     End Sub
 
