@@ -70,7 +70,7 @@ Public Class ASU
         numASUbenefit.Text = m_ClientData.GetSalesRelatedValue("ASUbenefit")
         ' With version 220 the frequency is neither loaded nor saved, so any stored ASUfeq value
         ' is left unchanged.
-        If GlobalApp.User.UserSettings().GetCDversion() <> 220 Then
+        If GlobalApp.User.UserSettings().GetCDversion() <> crmDBA.SystemInfo.UserSettings.eCDversion.Pink Then
             cboASUfeq.Text = m_ClientData.GetSalesRelatedValue("ASUfeq")
         End If
         numASUterm.Text = m_ClientData.GetSalesRelatedValue("ASUterm")
@@ -79,7 +79,7 @@ Public Class ASU
 
         ButtonIPQuote.Enabled = _ShowIntegrationButtons And FactFindStandardIntegrationController.IsIntegrationControlVisible(GalnoRix.Intergration.eIntegrationType.Protection, m_ClientData)
 
-        If GlobalApp.User.UserSettings().GetCDversion() = 220 Then
+        If GlobalApp.User.UserSettings().GetCDversion() = crmDBA.SystemInfo.UserSettings.eCDversion.Pink Then
             'Ascender (replace asg ASU) doesn't allow frequency, only annual
             Label6.Visible = False
             cboASUfeq.Visible = False
@@ -114,7 +114,7 @@ Public Class ASU
         End If
         m_ClientData.SetSalesRelatedValue("ASUtype", cboASUtype.Text)
         m_ClientData.SetSalesRelatedValue("ASUbenefit", numASUbenefit.Text)
-        If GlobalApp.User.UserSettings().GetCDversion() <> 220 Then
+        If GlobalApp.User.UserSettings().GetCDversion() <> crmDBA.SystemInfo.UserSettings.eCDversion.Pink Then
             m_ClientData.SetSalesRelatedValue("ASUfeq", cboASUfeq.Text)
         End If
         m_ClientData.SetSalesRelatedValue("ASUterm", numASUterm.Text)

@@ -39,7 +39,7 @@ Public Class Budget
         Me.numBudget4.Value = m_ClientData.GetCommits("Child Maintenance")
         ' Under this setting the maintenance type is hidden and not loaded, though SaveData still
         ' writes the combo's selection.
-        If GlobalApp.User.UserSettings.GetCDversion = 370 Then
+        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
             txtBudget4A.Visible = False
         Else
 

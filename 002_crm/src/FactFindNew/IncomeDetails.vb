@@ -77,7 +77,7 @@ Public Class IncomeDetails
 #Region " Form Event Handlers "
     Private Sub IncomeDetails_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The proof-of-earnings notice is shown only when the version setting is exactly 325.
-        Me.lblLanvalorMessage.Visible = If(User.UserSettings.GetCDversion = 325, True, False)
+        Me.lblLanvalorMessage.Visible = If(User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor, True, False)
         ' This runs after any ReadOnly set before Show, so a single client's second panel ends up
         ' locked whatever ReadOnly was set to.
         If _objClientData.isJoint = False Then

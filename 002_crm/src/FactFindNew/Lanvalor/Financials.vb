@@ -157,7 +157,7 @@ Namespace FactFindNew.Lanvalor
 		''' </summary>
 		Protected Overrides Sub InitializeMandatoryStatus()
 
-			Dim lngUserVersion As crmDBA.SystemInfo.UserSettings.eCDversion = 325
+			Dim lngUserVersion As crmDBA.SystemInfo.UserSettings.eCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor
 
 			'---set the mandatory status specific to this app type
 			If Me.LanvalorFactFindType = Lanvalor.FactFindType.MortgageFound Or _

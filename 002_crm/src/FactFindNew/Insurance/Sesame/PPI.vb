@@ -212,7 +212,7 @@ Namespace FactFindNew.Insurance.Sesame
             End If
 
             ' For this CD version the benefit is asked as a percentage, not in pounds.
-            If (GlobalApp.User.UserSettings().GetCDversion = 325) Then
+            If (GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor) Then
                 Label8.Text = "What level of benefit is required %"
             End If
 
