@@ -210,7 +210,7 @@ Namespace MBLapplication
             End If
 
             'setting the budget using the sales related data.
-            If cd.SystemData.UserSettings.GetCDversion = 220 Then
+            If cd.SystemData.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Pink Then
                 If cd.GetSalesRelatedValue("SpecifiedBudget").Length > 0 Then
                     mblAppsTmp.SetEntry(558, cd.GetSalesRelatedDecimal("SpecifiedBudget"))
                 End If

@@ -58,7 +58,7 @@ Public NotInheritable Class Integration
 	End Enum
 	Private Function NewClientNextNumerOption(ByRef cd As crmDBA.Client) As ClientIDOptions
 		Select Case cd.SystemData.UserSettings.GetCDversion
-			Case 140
+			Case crmDBA.SystemInfo.UserSettings.eCDversion.SELNOVAN
 				Return ClientIDOptions.CreateNewClientBrokerNextNumber
 			Case Else
 				Return ClientIDOptions.DontUseClientID
@@ -660,7 +660,7 @@ Public NotInheritable Class Integration
 	Private Function getClientId() As Integer
 
 		Dim ClientIDOption As ClientIDOptions
-		If _ClientData.SystemData.UserSettings.GetCDversion = 140 Then
+		If _ClientData.SystemData.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.SELNOVAN Then
 			ClientIDOption = ClientIDOptions.CreateNewClientBrokerNextNumber
 		End If
 		ClientIDOption = ClientIDOptions.DontUseClientID
