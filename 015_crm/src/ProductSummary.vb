@@ -52,7 +52,7 @@ Partial Public Class ProductSummary
             SetCountryAdviseGivenInVisible = False
         End If
 
-        If GlobalApp.User.UserSettings().GetCDversion() = 325 Then
+        If GlobalApp.User.UserSettings().GetCDversion() = crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor Then
             Dim CanEdit As Boolean = GlobalApp.ClientData.FactFindCompleted
             Dim ClientPosition As String = Nothing
 
