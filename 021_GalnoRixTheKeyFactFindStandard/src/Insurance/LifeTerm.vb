@@ -148,7 +148,7 @@ Public Class LifeTerm
     ''' <param name="bChangedValue"></param>
     ''' <remarks></remarks>
     Private Sub optExistLife_ValueChanged(ByVal sender As Object, ByVal bChangedValue As Boolean) Handles optExistLife.ValueChanged
-        If GlobalApp.User.UserSettings.GetCDversion = 325 Then
+        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor Then
             If Me.optExistLife.Visible And Me.optExistLife.GetValue = True Then
                 ' The reminder is suppressed in client mode and repeats each time the answer
                 ' changes to Yes while visible.
