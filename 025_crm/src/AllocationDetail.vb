@@ -180,7 +180,7 @@ Public Class AllocationDetail
               Select Case m_Splits(_ID).Type
                 Case "Network"
                   ' Network splits are stored as "Packager" only when this setting returns 375.
-                  If GlobalApp.User.UserSettings.GetCDversion = 375 Then
+                  If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.FenvaDor Then
                     _SplitRow.Type = "Packager"
                   End If
                 Case "Advisor"

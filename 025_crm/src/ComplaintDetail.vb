@@ -50,7 +50,7 @@ Public Class ComplaintDetail
         Me.cboCompType.Text = m_ComRec.Complaint_Type
 
         'If 375 is set in the CDVersion in the registry then show the outcome
-        If CInt(GlobalApp.User.UserSettings.GetCDversion) = 375 Then
+        If CInt(GlobalApp.User.UserSettings.GetCDversion) = crmDBA.SystemInfo.UserSettings.eCDversion.FenvaDor Then
             Me.OutCome.Visible = True
             Me.dteUpheld.Visible = False
             Me.DateOrOutCome.Text = "Outcome"

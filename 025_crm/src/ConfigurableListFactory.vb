@@ -42,7 +42,7 @@ Public Class ConfigurableListFactory
                     AddToCatalogue(AddressOf CreateNPWStatusListDetail)
                 End If
                 ' These lists are offered only for edition 370.
-                If GlobalApp.User.UserSettings.GetCDversion = 370 Then
+                If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
 
                     AddToCatalogue(AddressOf CreateCAGIDetail)
                     AddToCatalogue(AddressOf CreateIncomeProtectionCategoryListDetail)
@@ -58,7 +58,7 @@ Public Class ConfigurableListFactory
 
                 End If
                 ' These lists are offered only for edition 325.
-                If GlobalApp.User.UserSettings.GetCDversion = 325 Then
+                If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor Then
 
                     AddToCatalogue(AddressOf CreateLanvalorClientStatusListDetail)
                     AddToCatalogue(AddressOf CreateLanvalorOurServicesListDetail)

@@ -6,7 +6,7 @@ Public Class MonthlyCosts
         _summaryTemplateDocRef = GlobalApp.User.GetValue("RecommendationSummaryTemplate", "")
         ' The second applicant's cover is only editable for joint clients.
         Me.TermAssuranceApp2.Enabled = GlobalApp.ClientData.isJoint()
-        Me.ViewSummary.Visible = (GlobalApp.User.UserSettings().GetCDversion <> 325)
+        Me.ViewSummary.Visible = (GlobalApp.User.UserSettings().GetCDversion <> crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor)
         ' Set the button's state from the loaded template and the starting total before any
         ' typing.
         EnableViewSummary()

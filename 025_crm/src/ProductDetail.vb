@@ -162,7 +162,7 @@ Partial Public Class ProductDetail
         End If
 
         'Renaming providers
-        If GlobalApp.User.UserSettings.GetCDversion = 325 Then ' pen and paper
+        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor Then ' pen and paper
             ' New products for a "Protection Only" client cannot be Mortgage. The item can only be
             ' removed after the type list is filled above.
             If String.Compare(GlobalApp.ClientData.DB.Client2(0).InitialClientPosition, "Protection Only", True) = 0 AndAlso _
@@ -339,7 +339,7 @@ Partial Public Class ProductDetail
             If GlobalApp.CurrentUser.Advisor Then
                 cboPipeline.Enabled = False
             Else
-                If m_ProductRec.Introducer = "" And GlobalApp.User.UserSettings.GetCDversion() = 140 Then
+                If m_ProductRec.Introducer = "" And GlobalApp.User.UserSettings.GetCDversion() = crmDBA.SystemInfo.UserSettings.eCDversion.SELNOVAN Then
                     GlobalFunctions.MsgBox("Pipeline option not available, no introducer selected", MsgBoxStyle.Information, "The Key", False)
                     cboPipeline.Enabled = False
                 End If
@@ -402,7 +402,7 @@ Partial Public Class ProductDetail
         Me.ButtonMortgageProtection.Text = GlobalApp.User.GetValue("ButtonLabelTermLife", "Life")
         Me.ButtonInsuranceIncomeProtectionQuote.Text = GlobalApp.User.GetValue("ButtonLabelProtection", "Protection")
 
-        If GlobalApp.User.UserSettings.GetCDversion = 325 Then
+        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor Then
             bMBLNTUSubmitted = GlobalApp.ClientData.FactFindCompleted
             initialClientPosition = Nothing
             If Not GlobalApp.ClientData.DB.Client2(0).IsInitialClientPositionNull Then

@@ -93,7 +93,7 @@ Public Class ReportsSection
         ' added it.
         Branch.Text = GlobalApp.CurrentUser.Branch
 
-        If CInt(GlobalApp.User.UserSettings.GetCDversion) = 140 Then
+        If CInt(GlobalApp.User.UserSettings.GetCDversion) = crmDBA.SystemInfo.UserSettings.eCDversion.SELNOVAN Then
         End If
 
 
@@ -116,7 +116,7 @@ Public Class ReportsSection
 
         ' Region is shown only for CD version 325. Both run paths pass Region only while the combo
         ' is visible, so pOPTREGION has no effect elsewhere.
-        If CInt(GlobalApp.User.UserSettings.GetCDversion) = 325 Then
+        If CInt(GlobalApp.User.UserSettings.GetCDversion) = crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor Then
             lblRegion.Visible = True
             cboRegion.Visible = True
             GlobalApp.User.FillRegionCombo(cboRegion)

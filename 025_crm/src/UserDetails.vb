@@ -42,7 +42,7 @@ Public Class UserDetails
             Exit Sub
         End If
 
-        If GlobalApp.User.UserSettings.GetCDversion = 370 Then
+        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
             Label1.Visible = False
             UsersCompanyName.Visible = False
             lblBranchTeam.Text = "Firm Name"
@@ -118,7 +118,7 @@ Public Class UserDetails
             CkBIsReadonly.Checked = _UserRec.ReadOnly_Access_To_Client_Data
         End If
 
-        If GlobalApp.User.UserSettings.GetCDversion = 370 Then
+        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
             Dim indx As Integer = CboPrimaryRole.FindStringExact(_UserRec.Primary_Role)
             ' An unknown or empty Primary_Role falls back to index 1, "Advisor" in the designer
             ' list. The later removal of the last entry does not shift this index.
@@ -157,7 +157,7 @@ Public Class UserDetails
         JobTitle.DataBindings.Add(New System.Windows.Forms.Binding("Text", _UserRec, "Job_Title"))
         Dim IsNotSesameEmp As Boolean = True
 
-        If GlobalApp.User.UserSettings.GetCDversion = 370 Then
+        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
             Branch.DropDownStyle = ComboBoxStyle.DropDownList
             Dim ds As DataSet = GlobalFunctions.g_Compliance.Search.GetFirmsDataSet("")
             Dim dr As DataRow
@@ -333,7 +333,7 @@ Public Class UserDetails
         If IsNew = True Then OK.Enabled = False
         UserName.Focus()
 
-        If GlobalApp.User.UserSettings.GetCDversion() = 340 Then
+        If GlobalApp.User.UserSettings.GetCDversion() = crmDBA.SystemInfo.UserSettings.eCDversion.Cobalt Then
 
             chkIntroducerRole.Visible = False
         End If
@@ -418,7 +418,7 @@ Public Class UserDetails
 
         crmDBA.DataAccess.updateBoolean(_UserRec, "Edit_Users", EditUsers.Checked)
         crmDBA.DataAccess.updateBoolean(_UserRec, "Disable_Login", Disabled.Checked)
-        If GlobalApp.User.UserSettings.GetCDversion = 370 Then
+        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
             _UserRec.Primary_Role = CboPrimaryRole.Text
 
 
@@ -497,7 +497,7 @@ Public Class UserDetails
 
         ' Copy the branch into the company name before Company_Name is written below. In this mode
         ' the branch combo holds firm names.
-        If GlobalApp.User.UserSettings.GetCDversion = 370 Then
+        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
             If Branch.Text.Length > 0 Then
                 UsersCompanyName.Text = Branch.Text
             End If
@@ -638,7 +638,7 @@ Public Class UserDetails
     ''' unchanged.
     ''' </summary>
     Private Sub SetAdvisorState()
-        If GlobalApp.User.UserSettings.GetCDversion <> 370 Then
+        If GlobalApp.User.UserSettings.GetCDversion <> crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
             Exit Sub
         End If
 
