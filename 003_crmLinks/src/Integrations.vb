@@ -146,7 +146,7 @@ Public NotInheritable Class Integrations
 
         If isLegalAndGeneral(Integration) Then Return QuoteLegalAndGeneral(client, _Product.ID, ClientInfo, Integration)
 
-        If ClientInfo.mode <> 2 Then
+        If ClientInfo.mode <> Intergration.Mode.Apply Then
             If objClass.Start(Integration) Then
                 IntegrationsDiagnostics.DisplayReturnDataForDebugging(objClass.QuoteInfo)
                 ProcessQuotes(client, objClass.QuoteInfo, ClientInfo.InsuranceRequest.Holder)
@@ -204,9 +204,9 @@ Public NotInheritable Class Integrations
 
         If isLegalAndGeneral(Integration) Then Return QuoteLegalAndGeneral(Client, "", ClientInfo, Integration)
 
-        ' Same flow as ExecuteFromProduct: mode 2 starts the call but imports nothing and reports
+        ' Same flow as ExecuteFromProduct: mode Apply starts the call but imports nothing and reports
         ' success.
-        If objClass.ClientInfo.mode <> 2 Then
+        If objClass.ClientInfo.mode <> Intergration.Mode.Apply Then
             If objClass.Start(Integration) Then
                 IntegrationsDiagnostics.DisplayReturnDataForDebugging(objClass.QuoteInfo)
                 ProcessQuotes(Client, objClass.QuoteInfo, ClientInfo.InsuranceRequest.Holder)

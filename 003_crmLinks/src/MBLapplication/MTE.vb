@@ -962,9 +962,9 @@ CloseProgress:
 
             If Not clntMbl.Save Then
                 Dim resl As MsgBoxResult = DataAccess.MsgBox(clntMbl.UserErrorMessage, MsgBoxStyle.OkCancel, "The Key")
-                ' 2 is MsgBoxResult.Cancel. Cancel ends the import of this client with False, and
+                ' Cancel ends the import of this client with False, and
                 ' OK carries on.
-                If resl = 2 Then
+                If resl = MsgBoxResult.Cancel Then
                     Exit Function
                 End If
             End If
@@ -992,7 +992,7 @@ CloseProgress:
             iSol.Email = appsTmp.GetEntry(372)
             If Not clntMbl.Save Then
                 Dim resl As MsgBoxResult = DataAccess.MsgBox(clntMbl.UserErrorMessage, MsgBoxStyle.OkCancel, "The Key")
-                If resl = 2 Then
+                If resl = MsgBoxResult.Cancel Then
                     Exit Function
                 End If
             End If
@@ -1019,7 +1019,7 @@ CloseProgress:
             iSol.Email = appsTmp.GetEntry(374)
             If Not clntMbl.Save Then
                 Dim resl As MsgBoxResult = DataAccess.MsgBox(clntMbl.UserErrorMessage, MsgBoxStyle.OkCancel, "The Key")
-                If resl = 2 Then
+                If resl = MsgBoxResult.Cancel Then
                     Exit Function
                 End If
             End If
