@@ -163,7 +163,7 @@ Public Property [ReadOnly]() As Boolean
         End If
 
 
-        If GlobalApp.GetSMSProvider <> 0 Then
+        If GlobalApp.GetSMSProvider <> crmLinks.SMSProvider.none Then
             chkText.Visible = Not m_ClientData.ClientMode
         End If
 
