@@ -70,7 +70,7 @@ Public Class CommissionSplitDetail
                 Case "Gross Fee"
                     Return crmDBA.ClientDataSet.CommissionSplitRow.eSplitPercentageOf.Gross
                 Case ""
-                    Return -1
+                    Return crmDBA.ClientDataSet.CommissionSplitRow.eSplitPercentageOf.None
                 Case "After above deduction"
                     Return crmDBA.ClientDataSet.CommissionSplitRow.eSplitPercentageOf.AboveValue
             End Select

@@ -207,7 +207,7 @@ Public Class SetupIntegrations
         'mbl
         Try
             Dim strMBL As String
-            strMBL = DataAccess.RegValue(&H80000002, "SOFTWARE\MBL", "Location", "")
+            strMBL = DataAccess.RegValue(Microsoft.Win32.RegistryHive.LocalMachine, "SOFTWARE\MBL", "Location", "")
             If strMBL <> "" Then
                 ' The registry Location is the parent folder, so a Location of C:\Apps gives
                 ' C:\Apps\MBL. If mbiqu32.exe is not found, MBLpath is left as it was.

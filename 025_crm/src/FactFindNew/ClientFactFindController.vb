@@ -389,7 +389,7 @@ Public Class ClientFactFindController : Implements IDisposable
         If ClientData.ClientReadOnly = False AndAlso _objContainerForm.GetType Is GetType(SnapShotViewer) = False AndAlso ClientData.FactFindCompleted = False Then
             n = n & "*"
         End If
-        GlobalApp.AddMI(7, n)
+        GlobalApp.AddMI(cMI.MiEventTypes.Fact_Find_Printed, n)
     End Sub
     Private Sub PreviousLinkLabelControlLinkClickedHandler(ByVal Sender As Object, ByVal e As LinkLabelLinkClickedEventArgs)
         ' Answers are saved before the versions dialog opens, so the current data is in the data
