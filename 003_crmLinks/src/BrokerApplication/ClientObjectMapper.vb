@@ -196,9 +196,9 @@ Namespace BrokerApplication
       FilterAttributes.BTLExpectedMonthlyRentalIncomeSpecified = True
       ConnectFilter.ProductAttributes = FilterAttributes
 
-      ' Buy_To_Let_Purchase and Let_To_Buy are not listed in ConvertTombEnum_PurchaseType, so they map to
+      ' Buy_To_Let_Purchase and Let_To_Buy are not listed in ConvertToMbEnum_PurchaseType, so they map to
       ' NONE. Buy_To_Let_Remortgage maps to REMORTGAGE.
-      ConnectFilter.PurchaseType = ConvertTombEnum_PurchaseType(MortgageDetails.LoanPurpose)
+      ConnectFilter.PurchaseType = ConvertToMbEnum_PurchaseType(MortgageDetails.LoanPurpose)
       ConnectFilter.PurchaseTypeSpecified = True
 
       ' Buy-to-let covers buy-to-let purchase, buy-to-let remortgage and let-to-buy. Only let-to-buy
@@ -221,7 +221,7 @@ Namespace BrokerApplication
       ConnectFilter.SharedOwnership = MortgageDetails.Shared_Ownership
       ConnectFilter.SharedOwnershipSpecified = True
 
-      ConnectFilter.RepaymentBasis = ConvertTombEnum_RepaymentBasis(MortgageDetails.Repayment_Method)
+      ConnectFilter.RepaymentBasis = ConvertToMbEnum_RepaymentBasis(MortgageDetails.Repayment_Method)
       ConnectFilter.RepaymentBasisSpecified = True
 
       ' Interest only + Investment (an endowment or a pension in the fact find) sets the ENDOWMENT
@@ -288,10 +288,10 @@ Namespace BrokerApplication
       ''PropertyDetails
       ConnectFilter.PropertyDetails = New mbFilterPropertyDetails
 
-      ConnectFilter.PropertyDetails.HouseFlat = ConvertTombEnum_PropertyType(MortgageDetails.PropertyType)
+      ConnectFilter.PropertyDetails.HouseFlat = ConvertToMbEnum_PropertyType(MortgageDetails.PropertyType)
       ConnectFilter.PropertyDetails.HouseFlatSpecified = True
 
-      ConnectFilter.PropertyDetails.NumberOfBedrooms = ConvertTombEnum_PropertyBedroom(MortgageDetails.NumberOfBedrooms)
+      ConnectFilter.PropertyDetails.NumberOfBedrooms = ConvertToMbEnum_PropertyBedroom(MortgageDetails.NumberOfBedrooms)
       ConnectFilter.PropertyDetails.NumberOfBedroomsSpecified = True
 
       ' Unrecognised tenures return Nothing, and no Specified flag goes with this field.
@@ -363,7 +363,7 @@ Namespace BrokerApplication
       IntegrationApplicant1.Title = ClientDataRecord.Title_1
       IntegrationApplicant1.Firstname = ClientDataRecord.FirstName_1
       IntegrationApplicant1.Surname = ClientDataRecord.Surname_1
-      IntegrationApplicant1.Sex = ConvertTombEnum_Sex(ClientDataRecord.Sex_1)
+      IntegrationApplicant1.Sex = ConvertToMbEnum_Sex(ClientDataRecord.Sex_1)
       IntegrationApplicant1.SexSpecified = True
       IntegrationApplicant1.IsSmoker = IsSmoker(ClientDataRecord.Smoker_1)
 
@@ -392,7 +392,7 @@ Namespace BrokerApplication
       IntegrationApplicant1.Contact.MobileTel = ClientDataRecord.Mobile_Tel_No_1
       IntegrationApplicant1.Contact.Email = ClientDataRecord.Email_1
 
-      IntegrationApplicant1.MaritalStatus = ConvertTombEnum_MaritalStatus(ClientDataRecord.MaritalStatus_1)
+      IntegrationApplicant1.MaritalStatus = ConvertToMbEnum_MaritalStatus(ClientDataRecord.MaritalStatus_1)
       IntegrationApplicant1.MaritalStatusSpecified = True
 
       IntegrationApplicant1.NationalInsuranceNumber = ClientDataRecord.National_InsuranceNo_1
@@ -407,7 +407,7 @@ Namespace BrokerApplication
       End If
 
       IntegrationApplicant1.Employment.CurrentEmployer = New mbCurrentEmployer
-      IntegrationApplicant1.Employment.EmploymentStatus = ConvertTombEnum_EmploymentStatus(ClientDataRecord.Employment_Status_1)
+      IntegrationApplicant1.Employment.EmploymentStatus = ConvertToMbEnum_EmploymentStatus(ClientDataRecord.Employment_Status_1)
       IntegrationApplicant1.Employment.EmploymentStatusSpecified = True
 
       ' employment proof
@@ -417,11 +417,11 @@ Namespace BrokerApplication
       ElseIf IntegrationApplicant1.Employment.EmploymentStatus = mbEnum_EmploymentStatus.SELF_EMPLOYED AndAlso _
              ClientData2 IsNot Nothing AndAlso ClientData2.IsseYearsAccountsNull = False Then
 
-        IntegrationApplicant1.Employment.EmploymentProof = ConvertTombEnum_EmploymentProof(ClientData2.seYearsAccounts)
+        IntegrationApplicant1.Employment.EmploymentProof = ConvertToMbEnum_EmploymentProof(ClientData2.seYearsAccounts)
       Else
         ' The string overload needs an exact match after lowercasing. "Self Employed" maps to
         ' ACCOUNTANTS_STATEMENT, while any other wording maps to NONE.
-        IntegrationApplicant1.Employment.EmploymentProof = ConvertTombEnum_EmploymentProof(ClientDataRecord.Employment_Status_1)
+        IntegrationApplicant1.Employment.EmploymentProof = ConvertToMbEnum_EmploymentProof(ClientDataRecord.Employment_Status_1)
       End If
 
       IntegrationApplicant1.Employment.EmploymentProofSpecified = True
@@ -509,7 +509,7 @@ Namespace BrokerApplication
           IntegrationApplicant1.CurrentAddress.DateFrom = ClientData2.PresentAddress_DateMoved_1
         End If
 
-        IntegrationApplicant1.ResidentialStatus = ConvertTombEnum_ResidentialStatus(ClientData2.ResidentialStatus_1)
+        IntegrationApplicant1.ResidentialStatus = ConvertToMbEnum_ResidentialStatus(ClientData2.ResidentialStatus_1)
         IntegrationApplicant1.ResidentialStatusSpecified = True
 
         If ClientData2.IsIncome_GuaranteedNull = False Then
@@ -543,7 +543,7 @@ Namespace BrokerApplication
           IntegrationApplicant1.Employment.NetProfitYear3Specified = True
         End If
 
-        IntegrationApplicant1.Employment.EmploymentType = ConvertTombEnum_EmploymentType(ClientData2.EmployedBasis_1)
+        IntegrationApplicant1.Employment.EmploymentType = ConvertToMbEnum_EmploymentType(ClientData2.EmployedBasis_1)
         IntegrationApplicant1.Employment.EmploymentTypeSpecified = True
 
         If ClientData2.IsEmployerStartDate_1Null = False Then
@@ -589,7 +589,7 @@ Namespace BrokerApplication
       IntegrationApplicant2.Title = ClientDataRecord.Title_2
       IntegrationApplicant2.Firstname = ClientDataRecord.FirstName_2
       IntegrationApplicant2.Surname = ClientDataRecord.Surname_2
-      IntegrationApplicant2.Sex = ConvertTombEnum_Sex(ClientDataRecord.Sex_2)
+      IntegrationApplicant2.Sex = ConvertToMbEnum_Sex(ClientDataRecord.Sex_2)
       IntegrationApplicant2.SexSpecified = True
       IntegrationApplicant2.IsSmoker = IsSmoker(ClientDataRecord.Smoker_2)
 
@@ -613,7 +613,7 @@ Namespace BrokerApplication
       IntegrationApplicant2.Contact.MobileTel = ClientDataRecord.Mobile_Tel_No_2
       IntegrationApplicant2.Contact.Email = ClientDataRecord.Email_2
 
-      IntegrationApplicant2.MaritalStatus = ConvertTombEnum_MaritalStatus(ClientDataRecord.MaritalStatus_2)
+      IntegrationApplicant2.MaritalStatus = ConvertToMbEnum_MaritalStatus(ClientDataRecord.MaritalStatus_2)
       IntegrationApplicant2.MaritalStatusSpecified = True
 
       IntegrationApplicant2.NationalInsuranceNumber = ClientDataRecord.National_InsuranceNo_2
@@ -626,7 +626,7 @@ Namespace BrokerApplication
         IntegrationApplicant2.Employment.SalarySpecified = True
       End If
       IntegrationApplicant2.Employment.CurrentEmployer = New mbCurrentEmployer
-      IntegrationApplicant2.Employment.EmploymentStatus = ConvertTombEnum_EmploymentStatus(ClientDataRecord.Employment_Status_2)
+      IntegrationApplicant2.Employment.EmploymentStatus = ConvertToMbEnum_EmploymentStatus(ClientDataRecord.Employment_Status_2)
       IntegrationApplicant2.Employment.EmploymentStatusSpecified = True
 
       If ClientData.Db.ffMortgage.Rows.Count > 0 AndAlso String.Compare(ClientData.Db.ffMortgage(0).Prove_Income_2, "No", True) = 0 Then
@@ -634,9 +634,9 @@ Namespace BrokerApplication
       ElseIf IntegrationApplicant2.Employment.EmploymentStatus = mbEnum_EmploymentStatus.SELF_EMPLOYED AndAlso _
              ClientData2 IsNot Nothing AndAlso ClientData2.IsseYearsAccounts_2Null = False Then
 
-        IntegrationApplicant2.Employment.EmploymentProof = ConvertTombEnum_EmploymentProof(ClientData2.seYearsAccounts_2)
+        IntegrationApplicant2.Employment.EmploymentProof = ConvertToMbEnum_EmploymentProof(ClientData2.seYearsAccounts_2)
       Else
-        IntegrationApplicant2.Employment.EmploymentProof = ConvertTombEnum_EmploymentProof(ClientDataRecord.Employment_Status_2)
+        IntegrationApplicant2.Employment.EmploymentProof = ConvertToMbEnum_EmploymentProof(ClientDataRecord.Employment_Status_2)
       End If
 
       IntegrationApplicant2.Employment.EmploymentProofSpecified = True
@@ -720,7 +720,7 @@ Namespace BrokerApplication
           IntegrationApplicant2.CurrentAddress.DateFromSpecified = True
         End If
 
-        IntegrationApplicant2.ResidentialStatus = ConvertTombEnum_ResidentialStatus(ClientData2.ResidentialStatus_2)
+        IntegrationApplicant2.ResidentialStatus = ConvertToMbEnum_ResidentialStatus(ClientData2.ResidentialStatus_2)
         IntegrationApplicant2.ResidentialStatusSpecified = True
 
         If ClientData2.IsIncome_Guaranteed_2Null = False Then
@@ -751,7 +751,7 @@ Namespace BrokerApplication
           IntegrationApplicant2.Employment.NetProfitYear3Specified = True
         End If
 
-        IntegrationApplicant2.Employment.EmploymentType = ConvertTombEnum_EmploymentType(ClientData2.EmployedBasis_2)
+        IntegrationApplicant2.Employment.EmploymentType = ConvertToMbEnum_EmploymentType(ClientData2.EmployedBasis_2)
         IntegrationApplicant2.Employment.EmploymentTypeSpecified = True
 
         If ClientData2.IsEmployerStartDate_2Null = False Then
@@ -835,7 +835,7 @@ Namespace BrokerApplication
       Return Adverse
     End Function
 
-    Private Shared Function ConvertTombEnum_RepaymentBasis(ByVal value As RepaymentMethods) As mbEnum_RepaymentBasis
+    Private Shared Function ConvertToMbEnum_RepaymentBasis(ByVal value As RepaymentMethods) As mbEnum_RepaymentBasis
       Select Case value
         Case RepaymentMethods.Interest_only_plus_Investment
           Return mbEnum_RepaymentBasis.INTEREST_ONLY
@@ -893,7 +893,7 @@ Namespace BrokerApplication
     ''' Counts of 7 or more all map to SEVEN_PLUS. Negative counts match no case, so the function
     ''' returns the enum's default value.
     ''' </summary>
-    Private Shared Function ConvertTombEnum_PropertyBedroom(ByVal value As Integer) As crmLinks.MBIntegration.mbEnum_PropertyBedroom
+    Private Shared Function ConvertToMbEnum_PropertyBedroom(ByVal value As Integer) As crmLinks.MBIntegration.mbEnum_PropertyBedroom
       Select Case value
         Case 0
           Return MBIntegration.mbEnum_PropertyBedroom.STUDIO
@@ -917,7 +917,7 @@ Namespace BrokerApplication
     ''' <summary>
     ''' Terraced houses are grouped with houses. Any type not listed here maps to NONE.
     ''' </summary>
-    Private Shared Function ConvertTombEnum_PropertyType(ByVal value As MortgageTypes.PropertyTypes) As crmLinks.MBIntegration.mbEnum_PropertyType
+    Private Shared Function ConvertToMbEnum_PropertyType(ByVal value As MortgageTypes.PropertyTypes) As crmLinks.MBIntegration.mbEnum_PropertyType
       Select Case value
         Case MortgageTypes.PropertyTypes.House_Detached, _
              MortgageTypes.PropertyTypes.House_Semi_Detached, _
@@ -935,7 +935,7 @@ Namespace BrokerApplication
       End Select
     End Function
 
-    Private Shared Function ConvertTombEnum_PurchaseType(ByVal value As MortgageTypes.LoanPurpose) As crmLinks.MBIntegration.mbEnum_PurchaseType
+    Private Shared Function ConvertToMbEnum_PurchaseType(ByVal value As MortgageTypes.LoanPurpose) As crmLinks.MBIntegration.mbEnum_PurchaseType
       Select Case value
         Case MortgageTypes.LoanPurpose.House_Move
           Return MBIntegration.mbEnum_PurchaseType.HOME_MOVER
@@ -954,7 +954,7 @@ Namespace BrokerApplication
     ''' value must not be Nothing, because ToUpper is called on it. Any text other than the three
     ''' listed maps to NONE.
     ''' </summary>
-    Private Shared Function ConvertTombEnum_ResidentialStatus(ByVal value As String) As crmLinks.MBIntegration.mbEnum_ResidentialStatus
+    Private Shared Function ConvertToMbEnum_ResidentialStatus(ByVal value As String) As crmLinks.MBIntegration.mbEnum_ResidentialStatus
       Select Case value.ToUpper
         Case "OWNER"
           Return MBIntegration.mbEnum_ResidentialStatus.OWNER_OCCUPIER
@@ -970,7 +970,7 @@ Namespace BrokerApplication
     ''' <summary>
     ''' value must not be Nothing. Only the exact text "WIDOWER" maps to WIDOWED.
     ''' </summary>
-    Private Shared Function ConvertTombEnum_MaritalStatus(ByVal value As String) As crmLinks.MBIntegration.mbEnum_MaritalStatus
+    Private Shared Function ConvertToMbEnum_MaritalStatus(ByVal value As String) As crmLinks.MBIntegration.mbEnum_MaritalStatus
       Select Case value.ToUpper
         Case "MARRIED"
           Return MBIntegration.mbEnum_MaritalStatus.MARRIED
@@ -999,7 +999,7 @@ Namespace BrokerApplication
     ''' <summary>
     ''' Any text other than "Female" in any case, including empty text, maps to MALE.
     ''' </summary>
-    Private Shared Function ConvertTombEnum_Sex(ByVal value As String) As crmLinks.MBIntegration.mbEnum_Sex
+    Private Shared Function ConvertToMbEnum_Sex(ByVal value As String) As crmLinks.MBIntegration.mbEnum_Sex
       If (String.Compare(value, "Female", True) = 0) Then
         Return MBIntegration.mbEnum_Sex.FEMALE
       Else
@@ -1007,7 +1007,7 @@ Namespace BrokerApplication
       End If
     End Function
 
-    Private Shared Function ConvertTombEnum_EmploymentStatus(ByVal value As String) As crmLinks.MBIntegration.mbEnum_EmploymentStatus
+    Private Shared Function ConvertToMbEnum_EmploymentStatus(ByVal value As String) As crmLinks.MBIntegration.mbEnum_EmploymentStatus
       Dim name As String = value.ToUpper
 
       ' "SELF EMPLOYED" and "NOT EMPLOYED" both contain "EMPLOYED", so they must be tested before
@@ -1025,7 +1025,7 @@ Namespace BrokerApplication
       End If
     End Function
 
-    Private Shared Function ConvertTombEnum_EmploymentProof(ByVal value As String) As crmLinks.MBIntegration.mbEnum_EmploymentProof
+    Private Shared Function ConvertToMbEnum_EmploymentProof(ByVal value As String) As crmLinks.MBIntegration.mbEnum_EmploymentProof
       Select Case value.ToLower
         Case "self employed"
           Return MBIntegration.mbEnum_EmploymentProof.ACCOUNTANTS_STATEMENT
@@ -1044,7 +1044,7 @@ Namespace BrokerApplication
     ''' 1 or 2 years map directly, and 3 or more years all map to THREE_YEARS_ACCOUNTS. Zero or a
     ''' negative value falls back to SELF_CERTIFICATION.
     ''' </summary>
-    Private Shared Function ConvertTombEnum_EmploymentProof(ByVal value As Integer) As crmLinks.MBIntegration.mbEnum_EmploymentProof
+    Private Shared Function ConvertToMbEnum_EmploymentProof(ByVal value As Integer) As crmLinks.MBIntegration.mbEnum_EmploymentProof
       Select Case value
         Case 1
           Return crmLinks.MBIntegration.mbEnum_EmploymentProof.ONE_YEARS_ACCOUNTS
@@ -1060,7 +1060,7 @@ Namespace BrokerApplication
     ''' <summary>
     ''' value must not be Nothing. "TEMP" must match exactly; any other text maps to NONE.
     ''' </summary>
-    Private Shared Function ConvertTombEnum_EmploymentType(ByVal value As String) As crmLinks.MBIntegration.mbEnum_EmploymentType
+    Private Shared Function ConvertToMbEnum_EmploymentType(ByVal value As String) As crmLinks.MBIntegration.mbEnum_EmploymentType
       Select Case value.ToUpper
         Case "TEMP"
           Return MBIntegration.mbEnum_EmploymentType.TEMPORARY

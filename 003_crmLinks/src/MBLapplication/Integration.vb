@@ -258,11 +258,11 @@ Public NotInheritable Class Integration
 
 
 			If ConvertStringToDouble(ab.BuildingsCoverAmount) > 0 Or ConvertStringToDouble(ab.ContentsCoverAmount) > 0 Then
-				Dim Proabasdas As String = _ClientData.CreateProduct("Insurance", False, True, "Enquiry")
-				_ClientData.CreateInsurance(Proabasdas)
-				Dim product As crmDBA.ClientDataSet.ClientProductsRow = _ClientData.DB.ClientProducts.FindByClientRefID(_ClientData.ClientRef, Proabasdas)
-				Dim insurance As crmDBA.ClientDataSet.InsuranceDetailsRow = _ClientData.DB.InsuranceDetails.FindByClientRefID(_ClientData.ClientRef, Proabasdas)
-				_ClientData.CreateCommission(Proabasdas, 50, "Indemnity")
+				Dim productRef As String = _ClientData.CreateProduct("Insurance", False, True, "Enquiry")
+				_ClientData.CreateInsurance(productRef)
+				Dim product As crmDBA.ClientDataSet.ClientProductsRow = _ClientData.DB.ClientProducts.FindByClientRefID(_ClientData.ClientRef, productRef)
+				Dim insurance As crmDBA.ClientDataSet.InsuranceDetailsRow = _ClientData.DB.InsuranceDetails.FindByClientRefID(_ClientData.ClientRef, productRef)
+				_ClientData.CreateCommission(productRef, 50, "Indemnity")
 				If ConvertStringToDouble(ab.BuildingsCoverAmount) > 0 Then
 					product.Basis = "Buildings"
 					insurance.BuildingsCover = True
