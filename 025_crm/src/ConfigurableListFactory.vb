@@ -373,14 +373,14 @@ Public Class ConfigurableListFactory
             ' The detail is still returned.
             Try
                 '.......................
-                Dim KitchenSinkRows As ListsRow() = Nothing
+                Dim businessSourceRows As ListsRow() = Nothing
                 With GlobalApp.User
                     ' Only Active Business Source rows are offered, ordered by their display
                     ' sequence.
-                    KitchenSinkRows = .GetListRowsInSequence(.GetListRowsByStatus(.GetListRowsByGroupName("BusinessSource"), "Active"))
+                    businessSourceRows = .GetListRowsInSequence(.GetListRowsByStatus(.GetListRowsByGroupName("BusinessSource"), "Active"))
                 End With
-                If KitchenSinkRows IsNot Nothing AndAlso KitchenSinkRows.Length > 0 Then
-                    For Each lr As ListsRow In KitchenSinkRows
+                If businessSourceRows IsNot Nothing AndAlso businessSourceRows.Length > 0 Then
+                    For Each lr As ListsRow In businessSourceRows
                         .Items.Add(lr)
                     Next
                 End If
