@@ -172,14 +172,14 @@ Public Class ReportControl
 
     Private Sub Buttonfilterremove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Buttonfilterremove.Click
         If ListBoxFilters.SelectedItem Is Nothing Then Exit Sub
-        Dim foo As Integer = ListBoxFilters.SelectedIndex
+        Dim removedIndex As Integer = ListBoxFilters.SelectedIndex
         _report.Filters.Remove(ListBoxFilters.SelectedItem)
         ListBoxFilters.DataSource = Nothing
         ListBoxFilters.DataSource = _report.Filters.GetFilters
         validateLogialOps()
         ' This selects the entry above the removed one. Removing the first entry gives -1, which
         ' leaves nothing selected.
-        ListBoxFilters.SelectedIndex = foo - 1
+        ListBoxFilters.SelectedIndex = removedIndex - 1
     End Sub
 
     Private Sub DeselectAllMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeselectAllMenuItem.Click
