@@ -34,9 +34,9 @@ Public Class ValuationInstructionBuilder
                 ' Fee rows are looked up by valuation type and loan amount, and only the first
                 ' match is used. With no match, neither CalculatedValuationFee nor FeePaid is
                 ' assigned, so both keep the values the new objects start with.
-                Dim tStuff As crmDBA.UserData.ValuationTypePropertiesRow() = GlobalApp.User.GetValuationTypePropertiesByValuationTypeAndPropertyValue(Data.MortgageRec.ValuationType, Data.MortgageRec.Loan_Amount)
-                If tStuff.Length > 0 Then
-                    Data.KeyInstruction.CalculatedValuationFee = Convert.ToDouble(tStuff(0).InstructionFee)
+                Dim feeRows As crmDBA.UserData.ValuationTypePropertiesRow() = GlobalApp.User.GetValuationTypePropertiesByValuationTypeAndPropertyValue(Data.MortgageRec.ValuationType, Data.MortgageRec.Loan_Amount)
+                If feeRows.Length > 0 Then
+                    Data.KeyInstruction.CalculatedValuationFee = Convert.ToDouble(feeRows(0).InstructionFee)
                     .FeePaid = Data.KeyInstruction.CalculatedValuationFee
                 End If
 
