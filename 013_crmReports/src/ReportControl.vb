@@ -498,17 +498,17 @@ Public Class ReportControl
 
     Private Sub SortSelectFieldsAsc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SortSelectFieldsAsc.Click
         If SelectedFieldsListBox.Items.Count > 0 Then
-            Dim foo As Integer
+            Dim oldIndex As Integer
             ' The binding source's data source must be the List(Of Field) set in DataBind, or the
             ' cast throws.
             Field.MoveItemUp(DirectCast(SelectedFieldsBindingSource.DataSource, List(Of Field)), SelectedFieldsListBox.SelectedIndex)
             SelectedFieldsBindingSource.ResetBindings(False)
-            foo = SelectedFieldsListBox.SelectedIndex
+            oldIndex = SelectedFieldsListBox.SelectedIndex
             ' The selection follows the moved item up. Index 0 has nowhere to go, so it stays
             ' selected.
-            If foo > 0 Then
+            If oldIndex > 0 Then
                 SelectedFieldsListBox.SelectedIndices.Clear()
-                SelectedFieldsListBox.SelectedIndex = foo - 1
+                SelectedFieldsListBox.SelectedIndex = oldIndex - 1
             End If
 
         End If
@@ -516,14 +516,14 @@ Public Class ReportControl
 
     Private Sub SortSelectedFieldsDesc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SortSelectedFieldsDesc.Click
         If SelectedFieldsListBox.Items.Count > 0 Then
-            Dim foo As Integer
+            Dim oldIndex As Integer
             Field.MoveItemDown(DirectCast(SelectedFieldsBindingSource.DataSource, List(Of Field)), SelectedFieldsListBox.SelectedIndex)
             SelectedFieldsBindingSource.ResetBindings(False)
-            foo = SelectedFieldsListBox.SelectedIndex
+            oldIndex = SelectedFieldsListBox.SelectedIndex
             ' The selection follows the moved item down unless it is already last.
-            If foo < SelectedFieldsListBox.Items.Count - 1 Then
+            If oldIndex < SelectedFieldsListBox.Items.Count - 1 Then
                 SelectedFieldsListBox.SelectedIndices.Clear()
-                SelectedFieldsListBox.SelectedIndex = foo + 1
+                SelectedFieldsListBox.SelectedIndex = oldIndex + 1
             End If
 
         End If
