@@ -93,8 +93,7 @@ Public Class CommissionAccess
         Else
             ' IndexOf returns -1 when the connect string has no SQLOLEDB provider, which selects
             ' the Access syntax below; any other value selects DATEPART.
-            Dim Data As DataSet = ReceiptsReconciledDS(Month, Year, (m_DBsettings.ConnectString.IndexOf("SQLOLEDB")), branchToFilterBy)
-            Return Data
+            Return ReceiptsReconciledDS(Month, Year, (m_DBsettings.ConnectString.IndexOf("SQLOLEDB")), branchToFilterBy)
         End If
     End Function
 

@@ -345,8 +345,7 @@ Try_again:
 
     Public Function GetContactRow() As ContactData.ContactsRow
         ' Always row 0; an empty Contacts table raises an exception.
-        Dim ContactRow As ContactData.ContactsRow = ContactDataSet.Contacts(0)
-        Return ContactRow
+        Return ContactDataSet.Contacts(0)
     End Function
 
     Public Function DeleteContact(ByVal contactRef As String) As Boolean

@@ -225,9 +225,7 @@ Retry:
     Public Function dbS(ByVal strSQL) As String
         If strSQL Is DBNull.Value Then strSQL = String.Empty
         If strSQL Is Nothing Then strSQL = String.Empty
-        Dim retval As String
-        retval = "'" & Replace(CStr(strSQL).Trim, "'", "''") & "'"
-        Return retval
+        Return "'" & Replace(CStr(strSQL).Trim, "'", "''") & "'"
     End Function
 
     ''' <summary>
