@@ -77,8 +77,7 @@ Namespace FactFindNew
         Public Function Clone() As ApplicantAssets
             ' The amounts are nullable value types, so passing them to the constructor gives an
             ' independent copy.
-            Dim a As New ApplicantAssets(MainResidence, OtherProperties, CashDeposits, PepIsa, CompanyPensionSchemes, PersonalPensions, OtherInvestments)
-            Return a
+            Return New ApplicantAssets(MainResidence, OtherProperties, CashDeposits, PepIsa, CompanyPensionSchemes, PersonalPensions, OtherInvestments)
         End Function
 
     End Class
