@@ -312,9 +312,7 @@ Public NotInheritable Class Integrations
             Name = Name.Replace(WEBLINK_PREFIX, "").Trim
         End If
 
-        Dim Integration As IntegrationDetail = Integrations.FindIntegration(Name, Type)
-
-        Return Integration
+        Return Integrations.FindIntegration(Name, Type)
 
     End Function
     ''' <summary>

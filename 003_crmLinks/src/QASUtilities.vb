@@ -24,13 +24,11 @@ Module QASUtilities
         If lErrorNo < 0 Then
             QASDeclarations.QAErrorMessage(lErrorNo, sErrorText, lLength)
         End If
-        Dim sResult As String = sErrorText
-        Return sResult
+        Return sErrorText
     End Function
 
     Public Function MakeCString(ByVal sArg As String) As String
-        Dim sResult As String = sArg & vbNullChar
-        Return sResult
+        Return sArg & vbNullChar
     End Function
 
     Public Function SystemInfo() As String

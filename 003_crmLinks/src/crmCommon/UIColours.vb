@@ -85,8 +85,7 @@ Namespace crmCommon
     End Property
 
     Private Shared Function GetFile() As String
-      Dim filePath As String = FileLocations.ConfigFilePath & "colour.xml"
-      Return filePath
+      Return FileLocations.ConfigFilePath & "colour.xml"
     End Function
 #End Region
 
