@@ -572,13 +572,11 @@ Imports System.Reflection
     End Function
     Private Function UTF8ByteArrayToString(ByVal characters As Byte()) As String
         Dim encoding As New UTF8Encoding
-        Dim constructedString As String = encoding.GetString(characters)
-        Return (constructedString)
+        Return encoding.GetString(characters)
     End Function
     Private Function StringToUTF8ByteArray(ByVal pXmlString As String) As Byte()
         Dim encoding As New UTF8Encoding
-        Dim byteArray As Byte() = encoding.GetBytes(pXmlString)
-        Return byteArray
+        Return encoding.GetBytes(pXmlString)
     End Function
 
 
