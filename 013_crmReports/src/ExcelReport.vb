@@ -216,10 +216,7 @@ Const TOPEND = " GROUP BY ClientProducts.Provider ORDER BY Sum(Commissions.Due_A
         End Try
     End Sub
     Private Function GetSelect(ByVal sql As String) As DataSet
-        Dim ds As DataSet
-
-        ds = SysData.Search(sql)
-        Return ds
+        Return SysData.Search(sql)
     End Function
     Public Function OpenExcel(ByVal ds As System.Data.DataSet, ByVal sheetName As String, Optional ByVal SaveFile As String = "") As Boolean
         Dim oRng, oWkShet, oXLApp As Object
