@@ -90,9 +90,7 @@ Public Class ConfigurableListFactory
         'get the required list detail from the catalogue
         Dim Del As ConfigurableListDetailCreateDelegate = Catalogue()(GroupName.Trim.ToLower)
         'invoke the delegate function to get an instance of the list detail
-        Dim ld As ConfigurableListDetail = Del()
-
-        Return ld
+        Return Del()
 
     End Function
 
