@@ -4,7 +4,34 @@ Public Class Admin
     Public tasks_due As Long
     Public newbus_due As Long
     Public myToDoList() As String
-    Public Event Complete()
+    Public Delegate Sub CompleteEventHandler()
+    Private m_CompleteHandlers As CompleteEventHandler
+    Private m_CompleteDone As Boolean
+    Private ReadOnly m_CompleteLock As New Object
+
+    Public Custom Event Complete As CompleteEventHandler
+        AddHandler(ByVal value As CompleteEventHandler)
+            Dim runNow As Boolean
+            SyncLock m_CompleteLock
+                m_CompleteHandlers = CType([Delegate].Combine(m_CompleteHandlers, value), CompleteEventHandler)
+                runNow = m_CompleteDone
+            End SyncLock
+            If runNow AndAlso value IsNot Nothing Then value.Invoke()
+        End AddHandler
+        RemoveHandler(ByVal value As CompleteEventHandler)
+            SyncLock m_CompleteLock
+                m_CompleteHandlers = CType([Delegate].Remove(m_CompleteHandlers, value), CompleteEventHandler)
+            End SyncLock
+        End RemoveHandler
+        RaiseEvent()
+            Dim handlers As CompleteEventHandler
+            SyncLock m_CompleteLock
+                m_CompleteDone = True
+                handlers = m_CompleteHandlers
+            End SyncLock
+            If handlers IsNot Nothing Then handlers.Invoke()
+        End RaiseEvent
+    End Event
 
     Private thr As New Threading.Thread(AddressOf GetDataNew)
 
