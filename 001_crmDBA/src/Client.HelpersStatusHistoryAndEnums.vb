@@ -177,7 +177,7 @@ Partial Public Class Client
             If isJoint() Then
                 ReDim Preserve holders(2)
 
-                holders(1) = DB.Client(0).Surname_2.Trim & ", " & IIf(UseInitial, DB.Client(0).FirstName_2.Substring(0, 1), DB.Client(0).FirstName_2)
+                holders(1) = DB.Client(0).Surname_2.Trim & ", " & IIf(UseInitial, Microsoft.VisualBasic.Left(DB.Client(0).FirstName_2, 1), DB.Client(0).FirstName_2)
                 holders(2) = holders(0) & " & " & holders(1)
                 If holders(2).Length > 50 Then holders(2) = holders(2).Substring(0, 50)
 
