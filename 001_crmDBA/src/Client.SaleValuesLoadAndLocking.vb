@@ -101,7 +101,7 @@ Partial Public Class Client
             Dim clientRow As ClientDataSet.ClientRow = DB.Client(0)
 
             ' Every client ends up with at least one sale.
-            If DB.SalesInfo.Rows.Count = 0 Then     ' make sure even one sales record is created
+            If DB.SalesInfo.Select(Nothing, Nothing, DataViewRowState.CurrentRows).Length = 0 Then     ' make sure even one sales record is created
                 clientRow.CurrentSalesInfoUID = CreateNewSale("New Sale 1").UID
             End If
             If clientRow.IsCurrentSalesInfoUIDNull Then
@@ -174,7 +174,7 @@ Partial Public Class Client
 
                     Case "Insurance"
                         ' ASU and Home keep the last matching product, while Term is summed. This
-                        ' list also differs from the one used to choose a commission field below.
+                        ' list matches the one used to choose a commission field below.
                         Select Case cpt.Basis
                             Case "MPPI", "ASU"
                                 mASU = GetCommissionNetAmount(cpt.ID, False)
@@ -182,7 +182,7 @@ Partial Public Class Client
                             Case "Buildings/Contents"
                                 mHome = GetCommissionNetAmount(cpt.ID, False)
 
-                            Case "Level Term Assurance", "Decreasing Term Assurance", "Term Assurance"
+                            Case "Level Term Assurance", "Decreasing Term Assurance", "Term Assurance", "Standalone Critical Illness"
                                 mTerm += GetCommissionNetAmount(cpt.ID, False)
 
                         End Select
@@ -206,9 +206,8 @@ Partial Public Class Client
                         CommissionValuefield = "ASU_Value"
                     Case "Buildings/Contents"
                         CommissionValuefield = "Home_Value"
-                    ' "Term Assurance" has no commission field, and "Standalone Critical Illness"
-                    ' is not added to the Term total above.
-                    Case "Level Term Assurance", "Decreasing Term Assurance", "Standalone Critical Illness"
+                    ' The same bases are added to the Term total above.
+                    Case "Level Term Assurance", "Decreasing Term Assurance", "Term Assurance", "Standalone Critical Illness"
                         CommissionValuefield = "Term_Value"
                     Case Else
                         CommissionValuefield = ""
@@ -508,12 +507,11 @@ Partial Public Class Client
             End If
             If DB.Client.Rows.Count > 0 Then
                 If DB.Client(0).IsAgeNext_1Null AndAlso Not DB.Client(0).IsDOB_1Null Then
-                    ' This age is the days since birth divided by 365, rounded up. Example: 14,610
-                    ' days gives 40.03, which becomes 41.
-                    updateNumeric(DB.Client(0), "AgeNext_1", Math.Ceiling(Date.Today.Subtract(DB.Client(0).DOB_1).Days / 365))
+                    ' This age is the completed years since birth plus one.
+                    updateNumeric(DB.Client(0), "AgeNext_1", AgeNextBirthday(DB.Client(0).DOB_1))
                 End If
                 If DB.Client(0).IsAgeNext_2Null AndAlso Not DB.Client(0).IsDOB_2Null Then
-                    updateNumeric(DB.Client(0), "AgeNext_2", Math.Ceiling(Date.Today.Subtract(DB.Client(0).DOB_2).Days / 365))
+                    updateNumeric(DB.Client(0), "AgeNext_2", AgeNextBirthday(DB.Client(0).DOB_2))
                 End If
                 FactFindType = DB.Client2(0).FactFindType
             End If
@@ -525,6 +523,12 @@ Partial Public Class Client
             DB = New ClientDataSet
             UserErrorMsg = m_LastErrorUserMessage
         End If
+    End Function
+
+    Private Function AgeNextBirthday(ByVal dob As Date) As Integer
+        Dim age As Integer = Date.Today.Year - dob.Year
+        If dob.AddYears(age) > Date.Today Then age -= 1
+        Return age + 1
     End Function
 
 #End Region
@@ -591,12 +595,10 @@ Partial Public Class Client
         Dim LockedBy As String = String.Empty
         Select Case isProductLocked(ProductId, LockedBy)
             Case LockedState.UnLocked
-                ProductLock(ProductId)
-                Return True
+                Return ProductLock(ProductId)
             ' A lock from an earlier day is taken over without asking its holder.
             Case LockedState.OldLock
-                ProductLock(ProductId)
-                Return True
+                Return ProductLock(ProductId)
             Case LockedState.Locked
                 ' LockedBy must match a user in m_UserData.Users for the name lookup to succeed.
                 DataAccess.MsgBox("This product is currently locked by " & m_UserData.Users.FindByUserRef(LockedBy).User_Name, MsgBoxStyle.Information, "The Key")

@@ -113,6 +113,17 @@ Public Class WSJobsTests
     End Sub
 
     ''' <summary>
+    ''' Deleting a client's only sale leaves a new current sale in its place.
+    ''' </summary>
+    <Fact>
+    Public Sub DeletingTheOnlySaleStartsANewOne()
+        Dim c As Client = NewClient(LogIn(), "Resold")
+        Dim deleted As String = c.CurrentSalesInfoUID
+        c.DeleteCurrentSale()
+        Assert.NotEqual(deleted, c.CurrentSalesInfoRow().UID)
+    End Sub
+
+    ''' <summary>
     ''' The name check: clients found by first name and surname of either applicant.
     ''' </summary>
     <Fact>
