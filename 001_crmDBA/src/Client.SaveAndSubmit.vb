@@ -160,11 +160,12 @@ Partial Public Class Client
 
     End Sub
     Private Sub DeleteUnsavedChangesXML()
-        ' This name matches the change file SubmitOnline writes when a save fails.
-        Dim ChangesFile As String = m_DBsetting.TempFilePath & m_ClientRef & " T Unsaved Client Changes.xml"
-        If System.IO.File.Exists(ChangesFile) Then
-            System.IO.File.Delete(ChangesFile)
-        End If
+        ' SubmitOnline writes the first change file when a save fails, LocalSave the second.
+        For Each ChangesFile As String In New String() {m_DBsetting.TempFilePath & m_ClientRef & " Unsaved Client Changes.xml", m_DBsetting.TempFilePath & m_ClientRef & " T Unsaved Client Changes.xml"}
+            If System.IO.File.Exists(ChangesFile) Then
+                System.IO.File.Delete(ChangesFile)
+            End If
+        Next
     End Sub
 
     Public Function Save(Optional ByVal SaveAndClose As Boolean = False, Optional ByVal historyNotes As String = "", Optional ByVal ShowErrors As Boolean = True) As Boolean
@@ -188,6 +189,8 @@ Partial Public Class Client
                     If row.HasErrors = True Then errors &= row.RowError
                 Next
             Next
+            m_lastError = errors
+            If ShowErrors Then DataAccess.MsgBox(errors, MsgBoxStyle.OkOnly, "Save Client Failed")
             result = False
         ElseIf DB.HasChanges Then
 
@@ -207,6 +210,10 @@ Partial Public Class Client
                 Dim rcli As ClientDataSet.Client2Row = DB.Client2.NewClient2Row()
                 rcli.ClientRef = m_ClientRef
                 rcli.UID = DataAccess.uniqueKey
+                rcli("Created_Date") = Now
+                rcli("Created_By") = m_UserRef
+                rcli("Last_Modified_Date") = Now
+                rcli("Last_Modified_By") = m_UserRef
                 DB.Client2.AddClient2Row(rcli)
                 rcli = Nothing
             End If
@@ -255,8 +262,9 @@ Partial Public Class Client
         End If
 
         ' This runs whether or not the save succeeded: the lock is released and the loaded data is
-        ' discarded.
+        ' discarded. A failed save first leaves the full dataset on disk.
         If SaveAndClose Then
+            If Not result Then DB.WriteXml(m_DBsetting.TempFilePath & m_ClientRef & " Unsaved Client Full.xml")
             ReleaseLock()
             m_ClientRef = ""
             DB = New ClientDataSet
