@@ -777,6 +777,7 @@ RetryTheClientLoad:
         updateString(thisTask, "ApplicationStatus", ApplicationStatus)
         updateString(thisTask, "TransmissionStatus", TransmissionStatus)
         updateString(thisTask, "LenderStatus", LenderStatus)
+        Return True
     End Function
 #End Region
 
