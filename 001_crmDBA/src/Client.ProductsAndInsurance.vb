@@ -327,7 +327,7 @@ Partial Public Class Client
             If Not sFilter.Equals(String.Empty) Then
                 sFilter &= " And "
             End If
-            sFilter &= " newbusiness <> 0 and (NewBusinessComplete is null or Effective_Date <> null) "
+            sFilter &= " newbusiness <> 0 and (NewBusinessComplete is null or Effective_Date is not null) "
         End If
 
         ' With no sale filter and no new-business filter, every product for the client is
@@ -352,7 +352,7 @@ Partial Public Class Client
             For Each ExistingProdRec As DataRow In DB.ffExistingProducts.Select("SaleID = " & DataAccess.dbS(Me.CurrentSalesInfoUID))
                 sFilter = "ID = " & dbS(ExistingProdRec("ProductID").ToString)
                 If NewBis Then
-                    sFilter = sFilter & " And newbusiness <> 0 and (NewBusinessComplete is null or Effective_Date <> null) "
+                    sFilter = sFilter & " And newbusiness <> 0 and (NewBusinessComplete is null or Effective_Date is not null) "
                 End If
                 Dim aKeptProductRows As DataRow() = DB.ClientProducts.Select(sFilter)
                 ' Kept products already picked up by the sale filter are skipped by ID, so
