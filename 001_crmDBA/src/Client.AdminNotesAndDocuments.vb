@@ -103,6 +103,7 @@ Partial Public Class Client
         If SkipItem Then
             AdminRec.Status = "n/a"
         Else
+            If completeDate = #12:00:00 AM# Then completeDate = Today
             AdminRec.Status = completeDate.ToShortDateString
             ' Once new business is complete, completing an item only stamps its date. The product
             ' status is not changed and no task is created for the next item, because this exit
@@ -508,9 +509,9 @@ Partial Public Class Client
         docsDS = GetDocsByProduct(productID, , False, False)
         docUID = Nothing
         For Each docUID In docsDS.Tables(0).Rows
-            If docUID.Description = description Then Exit For
+            If docUID.Description = description Then Return docUID
         Next
-        Return docUID
+        Return Nothing
     End Function
 
     Public Function ImportDoc(ByVal filename As String, ByVal description As String, Optional ByVal productID As String = "", Optional ByVal TaskID As String = "", Optional ByVal DeleteOriginal As Boolean = False, Optional ByVal CreatedDate As Date = #12:00:00 AM#) As Boolean
