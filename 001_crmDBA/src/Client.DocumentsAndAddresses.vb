@@ -158,7 +158,7 @@ Partial Public Class Client
 
 
         ' The form is copied to a fixed path, replacing any earlier form there.
-        If open AndAlso docRow.ext = "FDF" AndAlso docRow.IsDescriptionNull = False AndAlso docRow.Description.IndexOf("mortgage application") > 0 Then
+        If open AndAlso docRow.ext = "FDF" AndAlso docRow.IsDescriptionNull = False AndAlso docRow.Description.IndexOf("mortgage application") >= 0 Then
             'pdf mortgage form app
             FileCopy(fileLocName, "C:\trigold\apps\app.fdf")
             ' Throughout, the temp copy is deleted only for unchanged rows, so a row with pending
