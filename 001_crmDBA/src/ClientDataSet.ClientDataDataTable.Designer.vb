@@ -308,7 +308,7 @@ Partial Public Class ClientDataSet
         End Function
         
         Public Function FindClientDataRow(ByVal ClientRef As String, ByVal FieldName As String) As ClientDataRow
-            Dim rows As ClientDataRow() = Me.Select("fieldname = " & DataAccess.dbS(FieldName))
+            Dim rows As ClientDataRow() = Me.Select("clientref = " & DataAccess.dbS(ClientRef) & " and fieldname = " & DataAccess.dbS(FieldName))
             If rows.Length = 0 Then
                 Return Nothing
             ElseIf rows.Length > 1 Then 'data has more then one client with same ref. delete one and return other
