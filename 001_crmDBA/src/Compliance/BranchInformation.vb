@@ -308,6 +308,7 @@ Public Class BranchInformation
                 End While
             Else
                 result = FillDatasetBranch(m_CurrentLoadedBranch, ds)
+                If Not result Then Return False
             End If
             ' Marks the in-memory data as saved so the same edits are not sent again.
             data.AcceptChanges()
@@ -337,6 +338,7 @@ Public Class BranchInformation
             End If
             m_LastSystemError = errorText & ex.ToString
             m_LastUserError = "Error saving Compliance information, please see error log for more details"
+            tableAccess.Close()
             Return False
         End Try
         tableAccess.Close()
