@@ -65,16 +65,11 @@ Namespace Compression
             If CantFindFile(sourceFile) = True Then
                 Return
             End If
-            ' The whole source is read into memory first. That is what allows the source to be
-            ' deleted before the destination is written, so source and destination may be the same
-            ' path.
+            ' The whole source is read into memory first, so source and destination may be the
+            ' same path.
             Dim value As Byte() = File.ReadAllBytes(sourceFile)
-            If deleteSourceFile = True Then
-                DeleteFile(sourceFile)
-            End If
-            ' Runs only after any delete, so with deleteSourceFile True the original file is
-            ' already gone when DecompressToBytes runs.
-            File.WriteAllBytes(destinationFile, Me.DecompressToBytes(value))
+            ' The source is removed only after the destination has been written.
+            WriteAndDeleteSource(sourceFile, destinationFile, Me.DecompressToBytes(value), deleteSourceFile)
         End Sub
 
         ''' <summary>
@@ -107,12 +102,9 @@ Namespace Compression
                 Return
             End If
 
-            ' Same read-before-delete order as DecompressFile.
+            ' Same read-then-write order as DecompressFile.
             Dim value As Byte() = File.ReadAllBytes(sourceFile)
-            If deletesourceFile = True Then
-                DeleteFile(sourceFile)
-            End If
-            File.WriteAllBytes(destinationFile, Me.Compress(value))
+            WriteAndDeleteSource(sourceFile, destinationFile, Me.Compress(value), deletesourceFile)
         End Sub
 
         ''' <summary>
@@ -159,6 +151,23 @@ Namespace Compression
             ' on read-only files.
             IO.File.SetAttributes(file, FileAttributes.Normal)
             IO.File.Delete(file)
+        End Sub
+
+        ''' <summary>
+        ''' Writes the result to the destination, then deletes the source if requested and it is a different path.
+        ''' </summary>
+        Private Sub WriteAndDeleteSource(ByVal sourceFile As String, ByVal destinationFile As String, ByVal result As Byte(), ByVal deleteSourceFile As Boolean)
+            If result Is Nothing Then
+                Throw New ArgumentNullException("result")
+            End If
+            Dim samePath As Boolean = String.Equals(Path.GetFullPath(sourceFile), Path.GetFullPath(destinationFile), StringComparison.OrdinalIgnoreCase)
+            If deleteSourceFile = True AndAlso samePath = True Then
+                IO.File.SetAttributes(sourceFile, FileAttributes.Normal)
+            End If
+            IO.File.WriteAllBytes(destinationFile, result)
+            If deleteSourceFile = True AndAlso samePath = False Then
+                DeleteFile(sourceFile)
+            End If
         End Sub
 #End Region
 
