@@ -63,9 +63,10 @@ Namespace Compression
                 End Using
 
             Catch ex As Exception
-                ' Corrupt input is reported, not thrown. The caller gets whatever was inflated
-                ' before the error, possibly an empty array.
+                ' Corrupt input is reported and then rethrown, so the caller never receives
+                ' a partially inflated array as if it were valid.
                 DataAccess.MsgBox(ex.Message(), MsgBoxStyle.Information, "The Key")
+                Throw
             End Try
 
             Return retVal.ToArray()
