@@ -89,24 +89,25 @@ Namespace Compression
             IO.Directory.CreateDirectory(processingdirectorypath)
 
             Dim success As Boolean
-
-            'Copy out source files to the processing directory 
-            For Each file In filestozip
-                ' Only the file name is kept, so sources from different folders land side by side.
-                ' Two sources with the same name make File.Copy throw, because overwrite is off.
-                IO.File.Copy(file, IO.Path.Combine(processingdirectorypath, New IO.FileInfo(file).Name))
-            Next
-            'now system is ready for processing. call zip 
-            success = ZipDirectory(destinationzipfile, processingdirectorypath, False)
-
-            'clean up by deleteing the files we have copied in there (so that at no time 
-            'directory has than 1 copy of the actual files 
-            For Each file In IO.Directory.GetFiles(processingdirectorypath)
-                ' Directory.Delete without recursion needs an empty folder, so the copies are
-                ' removed first. Cleanup runs whether or not zipping succeeded.
-                IO.File.Delete(file)
-            Next
-            IO.Directory.Delete(processingdirectorypath)
+            Try
+                'Copy out source files to the processing directory 
+                For Each file In filestozip
+                    ' Only the file name is kept, so sources from different folders land side by side.
+                    ' Two sources with the same name make File.Copy throw, because overwrite is off.
+                    IO.File.Copy(file, IO.Path.Combine(processingdirectorypath, New IO.FileInfo(file).Name))
+                Next
+                'now system is ready for processing. call zip 
+                success = ZipDirectory(destinationzipfile, processingdirectorypath, False)
+            Finally
+                'clean up by deleteing the files we have copied in there (so that at no time 
+                'directory has than 1 copy of the actual files 
+                For Each file In IO.Directory.GetFiles(processingdirectorypath)
+                    ' Directory.Delete without recursion needs an empty folder, so the copies are
+                    ' removed first. Cleanup runs whether or not zipping succeeded.
+                    IO.File.Delete(file)
+                Next
+                IO.Directory.Delete(processingdirectorypath)
+            End Try
 
             'return the result 
             Return success
