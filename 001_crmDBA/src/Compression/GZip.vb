@@ -64,9 +64,9 @@ Namespace Compression
                 End Using
 
             Catch ex As Exception
-                ' Bad input is reported, not thrown, and the bytes inflated so far are returned,
-                ' possibly none.
+                ' Bad input is reported and then rethrown to the caller.
                 DataAccess.MsgBox(ex.Message(), MsgBoxStyle.Information, "The Key")
+                Throw
             End Try
 
             Return retval.ToArray()
