@@ -62,9 +62,10 @@ Namespace Compression
                 Return retVal.ToArray()
 
             Catch ex As Exception
-                ' Errors are reported, not thrown. Execution falls through and returns whatever
-                ' was inflated before the failure.
+                ' Errors are reported and then rethrown, as in Deflate and GZip, so partial data
+                ' is never taken for the full result.
                 DataAccess.MsgBox(ex.Message(), MsgBoxStyle.Information, "The Key")
+                Throw
             End Try
 
             'Return the uncompressed data
