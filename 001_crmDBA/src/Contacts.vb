@@ -87,6 +87,7 @@ Public Class Contacts
             If ContactDataSet Is Nothing Then
                 m_UserErrorMessage = "Problem loading database, Please check your internet connection and/or your firewall settings"
                 OK = False
+                Return False
             Else
                 OK = True
             End If
@@ -162,6 +163,7 @@ Try_again:
             End Try
         Else
             OK = FillDataset(m_ContactRef, changedData)
+            If Not OK Then Return False
         End If
 
         ' Marks every row unchanged, so DataHasChanged is False until the next edit.
@@ -236,7 +238,7 @@ Try_again:
     Public Function CreateContact(ByVal contactType As String) As ContactData.ContactsRow
 
         ' save the current contact
-        Save()
+        If Not Save() Then Return Nothing
         Dim ContactRow As ContactData.ContactsRow
         ContactRow = ContactDataSet.Contacts.NewContactsRow
         ContactRow.ContactRef = uniqueKey()
@@ -365,6 +367,7 @@ Try_again:
         Dim fromContact As ContactData.ContactsRow = ContactDataSet.Contacts.FindByContactRef(fromContactRef)
 
         Dim toContact As ContactData.ContactsRow = CreateContact(fromContact.Type)
+        If toContact Is Nothing Then Return False
         toContact.Address_Line1 = fromContact.Address_Line1
         toContact.Address_Line2 = fromContact.Address_Line2
         toContact.Address_Line3 = fromContact.Address_Line3

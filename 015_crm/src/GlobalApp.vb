@@ -842,6 +842,11 @@ Public Class GlobalApp
             If ContactRef.Length = 0 Then
                 'If New contact, then create new
                 contact = Contacts.CreateContact(contactType)
+                If contact Is Nothing Then
+                    crmDBA.DataAccess.LogError(Contacts.UserErrorMessage)
+                    AddMIerror(Contacts.SystemErrorMessage)
+                    Return False
+                End If
             End If
 
             DetailCtrl.SaveData(contact)

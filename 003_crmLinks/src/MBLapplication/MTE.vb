@@ -946,6 +946,7 @@ CloseProgress:
                 iSol = Ids1(0)
             Else
                 iSol = clntMbl.CreateContact("Solicitor")
+                If iSol Is Nothing Then Exit Function
                 iSol.Company_Name = strIntroCompName
                 iSol.Post_Code = strIntroPostCode
             End If
@@ -979,6 +980,7 @@ CloseProgress:
                 iSol = Ids2(0)
             Else
                 iSol = clntMbl.CreateContact("Estate Agent")
+                If iSol Is Nothing Then Exit Function
                 iSol.Company_Name = strSolictFirmName
                 iSol.Post_Code = strSolictPostcode
             End If
@@ -1006,6 +1008,7 @@ CloseProgress:
                 iSol = Ids3(0)
             Else
                 iSol = clntMbl.CreateContact("Estate Agent")
+                If iSol Is Nothing Then Exit Function
                 iSol.Company_Name = strAgentName
                 iSol.Post_Code = strAgentPostCode
             End If
