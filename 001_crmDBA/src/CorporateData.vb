@@ -133,7 +133,7 @@ Public Class CorporateData
                 If drProvider.RowState = DataRowState.Detached Then
                     drProvider.Table.Rows.Add(drProvider)
                 End If
-                .ImportRow(drProvider)
+                If drProvider.Table IsNot mDS.CorporateProvider Then .ImportRow(drProvider)
                 .AcceptChanges()
             End With
             Return True
@@ -313,7 +313,7 @@ Public Class CorporateData
                 If drSSProvider.RowState = DataRowState.Detached Then
                     drSSProvider.Table.Rows.Add(drSSProvider)
                 End If
-                .ImportRow(drSSProvider)
+                If drSSProvider.Table IsNot mDS.SourcingSystemProvider Then .ImportRow(drSSProvider)
                 .AcceptChanges()
             End With
             Return True
@@ -438,7 +438,7 @@ Public Class CorporateData
                 If drProduct.RowState = DataRowState.Detached Then
                     drProduct.Table.Rows.Add(drProduct)
                 End If
-                .ImportRow(drProduct)
+                If drProduct.Table IsNot mDS.CorporateProduct Then .ImportRow(drProduct)
                 .AcceptChanges()
             End With
             Return True
