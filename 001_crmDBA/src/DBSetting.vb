@@ -66,7 +66,7 @@ Partial Public Module DataAccess
             _ConnectString = ConnectString
             Name = ""
             Method = ""
-            _documentsFilePath = ""
+            _documentsFilePath = Nothing
             _tempFilePath = TempPath
         End Sub
 
