@@ -206,7 +206,8 @@ Retry:
     ''' </summary>
     Public Sub RemoveBlankNodes(ByRef xnode As XmlNode)
         Dim node As XmlNode
-        For Each node In xnode.ChildNodes
+        For i As Integer = xnode.ChildNodes.Count - 1 To 0 Step -1
+            node = xnode.ChildNodes(i)
             RemoveBlankNodes(node)
             RemoveBlankNodes(node)
             If node.Value = "" And Not node.HasChildNodes Then
@@ -241,7 +242,7 @@ Retry:
         For Each dt In db.Tables
             For Each dr In dt.Rows
                 For Each dc In dt.Columns
-                    If dr(dc).GetType Is "string".GetType Then dr(dc) = CStr(dr(dc)).Trim
+                    If dr.RowState <> DataRowState.Deleted AndAlso dr(dc).GetType Is "string".GetType Then dr(dc) = CStr(dr(dc)).Trim
                 Next
             Next
         Next
@@ -570,9 +571,9 @@ Retry:
     Function dbDf(ByVal datvalue As Date, Optional ByVal intDateonly As Boolean = False) As String
         Dim strDF As String
         If intDateonly Then
-            strDF = "MM/dd/yyyy"
+            strDF = "MM\/dd\/yyyy"
         Else
-            strDF = "MM/dd/yyyy H:mm:ss"
+            strDF = "MM\/dd\/yyyy H\:mm\:ss"
         End If
 
         If _DBsettings.ConnectString.LastIndexOf("SQLOLEDB") > 0 Or _DBsettings.IsOnlineDB Then
@@ -586,7 +587,7 @@ Retry:
     ''' follow WHERE or AND directly.
     ''' </summary>
     Function dbDf(ByVal ColumnName As String, ByVal datvalue As Date) As String
-        Dim strDF As String = "MM/dd/yyyy"
+        Dim strDF As String = "MM\/dd\/yyyy"
 
         If _DBsettings.ConnectString.LastIndexOf("SQLOLEDB") > 0 Or _DBsettings.IsOnlineDB Then
             Return Space(1) & ColumnName & " BETWEEN CONVERT(datetime, '" & Format(datvalue, strDF) & " 00:00:00',101) AND CONVERT(datetime, '" & Format(datvalue, strDF) & " 23:59:59',101)"
@@ -609,9 +610,9 @@ Retry:
     Public Function SaveClass(ByVal strFilename As String, ByVal savecls As Object) As Boolean
         Try
             Dim xser As New XmlSerializer(savecls.GetType)
-            Dim sw As New StreamWriter(strFilename)
-            xser.Serialize(sw, savecls)
-            sw.Close()
+            Using sw As New StreamWriter(strFilename)
+                xser.Serialize(sw, savecls)
+            End Using
             SaveClass = True
         Catch ex As Exception
             ShowError(ex)
@@ -666,7 +667,7 @@ Retry:
                 Return True
             End Using
         Catch ex As Exception
-            ShowError(New ApplicationException("Unable to Deserialize/Load [" & Obj.ToString & "] to the file [" & strFilename & "]", ex))
+            ShowError(New ApplicationException("Unable to Deserialize/Load [" & Convert.ToString(Obj) & "] to the file [" & strFilename & "]", ex))
             Return False
         End Try
     End Function
@@ -678,9 +679,9 @@ Retry:
     Function LoadClass(ByVal strFilename As String, ByRef savecls As Object) As Boolean
         Try
             Dim xser As New XmlSerializer(savecls.GetType)
-            Dim sw As New FileStream(strFilename, FileMode.Open, FileAccess.Read)
-            savecls = xser.Deserialize(sw)
-            sw.Close()
+            Using sw As New FileStream(strFilename, FileMode.Open, FileAccess.Read)
+                savecls = xser.Deserialize(sw)
+            End Using
             Return True
         Catch ex As Exception
             ShowError(New ApplicationException("Unable to Deserialize/Load [" & savecls.ToString & "] to the file [" & strFilename & "]", ex))
@@ -920,7 +921,7 @@ Retry:
     ''' </summary>
     Public Function RegValue(ByVal Hive As Microsoft.Win32.RegistryHive, ByVal Key As String, ByVal ValueName As String, Optional ByRef ErrInfo As String = "") As String
         Dim objBaseKey As RegistryKey = Nothing
-        Dim objSubKey As RegistryKey
+        Dim objSubKey As RegistryKey = Nothing
         Dim retVal As String = String.Empty
 
         Select Case Hive
@@ -948,6 +949,7 @@ Retry:
         Catch ex As Exception
             ErrInfo = ex.Message
         Finally
+            If Not objSubKey Is Nothing Then objSubKey.Close()
             If ErrInfo = "" And retVal = "" Then ErrInfo = "No value found for requested registry key"
         End Try
 
@@ -963,12 +965,23 @@ Retry:
 
         Dim sb As New StringBuilder(cmd.CommandText)
 
-        For Each param As SqlClient.SqlParameter In cmd.Parameters
+        Dim params(cmd.Parameters.Count - 1) As SqlClient.SqlParameter
+        cmd.Parameters.CopyTo(params, 0)
+        Dim nameLengths(params.Length - 1) As Integer
+        For i As Integer = 0 To params.Length - 1
+            nameLengths(i) = -params(i).ParameterName.Length
+        Next
+        System.Array.Sort(nameLengths, params)
+        For Each param As SqlClient.SqlParameter In params
             Select Case param.SqlDbType
 
                 Case SqlDbType.Char, SqlDbType.NChar, SqlDbType.NVarChar, SqlDbType.VarChar
-                    sb.Replace(param.ParameterName, _
-                        "'" & Replace(CStr(param.Value), "'", "''") & "'")
+                    If IsDBNull(param.Value) Then
+                        sb.Replace(param.ParameterName, "null")
+                    Else
+                        sb.Replace(param.ParameterName, _
+                            "'" & Replace(CStr(param.Value), "'", "''") & "'")
+                    End If
 
                 Case SqlDbType.BigInt, SqlDbType.Decimal, SqlDbType.Float, SqlDbType.Int, SqlDbType.Money, SqlDbType.Real, SqlDbType.SmallInt, SqlDbType.SmallMoney, SqlDbType.TinyInt
                     If IsDBNull(param.Value) Then
@@ -979,17 +992,25 @@ Retry:
 
 
                 Case SqlDbType.Bit
-                    sb.Replace(param.ParameterName, CStr(IIf(CBool(param.Value), "1", "0")))
+                    If IsDBNull(param.Value) Then
+                        sb.Replace(param.ParameterName, "null")
+                    Else
+                        sb.Replace(param.ParameterName, CStr(IIf(CBool(param.Value), "1", "0")))
+                    End If
 
                 Case SqlDbType.DateTime
-                    If param.Value Is Nothing Then
+                    If param.Value Is Nothing OrElse IsDBNull(param.Value) Then
                         sb.Replace(param.ParameterName, "null")
                     Else
                         sb.Replace(param.ParameterName, "'" & CDate(param.Value).ToString("dd MMM yyyy HH:mm:ss") & "'")
                     End If
 
                 Case SqlDbType.Date
-                    sb.Replace(param.ParameterName, "'" & CDate(param.Value).ToString("dd MMM yyyy") & "'")
+                    If IsDBNull(param.Value) Then
+                        sb.Replace(param.ParameterName, "null")
+                    Else
+                        sb.Replace(param.ParameterName, "'" & CDate(param.Value).ToString("dd MMM yyyy") & "'")
+                    End If
 
                 Case Else
                     Throw New Exception(String.Format("Parameter Type {0} not handled in SqlCommandTextWithValues", param.SqlDbType.ToString))

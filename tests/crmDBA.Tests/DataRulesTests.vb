@@ -43,6 +43,23 @@ Public Class DataRulesTests
     End Sub
 
     ''' <summary>
+    ''' The date text keeps its slashes under a culture whose date separator is a dot.
+    ''' </summary>
+    <Fact>
+    Public Sub DbDfKeepsSlashesUnderADotSeparatedCulture()
+        Dim previous As CultureInfo = Thread.CurrentThread.CurrentCulture
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("de-DE")
+        Try
+            Dim d As New Date(2024, 3, 7, 9, 5, 0)
+            Setting("WS", "http://127.0.0.1/")
+            Assert.Equal("CONVERT(datetime, '03/07/2024 9:05:00',101)", DataAccess.dbDf(d))
+            Assert.Equal(" DateDue BETWEEN CONVERT(datetime, '03/07/2024 00:00:00',101) AND CONVERT(datetime, '03/07/2024 23:59:59',101)", DataAccess.dbDf("DateDue", d))
+        Finally
+            Thread.CurrentThread.CurrentCulture = previous
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' A text value is trimmed, its quotes doubled and the whole quoted; nothing is ''.
     ''' </summary>
     <Fact>
