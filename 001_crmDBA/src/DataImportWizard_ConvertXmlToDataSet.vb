@@ -8,6 +8,7 @@ Public Class DataImportWizard_ConvertXmlToDataSet
     Private _DataRow As DataRow
     Private _columnNames() As String
     Private Shared _columnName As String
+    Private _renamedNames As New System.Collections.Generic.List(Of String)
 
 #End Region
 
@@ -34,6 +35,7 @@ Public Class DataImportWizard_ConvertXmlToDataSet
         doc.Load(fileName)
         _ReturnDataSet = New DataSet()
         _ReturnDataSet.Tables.Add(New DataTable("XML_Data"))
+        _renamedNames.Clear()
 
         _columnNames = columnNames
 
@@ -51,6 +53,9 @@ Public Class DataImportWizard_ConvertXmlToDataSet
     ''' skipped and retries go on to "a3" and up.
     ''' </summary>
     Private Sub AddColumn(ByVal Name As String, ByVal Value As String, Optional ByVal Count As Integer = 0)
+        If Count = 0 AndAlso _renamedNames.Contains(Name) Then
+            Count = 2
+        End If
         Dim FullName As String = Name
         If Count > 0 Then
             FullName += Count.ToString
@@ -67,6 +72,7 @@ Public Class DataImportWizard_ConvertXmlToDataSet
             If Count = 0 Then
                 Try
                     _ReturnDataSet.Tables(0).Columns(Name).ColumnName = Name + "1"
+                    _renamedNames.Add(Name)
                 Catch exInner As DuplicateNameException
                 End Try
                 Count += 1
@@ -92,7 +98,7 @@ Public Class DataImportWizard_ConvertXmlToDataSet
         Dim index As Integer
         For index = 0 To list.Count - 1
             Dim node As XmlNode = list(index)
-            If Not IsNothing(node.Value) Then
+            If Not IsNothing(node.Value) AndAlso node.NodeType <> XmlNodeType.XmlDeclaration AndAlso node.NodeType <> XmlNodeType.Comment Then
                 ' With a filter, text values are kept only when their prefix matches a listed
                 ' name, ignoring case; attributes are always kept.
                 If _columnNames.Length > 0 Then
