@@ -124,8 +124,10 @@ Partial Public Class Client
                 ' An encrypted copy takes precedence over a plain file when both exist.
                 If System.IO.File.Exists(fileNameAndLoc & ".enc") Then
 
+                    Dim decrypted As Boolean
                     If m_DBsetting.DisableFileEncryption = False Then
-                        fileNameAndLoc = EncryptionFileRC2.DecryptFile(fileNameAndLoc & ".enc", False, True)
+                        fileNameAndLoc = EncryptionFileRC2.DecryptFile(fileNameAndLoc & ".enc", False, decrypted)
+                        If Not decrypted Then Return False
 
 
                         FileCopy(fileNameAndLoc, Me.GetTempPath & docRow.DocRef & "." & docRow.ext)
@@ -138,7 +140,8 @@ Partial Public Class Client
                         ' place, unlike the branch above.
                         docRow.Last_Modified_Date = Now
 
-                        fileNameAndLoc = EncryptionFileRC2.DecryptFile(fileNameAndLoc & ".enc", True, True)
+                        fileNameAndLoc = EncryptionFileRC2.DecryptFile(fileNameAndLoc & ".enc", True, decrypted)
+                        If Not decrypted Then Return False
                         FileCopy(fileNameAndLoc, Me.GetTempPath & docRow.DocRef & "." & docRow.ext)
                     End If
 

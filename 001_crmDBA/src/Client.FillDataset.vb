@@ -554,6 +554,7 @@ skipClientLock:
                                     Else
                                         Dim re As Boolean = True
                                         strFileNameE = EncryptionFileRC2.EncryptFile(GetTempPath() & strFileName2, True, re)
+                                        If Not re Then Throw New IO.IOException("The document " & strFileName2 & " could not be encrypted.")
                                         FileCopy(strFileNameE, path & "\" & strFileName2 & ".enc")
                                         Kill(strFileNameE)
                                     End If

@@ -16,17 +16,17 @@ Public Class EncryptionFileRC2
         Dim success As Boolean
         Dim NewFilePath As String
 
-        If (FilePath.LastIndexOf(EncryptionRC2.ext) > -1) Then
+        If (FilePath.EndsWith(EncryptionRC2.ext)) Then
             buffer = EncryptionRC2.Decrypt(DataAccess.ReadFile(FilePath))
-            NewFilePath = FilePath.Substring(0, FilePath.Length - 4)
+            NewFilePath = FilePath.Substring(0, FilePath.Length - EncryptionRC2.ext.Length)
             success = DataAccess.SaveFile(NewFilePath, buffer)
             If (success) Then
                 If (DeleteFile) Then
                     Kill(FilePath)
                 End If
             End If
-            HasBeenDecrypted = True
-            Return NewFilePath
+            HasBeenDecrypted = success
+            Return If(success, NewFilePath, FilePath)
         Else
             HasBeenDecrypted = False
             Return FilePath
@@ -44,7 +44,7 @@ Public Class EncryptionFileRC2
         Dim buffer As Byte()
         Dim success As Boolean
 
-        If (FilePath.LastIndexOf(EncryptionRC2.ext) = -1) Then
+        If (Not FilePath.EndsWith(EncryptionRC2.ext)) Then
             buffer = EncryptionRC2.Encrypt(DataAccess.ReadFile(FilePath))
             success = DataAccess.SaveFile(FilePath + EncryptionRC2.ext, buffer)
             If (success) Then
@@ -53,8 +53,8 @@ Public Class EncryptionFileRC2
                     Kill(FilePath)
                 End If
             End If
-            HasBeenEncrypted = True
-            Return (FilePath + EncryptionRC2.ext)
+            HasBeenEncrypted = success
+            Return If(success, FilePath + EncryptionRC2.ext, FilePath)
         Else
             HasBeenEncrypted = False
             Return FilePath
