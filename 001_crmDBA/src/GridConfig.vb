@@ -275,7 +275,9 @@ RetrySave:
                 result = Me.FillDataset(GridConfigDataSetTemp, _CurrentUserRef, True)
             End If
 
-            GridConfigDataSet.AcceptChanges()
+            If result Then
+                GridConfigDataSet.AcceptChanges()
+            End If
 
             Return result
         End If
@@ -311,7 +313,7 @@ RetrySave:
         Dim drUserGridConfig() As DataRow
         Dim dr As DataRow
 
-        drUserGridConfig = GridConfigDataSet.Tables("UserGridConfig").Select("UserRef = '" & UserRef & "' And ResultID = " & ResultID.ToString)
+        drUserGridConfig = GridConfigDataSet.Tables("UserGridConfig").Select("UserRef = " & DataAccess.dbS(UserRef) & " And ResultID = " & ResultID.ToString)
 
         If drUserGridConfig.Length > 0 Then
             Try
