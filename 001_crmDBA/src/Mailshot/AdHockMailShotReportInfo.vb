@@ -40,7 +40,7 @@ Public Class AdHockMailShotReportInfo
             Return False
         End If
 
-        If String.IsNullOrEmpty (_customreporttype.Trim) Then
+        If String.IsNullOrEmpty (If(_customreporttype, "").Trim) Then
              _invalidreasonmessage = "Please select a report type. "
             Return False
         End If
