@@ -291,6 +291,23 @@ Public Class WSJobsTests
     End Sub
 
     ''' <summary>
+    ''' A mailshot over a report type with no condition of its own lists only the products of the
+    ''' clients who may be contacted.
+    ''' </summary>
+    <Fact>
+    Public Sub MailShotWithoutAConditionListsOnlyClientsWhoMayBeContacted()
+        Dim sd As SystemData = LogIn()
+        Dim willing As Client = NewClient(sd, "Willing")
+        willing.DB.Client(0).Allow_Contact_Via_Mail_1 = "Yes"
+        Assert.True(willing.Save(False, "", False), willing.m_lastError)
+        Dim unwilling As Client = NewClient(sd, "Unwilling")
+        Dim report As New Mailshot.MailShotReportInfo(Mailshot.MailShotReportType.CustomReport, "")
+        Dim rows As DataTable = Mailshot.MailShotData.GetDataTableForMailShot(report, New IsoloatedStorageTextFileLogger, "")
+        Assert.Single(rows.Select("ClientRef = '" & willing.ClientRef & "'"))
+        Assert.Empty(rows.Select("ClientRef = '" & unwilling.ClientRef & "'"))
+    End Sub
+
+    ''' <summary>
     ''' A call with a token the server no longer knows fails with the text that makes the data
     ''' layer log in again and retry.
     ''' </summary>

@@ -14,7 +14,7 @@ Public NotInheritable Class MailShotData
     ''' The Advisor subquery matches on both ClientRef and ID, so it gives the advisor of that one
     ''' product.
     ''' </summary>
-    Private Const MailShotSQL As String = " SELECT ClientRef,ID,Type,Basis,Holder,[MailShot Email] as Email,Provider,(SELECT advisor FROM ClientProducts  WHERE ClientProducts.ClientRef =vwReports_Products.ClientRef  AND ClientProducts.ID =vwReports_Products.ID) as Advisor,[Can Contact By Mail] as CanContactByMail,[Can Contact By Email] as CanContactByEmail FROM vwReports_Products"
+    Private Const MailShotSQL As String = " SELECT ClientRef,ID,Type,Basis,Holder,[MailShot Email] as Email,Provider,(SELECT advisor FROM ClientProducts  WHERE(ClientProducts.ClientRef =vwReports_Products.ClientRef  AND ClientProducts.ID =vwReports_Products.ID)) as Advisor,[Can Contact By Mail] as CanContactByMail,[Can Contact By Email] as CanContactByEmail FROM vwReports_Products"
     ''' <summary>
     ''' Because they are listed after *, the aliases Holder, Email, CanContactByMail and
     ''' CanContactByEmail exist whatever columns the report view has.
