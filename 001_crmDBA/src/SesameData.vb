@@ -219,7 +219,7 @@ Public Class SesameData
 
     Public Shared Function InsuranceDetails_Save(ByVal drInsuranceDetails As InsuranceDetailsRow) As Boolean
         Select Case drInsuranceDetails.RowState
-            Case DataRowState.Detached
+            Case DataRowState.Detached, DataRowState.Added
                 Return SesameData.InsuranceDetails_Insert(drInsuranceDetails)
             Case DataRowState.Modified
                 Return SesameData.InsuranceDetails_Update(drInsuranceDetails)
