@@ -212,8 +212,9 @@ Public Class SystemData
                 success = Me.FillUDataset(CType(ds, UserData), True)
             End If
 
-            ' Changes are accepted whatever success holds, so a False result here does not leave
+            ' Changes are accepted only when success holds, so a False result here leaves
             ' them pending for another Save.
+            If Not success Then Return False
             db.AcceptChanges()
             ' The reload puts a new object in db. Rows that callers took from the old db no longer
             ' belong to it.
@@ -591,12 +592,19 @@ Public Class SystemData
 
     ''' <summary>
     ''' Shortens a quoted value to fit the audit column. Under 128 characters it is returned as is.
-    ''' Otherwise the first 125 characters are kept and a closing quote is added: a 200-character
+    ''' Otherwise the first 125 characters are kept, less one where the cut would split a doubled
+    ''' quote, and a closing quote is added: a 200-character
     ''' quoted value becomes 126 characters.
     ''' </summary>
     Private Function Chop(ByVal value As String) As String
         If value.Length < 128 Then Return value
-        Return value.Substring(0, 125) + "'"
+        Dim cut As String = value.Substring(0, 125)
+        Dim quotes As Integer = 0
+        While quotes < cut.Length - 1 AndAlso cut(cut.Length - 1 - quotes) = "'"c
+            quotes += 1
+        End While
+        If quotes Mod 2 = 1 Then cut = cut.Substring(0, cut.Length - 1)
+        Return cut + "'"
     End Function
 
     Private Sub AddSystemAuditLogs(ByRef Current As UserData)
@@ -804,7 +812,7 @@ Public Class SystemData
                         Next
 
                         If selectString <> "" Then selectString = selectString & " AND "
-                        selectString = "[UserRef] IN (" & users & ") "
+                        selectString = selectString & "[UserRef] IN (" & users & ") "
                     End If
                 End If
             End If
@@ -1046,11 +1054,11 @@ Public Class SystemData
         Dim drTmpUser() As DataRow = New DataRow() {}
         For Each row As DataRow In main.Tables(0).Rows
             'Cache the Users row
-            If drTmpUser.Length = 0 OrElse String.Compare(CStr(drTmpUser(0)("UserRef")), CStr(row("Last_Modified_By")), True) <> 0 Then
+            If drTmpUser.Length = 0 OrElse String.Compare(CStr(drTmpUser(0)("UserRef")), DataAccess.dbnonull(row("Last_Modified_By")), True) <> 0 Then
                 ' The lookup is reused while consecutive rows share Last_Modified_By, compared
                 ' without regard to case. Rows are sorted by Description, so only runs of the same
                 ' editor benefit.
-                drTmpUser = dsUsers.Tables(0).Select("UserRef = '" & CStr(row("Last_Modified_By")) & "'")
+                drTmpUser = dsUsers.Tables(0).Select("UserRef = '" & DataAccess.dbnonull(row("Last_Modified_By")) & "'")
             End If
 
             'Update the Last_Modified_By_Name column
@@ -1290,10 +1298,10 @@ Public Class SystemData
         Dim row As UserData.StatusFlagRow = Nothing
         For Each row In db.StatusFlag.Rows
             If row.OptionText = Description Then
-                Exit For
+                Return row
             End If
         Next
-        Return row
+        Return Nothing
     End Function
 
     Public Function GetRWLdataset(ByVal productType As String) As DataSet
@@ -1742,7 +1750,7 @@ Public Class SystemData
     Public Function GetListRowsByStatus(ByVal ListsRowArray As UserData.ListsRow(), Optional ByVal Status As String = "Active") As UserData.ListsRow()
         If Not ListsRowArray Is Nothing AndAlso ListsRowArray.Length > 0 Then
             Dim i As Integer = 0
-            Dim accurateListsRows(0) As UserData.ListsRow
+            Dim accurateListsRows(-1) As UserData.ListsRow
             For index As Integer = 0 To ListsRowArray.Length - 1
                 Dim validStatus As Boolean = True
                 ' Rows with a null Status always pass, and so does every row when Status is blank.

@@ -308,6 +308,28 @@ Public Class WSJobsTests
     End Sub
 
     ''' <summary>
+    ''' A user limited to both their branch's work and their own is offered only the users of their
+    ''' branch who share their work with them.
+    ''' </summary>
+    <Fact>
+    Public Sub AUserLimitedToBranchAndOwnWorkIsOfferedNoUserOfAnotherBranch()
+        Dim sd As SystemData = LogIn()
+        Dim current As UserData.UsersRow = sd.GetUser(sd.CurrentUserRef)
+        current.Branch = "North"
+        current.View_BranchWorkOnly = True
+        current.View_OwnWorkOnly = True
+        Dim colleague As UserData.UsersRow = sd.CreateUser()
+        colleague.Branch = "North"
+        colleague.Viewable_by_list = sd.CurrentUserRef
+        Dim elsewhere As UserData.UsersRow = sd.CreateUser()
+        elsewhere.Branch = "South"
+        elsewhere.Viewable_by_list = sd.CurrentUserRef
+        Dim offered As List(Of String) = sd.GetUsers(False, False, False).Select(Function(u) u.UserRef).ToList()
+        Assert.Contains(colleague.UserRef, offered)
+        Assert.DoesNotContain(elsewhere.UserRef, offered)
+    End Sub
+
+    ''' <summary>
     ''' A call with a token the server no longer knows fails with the text that makes the data
     ''' layer log in again and retry.
     ''' </summary>
