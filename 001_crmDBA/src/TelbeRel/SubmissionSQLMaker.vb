@@ -195,7 +195,7 @@ Namespace TelbeRel
                     Case Status.On_Risk
                         ' For mortgages, the On_Risk date comes from the exchange date on the
                         ' mortgage details, not from the product row.
-                        If Not mortgageDetails.IsExchange_DateNull Then Return mortgageDetails.Exchange_Date
+                        If Not mortgageDetails Is Nothing AndAlso Not mortgageDetails.IsExchange_DateNull Then Return mortgageDetails.Exchange_Date
                 End Select
             End If
 
@@ -573,7 +573,7 @@ Namespace TelbeRel
                     .Add(FieldOrdinals.CompletionDate, "NULL")
                 End If
                 'IOFlag
-                If Not mortgageDetails Is Nothing AndAlso mortgageDetails.Repayment_Method.Contains("Interest only") Then
+                If Not mortgageDetails Is Nothing AndAlso Not mortgageDetails.IsRepayment_MethodNull AndAlso mortgageDetails.Repayment_Method.Contains("Interest only") Then
                     ' String.Contains is case-sensitive, so only the exact wording "Interest only"
                     ' sets the flag.
                     .Add(FieldOrdinals.IOFlag, "1")
@@ -587,9 +587,9 @@ Namespace TelbeRel
                 Dim ProviderRows As DataRow() = CorporateData.DataSet.CorporateProvider.Select("Description ='" & Replace(product.Provider, "'", "''") & "'")
                 If Not ProviderRows Is Nothing AndAlso ProviderRows.Length > 0 Then
                     ' The Code of the first provider whose description matches is used.
-                    lender = ProviderRows(0)("Code").ToString
+                    lender = DataAccess.dbS(ProviderRows(0)("Code").ToString)
                 End If
-                .Add(FieldOrdinals.SesameProviderCode, DataAccess.dbS(lender))
+                .Add(FieldOrdinals.SesameProviderCode, lender)
                 '4sesame productid
                 .Add(FieldOrdinals.SesameProductCode, DataAccess.dbS(product.CorporateProductCode))
                 '4sesame expless login
