@@ -164,6 +164,8 @@ Public Class UpgradeCheck
         Dim iRecCount As Integer = 1
         Dim sbSQL As New System.Text.StringBuilder
         Dim sSQL As String = String.Empty
+        Dim readerGetUsers As OleDbDataReader = Nothing
+        Dim readerGetGridConfig As OleDbDataReader = Nothing
 
         'fixes case 23944  upgrade required to store info in user grid congif table not config
 
@@ -180,10 +182,9 @@ Public Class UpgradeCheck
 
             Dim commandGetUsers As New OleDbCommand(sSQL)
             Dim commandGetGridConfig As New OleDbCommand()
-            Dim readerGetGridConfig As OleDbDataReader
             commandGetUsers.Connection = Connection
             Dim sUserRef As String = String.Empty
-            Dim readerGetUsers As OleDbDataReader = commandGetUsers.ExecuteReader()
+            readerGetUsers = commandGetUsers.ExecuteReader()
 
             While readerGetUsers.Read()
                 ' CStr throws on a null UserRef, and the catch below then returns False for the
@@ -236,6 +237,9 @@ Public Class UpgradeCheck
             Return True
         Catch ex As Exception
             Return False
+        Finally
+            If readerGetGridConfig IsNot Nothing AndAlso Not readerGetGridConfig.IsClosed Then readerGetGridConfig.Close()
+            If readerGetUsers IsNot Nothing AndAlso Not readerGetUsers.IsClosed Then readerGetUsers.Close()
         End Try
 
     End Function
@@ -298,7 +302,7 @@ Public Class UpgradeCheck
             ExSQL(Connection, "ALTER TABLE Commissions ADD COLUMN Gross_Amount DOUBLE")
             ExSQL(Connection, "ALTER TABLE Commissions ADD COLUMN Original_Gross_Amount DOUBLE")
             'Update
-            ExSQL(Connection, "UPDATE Commissions SET Gross_Amount = Due_Amount WHERE Gross_Amount = null")
+            ExSQL(Connection, "UPDATE Commissions SET Gross_Amount = Due_Amount WHERE Gross_Amount is null")
 
             'Not supported in access
             ExSQL(Connection, "ALTER TABLE ClientProducts ADD COLUMN Advisor1_Payment currency")
