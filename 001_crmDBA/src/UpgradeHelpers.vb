@@ -156,8 +156,8 @@ Public NotInheritable Class UpgradeHelpers
     End Sub
 
     Public Shared Sub SetTextBox(ByVal table As String, ByVal field As String)
+        Dim CatalogObj, ColumnsObj, Connection
         Try
-            Dim CatalogObj, ColumnsObj, Connection
             Connection = CreateObject("ADODB.Connection")
 
             ' DBsettings must be assigned before this call, because a new ADO connection is opened
@@ -177,6 +177,8 @@ Public NotInheritable Class UpgradeHelpers
             Connection = Nothing
         Catch ex As Exception
             Throw New Exception("Error in database upgrade SetTextBox on table" & table & " " & field & vbCrLf & ex.Message)
+        Finally
+            If Connection IsNot Nothing AndAlso Connection.State <> 0 Then Connection.Close()
         End Try
     End Sub
 
@@ -206,17 +208,20 @@ Public NotInheritable Class UpgradeHelpers
         Dim Connection, CatalogObj, ColumnsObj
         Connection = CreateObject("ADODB.Connection")
         Connection.Open(DBsettings.ConnectString)
-        CatalogObj = CreateObject("ADOX.Catalog")
-        CatalogObj.ActiveConnection = Connection
-        ColumnsObj = CatalogObj.Tables(table).Columns(field)
-        With ColumnsObj
-            ' Setting Default to DBNull removes the column's default value.
-            .Properties("Default").Value = DBNull.Value
-        End With
+        Try
+            CatalogObj = CreateObject("ADOX.Catalog")
+            CatalogObj.ActiveConnection = Connection
+            ColumnsObj = CatalogObj.Tables(table).Columns(field)
+            With ColumnsObj
+                ' Setting Default to DBNull removes the column's default value.
+                .Properties("Default").Value = DBNull.Value
+            End With
 
-        ColumnsObj = Nothing
-        CatalogObj = Nothing
-        Connection.Close()
+            ColumnsObj = Nothing
+            CatalogObj = Nothing
+        Finally
+            Connection.Close()
+        End Try
         Connection = Nothing
     End Sub
 
@@ -232,15 +237,19 @@ Public NotInheritable Class UpgradeHelpers
             ' A failed open is reported in a message box rather than thrown.
             DataAccess.MsgBox("Error opening connection to create views" & ex.Message, MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "The Key")
         End Try
-        Dim CreateViewXml As New Xml.XmlDocument()
-        CreateViewXml.LoadXml(My.Resources.CreateViews)
-        Dim selectedNode As Xml.XmlNode
-        ' Statements run in the order they appear in the CreateViews resource. Failing DROP
-        ' statements are ignored by ExSQL, so dropping a view that does not exist yet does not
-        ' stop the create that follows.
-        For Each selectedNode In CreateViewXml.GetElementsByTagName("statement")
-            ExSQL(myConnection, selectedNode.InnerText)
-        Next
+        Try
+            Dim CreateViewXml As New Xml.XmlDocument()
+            CreateViewXml.LoadXml(My.Resources.CreateViews)
+            Dim selectedNode As Xml.XmlNode
+            ' Statements run in the order they appear in the CreateViews resource. Failing DROP
+            ' statements are ignored by ExSQL, so dropping a view that does not exist yet does not
+            ' stop the create that follows.
+            For Each selectedNode In CreateViewXml.GetElementsByTagName("statement")
+                ExSQL(myConnection, selectedNode.InnerText)
+            Next
+        Finally
+            myConnection.Close()
+        End Try
     End Sub
 
     ''' <summary>
@@ -280,17 +289,24 @@ Public NotInheritable Class UpgradeHelpers
         myCommand.CommandText = SqlStatement
         myReader = myCommand.ExecuteReader()
         Dim UserRef As String = String.Empty
-        Do While myReader.Read()
-            UserRef = CStr(myReader.Item("UserRef"))
-            MyXMLDom = GetConfigXmlDom(CStr(myReader.Item("ResultColumnsXML")))
-            If Not GridColumnExists(MyXMLDom, ColumnName) Then
-                MyNewXML = GetNewXml(MyXMLDom, ColumnName, ColumnHeader, ColumnWidth, ColumnVisible, ColumnTypeName, GridConfigResultID)
-                ' Each user's row is identified by UserRef together with ResultID.
-                SqlStatement = "Update UserGridConfig Set ResultColumnsXML = " & DataAccess.dbS(MyNewXML) & " Where UserRef = " & DataAccess.dbS(UserRef) & " And ResultID = " & GridConfigResultID.ToString
-                ExSQL(MyConnection, SqlStatement)
-            End If
-        Loop
-        myReader.Close()
+        Dim UserUpdates As New System.Collections.Generic.List(Of String)
+        Try
+            Do While myReader.Read()
+                UserRef = CStr(myReader.Item("UserRef"))
+                MyXMLDom = GetConfigXmlDom(CStr(myReader.Item("ResultColumnsXML")))
+                If Not GridColumnExists(MyXMLDom, ColumnName) Then
+                    MyNewXML = GetNewXml(MyXMLDom, ColumnName, ColumnHeader, ColumnWidth, ColumnVisible, ColumnTypeName, GridConfigResultID)
+                    ' Each user's row is identified by UserRef together with ResultID.
+                    SqlStatement = "Update UserGridConfig Set ResultColumnsXML = " & DataAccess.dbS(MyNewXML) & " Where UserRef = " & DataAccess.dbS(UserRef) & " And ResultID = " & GridConfigResultID.ToString
+                    UserUpdates.Add(SqlStatement)
+                End If
+            Loop
+        Finally
+            myReader.Close()
+        End Try
+        For Each UpdateSql As String In UserUpdates
+            ExSQL(MyConnection, UpdateSql)
+        Next
         myCommand.Connection = Nothing
         myCommand = Nothing
 
