@@ -33,6 +33,7 @@ Partial Public Class UpgradesLegacy
 
         ' Only a match after position 0 selects SQL Server. For example, "Provider=SQLOLEDB" finds
         ' it at index 9. Any other connect string takes the Access branch.
+        Try
         If m_DBsetting.ConnectString.LastIndexOf("SQLOLEDB") > 0 Then
             UpgradeHelpers.ExSQL(myConnection, "ALTER TABLE Client2 ADD PipelineCode VARCHAR(30)")
             UpgradeHelpers.ExSQL(myConnection, "ALTER TABLE ClientProducts ADD Commission_Retained FLOAT")
@@ -79,6 +80,9 @@ Partial Public Class UpgradesLegacy
             UpgradeHelpers.SetTextBox("Users", "Compliance_OfficerRef")
             UpgradeHelpers.SetTextBox("StatusFlag", "ConfirmMsg")
         End If
+        Finally
+            If myConnection IsNot Nothing Then myConnection.Close()
+        End Try
         Return True
     End Function
 
@@ -320,6 +324,7 @@ Partial Public Class UpgradesLegacy
             Return False
         End Try
 
+        Try
         If m_DBsetting.ConnectString.LastIndexOf("SQLOLEDB") > 0 Then
             ' On SQL Server the monitoring tables come from a script in the resources. On Access
             ' they are created by the two CREATE TABLE statements below.
@@ -358,6 +363,9 @@ Partial Public Class UpgradesLegacy
             UpgradeHelpers.SetTextBox("SystemAudit", "Amending_User")
             UpgradeHelpers.SetTextBox("SystemAudit", "Amended_User")
         End If
+        Finally
+            If myConnection IsNot Nothing Then myConnection.Close()
+        End Try
 
 
         ' The ordinary, non-exclusive connect string is used here, and only after the exclusive
@@ -367,6 +375,7 @@ Partial Public Class UpgradesLegacy
             myConnection2.Open()
             Dim myCommand As New OleDbCommand("SELECT UserRef, LoginPassWord FROM UserLogins", myConnection2)
             Dim myReader As OleDbDataReader = myCommand.ExecuteReader()
+            Dim updates As New System.Collections.Generic.List(Of OleDbCommand)
             While myReader.Read()
                 ' NULL passwords are left as they are.
                 If myReader("LoginPassWord") IsNot DBNull.Value Then
@@ -376,12 +385,12 @@ Partial Public Class UpgradesLegacy
                     ' encrypted too.
                     If password.IndexOf("~") <> 0 Then
                         Dim newPassword As String = "~" & EncryptionRC2.StringEncrypt(password)
-                        ' The update runs on the same connection while the reader is still open.
+                        ' The update is queued and runs on the same connection once the reader is closed.
                         ' Each row is keyed by its UserRef.
                         Dim updateCommand As New OleDbCommand("UPDATE UserLogins SET LoginPassWord = ? WHERE (UserRef = ?)", myConnection2)
                         updateCommand.Parameters.AddWithValue("@LoginPassWord", newPassword)
                         updateCommand.Parameters.AddWithValue("@UserRef", myReader("UserRef"))
-                        updateCommand.ExecuteNonQuery()
+                        updates.Add(updateCommand)
                     End If
 
                 End If
@@ -390,9 +399,13 @@ Partial Public Class UpgradesLegacy
             If myReader.IsClosed = False Then
                 myReader.Close()
             End If
+            For Each updateCommand As OleDbCommand In updates
+                updateCommand.ExecuteNonQuery()
+            Next
 
         Catch ex As Exception
-
+            DataAccess.ShowError(ex, "")
+            Return False
         Finally
             myConnection2.Close()
         End Try
