@@ -111,6 +111,7 @@ Partial Public Class UpgradesLegacy
             ' change and the new key would then be blocked, so the upgrade stops here.
             If ds Is Nothing Then
                 DataAccess.RecordToErrorTextFile(New Exception("Unable to read sys.indexes"), m_DBsetting, "")
+                conn.Close()
                 Return False
             End If
 
@@ -179,6 +180,7 @@ Partial Public Class UpgradesLegacy
             ' The old primary index is dropped just before this. Jet allows one primary index per
             ' table, and the new one below reuses the name PriIndex.
             UpgradeHelpers.ExSQL(conn, "ALTER TABLE AdvisorAudit ADD COLUMN Branch Text(50)")
+            UpgradeHelpers.ExSQL(conn, "UPDATE AdvisorAudit SET Branch = '' WHERE Branch IS NULL")
             UpgradeHelpers.ExSQL(conn, "ALTER TABLE AdvisorAudit ADD COLUMN AuditType Text(30)")
             UpgradeHelpers.ExSQL(conn, "ALTER TABLE AdvisorAudit ADD COLUMN ResponseRequiredDate DATE")
             UpgradeHelpers.ExSQL(conn, "ALTER TABLE AdvisorAudit ADD COLUMN ResponseReceivedDate DATE")
