@@ -518,8 +518,9 @@ Partial Public Class UpgradesLegacy
             UpgradeHelpers.ExSQL(cn, "ALTER TABLE Compliaint ADD Business_Type VARCHAR(50)")
             UpgradeHelpers.ExSQL(cn, "ALTER TABLE Compliaint ADD Complaint_Type VARCHAR(50)")
             ' Complaint_Type is added before Compliaint_Type is dropped, so the table is never
-            ' without a type column. No statement here moves values from the old column to the new
-            ' one.
+            ' without a type column. Values in the old column are copied to the new one before the
+            ' drop.
+            UpgradeHelpers.ExSQL(cn, "UPDATE Compliaint SET Complaint_Type = Compliaint_Type")
             UpgradeHelpers.ExSQL(cn, "ALTER TABLE Compliaint DROP COLUMN Compliaint_Type")
 
             UpgradeHelpers.ExSQL(cn, "ALTER TABLE Client2 ADD ID_Verified_Date smalldatetime")
@@ -563,6 +564,7 @@ Partial Public Class UpgradesLegacy
             UpgradeHelpers.ExSQL(cn, "ALTER TABLE Compliaint ADD COLUMN Complaint_Type Text(50)")
             ' Same order as on SQL Server: the new column is added first, then the old one is
             ' dropped.
+            UpgradeHelpers.ExSQL(cn, "UPDATE Compliaint SET Complaint_Type = Compliaint_Type")
             UpgradeHelpers.ExSQL(cn, "ALTER TABLE Compliaint DROP COLUMN Compliaint_Type")
 
             UpgradeHelpers.ExSQL(cn, "ALTER TABLE Client2 ADD COLUMN ID_Verified_Date DATE")
