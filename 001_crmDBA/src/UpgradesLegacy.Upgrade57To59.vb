@@ -205,7 +205,7 @@ Partial Public Class UpgradesLegacy
             ''''''''''''''''''''''''''''''''''''''''''''''''''''''''
             'ACCESS VERSION
             UpgradeHelpers.ExSQL(myconnection, "ALTER TABLE SystemAudit RENAME COLUMN Amending_UserId TO Amending_User ")
-            UpgradeHelpers.ExSQL(myconnection, "ALTER TABLE SystemAudit RENAME COLUMN Amended_UserId TO Amended_UserId ")
+            UpgradeHelpers.ExSQL(myconnection, "ALTER TABLE SystemAudit RENAME COLUMN Amended_UserId TO Amended_User ")
 
             ' Access Double matches the SQL Server Float used for the same column.
             UpgradeHelpers.ExSQL(myconnection, "ALTER TABLE [ClientProducts] ALTER COLUMN [SalesValue] Double NULL")
@@ -301,6 +301,10 @@ Partial Public Class UpgradesLegacy
 
                 ' Only the message of the original error is kept; its type and stack trace are not
                 ' carried into the new exception.
+                If Not rdr Is Nothing Then
+                    rdr.Close()
+                End If
+                conn.Close()
                 Throw New Exception("Migration failed to convert existing notes - " & ex.Message)
             End Try
 
