@@ -285,10 +285,12 @@ Partial Public Class UpgradesLegacy
         ' This second connection uses the unmodified connect string, so it opens in the normal
         ' share mode once the exclusive connection above is closed.
         Dim myConnection1 As New OleDbConnection(m_DBsetting.ConnectString)
+        Dim myConnection2 As New OleDbConnection(m_DBsetting.ConnectString)
 
         Try
             'open the 2nd connection
             myConnection1.Open()
+            myConnection2.Open()
             sSQL = "SELECT ClientProductAcc.UID, ClientProductAcc.Created_Date FROM ClientProductAcc"
             myCommand = New OleDbCommand(sSQL, myConnection1)
             ' CloseConnection ties the reader to myConnection1: closing the reader also closes the
@@ -300,17 +302,19 @@ Partial Public Class UpgradesLegacy
                 ' and every row not yet reached keeps no TransactionDate. The date is written with
                 ' the current culture's ToString format, so the database must read dates in that
                 ' same format.
-                ExSQL(myConnection1, "UPDATE ClientProductAcc SET ClientProductAcc.TransactionDate = '" & CDate(myDataReader.Item("Created_Date")).ToString & "' WHERE ClientProductAcc.UID = '" & CStr(myDataReader.Item("UID")).Replace("'", "''") & "'")
+                ExSQL(myConnection2, "UPDATE ClientProductAcc SET ClientProductAcc.TransactionDate = '" & CDate(myDataReader.Item("Created_Date")).ToString & "' WHERE ClientProductAcc.UID = '" & CStr(myDataReader.Item("UID")).Replace("'", "''") & "'")
             Loop
 
             If myDataReader.IsClosed = False Then
                 myDataReader.Close()
             End If
+            myConnection2.Close()
 
         Catch myEx As Exception
             ' Any failure in the backfill is swallowed here. The password hashing below still
             ' runs, and Upgrade53 still returns True.
             myConnection1.Close()
+            myConnection2.Close()
         End Try
 
         ' Runs on both SQL Server and Access, and whether or not the TransactionDate backfill
