@@ -168,10 +168,10 @@ Partial Public Class UpgradesLegacy
             UpgradeHelpers.ExSQL(dbCN, "ALTER TABLE [Client] ADD [ReasonForLeadCostRefund] text(50) NULL")
             UpgradeHelpers.ExSQL(dbCN, "ALTER TABLE [Client] ADD [OtherReasonForLeadCostRefund] text(100) NULL")
 
-            ' SINGLE is a binary float of about 7 significant digits, unlike the exact
-            ' DECIMAL(10,2) used on the server.
-            UpgradeHelpers.ExSQL(dbCN, "ALTER TABLE ClientProducts ADD Network_Payment SINGLE NULL")
-            UpgradeHelpers.ExSQL(dbCN, "ALTER TABLE ClientProducts ADD Network_Total SINGLE NULL")
+            ' CURRENCY is an exact fixed-point type, like the exact DECIMAL(10,2) used on the
+            ' server.
+            UpgradeHelpers.ExSQL(dbCN, "ALTER TABLE ClientProducts ADD Network_Payment CURRENCY NULL")
+            UpgradeHelpers.ExSQL(dbCN, "ALTER TABLE ClientProducts ADD Network_Total CURRENCY NULL")
 
             UpgradeHelpers.ExSQL(dbCN, "ALTER TABLE ffMortgage ADD Pref_OverPaymentsWithoutERP text(5) NULL")
             UpgradeHelpers.ExSQL(dbCN, "ALTER TABLE [Compliaint] ADD [OutCome] Text(250)  NULL")
