@@ -432,7 +432,7 @@ Partial Public Class UserData
                     Dim iPosition as integer = Instr( sRemainingNodeName, "/")
                     While iPosition > 0
                         sNodeNamePart = Left( sRemainingNodeName, iPosition - 1)
-                        aXmlNODE = aXmlDOC.SelectSingleNode(XmlDataRootXmlNodeName & "/" & sNodeNamePart.ToLower)
+                        aXmlNODE = aXMLParent.SelectSingleNode(sNodeNamePart.ToLower)
                         If aXmlNODE Is nothing then
                             aXmlNODE = aXmlDOC.CreateElement(sNodeNamePart.ToLower)
                             aXmlParent.AppendChild(aXmlNODE)
