@@ -124,26 +124,43 @@ Namespace VEx
             Return WsVExInformation.Url
         End Function
 
+        Private ReadOnly mPendingRequests As New List(Of IAsyncResult)
+        Private Sub TrackRequest(Request As IAsyncResult)
+            SyncLock mPendingRequests
+                If Not Request.IsCompleted Then mPendingRequests.Add(Request)
+            End SyncLock
+        End Sub
+        Private Sub UntrackRequest(Request As IAsyncResult)
+            SyncLock mPendingRequests
+                mPendingRequests.Remove(Request)
+            End SyncLock
+        End Sub
+
         Public Event AsyncLendersReceived(ByVal Lenders As List(Of VExLender))
         Public Sub GetVexLendersAsync()
             ' The proxy is passed as the async state so that the callback ends the call on the
             ' same object that began it.
-            WsVExInformation.BeginGetVExLenders(New AsyncCallback(AddressOf LendersReceived), WsVExInformation)
+            TrackRequest(WsVExInformation.BeginGetVExLenders(New AsyncCallback(AddressOf LendersReceived), WsVExInformation))
         End Sub
 
         ''' <summary>
         ''' Runs on a thread-pool thread, so AsyncLendersReceived is raised there and UI handlers
-        ''' must marshal back themselves. An error from the service is rethrown by EndGetVExLenders
-        ''' here, and the event is then not raised.
+        ''' must marshal back themselves. An error from the service, or a cancelled request, is
+        ''' caught here, and the event is then not raised.
         ''' </summary>
         Private Sub LendersReceived(AsyncResult As IAsyncResult)
+            UntrackRequest(AsyncResult)
 
             Dim ws_Vex As crmDBA.Evdetec.VEx = CType(AsyncResult.AsyncState, crmDBA.Evdetec.VEx)
             Dim l_Lenders As New List(Of VExLender)
 
-            For Each l_Lender As crmDBA.Evdetec.VExLender In ws_Vex.EndGetVExLenders(AsyncResult)
-                l_Lenders.Add(New VExLender(l_Lender.ID, l_Lender.Name))
-            Next
+            Try
+                For Each l_Lender As crmDBA.Evdetec.VExLender In ws_Vex.EndGetVExLenders(AsyncResult)
+                    l_Lenders.Add(New VExLender(l_Lender.ID, l_Lender.Name))
+                Next
+            Catch ex As Exception
+                Return
+            End Try
 
             RaiseEvent AsyncLendersReceived(l_Lenders)
 
@@ -165,19 +182,24 @@ Namespace VEx
 
         Public Event AsyncReportTypesReceived(ByVal ReportTypes As List(Of VExReportType))
         Public Sub GetVexReportTypesAsync()
-            WsVExInformation.BeginGetVExReportTypes(New AsyncCallback(AddressOf ReportTypesReceived), WsVExInformation)
+            TrackRequest(WsVExInformation.BeginGetVExReportTypes(New AsyncCallback(AddressOf ReportTypesReceived), WsVExInformation))
         End Sub
         ''' <summary>
         ''' Same pattern and threading as LendersReceived.
         ''' </summary>
         Private Sub ReportTypesReceived(AsyncResult As IAsyncResult)
+            UntrackRequest(AsyncResult)
 
             Dim ws_Vex As crmDBA.Evdetec.VEx = CType(AsyncResult.AsyncState, crmDBA.Evdetec.VEx)
             Dim l_ReportTypes As New List(Of VExReportType)
 
-            For Each l_ReportType As crmDBA.Evdetec.VExReportType In ws_Vex.EndGetVExReportTypes(AsyncResult)
-                l_ReportTypes.Add(New VExReportType(l_ReportType.ID, l_ReportType.Name))
-            Next
+            Try
+                For Each l_ReportType As crmDBA.Evdetec.VExReportType In ws_Vex.EndGetVExReportTypes(AsyncResult)
+                    l_ReportTypes.Add(New VExReportType(l_ReportType.ID, l_ReportType.Name))
+                Next
+            Catch ex As Exception
+                Return
+            End Try
 
             RaiseEvent AsyncReportTypesReceived(l_ReportTypes)
 
@@ -185,19 +207,24 @@ Namespace VEx
 
         Public Event AsyncValuersReceived(ByVal Valuers As List(Of VExValuer))
         Public Sub GetVexValuersAsync()
-            WsVExInformation.BeginGetVExValuers(New AsyncCallback(AddressOf ValuersReceived), WsVExInformation)
+            TrackRequest(WsVExInformation.BeginGetVExValuers(New AsyncCallback(AddressOf ValuersReceived), WsVExInformation))
         End Sub
         ''' <summary>
         ''' Same pattern and threading as LendersReceived.
         ''' </summary>
         Private Sub ValuersReceived(AsyncResult As IAsyncResult)
+            UntrackRequest(AsyncResult)
 
             Dim ws_Vex As crmDBA.Evdetec.VEx = CType(AsyncResult.AsyncState, crmDBA.Evdetec.VEx)
             Dim l_Valuers As New List(Of VExValuer)
 
-            For Each l_Valuer As crmDBA.Evdetec.VExValuer In ws_Vex.EndGetVExValuers(AsyncResult)
-                l_Valuers.Add(New VExValuer(l_Valuer.ID, l_Valuer.Name))
-            Next
+            Try
+                For Each l_Valuer As crmDBA.Evdetec.VExValuer In ws_Vex.EndGetVExValuers(AsyncResult)
+                    l_Valuers.Add(New VExValuer(l_Valuer.ID, l_Valuer.Name))
+                Next
+            Catch ex As Exception
+                Return
+            End Try
 
             RaiseEvent AsyncValuersReceived(l_Valuers)
 
@@ -205,6 +232,14 @@ Namespace VEx
 
         Public Sub CancelAllAsyncRequests()
             If WsVExInformation IsNot Nothing Then WsVExInformation.CancelAsync(Nothing)
+            Dim l_Requests As IAsyncResult()
+            SyncLock mPendingRequests
+                l_Requests = mPendingRequests.ToArray()
+            End SyncLock
+            For Each l_Request As IAsyncResult In l_Requests
+                Dim l_WebRequest As System.Web.Services.Protocols.WebClientAsyncResult = TryCast(l_Request, System.Web.Services.Protocols.WebClientAsyncResult)
+                If l_WebRequest IsNot Nothing Then l_WebRequest.Abort()
+            Next
         End Sub
 
 
@@ -399,8 +434,8 @@ Namespace VEx
         End Function
 
         ''' <summary>
-        ''' Failures are caught and dropped here and in the delete and save methods below, so the
-        ''' caller is never told whether the row changed.
+        ''' Failures here are passed to the caller. Failures in the delete and save methods below
+        ''' are caught and dropped, so the caller is never told whether the row changed.
         ''' </summary>
         Public Sub Callback_Update(ByVal CallbackID As Integer, ByVal CaseReference As String, ByVal ClientRef As String, ByVal ProductID As String, ByVal Advisor As String, ByVal InstructionSystemID As String)
             Try
@@ -424,8 +459,11 @@ Namespace VEx
                     .Add(New SqlParameter("@InstructionSystemID", SqlDbType.VarChar, 32)).Value = InstructionSystemID
                 End With
 
-                DataAccess.RunSQL(DataAccess.SqlCommandTextWithValues(updateCommand), mDbSetting)
+                If Not DataAccess.RunSQL(DataAccess.SqlCommandTextWithValues(updateCommand), mDbSetting) Then
+                    Throw New Exception("Unable to update VEx callback " & CallbackID)
+                End If
             Catch ex As Exception
+                Throw
             End Try
         End Sub
 
