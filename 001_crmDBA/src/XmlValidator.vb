@@ -3,9 +3,9 @@ Imports System.Xml.Schema
 Public Class XmlValidator
 
 	''' <summary>
-	''' Shared by all callers; each ValidateXmlString call replaces it with a new list.
+	''' One per thread; each ValidateXmlString call replaces it with a new list.
 	''' </summary>
-	private shared mErrors as List(Of String)
+	<System.ThreadStatic> private shared mErrors as List(Of String)
 
 	Public Shared Function ValidateXmlString(Xml as String, XsdPath as String) As List(Of String)
 		mErrors = new List(Of String)()
