@@ -34,7 +34,7 @@ Public Class cLoginToken
                 If Not ReNewExpiredToken() Then
                     Throw New Exception("Login required")
                 End If
-                Return ""
+                Return m_LoginToken
             End If
         End If
         Return m_LoginToken
