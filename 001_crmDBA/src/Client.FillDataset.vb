@@ -532,7 +532,7 @@ skipClientLock:
 
                                     ' Any error while deleting the stored file is ignored, so
                                     ' a file that is already gone does not stop the save.
-                                    Kill(path & "\" & dbnonull(Cr("DocRef", DataRowVersion.Original)) & "." & dbnonull(Cr("ext", DataRowVersion.Original)))
+                                    Kill(path & "\" & dbnonull(Cr("DocRef", DataRowVersion.Original)) & "." & dbnonull(Cr("ext", DataRowVersion.Original)) & If(m_DBsetting.DisableFileEncryption, "", ".enc"))
                                 Catch ex As Exception
                                 End Try
 
@@ -635,7 +635,7 @@ skipClientLock:
 ' Every failure path ends here and returns False with both error fields set.
 doReturn:
 
-        conn.Close()
+        If conn IsNot Nothing Then conn.Close()
         Return False
 
     End Function
