@@ -44,10 +44,11 @@ Public Class DBdata
 
             End If
             ad = Nothing
-            myConnection.Close()
+            If myConnection IsNot Nothing Then myConnection.Close()
             myConnection = Nothing
         Catch ex As Exception
             RecordToErrorTextFile(ex, DBsetup, strSQL)
+            If myConnection IsNot Nothing Then myConnection.Close()
         End Try
     End Sub
 End Class
@@ -84,6 +85,7 @@ Public Class DBsql
             End If
         Catch ex As Exception
             RecordToErrorTextFile(ex, DBsetup, strSQL)
+            If db IsNot Nothing AndAlso db.Connection IsNot Nothing Then db.Connection.Close()
             Return False
         End Try
 
@@ -117,6 +119,7 @@ Public Class DBsql
             End If
         Catch ex As Exception
             RecordToErrorTextFile(ex, DBsetup, strSQL)
+            If db IsNot Nothing AndAlso db.Connection IsNot Nothing Then db.Connection.Close()
             ' Nothing is also what ExecuteScalar returns when the query yields no rows, so
             ' callers cannot tell a failure from an empty result by the value alone.
             returnvalue = Nothing
@@ -128,7 +131,7 @@ Public Class DBsql
     Public Function ExecuteStoredProcedure(ByVal StoredProcedureName As String, ByVal DBsetup As DBSetting, ByVal ParameterList As Hashtable) As Boolean
 
         Dim ConnectString As String = ""
-        Dim command As IDbCommand
+        Dim command As IDbCommand = Nothing
         Try
             ConnectString = DBsetup.ConnectString
             If DBsetup.Method = "MSSQL" Then
@@ -186,6 +189,7 @@ Public Class DBsql
             Return True
         Catch ex As Exception
             RecordToErrorTextFile(ex, DBsetup, StoredProcedureName)
+            If command IsNot Nothing AndAlso command.Connection IsNot Nothing Then command.Connection.Close()
             Return False
         End Try
     End Function
@@ -226,7 +230,7 @@ Public Class DBreader
     ''' </summary>
     Public Sub close()
         Try
-            data.Close()
+            If data IsNot Nothing Then data.Close()
             myConnection.Close()
             data = Nothing
             myConnection = Nothing
