@@ -173,21 +173,26 @@ Public Class Proxy
 
         End Try
         dataStream = oResponse.GetResponseStream()
-        Dim fStream As System.IO.FileStream = System.IO.File.Open(filename, System.IO.FileMode.Create, System.IO.FileAccess.Write)
-        Dim reader As New System.IO.BinaryWriter(fStream)
-        Dim ArrayBuffer(2048) As Byte
-        Dim Size As Integer = 2048
-        Do
-            Size = dataStream.Read(ArrayBuffer, 0, ArrayBuffer.Length)
-            If Size > 0 Then
-                reader.Write(ArrayBuffer, 0, Size)
-            End If
-        Loop Until Size <= 0
-        reader.Flush()
-        reader.Close()
-        fStream.Close()
-
-        oResponse.Close()
+        Try
+            Dim fStream As System.IO.FileStream = System.IO.File.Open(filename, System.IO.FileMode.Create, System.IO.FileAccess.Write)
+            Dim reader As New System.IO.BinaryWriter(fStream)
+            Try
+                Dim ArrayBuffer(2048) As Byte
+                Dim Size As Integer = 2048
+                Do
+                    Size = dataStream.Read(ArrayBuffer, 0, ArrayBuffer.Length)
+                    If Size > 0 Then
+                        reader.Write(ArrayBuffer, 0, Size)
+                    End If
+                Loop Until Size <= 0
+                reader.Flush()
+            Finally
+                reader.Close()
+                fStream.Close()
+            End Try
+        Finally
+            oResponse.Close()
+        End Try
         Return True
     End Function
 
@@ -223,29 +228,37 @@ Class Download
         End Try
         Dim len As Long = oResponse.ContentLength
         dataStream = oResponse.GetResponseStream()
-        Dim fStream As System.IO.FileStream = System.IO.File.Open(filename, System.IO.FileMode.Create, System.IO.FileAccess.Write)
-        Dim reader As New System.IO.BinaryWriter(fStream)
-        Dim ArrayBuffer(2048) As Byte
-        Dim Size As Integer = 2048
-        Do
-            Size = dataStream.Read(ArrayBuffer, 0, ArrayBuffer.Length)
-            If Size > 0 Then
-                reader.Write(ArrayBuffer, 0, Size)
+        Try
+            Dim fStream As System.IO.FileStream = System.IO.File.Open(filename, System.IO.FileMode.Create, System.IO.FileAccess.Write)
+            Dim reader As New System.IO.BinaryWriter(fStream)
+            Try
+                Dim ArrayBuffer(2048) As Byte
+                Dim Size As Integer = 2048
+                Do
+                    Size = dataStream.Read(ArrayBuffer, 0, ArrayBuffer.Length)
+                    If Size > 0 Then
+                        reader.Write(ArrayBuffer, 0, Size)
 
-                p += Size
-                Dim l As Integer = Math.Round(100 / len * p)
-                If _LastProgess <> l Then
-                    _LastProgess = l
-                    RaiseEvent UpdateProgress(l)
+                        p += Size
+                        If len > 0 Then
+                            Dim l As Integer = Math.Round(100 / len * p)
+                            If _LastProgess <> l Then
+                                _LastProgess = l
+                                RaiseEvent UpdateProgress(l)
 
-                End If
-            End If
+                            End If
+                        End If
+                    End If
 
-        Loop Until Size <= 0
-        reader.Flush()
-        reader.Close()
-        fStream.Close()
-        oResponse.Close()
+                Loop Until Size <= 0
+                reader.Flush()
+            Finally
+                reader.Close()
+                fStream.Close()
+            End Try
+        Finally
+            oResponse.Close()
+        End Try
         Return True
     End Function
 
