@@ -90,8 +90,8 @@ Option Explicit On
                 ' On failure the last completed version is saved, so the next run resumes at the
                 ' step that failed rather than repeating finished steps.
                 If Not _UpgradeRoutines(i).Invoke(connection, database) Then
-                    SaveVersionNumber(CurrentVersion)
                     connection.Close()
+                    SaveVersionNumber(CurrentVersion)
                     Return False
                 Else
                     ' CurrentVersion is ByRef, so the caller sees the last step that succeeded and
