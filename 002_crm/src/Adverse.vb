@@ -151,8 +151,8 @@ Public Class Adverse
     ''' </summary>
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
 
-        ' Read-only clients never get the questionnaire prompt.
-        If m_ClientData.ClientReadOnly Then
+        ' Read-only clients and read-only screens never get the questionnaire prompt.
+        If m_ClientData.ClientReadOnly Or _IsScreenReadOnly Then
             Exit Sub
         End If
 

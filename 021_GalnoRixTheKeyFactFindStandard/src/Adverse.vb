@@ -97,7 +97,7 @@ Public Class Adverse
     ''' Closing saves them.
     ''' </summary>
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
-        If m_ClientData.ClientReadOnly = False Then
+        If m_ClientData.ClientReadOnly = False And Not _IsScreenReadOnly Then
             Dim hasAdverse As Boolean = False
             ' A Yes from applicant 2 counts even when that panel is disabled for a single
             ' application.
