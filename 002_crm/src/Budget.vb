@@ -37,8 +37,8 @@ Public Class Budget
         Me.numBudget2.Text = m_ClientData.GetCommits("Loan Agreement")
         Me.numBudget3.Value = m_ClientData.GetCommits("Credit/Store Card")
         Me.numBudget4.Value = m_ClientData.GetCommits("Child Maintenance")
-        ' Under this setting the maintenance type is hidden and not loaded, though SaveData still
-        ' writes the combo's selection.
+        ' Under this setting the maintenance type is hidden and not loaded, and SaveData leaves
+        ' the stored value as it is.
         If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
             txtBudget4A.Visible = False
         Else
@@ -78,7 +78,7 @@ Public Class Budget
 
 
         'load mortgage
-        Dim mort As Integer = 0
+        Dim mort As Double = 0
         Dim i As Integer
         For i = 0 To m_ClientData.GetCurrentMort.Length - 1
             If m_ClientData.GetCurrentMort(i).IsPaymentNull = False Then
@@ -134,7 +134,7 @@ Public Class Budget
         DataAccess.updateNumeric(m_Client2, "Budget_Credit_Card", numBudget3.ValueAsText)
 
         DataAccess.updateNumeric(m_Client2, "Budget_Maintenance", numBudget4.ValueAsText)
-        m_ClientData.SetDataValue("Budget_Maintenance_Type", CStr(txtBudget4A.SelectedItem))
+        If GlobalApp.User.UserSettings.GetCDversion <> crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then m_ClientData.SetDataValue("Budget_Maintenance_Type", CStr(txtBudget4A.SelectedItem))
 
         DataAccess.updateNumeric(m_Client2, "Budget_Utility_Bills", numBudget5.ValueAsText)
         DataAccess.updateNumeric(m_Client2, "Budget_Council_Tax", numBudget6.ValueAsText)

@@ -85,12 +85,10 @@ Partial Public Class Budget
             Me.numRent.Enabled = False
         End If
 
-        Dim MortRepayment As Integer = 0
+        Dim MortRepayment As Double = 0
         Dim i As Integer
         For i = 0 To Me.m_ClientData.GetCurrentMort.Length - 1
             If Not Me.m_ClientData.GetCurrentMort(i).IsPaymentNull Then
-                ' MortRepayment is an Integer, so each addition rounds the running sum to a whole
-                ' number.
                 MortRepayment += Me.m_ClientData.GetCurrentMort(i).Payment
             End If
         Next
