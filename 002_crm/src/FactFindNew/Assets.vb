@@ -151,8 +151,8 @@ Public Class Assets
 
     ''' <summary>
     ''' Routes an edit to a field by the sender's Name, so renaming a box in the designer silently
-    ''' stops its value being stored. When a box is empty its Value is Nothing, dblNum.Value throws,
-    ''' and the catch swallows it. The stored figure then keeps its previous amount.
+    ''' stops its value being stored. When a box is empty its Value is Nothing, and the stored
+    ''' figure is cleared.
     ''' </summary>
     Private Sub TextChangedHandler(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
@@ -162,49 +162,49 @@ Public Class Assets
             Dim dblNum As Double? = DirectCast(sender, NumberBox).Value
             Select Case strName
                 Case Is = "numMainResidence1"
-                    Me.AssetData.Applicant1Assets.MainResidence = Convert.ToDouble(dblNum.Value)
+                    Me.AssetData.Applicant1Assets.MainResidence = dblNum
                 Case Is = "numOtherProperties1"
-                    Me.AssetData.Applicant1Assets.OtherProperties = Convert.ToDouble(dblNum.Value)
+                    Me.AssetData.Applicant1Assets.OtherProperties = dblNum
                 Case Is = "numCashDeposits1"
-                    Me.AssetData.Applicant1Assets.CashDeposits = Convert.ToDouble(dblNum.Value)
+                    Me.AssetData.Applicant1Assets.CashDeposits = dblNum
                 Case Is = "numPepIsa1"
-                    Me.AssetData.Applicant1Assets.PepIsa = Convert.ToDouble(dblNum.Value)
+                    Me.AssetData.Applicant1Assets.PepIsa = dblNum
                 Case Is = "numCompanyPension1"
-                    Me.AssetData.Applicant1Assets.CompanyPensionSchemes = Convert.ToDouble(dblNum.Value)
+                    Me.AssetData.Applicant1Assets.CompanyPensionSchemes = dblNum
                 Case Is = "numPersonalPensions1"
-                    Me.AssetData.Applicant1Assets.PersonalPensions = Convert.ToDouble(dblNum.Value)
+                    Me.AssetData.Applicant1Assets.PersonalPensions = dblNum
                 Case Is = "numOtherInvestments1"
-                    Me.AssetData.Applicant1Assets.OtherInvestments = Convert.ToDouble(dblNum.Value)
+                    Me.AssetData.Applicant1Assets.OtherInvestments = dblNum
 
                 Case Is = "numMainResidence2"
-                    Me.AssetData.Applicant2Assets.MainResidence = Convert.ToDouble(dblNum.Value)
+                    Me.AssetData.Applicant2Assets.MainResidence = dblNum
                 Case Is = "numOtherProperties2"
-                    Me.AssetData.Applicant2Assets.OtherProperties = Convert.ToDouble(dblNum.Value)
+                    Me.AssetData.Applicant2Assets.OtherProperties = dblNum
                 Case Is = "numCashDeposits2"
-                    Me.AssetData.Applicant2Assets.CashDeposits = Convert.ToDouble(dblNum.Value)
+                    Me.AssetData.Applicant2Assets.CashDeposits = dblNum
                 Case Is = "numPepIsa2"
-                    Me.AssetData.Applicant2Assets.PepIsa = Convert.ToDouble(dblNum.Value)
+                    Me.AssetData.Applicant2Assets.PepIsa = dblNum
                 Case Is = "numCompanyPension2"
-                    Me.AssetData.Applicant2Assets.CompanyPensionSchemes = Convert.ToDouble(dblNum.Value)
+                    Me.AssetData.Applicant2Assets.CompanyPensionSchemes = dblNum
                 Case Is = "numPersonalPensions2"
-                    Me.AssetData.Applicant2Assets.PersonalPensions = Convert.ToDouble(dblNum.Value)
+                    Me.AssetData.Applicant2Assets.PersonalPensions = dblNum
                 Case Is = "numOtherInvestments2"
-                    Me.AssetData.Applicant2Assets.OtherInvestments = Convert.ToDouble(dblNum.Value)
+                    Me.AssetData.Applicant2Assets.OtherInvestments = dblNum
 
                 Case Is = "numMainResidenceJoint"
-                    Me.AssetData.ApplicantJointAssets.MainResidence = Convert.ToDouble(dblNum.Value)
+                    Me.AssetData.ApplicantJointAssets.MainResidence = dblNum
                 Case Is = "numOtherPropertiesJoint"
-                    Me.AssetData.ApplicantJointAssets.OtherProperties = Convert.ToDouble(dblNum.Value)
+                    Me.AssetData.ApplicantJointAssets.OtherProperties = dblNum
                 Case Is = "numCashDepositsJoint"
-                    Me.AssetData.ApplicantJointAssets.CashDeposits = Convert.ToDouble(dblNum.Value)
+                    Me.AssetData.ApplicantJointAssets.CashDeposits = dblNum
                 Case Is = "numPepIsaJoint"
-                    Me.AssetData.ApplicantJointAssets.PepIsa = Convert.ToDouble(dblNum.Value)
+                    Me.AssetData.ApplicantJointAssets.PepIsa = dblNum
                 Case Is = "numCompanyPensionJoint"
-                    Me.AssetData.ApplicantJointAssets.CompanyPensionSchemes = Convert.ToDouble(dblNum.Value)
+                    Me.AssetData.ApplicantJointAssets.CompanyPensionSchemes = dblNum
                 Case Is = "numPersonalPensionsJoint"
-                    Me.AssetData.ApplicantJointAssets.PersonalPensions = Convert.ToDouble(dblNum.Value)
+                    Me.AssetData.ApplicantJointAssets.PersonalPensions = dblNum
                 Case Is = "numOtherInvestmentsJoint"
-                    Me.AssetData.ApplicantJointAssets.OtherInvestments = Convert.ToDouble(dblNum.Value)
+                    Me.AssetData.ApplicantJointAssets.OtherInvestments = dblNum
 
             End Select
         Catch ex As Exception
