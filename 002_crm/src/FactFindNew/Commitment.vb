@@ -173,9 +173,9 @@ Public Class Commitment
                 cboComHolder.SelectedIndex = 0
             End If
         Else
-            ' FindString matches on a prefix, ignoring case, and picks the first hit. It returns
+            ' FindStringExact matches the whole name, ignoring case, and picks the first hit. It returns
             ' -1 when nothing matches, which leaves no holder selected.
-            cboComHolder.SelectedIndex = cboComHolder.FindString(_objCommitRow.Client)
+            cboComHolder.SelectedIndex = cboComHolder.FindStringExact(_objCommitRow.Client)
         End If
 
         If Not _objCommitRow.IsToBeRepaidWithMortgageNull AndAlso Not blnBlank Then optComToBeRepaid.SetValue(_objCommitRow.ToBeRepaidWithMortgage)
