@@ -834,6 +834,7 @@ Public Class EmploymentController
 
             EmploymentBasisLabel.Text = "Contract Status"
             Me.App1EmpBasisCombo.Items.Add("Part Time")
+            Me.App2EmpBasisCombo.Items.Add("Part Time")
             ProbationDetailsLabel.Text = "In Probationary period"
             Me.App1ProbationPeriod.Visible = False
             Me.App2ProbationPeriod.Visible = False
@@ -1107,6 +1108,7 @@ Public Class EmploymentController
                 _objPrevEmp12 = dlgPrevEmployment.PrevEmp2
                 _objPrevEmp13 = dlgPrevEmployment.PrevEmp3
             End If
+            dlgPrevEmployment.Dispose()
         Else
             crm.FormValidate.ShowNotes(Me.m_ClientData, "Occ_PE1", "Previous Employment Details (App 1)", "")
         End If
@@ -1125,6 +1127,7 @@ Public Class EmploymentController
                 _objPrevEmp22 = dlgPrevEmployment.PrevEmp2
                 _objPrevEmp23 = dlgPrevEmployment.PrevEmp3
             End If
+            dlgPrevEmployment.Dispose()
         Else
             crm.FormValidate.ShowNotes(Me.m_ClientData, "Occ_PE2", "Previous Employment Details (App 2)", "")
         End If
@@ -1145,6 +1148,7 @@ Public Class EmploymentController
             Me.Client1DataRow.EmployerAddress_Line4_1 = EmploymentAddress.AddressLine4
             Me.Client1DataRow.EmployerAddress_PostCode_1 = EmploymentAddress.AddressPostcode
         End If
+        EmploymentAddress.Dispose()
         Me.Employment.mandatoryExtenderEmploymentControlValidating()
     End Sub
 
@@ -1159,6 +1163,7 @@ Public Class EmploymentController
             Me.Client1DataRow.EmployerAddress_Line4_2 = EmploymentAddress.AddressLine4
             Me.Client1DataRow.EmployerAddress_PostCode_2 = EmploymentAddress.AddressPostcode
         End If
+        EmploymentAddress.Dispose()
         Me.Employment.mandatoryExtenderEmploymentControlValidating()
     End Sub
     ''' <summary>
@@ -1437,7 +1442,7 @@ Public Class EmploymentController
         End If
 
         ' Version 370 writes the three structured previous employment slots per applicant. A slot
-        ' that is Nothing or empty writes nothing.
+        ' that is Nothing or empty clears its stored occupation.
         If CInt(GlobalApp.User.UserSettings.GetCDversion) = crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
 
             ' Save previous employment 1
@@ -1448,6 +1453,8 @@ Public Class EmploymentController
                 ' ToString formats the date with the current culture's settings.
                 Me.ClientData.SetDataValue("MorePrevEmpStart1.1", _objPrevEmp11.Started.ToString)
                 Me.ClientData.SetDataValue("MorePrevEmpLeft1.1", _objPrevEmp11.Left.ToString)
+            Else
+                Me.ClientData.SetDataValue("MorePrevOcc1.1", String.Empty)
             End If
 
             If Not _objPrevEmp12 Is Nothing AndAlso _objPrevEmp12.IsEmpty = False Then
@@ -1455,6 +1462,8 @@ Public Class EmploymentController
                 Me.ClientData.SetDataValue("MorePreEmp1.2", _objPrevEmp12.Employer)
                 Me.ClientData.SetDataValue("MorePrevEmpStart1.2", _objPrevEmp12.Started.ToString)
                 Me.ClientData.SetDataValue("MorePrevEmpLeft1.2", _objPrevEmp12.Left.ToString)
+            Else
+                Me.ClientData.SetDataValue("MorePrevOcc1.2", String.Empty)
             End If
 
             If Not _objPrevEmp13 Is Nothing AndAlso _objPrevEmp13.IsEmpty = False Then
@@ -1462,6 +1471,8 @@ Public Class EmploymentController
                 Me.ClientData.SetDataValue("MorePreEmp1.3", _objPrevEmp13.Employer)
                 Me.ClientData.SetDataValue("MorePrevEmpStart1.3", _objPrevEmp13.Started.ToString)
                 Me.ClientData.SetDataValue("MorePrevEmpLeft1.3", _objPrevEmp13.Left.ToString)
+            Else
+                Me.ClientData.SetDataValue("MorePrevOcc1.3", String.Empty)
             End If
 
             ' Save previous employment 2
@@ -1471,6 +1482,8 @@ Public Class EmploymentController
                 Me.ClientData.SetDataValue("MorePreEmp2.1", _objPrevEmp21.Employer)
                 Me.ClientData.SetDataValue("MorePrevEmpStart2.1", _objPrevEmp21.Started.ToString)
                 Me.ClientData.SetDataValue("MorePrevEmpLeft2.1", _objPrevEmp21.Left.ToString)
+            Else
+                Me.ClientData.SetDataValue("MorePrevOcc2.1", String.Empty)
             End If
 
             If Not _objPrevEmp22 Is Nothing AndAlso _objPrevEmp22.IsEmpty = False Then
@@ -1478,6 +1491,8 @@ Public Class EmploymentController
                 Me.ClientData.SetDataValue("MorePreEmp2.2", _objPrevEmp22.Employer)
                 Me.ClientData.SetDataValue("MorePrevEmpStart2.2", _objPrevEmp22.Started.ToString)
                 Me.ClientData.SetDataValue("MorePrevEmpLeft2.2", _objPrevEmp22.Left.ToString)
+            Else
+                Me.ClientData.SetDataValue("MorePrevOcc2.2", String.Empty)
             End If
 
             If Not _objPrevEmp23 Is Nothing AndAlso _objPrevEmp23.IsEmpty = False Then
@@ -1485,6 +1500,8 @@ Public Class EmploymentController
                 Me.ClientData.SetDataValue("MorePreEmp2.3", _objPrevEmp23.Employer)
                 Me.ClientData.SetDataValue("MorePrevEmpStart2.3", _objPrevEmp23.Started.ToString)
                 Me.ClientData.SetDataValue("MorePrevEmpLeft2.3", _objPrevEmp23.Left.ToString)
+            Else
+                Me.ClientData.SetDataValue("MorePrevOcc2.3", String.Empty)
             End If
 
         End If
