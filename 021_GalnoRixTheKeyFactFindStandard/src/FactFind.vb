@@ -138,6 +138,7 @@ Public Class FactFind
                 Me.RefreshExistingPlans(AddRemoveExistingProduct.DisplayMode.Add, objDisplay.SelectedProducts.ToArray)
             End If
         End If
+        objDisplay.Dispose()
     End Sub
 
     Private Sub RemoveExistingProductButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveExistingProductButton.Click
@@ -148,6 +149,7 @@ Public Class FactFind
                 Me.RefreshExistingPlans(AddRemoveExistingProduct.DisplayMode.Remove, objDisplay.SelectedProducts.ToArray)
             End If
         End If
+        objDisplay.Dispose()
     End Sub
     Private Sub RefreshExistingPlans(ByVal Mode As AddRemoveExistingProduct.DisplayMode, ByVal ProductList As Object())
         ' Each selected item is converted to String, so the dialog must return product UIDs.

@@ -785,6 +785,7 @@ Public Class CurrentMortgage
         If mhr = DialogResult.OK AndAlso frm.SelectedProducts.Count > 0 Then
             RefreshCurrentMortgages(AddRemoveExistingProduct.DisplayMode.Add, frm.SelectedProducts.ToArray(GetType(String)))
         End If
+        frm.Dispose()
 
     End Sub
     Private Sub RemoveExistingProductButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RemoveExistingProductButton.Click
@@ -803,6 +804,7 @@ Public Class CurrentMortgage
         If mhr = DialogResult.OK AndAlso frm.SelectedProducts.Count > 0 Then
             RefreshCurrentMortgages(AddRemoveExistingProduct.DisplayMode.Remove, frm.SelectedProducts.ToArray(GetType(String)))
         End If
+        frm.Dispose()
 
     End Sub
 

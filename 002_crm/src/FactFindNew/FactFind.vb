@@ -145,6 +145,7 @@ Public Class FactFind
 				RefreshExistingPlans(AddRemoveExistingProduct.DisplayMode.Add, screen.SelectedProducts.ToArray())
 			End If
 		End If
+		screen.Dispose()
 	End Sub
 
 	Private Sub RemoveExistingProductButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveExistingProductButton.Click
@@ -158,6 +159,7 @@ Public Class FactFind
 				RefreshExistingPlans(AddRemoveExistingProduct.DisplayMode.Remove, screen.SelectedProducts.ToArray())
 			End If
 		End If
+		screen.Dispose()
 	End Sub
 
 	Private Sub RefreshExistingPlans(ByVal Mode As crm.AddRemoveExistingProduct.DisplayMode, ByVal ProductList As Object())
