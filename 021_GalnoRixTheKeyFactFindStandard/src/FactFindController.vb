@@ -1132,9 +1132,13 @@ Public Class FactFindController
         GICheckbox.Visible = Not (crm.GlobalApp.User.GetValue("HideInsuranceFactFind", "") = "True")
         GICheckbox.Enabled = Not (crm.GlobalApp.User.GetValue("HideInsuranceFactFind", "") = "True") And Not _objClientData.ClientReadOnly And Not _objClientData.ClientMode And Not _objClientData.IsCurrentSaleReadOnly()
 
+        RemoveHandler _objEmploymentControl.FactFindControlValidating, AddressOf FactFindControlValidating
         AddHandler _objEmploymentControl.FactFindControlValidating, AddressOf FactFindControlValidating
+        RemoveHandler _objCurrentMortgageControl.FactFindControlValidating, AddressOf FactFindControlValidating
         AddHandler _objCurrentMortgageControl.FactFindControlValidating, AddressOf FactFindControlValidating
+        RemoveHandler MortPrefControl.FactFindControlValidating, AddressOf FactFindControlValidating
         AddHandler MortPrefControl.FactFindControlValidating, AddressOf FactFindControlValidating
+        RemoveHandler _objNewMortgageControl.FactFindControlValidating, AddressOf FactFindControlValidating
         AddHandler _objNewMortgageControl.FactFindControlValidating, AddressOf FactFindControlValidating
 
         ' Both run with Loading still True, so they build the tabs and raise the initial events
@@ -1258,7 +1262,8 @@ Public Class FactFindController
                 Return CType(childControl, TabControl)
             End If
 
-            Return GetSubTabControl(childControl)
+            Dim subTabControl As TabControl = GetSubTabControl(childControl)
+            If subTabControl IsNot Nothing Then Return subTabControl
         Next
         Return Nothing
     End Function

@@ -322,11 +322,15 @@ Namespace FactFindNew
             Me.GICheckbox.Visible = Not crm.GlobalApp.User.GetValue("HideInsuranceFactFind", "") = "True"
             Me.GICheckbox.Enabled = Not crm.GlobalApp.User.GetValue("HideInsuranceFactFind", "") = "True" And Not Me._objClientData.ClientReadOnly And Not Me._objClientData.ClientMode And Not Me._objClientData.IsCurrentSaleReadOnly
 
-            ' These subscriptions are added on every LoadData call, and Dispose removes one of
-            ' each.
+            ' Any earlier subscription is removed first, so each is attached once and Dispose
+            ' removes it.
+            RemoveHandler _objEmploymentControl.FactFindControlValidating, AddressOf FactFindControlValidating
             AddHandler _objEmploymentControl.FactFindControlValidating, AddressOf FactFindControlValidating
+            RemoveHandler _objCurrentMortgageControl.FactFindControlValidating, AddressOf FactFindControlValidating
             AddHandler _objCurrentMortgageControl.FactFindControlValidating, AddressOf FactFindControlValidating
+            RemoveHandler MortPrefControl.FactFindControlValidating, AddressOf FactFindControlValidating
             AddHandler MortPrefControl.FactFindControlValidating, AddressOf FactFindControlValidating
+            RemoveHandler _objNewMortgageControl.FactFindControlValidating, AddressOf FactFindControlValidating
             AddHandler _objNewMortgageControl.FactFindControlValidating, AddressOf FactFindControlValidating
 
             ' This is called explicitly because the checkbox handlers skipped it while Loading was
@@ -1244,7 +1248,8 @@ Namespace FactFindNew
                 If objControl.GetType Is GetType(TabControl) Then
                     Return DirectCast(objControl, TabControl)
                 Else
-                    Return GetSubTabControl(objControl)
+                    Dim objFound As TabControl = GetSubTabControl(objControl)
+                    If objFound IsNot Nothing Then Return objFound
                 End If
 
             Next
