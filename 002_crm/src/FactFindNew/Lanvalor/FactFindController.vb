@@ -63,8 +63,6 @@ Public Class FactFindController
     'Lanvalor
     '*********************************************************************************
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        MyBase.Dispose(disposing)
-
         If Not Me.DisposedValue Then
             If disposing Then
                 'Remove event handlers
@@ -78,9 +76,10 @@ Public Class FactFindController
                 RemoveHandler Me._objNewMortgageLanvalorControl.FieldChange, AddressOf FieldChange
                 RemoveHandler Me._objNewMortgageLanvalorControl.FactFindControlValidating, AddressOf FactFindControlValidating
                 RemoveHandler Me._objCurrentMortgageLanvalorControl.FactFindControlValidating, AddressOf FactFindControlValidating
-                RemoveHandler Me._objInsuranceNeedsController.FactFindControlValidating, AddressOf FactFindControlValidating
+                If Me._objInsuranceNeedsController IsNot Nothing Then RemoveHandler Me._objInsuranceNeedsController.FactFindControlValidating, AddressOf FactFindControlValidating
             End If
         End If
+        MyBase.Dispose(disposing)
 
     End Sub
 

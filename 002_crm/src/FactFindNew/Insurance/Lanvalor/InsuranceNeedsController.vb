@@ -12,7 +12,6 @@ Public Class InsuranceNeedsController
 
 #Region "Dispose event"
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        MyBase.Dispose(disposing)
         If Not MyBase.DisposedValue Then
             If disposing Then
                 ' Detaches the handlers added in the NumberBox property setters. Otherwise the
@@ -24,6 +23,7 @@ Public Class InsuranceNeedsController
 
             End If
         End If
+        MyBase.Dispose(disposing)
 
     End Sub
 #End Region

@@ -13,8 +13,6 @@ Namespace FactFindNew.Insurance.Pink
 		''' False. This mirrors the AddHandler calls made in the property setters.
 		''' </summary>
 		Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
-			MyBase.Dispose(disposing)
-
 			If Not Me.DisposedValue Then
 				If disposing Then
 					RemoveHandler Me.App1Q1OptionYesNoControl.ValueChanged, AddressOf AppQOptionYesNoValueChangedHandler
@@ -51,6 +49,7 @@ Namespace FactFindNew.Insurance.Pink
 
 				End If
 			End If
+			MyBase.Dispose(disposing)
 		End Sub
 
 		Private Property ASU2Control() As ASU
