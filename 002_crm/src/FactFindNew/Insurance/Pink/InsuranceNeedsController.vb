@@ -912,6 +912,7 @@ Namespace FactFindNew.Insurance.Pink
 			If GlobalApp.Pink_chkGI = False Then
 				showGI1 = False
 				bBuildings = False
+				bContents = False
 			End If
 
 			If showGI1 Then
@@ -925,6 +926,7 @@ Namespace FactFindNew.Insurance.Pink
 			' so the Else branch is harmless on the first pass.
 			If bBuildings Or bContents Then
 				Me.BuildingsContentsControl.LoadData(ClientData)
+				RemoveHandler Me.BuildingsContentsControl.FactFindControlValidating, AddressOf BCControlValidating
 				AddHandler Me.BuildingsContentsControl.FactFindControlValidating, AddressOf BCControlValidating
 			Else
 				RemoveHandler Me.BuildingsContentsControl.FactFindControlValidating, AddressOf BCControlValidating
