@@ -526,7 +526,7 @@ Public Class FactFindController
 
             Me.TabControl.TabPages.Add(Me.ClientLanvalorTabPage)
             Me.TabControl.TabPages.Add(Me.EmploymentLanvalorTabPage)
-            If Me.InitialClientPosition <> "Protection Only" Then
+            If Me.InitialClientPosition.ToLower <> "protection only" Then
                 Me.TabControl.TabPages.Add(Me.FinancialsLanvalorTabPage)
             End If
 
@@ -536,7 +536,7 @@ Public Class FactFindController
             End If
             Me.TabControl.TabPages.Add(Me.NewMortgageLanvalorTabPage)
 
-            If Me.InitialClientPosition <> "Protection Only" Then
+            If Me.InitialClientPosition.ToLower <> "protection only" Then
                 Me.TabControl.TabPages.Add(Me.MortPrefTabPage)
             End If
 
@@ -547,7 +547,7 @@ Public Class FactFindController
             If Not ClientData.ClientMode Then
                 Me.TabControl.TabPages.Add(Me.PlansTabPage)
             End If
-            If Me.InitialClientPosition <> "Protection Only" Then
+            If Me.InitialClientPosition.ToLower <> "protection only" Then
                 Me.TabControl.TabPages.Add(Me.AffordabilityTabPage)
             End If
             Me.TabControl.SelectedTab = Me.ClientLanvalorTabPage
