@@ -206,12 +206,17 @@ Namespace FactFindNew.Lanvalor
 			Return blnReply
 		End Function
 
+		Private _bmpTick As System.Drawing.Bitmap
+		Private _bmpCross As System.Drawing.Bitmap
+
 		Protected Function GetTickIcon() As System.Drawing.Bitmap
-			Return My.Resources.tick.ToBitmap
+			If _bmpTick Is Nothing Then _bmpTick = My.Resources.tick.ToBitmap
+			Return _bmpTick
 		End Function
 
 		Protected Function GetCrossIcon() As System.Drawing.Bitmap
-			Return My.Resources.cross.ToBitmap
+			If _bmpCross Is Nothing Then _bmpCross = My.Resources.cross.ToBitmap
+			Return _bmpCross
 		End Function
 
 		Protected Overrides Sub cboApp1Bank_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -259,6 +264,7 @@ Namespace FactFindNew.Lanvalor
 			' Monthly outgoings are the two applicants' totals added, e.g. 250 + 100 = 350. The
 			' values are read back however the dialog was closed.
 			Me.numMonthlyOutgoings.Value = objCommitments.GetApp1Commits() + objCommitments.GetApp2Commits()
+			objCommitments.Dispose()
 			objCommitments = Nothing
 
 			'---does the Commitments button need setting to TRUE ?
