@@ -134,7 +134,6 @@ Public Class FactFindStandardIntegrationController
     Private Shared Function BuildingAndContents(ByVal MyClientData As crmDBA.Client) As GalnoRix.Intergration.ClientInformation
 
         Dim ClientInfo As GalnoRix.Intergration.ClientInformation = New GalnoRix.Intergration.ClientInformation
-        ClientInfo.IntegrationType = GalnoRix.Intergration.eIntegrationType.homeInsurance
 
         If MyClientData.isJoint Then
             ClientInfo = GetClientInfo(GalnoRix.Intergration.eClientInfoHolderInfo.jointly, MyClientData)
@@ -143,6 +142,7 @@ Public Class FactFindStandardIntegrationController
             ClientInfo = GetClientInfo(GalnoRix.Intergration.eClientInfoHolderInfo.app1, MyClientData)
             ClientInfo.InsuranceRequest.Holder = GalnoRix.Intergration.eClientInfoHolderInfo.app1
         End If
+        ClientInfo.IntegrationType = GalnoRix.Intergration.eIntegrationType.homeInsurance
 
         ' This keeps the InsuranceRequest that GetClientInfo returned. Only the fields below are
         ' overwritten, and all of them are zeroed or cleared because home cover has no benefit,
