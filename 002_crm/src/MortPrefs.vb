@@ -260,7 +260,7 @@ Public Class MortPrefs : Inherits UserControl : Implements IFieldBinding
         If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Ralbemex2003 Then
             Dim blnUseCobaltAdvisor, blnNoCobaltReview As Boolean
             ' An empty or unparseable value leaves the flag False.
-            Boolean.TryParse(_ClientData.GetSalesRelatedValue("UseOwnAdvisor"), blnUseCobaltAdvisor)
+            Boolean.TryParse(_ClientData.GetSalesRelatedValue("UseCobaltAdvisor"), blnUseCobaltAdvisor)
             chkUseCobaltAdvisor.Checked = blnUseCobaltAdvisor
             Boolean.TryParse(_ClientData.GetSalesRelatedValue("NoCobaltReview"), blnNoCobaltReview)
             ' The CheckedChanged handlers keep the two boxes opposite. This second assignment
@@ -752,7 +752,8 @@ Public Class MortPrefs : Inherits UserControl : Implements IFieldBinding
             'Auto calc repayment  loan amount - repayment part
             If NumRepayPart.HasValue AndAlso NumRepayPart.ValueAsDouble > 0 _
             AndAlso NumRepayPart.ValueAsDouble < _LoanAmount Then
-                numIOPart.Value = _LoanAmount - NumRepayPart.ValueAsDouble
+                _IOPart = _LoanAmount - NumRepayPart.ValueAsDouble
+                numIOPart.Value = _IOPart
             Else
                 'Display a message if necessary
                 If Me.Visible = True And NumRepayPart.HasValue Then
