@@ -143,9 +143,9 @@ Public Class PreviousEmployment
         If Me.dteMorePrevEmpStart1.HasValue Then
             PrevEmp1.Started = dteMorePrevEmpStart1.DateValue
             ' Are previous employment section needs to come into play ?
-            If dteMorePrevEmpStart1.DateValue > Now.AddYears(-1) And PrevEmp2 Is Nothing Then
-                PrevEmp2 = New PreviousEmploymentRecord()
-                PrevEmp3 = New PreviousEmploymentRecord()
+            If dteMorePrevEmpStart1.DateValue > Now.AddYears(-1) Then
+                If PrevEmp2 Is Nothing Then PrevEmp2 = New PreviousEmploymentRecord()
+                If PrevEmp3 Is Nothing Then PrevEmp3 = New PreviousEmploymentRecord()
             ElseIf dteMorePrevEmpStart1.DateValue <= Now.AddYears(-1) Then
                 ' date > 1 year, clear the 2nd and 3rd branches
                 txtMorePrevOcc2.Text = ""

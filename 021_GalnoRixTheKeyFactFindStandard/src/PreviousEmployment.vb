@@ -142,8 +142,9 @@ Public Class PreviousEmployment
             ' The cut-off moves with the clock. A start 11 months ago opens row 2, and a start
             ' exactly a year ago or earlier closes it. An existing PrevEmp2 is kept, so reopening
             ' does not lose its data.
-            If Me.dteMorePrevEmpStart1.DateValue > DateAndTime.Now.AddYears(-1) And Me.PrevEmp2 Is Nothing Then
-                Me.PrevEmp2 = New PreviousEmploymentRecord
+            If Me.dteMorePrevEmpStart1.DateValue > DateAndTime.Now.AddYears(-1) Then
+                If Me.PrevEmp2 Is Nothing Then Me.PrevEmp2 = New PreviousEmploymentRecord
+                If Me.PrevEmp3 Is Nothing Then Me.PrevEmp3 = New PreviousEmploymentRecord
             ElseIf Me.dteMorePrevEmpStart1.DateValue <= DateAndTime.Now.AddYears(-1) Then
                 ' Clear the text boxes before setting PrevEmp2 and PrevEmp3 to Nothing. Clearing
                 ' fires TextChanged, and those handlers write into the records, so they must still

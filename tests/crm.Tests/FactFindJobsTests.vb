@@ -539,6 +539,21 @@ Public Class FactFindJobsTests
     End Sub
 
     ''' <summary>
+    ''' In the previous employment dialog, a first job that started within the year opens the third
+    ''' row, and what is typed there is kept even when the dialog opened with no third job.
+    ''' </summary>
+    <Fact>
+    Public Sub PreviousEmploymentKeepsAThirdJobOpenedByARecentFirstJob()
+        Dim first As New crm.PreviousEmploymentRecord("Baker", "Bakery", Date.Today.AddMonths(-6), Date.Today.AddMonths(-1))
+        Dim second As New crm.PreviousEmploymentRecord("Cook", "Cafe", Date.Today.AddYears(-3), Date.Today.AddMonths(-7))
+        Using dialog As New crm.PreviousEmployment("(App 1)", first, second, Nothing, False)
+            Find(Of crm.DateLookup)(dialog, "dteMorePrevEmpStart1").DateValue = Date.Today.AddMonths(-8)
+            Find(Of TextBox)(dialog, "txtMorePrevOcc3").Text = "Porter"
+            Assert.Equal("Porter", dialog.PrevEmp3.Occupation)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' The Standard fact find offers to combine life cover with critical illness only to an
     ''' applicant who wants critical illness cover; otherwise the answer is set back to No.
     ''' </summary>
