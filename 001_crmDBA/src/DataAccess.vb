@@ -713,14 +713,13 @@ Retry:
     ''' </summary>
     Public Function GetFileContents(ByVal FullPath As String, Optional ByRef ErrInfo As String = "") As String
         Dim FILE_NAME As String
-        Dim objReader As StreamReader
         Dim strContent As String = String.Empty
 
         Try
             FILE_NAME = FullPath
-            objReader = New StreamReader(FILE_NAME)
-            strContent = objReader.ReadToEnd()
-            objReader.Close()
+            Using objReader As New StreamReader(FILE_NAME)
+                strContent = objReader.ReadToEnd()
+            End Using
         Catch ex As Exception
             ErrInfo = ex.Message
         End Try
@@ -734,11 +733,10 @@ Retry:
     ''' </summary>
     Public Function SaveTextToFile(ByVal strData As String, ByVal FullPath As String, Optional ByVal ErrInfo As String = "") As Boolean
         Dim bAns As Boolean = False
-        Dim objReader As System.IO.StreamWriter
         Try
-            objReader = New System.IO.StreamWriter(FullPath)
-            objReader.Write(strData)
-            objReader.Close()
+            Using objReader As New System.IO.StreamWriter(FullPath)
+                objReader.Write(strData)
+            End Using
             bAns = True
         Catch Ex As Exception
             ErrInfo = Ex.Message

@@ -67,7 +67,10 @@ Public Class EnForm
 
     Next dr
 
-    SaveTextToFile(output, dataFile, "")
+    If Not SaveTextToFile(output, dataFile, "") Then
+      MsgBox("Error writing the EnForms input file, please check the input file path", MsgBoxStyle.Information, "The Key")
+      Exit Sub
+    End If
 
 
     ' The loader is started with "save" only after the input file has been written.
@@ -104,7 +107,7 @@ Public Class EnForm
   Public Function GetFileContents(ByVal FullPath As String, Optional ByRef ErrInfo As String = "") As String
 
     Dim strContents As String
-    Dim objReader As StreamReader
+    Dim objReader As StreamReader = Nothing
     strContents = String.Empty
 
     Try
@@ -113,6 +116,8 @@ Public Class EnForm
       objReader.Close()
     Catch Ex As Exception
       ErrInfo = Ex.Message
+    Finally
+      If objReader IsNot Nothing Then objReader.Close()
     End Try
     Return strContents
 
@@ -124,7 +129,7 @@ Public Class EnForm
     ' Stays False unless the write completes. Every exception is caught, so the return value is
     ' the caller's only sign of failure.
     Dim bAns As Boolean = False
-    Dim objReader As StreamWriter
+    Dim objReader As StreamWriter = Nothing
 
     Try
       objReader = New StreamWriter(FullPath)
@@ -134,6 +139,13 @@ Public Class EnForm
     Catch Ex As Exception
       ErrInfo = Ex.Message
 
+    Finally
+      If objReader IsNot Nothing Then
+        Try
+          objReader.Close()
+        Catch
+        End Try
+      End If
     End Try
     Return bAns
 
