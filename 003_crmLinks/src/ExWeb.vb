@@ -33,9 +33,9 @@ Public Class ExWeb
       Exit Function
     End If
 
-    html = html.Replace("[ExwebLoginid]", UserName)
-    html = html.Replace("[ExwebPassword]", Password)
-    html = html.Replace("[ExWebinitiator]", cd.ClientRef)
+    html = html.Replace("[ExwebLoginid]", System.Net.WebUtility.HtmlEncode(UserName))
+    html = html.Replace("[ExwebPassword]", System.Net.WebUtility.HtmlEncode(Password))
+    html = html.Replace("[ExWebinitiator]", System.Net.WebUtility.HtmlEncode(cd.ClientRef))
     html = html.Replace("[ExwebTimeStamp]", Now.ToString("yyyy-MM-ddTHH:mm:ss.ffff"))
     html = html.Replace("[ExwebTerm]", Term)
     html = html.Replace("[ExwebLoan]", loan)
@@ -57,6 +57,9 @@ Public Class ExWeb
 
     w = CreateObject("InternetExplorer.Application")
     w.Navigate("about:blank")
+    Do While w.Busy Or w.ReadyState <> 4
+      System.Threading.Thread.Sleep(50)
+    Loop
     w.Document.body.innerHTML = html
     w.Visible = True
     ' The template must contain a form named AutoLogin. It is submitted once the page is shown.

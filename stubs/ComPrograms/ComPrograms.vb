@@ -438,6 +438,9 @@ Namespace InternetExplorer
     Public Class Application
         Public Visible As Boolean
         Public ReadOnly Document As New Page
+        ' The page is loaded as soon as Navigate returns (READYSTATE_COMPLETE).
+        Public ReadOnly Busy As Boolean = False
+        Public ReadOnly ReadyState As Integer = 4
 
         Public Sub Navigate(ByVal url As String)
             Document.body.innerHTML = ""
