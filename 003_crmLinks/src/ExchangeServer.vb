@@ -251,6 +251,13 @@ Public Class ExchangeServer
                 productID = FindAppointmentProperty("ProductId", properties2)
                 userRef = FindAppointmentProperty("UserRef", properties2)
 
+                Dim contactHistory As Independentsoft.Webdav.Exchange.Property = FindAppointmentProperty("ContactHistoryUID", properties2)
+                If contactHistory IsNot Nothing AndAlso contactHistory.Value IsNot Nothing Then
+                    diaryRow.ContactHistoryUID = contactHistory.Value
+                Else
+                    diaryRow.ContactHistoryUID = String.Empty
+                End If
+
                 keyAppointment = FindAppointmentProperty("KeyAppointment", properties2)
                 ' The match ignores case, so "true" and "TRUE" both count. A missing property
                 ' gives False.
@@ -287,7 +294,7 @@ Public Class ExchangeServer
                 End If
 
 
-                If Not userRef Is Nothing AndAlso userRef.Value.Length > 0 Then
+                If Not userRef Is Nothing AndAlso userRef.Value IsNot Nothing AndAlso userRef.Value.Length > 0 Then
                     diaryRow.UserRef = userRef.Value
                 End If
 
@@ -304,11 +311,9 @@ Public Class ExchangeServer
 
                 sw.WriteLine("Action: Record Retrieval from Exchange " & Mailbox)
                 sw.WriteLine("Time: " & readStart.ToShortTimeString)
-                ' Seconds is only the 0–59 part of the TimeSpan, so a 75-second query is logged as
-                ' 15.
-                sw.WriteLine("Time taken to run query: " & endQuery.Subtract(readQueryStart).Seconds.ToString & " seconds")
+                sw.WriteLine("Time taken to run query: " & endQuery.Subtract(readQueryStart).TotalSeconds.ToString & " seconds")
                 sw.WriteLine("Total records retrieved: " & records.Length.ToString)
-                sw.WriteLine("Time taken to process records: " & readEnd.Subtract(readStart).Seconds.ToString & " seconds")
+                sw.WriteLine("Time taken to process records: " & readEnd.Subtract(readStart).TotalSeconds.ToString & " seconds")
                 sw.WriteLine()
 
             End Using
@@ -373,13 +378,13 @@ Public Class ExchangeServer
                                     For Each cl In diary.Appointments.Columns
 
                                         Try
-                                            previousValue = diaryRow.Item(cl, DataRowVersion.Original)
+                                            previousValue = Convert.ToString(diaryRow.Item(cl, DataRowVersion.Original))
                                         Catch ex As Exception
 
                                         End Try
 
                                         Try
-                                            afternewValue = diaryRow.Item(cl)
+                                            afternewValue = Convert.ToString(diaryRow.Item(cl))
                                         Catch ex As Exception
 
                                         End Try
@@ -404,12 +409,12 @@ Public Class ExchangeServer
                                     If exchangePointer.Delete(href) Then
                                         ' This lookup relies on the appointments collection being
                                         ' bound to this table in the same row order.
-                                        Dim appointment As Infragistics.Win.UltraWinSchedule.Appointment = appointments.GetAppointmentFromBindingListIndex(diary.Appointments.Rows.IndexOf(diaryRow))
+                                        Dim appointment As Infragistics.Win.UltraWinSchedule.Appointment = appointments.GetAppointmentFromBindingListIndex(GetBindingListIndex(diary.Appointments, diaryRow))
 
                                         ' If the appointment was removed in the schedule, the
                                         ' server delete stands and is counted as a delete rather
                                         ' than an update.
-                                        If Not appointment.IsRemoved Then
+                                        If appointment Is Nothing OrElse Not appointment.IsRemoved Then
 
                                             Dim tappointment As Independentsoft.Webdav.Exchange.ContentClass.Appointment = New Independentsoft.Webdav.Exchange.ContentClass.Appointment
                                             Dim properties(6) As Independentsoft.Webdav.Exchange.Property
@@ -460,9 +465,9 @@ Public Class ExchangeServer
 
                                             Try
                                                 ' By this point the old item is already deleted. On
-                                                ' failure, Exit Sub skips AcceptChanges, so every
-                                                ' row keeps its pending state, including rows
-                                                ' already sent in this pass.
+                                                ' failure, Exit Sub skips AcceptChanges, so rows
+                                                ' keep their pending state, except added rows
+                                                ' already created in this pass.
                                                 response = exchangePointer.CreateItem(tappointment, properties)
                                             Catch ex As Exception
                                                 Dim err As String = "Unable to update appointment for " & Mailbox & vbCrLf & ex.Message
@@ -500,7 +505,7 @@ Public Class ExchangeServer
                         ' ACTIONS TAKEN FOR ROW WHEN STATUS IS ADDED
                         '---------------------------------------------------
 
-                        Dim appointment As Infragistics.Win.UltraWinSchedule.Appointment = appointments.GetAppointmentFromBindingListIndex(diary.Appointments.Rows.IndexOf(diaryRow))
+                        Dim appointment As Infragistics.Win.UltraWinSchedule.Appointment = appointments.GetAppointmentFromBindingListIndex(GetBindingListIndex(diary.Appointments, diaryRow))
 
                         'Added an extra check as at times deleted appointments are being marked as added
                         If Not appointment Is Nothing AndAlso Not appointment.IsRemoved Then
@@ -543,8 +548,8 @@ Public Class ExchangeServer
                             properties(6) = New Independentsoft.Webdav.Exchange.Property("ContactHistoryUID", "TheKey:", diaryRow.ContactHistoryUID)
 
                             Try
-                                ' Failing here exits before AcceptChanges, so rows already created
-                                ' in this pass stay marked Added.
+                                ' Failing here exits before AcceptChanges; rows already created
+                                ' in this pass were accepted as they were sent.
                                 response = exchangePointer.CreateItem(tappointment, properties)
                             Catch ex As Exception
                                 Dim err As String = "Unable to add appointment for " & Mailbox & vbCrLf & ex.Message
@@ -557,6 +562,7 @@ Public Class ExchangeServer
                             diaryRow.Href = response.Response(0).HRef
 
                             recordInserts += 1
+                            diaryRow.AcceptChanges()
 
                         End If
 
@@ -573,7 +579,7 @@ Public Class ExchangeServer
                 sw.WriteLine("Total records Added: " & recordInserts.ToString)
                 sw.WriteLine("Total records Updated: " & recordUpdates.ToString)
                 sw.WriteLine("Total records Delete: " & recordDeletes.ToString)
-                sw.WriteLine("Time taken to update records: " & endUpdate.Subtract(startUpdate).Seconds.ToString & " seconds")
+                sw.WriteLine("Time taken to update records: " & endUpdate.Subtract(startUpdate).TotalSeconds.ToString & " seconds")
                 sw.WriteLine()
 
             End Using
@@ -581,7 +587,7 @@ Public Class ExchangeServer
         End If
 
         If Debug() Then
-            crmDBA.DataAccess.MsgBox("Exchange session ended, Time taken : " & Now.Subtract(start).Seconds.ToString & " seconds", MsgBoxStyle.Information, "The Key")
+            crmDBA.DataAccess.MsgBox("Exchange session ended, Time taken : " & Now.Subtract(start).TotalSeconds.ToString & " seconds", MsgBoxStyle.Information, "The Key")
         End If
 
         ' Runs after both branches. Loaded rows become Unchanged so the next sync does not push
@@ -602,6 +608,18 @@ Public Class ExchangeServer
 
         Return Nothing
 
+    End Function
+
+    ''' <summary>
+    ''' The row's index in the bound list, which leaves out rows marked Deleted.
+    ''' </summary>
+    Friend Shared Function GetBindingListIndex(ByVal table As DataTable, ByVal row As DataRow) As Integer
+        Dim index As Integer = 0
+        For Each r As DataRow In table.Rows
+            If r Is row Then Return index
+            If r.RowState <> DataRowState.Deleted Then index += 1
+        Next
+        Return -1
     End Function
 
     ''' <summary>
@@ -708,6 +726,8 @@ Public Class ExchangeServer
 
         'setup mailbox
         exchangeSession.UserMailbox = Mailbox
+
+        If crmDBA.Proxy.ProxyEnabled Then exchangeSession.Proxy = crmDBA.Proxy.GetProxy
 
         exchangePointer = New Resource(exchangeSession)
 

@@ -53,7 +53,8 @@ Namespace Infragistics.Win.UltraWinSchedule
 
     ''' <summary>
     ''' The appointments, each remembering the position of its row in the bound list (the order in
-    ''' which they were added); removing one leaves the positions of the others as they are.
+    ''' which they were added); removing one from a collection with no calendar leaves the
+    ''' positions of the others as they are.
     ''' </summary>
     Partial Public Class AppointmentsCollection
         Implements IEnumerable(Of Appointment)

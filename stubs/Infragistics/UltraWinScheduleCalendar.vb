@@ -462,6 +462,12 @@ Namespace Infragistics.Win.UltraWinSchedule
 
         Private Sub OnRemoved(ByVal appointment As Appointment)
             If Calendar Is Nothing Then Exit Sub
+            ' Its row leaves the bound list (a view of the rows not deleted), so the appointments
+            ' of the rows after it move up one place.
+            For Each other As Appointment In m_Items
+                If other.BindingListIndex > appointment.BindingListIndex Then other.BindingListIndex -= 1
+            Next
+            m_NextIndex -= 1
             Calendar.SelectedAppointments.Remove(appointment)
             If Not appointment.Row Is Nothing Then
                 Calendar.Unbinding = True
