@@ -22,6 +22,7 @@ Public Class FrmSelect
     End Property
     Public ReadOnly Property SelectedItem() As String
         Get
+            If ListBox.SelectedItem Is Nothing Then Return Nothing
             Return ListBox.SelectedItem.ToString()
         End Get
     End Property
