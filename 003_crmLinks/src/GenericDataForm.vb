@@ -197,10 +197,15 @@ Public Class GenericDataForm(Of T)
         Dim ofd As New SaveFileDialog
         ofd.Filter = "XML files (*.xml)|*.xml"
         If ofd.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Dim ser = New XmlSerializer(GetType(T))
-            Dim sw As New StreamWriter(ofd.FileName)
-            ser.Serialize(sw, _data)
-            sw.Close()
+            If TabControl1.TabPages.Contains(TabPageEdit) Then
+                Dim ser = New XmlSerializer(GetType(T))
+                Dim sw As New StreamWriter(ofd.FileName)
+                ser.Serialize(sw, _data)
+                sw.Close()
+            Else
+                ' The tree shows a loaded file rather than _data, so that document is written.
+                _XDocument.Save(ofd.FileName)
+            End If
         End If
     End Sub
 
