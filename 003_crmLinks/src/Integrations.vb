@@ -428,9 +428,13 @@ Public NotInheritable Class Integrations
             End If
 
 
-            .SharedOwnership = IIf(ff.Shared_Ownership = "Yes", True, False)
-            .BuyToLet = ClientData.MortgageFactFindRow.Loan_Purpose.Contains("Buy To Let")
-            .RightToBuy = ClientData.MortgageFactFindRow.Loan_Purpose.Contains("Right To Buy")
+            If Not ff.IsShared_OwnershipNull Then
+                .SharedOwnership = IIf(ff.Shared_Ownership = "Yes", True, False)
+            End If
+            If Not ClientData.MortgageFactFindRow.IsLoan_PurposeNull Then
+                .BuyToLet = ClientData.MortgageFactFindRow.Loan_Purpose.Contains("Buy To Let")
+                .RightToBuy = ClientData.MortgageFactFindRow.Loan_Purpose.Contains("Right To Buy")
+            End If
             Try
                 .Tenure = System.Enum.Parse(GetType(eTenure), ff.Tenure)
             Catch ex As Exception
@@ -661,7 +665,7 @@ Public NotInheritable Class Integrations
             Address.BuyToLet = Me.MortgageRec.BTL
         End If
 
-        If Not Client.PropertyFactFindRow.IsShared_OwnershipNull Then
+        If Client.PropertyFactFindRow IsNot Nothing AndAlso Not Client.PropertyFactFindRow.IsShared_OwnershipNull Then
             If Client.PropertyFactFindRow.Shared_Ownership = "Yes" Then
                 Address.SharedOwnership = True
             End If
@@ -875,7 +879,7 @@ Public NotInheritable Class Integrations
         Dim ProviderCount As Integer
         'associate client with doc
         If isConveyancerIntegration() Then
-            Dim CountOfDocs As Integer = QuoteInfo.Documents.Count
+            Dim CountOfDocs As Integer = If(IsNothing(QuoteInfo.Documents), 0, QuoteInfo.Documents.Count)
             If Not CountOfDocs.Equals(0) Then
                 Dim doc = QuoteInfo.Documents(0)
 
@@ -1032,7 +1036,7 @@ Public NotInheritable Class Integrations
 
             'get document
             ProcessDocuments(client, InsData.Product.ID, Quote.Documents)
-            If Not IsNothing(QuoteInfo.Documents) Then
+            If Not IsNothing(Quote.Documents) Then
                 DocCount += Quote.Documents.Count
             End If
 
@@ -1043,15 +1047,17 @@ Public NotInheritable Class Integrations
 
         ' Only top-level documents are deleted here, after each has been passed to ImportDoc.
         ' Per-quote documents are not removed by this loop.
-        For Each Document As GalnoRix.Intergration.Document In QuoteInfo.Documents
-            If My.Computer.FileSystem.FileExists(Document.LocalFileLocation) Then
+        If Not IsNothing(QuoteInfo.Documents) Then
+            For Each Document As GalnoRix.Intergration.Document In QuoteInfo.Documents
+                If My.Computer.FileSystem.FileExists(Document.LocalFileLocation) Then
 
-                If Not Document.KeepFile Then
-                    My.Computer.FileSystem.DeleteFile(Document.LocalFileLocation)
+                    If Not Document.KeepFile Then
+                        My.Computer.FileSystem.DeleteFile(Document.LocalFileLocation)
+                    End If
+
                 End If
-
-            End If
-        Next
+            Next
+        End If
 
 
         ' Conveyancing imports show no summary. An example message is "2 Quote(s) imported"
