@@ -3,6 +3,7 @@ Imports System.Xml
 Imports System.Xml.XPath
 Imports System.Math
 Imports System.Xml.Serialization
+Imports System.Security
 
 
 ''' <summary>
@@ -252,10 +253,10 @@ Public Class LG2
         ' pass through the merge.
         strInput = mm.replaceText(strInput, True)
 
-        ' Values go into the XML text unescaped. If one holds "<" or "&", LoadXml below throws to
-        ' the caller.
-        strInput = strInput.Replace("[LifeAgency]", LifeAgency)
-        strInput = strInput.Replace("[GIagency]", GIagency)
+        ' The agency and address values are escaped. The other values go into the XML text as they
+        ' are, and if one holds "<" or "&", LoadXml below throws to the caller.
+        strInput = strInput.Replace("[LifeAgency]", SecurityElement.Escape(LifeAgency))
+        strInput = strInput.Replace("[GIagency]", SecurityElement.Escape(GIagency))
         strInput = strInput.Replace("[messageType]", messageType)
         strInput = strInput.Replace("[ApplyStatus]", applyStatus)
         strInput = strInput.Replace("[ApplyXML]", ApplyXML)
@@ -278,12 +279,12 @@ Public Class LG2
         End If
 
         'basic fields
-        strInput = strInput.Replace("[MORTGAGEDETAILS.ADDRESS_LINE1]", Address.Addr1)
-        strInput = strInput.Replace("[MORTGAGEDETAILS.ADDRESS_LINE2]", Address.Addr2)
-        strInput = strInput.Replace("[MORTGAGEDETAILS.ADDRESS_LINE3]", Address.Addr3)
-        strInput = strInput.Replace("[MORTGAGEDETAILS.ADDRESS_LINE4]", Address.Addr4)
+        strInput = strInput.Replace("[MORTGAGEDETAILS.ADDRESS_LINE1]", SecurityElement.Escape(Address.Addr1))
+        strInput = strInput.Replace("[MORTGAGEDETAILS.ADDRESS_LINE2]", SecurityElement.Escape(Address.Addr2))
+        strInput = strInput.Replace("[MORTGAGEDETAILS.ADDRESS_LINE3]", SecurityElement.Escape(Address.Addr3))
+        strInput = strInput.Replace("[MORTGAGEDETAILS.ADDRESS_LINE4]", SecurityElement.Escape(Address.Addr4))
 
-        strInput = strInput.Replace("[MORTGAGEDETAILS.ADDRESS_POSTCODE]", Address.AddrPC)
+        strInput = strInput.Replace("[MORTGAGEDETAILS.ADDRESS_POSTCODE]", SecurityElement.Escape(Address.AddrPC))
         strInput = strInput.Replace("[MORTGAGEDETAILS.YEARHOUSEBUILT]", Address.ConstructionYear.ToString)
         strInput = strInput.Replace("[MORTGAGEDETAILS.NUMBEROFBEDROOMS]", Address.NumberBedrooms.ToString)
 
@@ -495,6 +496,7 @@ Public Class LG2
             For Each l_XMLNode As XmlNode In ls_QuoteNode
 
                 Dim NBCrecord As New NewBCrecord
+                Notes = Nothing
 
                 With NBCrecord
                     .Provider = "Legal & General"
@@ -513,7 +515,7 @@ Public Class LG2
                             Case Is = "buildings_accidental_damage"
                                 .buildings_accidental_damage = (child.InnerText = "Yes")
                             Case Is = "buildings_sum_assured"
-                                .buildings_sum_assured = CLng(child.InnerText.Substring(0, 1))
+                                .buildings_sum_assured = CLng(child.InnerText)
                             Case Is = "contents_sum_assured"
                                 .contents_sum_assured = CLng(child.InnerText)
                             Case Is = "family_legal_protection_cover"
