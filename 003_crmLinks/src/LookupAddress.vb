@@ -32,6 +32,7 @@ Public Class LookupAddress
         End Select
 
 
+        If PAFengine Is Nothing Then Exit Function
         Find = PAFengine.LookupPostCode(postCode)
     End Function
 
