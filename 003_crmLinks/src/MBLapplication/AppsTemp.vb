@@ -464,17 +464,17 @@ Namespace MBLapplication
                 End If
             End If
 
-            ' A "Yes" anywhere in either applicant's text sets 487 to 16. The test is
-            ' case-sensitive, and both applicants answering yes still gives 16.
+            ' A "Yes" anywhere in either applicant's text sets the 16 bit in 487. The test is
+            ' case-sensitive, and both applicants answering yes still sets it only once.
             If Not cd.DB.Client2(0).IsPrev_Credit_issues_1Null() Then
                 If cd.DB.Client2(0).Prev_Credit_issues_1.Contains("Yes") Then
-                    mblAppsTmp.SetEntry(487, 16) 'Type of mortgage
+                    mblAppsTmp.SetEntry(487, GetEntryAsInteger(487) Or 16) 'Type of mortgage
                 End If
             End If
 
             If Not cd.DB.Client2(0).IsPrev_Credit_issues_2Null() Then
                 If cd.DB.Client2(0).Prev_Credit_issues_2.Contains("Yes") Then
-                    mblAppsTmp.SetEntry(487, 16) 'Type of mortgage
+                    mblAppsTmp.SetEntry(487, GetEntryAsInteger(487) Or 16) 'Type of mortgage
                 End If
             End If
 
@@ -706,7 +706,7 @@ Namespace MBLapplication
                 mblAppsTmp.SetEntry(356, Email)
                 mblAppsTmp.SetEntry(217, Occupation)
                 If RetirementAge.HasValue Then mblAppsTmp.SetEntry(594, RetirementAge.Value)
-                mblAppsTmp.SetEntry(581, ConvertToMblResidentialStatus(ResidentialStatus))
+                mblAppsTmp.SetEntry(581, ResidentialStatus)
                 mblAppsTmp.SetEntry(153, EmployerName)
                 mblAppsTmp.SetEntry(154, EmployerAddress.Line1)
                 mblAppsTmp.SetEntry(155, EmployerAddress.Line2)
@@ -748,9 +748,9 @@ Namespace MBLapplication
                         mblAppsTmp.SetEntry(332, clientPreviousAddress(1).Street)
                         mblAppsTmp.SetEntry(333, clientPreviousAddress(1).District)
                         mblAppsTmp.SetEntry(334, clientPreviousAddress(1).Town)
-                        mblAppsTmp.SetEntry(345, clientPreviousAddress(1).County)
-                        mblAppsTmp.SetEntry(346, clientPreviousAddress(1).Postcode)
-                        If Not clientPreviousAddress(1).IsDateMovedInNull Then mblAppsTmp.SetEntry(347, clientPreviousAddress(1).DateMovedIn)
+                        mblAppsTmp.SetEntry(335, clientPreviousAddress(1).County)
+                        mblAppsTmp.SetEntry(336, clientPreviousAddress(1).Postcode)
+                        If Not clientPreviousAddress(1).IsDateMovedInNull Then mblAppsTmp.SetEntry(337, clientPreviousAddress(1).DateMovedIn)
                     End If
                 End If
 
@@ -843,10 +843,13 @@ Namespace MBLapplication
     End Sub
 
     ''' <summary>
-    ''' The late-bound result is converted implicitly to Integer on return.
+    ''' The late-bound result is converted implicitly to Integer on return. An entry never set
+    ''' reads back as "" and gives 0.
     ''' </summary>
     Private Function GetEntryAsInteger(ByVal Index As Integer) As Integer
-        Return mblAppsTmp.GetEntry(Index)
+        Dim value As Object = mblAppsTmp.GetEntry(Index)
+        If value Is Nothing OrElse value.ToString = "" Then Return 0
+        Return value
     End Function
 
     ''' <summary>
