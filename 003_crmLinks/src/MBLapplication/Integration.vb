@@ -394,6 +394,7 @@ Public NotInheritable Class Integration
 					End If
 				End If
 			Next
+			Return True
 		End If
 
 	End Function

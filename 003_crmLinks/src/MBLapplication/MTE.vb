@@ -285,7 +285,6 @@ Public Class MTE
                                 End If
                             Next fileNum
 
-                            client.ImportDoc(tmpDir & "0000.pdf", cliILS.Grid.Data.Description, productID, , True)
                             ' CaseReference is ByRef, so the CaseId of the last row processed is
                             ' what the caller sees.
                             CaseReference = cliILS.Grid.Data.CaseId
@@ -430,7 +429,7 @@ Public Class MTE
                         ' ImportDocuments must run after GetFromAppsTmp, because ProccessARCfile
                         ' reads m_clientRec2, which GetFromAppsTmp sets. It also writes through
                         ' m_CDB, which was set to cd at the top of this sub.
-                        If GetFromAppsTmp(cd) Then
+                        If GetFromAppsTmp(cd, prodRef) Then
                             ImportDocuments(ilsID, prodRef)
                             'Save client details
                             If Not cd.Save(False, , True) Then
@@ -483,10 +482,11 @@ CloseProgress:
     End Function
 
     ''' <summary>
-    ''' This copies the temporary apps record into client.DB.Client(0) and Client2(0). It returns
+    ''' This copies the temporary apps record into client.DB.Client(0) and Client2(0), and the
+    ''' mortgage details into the product prodRef, which the caller has created. It returns
     ''' False when OpenFile fails or when the user cancels after a contact save error.
     ''' </summary>
-    Private Function GetFromAppsTmp(ByRef client As crmDBA.Client) As Boolean
+    Private Function GetFromAppsTmp(ByRef client As crmDBA.Client, ByVal prodRef As String) As Boolean
         Dim appsTmp As Object
         'Use late binding to CreateObject(mblAppsTmp.mblApps)
         appsTmp = CreateObject("mblAppsTmp.mblApps")
@@ -495,6 +495,7 @@ CloseProgress:
             DataAccess.LogError("Error opening mblAppsTmp file")
             Return False
         End If
+        Try
 
         Dim strNewValNext As String
         Dim strNewTitle As String
@@ -502,7 +503,6 @@ CloseProgress:
         Dim strNewAddPC As String
         Dim appsTmpRef As ClientDataSet.ClientRow
         Dim intSec As Integer
-        Dim prodRef As String
         Dim mtgNew As ClientDataSet.MortgageDetailsRow
         Dim intTerm As Integer
         Dim intLoan As Integer
@@ -771,20 +771,20 @@ CloseProgress:
                 m_clientRec2.SetseYear3NetNull()
             End If
 
-            t = appsTmp.GetEntry(500)
+            t = appsTmp.GetEntry(590)
             If t > 0 Then
                 m_clientRec2.seYearLastNet_2 = t
             Else
                 m_clientRec2.SetseYearLastNet_2Null()
             End If
-            t = appsTmp.GetEntry(501)
+            t = appsTmp.GetEntry(591)
             If t > 0 Then
                 m_clientRec2.seYear2Net_2 = t
             Else
                 m_clientRec2.SetseYear2Net_2Null()
             End If
 
-            t = appsTmp.GetEntry(502)
+            t = appsTmp.GetEntry(592)
             If t > 0 Then
                 m_clientRec2.seYear3Net_2 = t
             Else
@@ -876,8 +876,6 @@ CloseProgress:
 
         'mortgage details
 
-        prodRef = client.CreateProduct("Mortgage", False, True, "Enquiry")
-        client.CreateMort(prodRef)
         Dim clntPRod As ClientDataSet.ClientProductsRow
         clntPRod = client.DB.ClientProducts.FindByClientRefID(client.ClientRef, prodRef)
         mtgNew = client.DB.MortgageDetails.FindByClientRefID(client.ClientRef, prodRef)
@@ -955,7 +953,7 @@ CloseProgress:
             iSol.Address_Line2 = appsTmp.GetEntry(110)
             iSol.Address_Line3 = appsTmp.GetEntry(111)
             iSol.Address_Line4 = appsTmp.GetEntry(112)
-            iSol.Post_Code = appsTmp.GetEntry(113)
+            iSol.Post_Code = strIntroPostCode
             iSol.Tel_No = appsTmp.GetEntry(114)
             iSol.Fax = appsTmp.GetEntry(115)
             iSol.Contact_Name = appsTmp.GetEntry(116)
@@ -975,11 +973,11 @@ CloseProgress:
         strSolictPostcode = appsTmp.GetEntry(113)
         If Not strSolictFirmName.Length = 0 And Not strSolictPostcode.Length = 0 Then
             If (strSolictPostcode.Length > 10) Then strSolictPostcode = strSolictPostcode.Substring(0, 10)
-            Ids2 = clntMbl.GetContactByContactTypeCompanyNamePostcode("Estate Agent", strSolictFirmName, strSolictPostcode)
+            Ids2 = clntMbl.GetContactByContactTypeCompanyNamePostcode("Solicitor", strSolictFirmName, strSolictPostcode)
             If (Ids2.Rows.Count <> 0) Then
                 iSol = Ids2(0)
             Else
-                iSol = clntMbl.CreateContact("Estate Agent")
+                iSol = clntMbl.CreateContact("Solicitor")
                 If iSol Is Nothing Then Exit Function
                 iSol.Company_Name = strSolictFirmName
                 iSol.Post_Code = strSolictPostcode
@@ -1038,9 +1036,11 @@ CloseProgress:
         End If
 
 
-        appsTmp.CloseFile()
         appsTmpRef = Nothing
         Return True
+        Finally
+            appsTmp.CloseFile()
+        End Try
 
     End Function
     ''' <summary>
@@ -1161,10 +1161,9 @@ CloseProgress:
             If schemeListFile <> "" Then
                 Try
                     Dim mergeTo As String = FileLocations.ConfigFilePath & "merge.xml"
-                    ' CopyFile does not overwrite. A merge.xml already in the config folder makes
-                    ' it throw, which ends in the Catch message. The copy is deleted again after
-                    ' the transform.
-                    My.Computer.FileSystem.CopyFile(strProdXmlFile, mergeTo)
+                    ' CopyFile overwrites any merge.xml already in the config folder. The copy is
+                    ' deleted again after the transform.
+                    My.Computer.FileSystem.CopyFile(strProdXmlFile, mergeTo, True)
 
                     If DataAccess.TransformXML(FileLocations.ConfigFilePath & "schemes.xsl", schemeListFile, DataAccess.getTempFolder() & "schemes.htm") Then
                         If Not m_CDB.ImportDoc(DataAccess.getTempFolder() & "schemes.htm", "MBL Source Results", productID, , True) Then
@@ -1267,6 +1266,7 @@ CloseProgress:
                     End If
                 End If
             Next
+            Return True
 
         End If
     End Function
@@ -1304,6 +1304,7 @@ CloseProgress:
             f = CreateObject("mblMTEForms.MTEForms")
         Catch ex As Exception
             ErrorFunctions.ShowError(ex, "Error loading mblMTEForms.MTEForms")
+            FileClose(fn)
             Return forms
         End Try
 
