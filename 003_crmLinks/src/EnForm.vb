@@ -30,6 +30,10 @@ Public Class EnForm
     ' Output lines follow the SEQ order of the EnForms table.
     strSQL = "SELECT EnForms.* FROM(EnForms) ORDER BY EnForms.SEQ"
     ds = map.getDS(strSQL)
+    If ds.Tables.Count = 0 Then
+      MsgBox("Error reading the EnForms mappings", MsgBoxStyle.Information, "The Key")
+      Exit Sub
+    End If
     output = String.Empty
     dataFile = RegValue(RegistryHive.LocalMachine, "SOFTWARE\BellaTia\Client Care Desktop\EnformsLoader", "Input File Path")
     Dim ProgramPath As String = RegValue(RegistryHive.LocalMachine, "SOFTWARE\BellaTia\Client Care Desktop\EnformsLoader", "Input File Path")

@@ -75,7 +75,7 @@ Public Class Mappings
           parts = oneLine.Split(New Char() {","}) 'turn line into array of strings seperated by commas
           ' inputField and outputField hold column numbers as text, e.g. "0" and "2". Matching is
           ' exact and case-sensitive, and the first matching line wins.
-          If parts(Val(inputField)) = inputValue Then 'inputField is an integer representing column number
+          If parts.Length > Val(inputField) AndAlso parts.Length > Val(outputField) AndAlso parts(Val(inputField)) = inputValue Then 'inputField is an integer representing column number
 
             sr.Close()
             Return parts(Val(outputField)) 'outputField is an integers literal representing column number
@@ -92,7 +92,7 @@ Public Class Mappings
     ' For example, Titles/Code/Name gives "SELECT Name FROM Titles WHERE Code=?".
     Dim strSQL As String = "SELECT " & outputField & " FROM " & table & " WHERE " & inputField & "=?"
     Dim ds As DataSet = getDS(strSQL, inputValue)
-    If Not ds Is Nothing Then
+    If Not ds Is Nothing AndAlso ds.Tables.Count > 0 Then
       If ds.Tables(0).Rows.Count = 0 Then
         LogSupport("No Mapping found for table=" & table & ", value=" & inputValue)
         Return ""
