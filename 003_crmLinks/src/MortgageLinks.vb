@@ -47,7 +47,7 @@ Public Class MortgageLinks
 
         ' Only cases with a non-null ref are offered for selection.
         Dim dbData As New crmDBA.DBdata("select [case],[ref],[Date],[Surname1] from [case] where [ref] is not null", db)
-        If dbData Is Nothing Then
+        If dbData.table Is Nothing Then
             LastError = "Connection to trigold failed"
             Return False
         End If
@@ -144,11 +144,13 @@ Public Class MortgageLinks
                         ' are not imported.
                         If cd.Save(False, "", True) = False Then
                             LastError = "Save client failed failed"
+                            pb.Close()
                             Return False
                         End If
 
                     Case Else
                         ' Any option value other than the two listed throws here.
+                        pb.Close()
                         Throw New Exception("Invalid ImportOption")
                 End Select
 
