@@ -234,7 +234,7 @@ Public Class OutlookLinks
             ElseIf Not client.Save(False, "", True) Then
                 DataAccess.LogError("(Save email) Failed to save client")
             Else
-                Subject = toemail & " [Saved to key]"
+                coEmail.GetType.InvokeMember("Subject", Reflection.BindingFlags.SetProperty, Nothing, coEmail, New Object() {toemail & " [Saved to key]"})
             End If
         Else
             DataAccess.LogError("(Save email) Failed to load client")
@@ -297,8 +297,8 @@ Public Class OutlookLinks
         ' Get a reference to the items collection of the Calendar folder.
         Dim apptItems As Outlook.Items = calFolder.Items
 
-        ' A row's position in diary.Appointments is used as the binding list index of the same
-        ' appointment, so both have to keep the same order.
+        ' A row's position among the rows of diary.Appointments not marked Deleted is used as the
+        ' binding list index of the same appointment, so both have to keep the same order.
         For Each drAppt As DiaryDataSet.AppointmentsRow In diary.Appointments.Rows
 
             Select Case drAppt.RowState
@@ -307,12 +307,12 @@ Public Class OutlookLinks
                     Dim outlookAppointment As Outlook.AppointmentItem
                     Try
                         ' The original version is read because a deleted row has no current
-                        ' values. A lookup failure leaves the method, so later rows are not
+                        ' values. A lookup failure skips this row, and later rows are still
                         ' synchronised in this pass.
                         outlookAppointment = nsp.GetItemFromID(CType(drAppt(diary.Appointments.EntryIdColumn.ColumnName, DataRowVersion.Original), String))
                     Catch ex As Exception
                         'the entry id may no longer exist or is invalid
-                        Return
+                        Continue For
                     End Try
 
                     'it seems sometimes that entries can be duplicated now, if outlook did not save the entry id on a previous
@@ -343,7 +343,7 @@ Public Class OutlookLinks
 
                                 outlookAppointment.ReminderSet = drAppt.ReminderEnabled
                                 outlookAppointment.ReminderMinutesBeforeStart = drAppt.ReminderInterval
-                                SetAppointmentRecurrance(appointments.GetAppointmentFromBindingListIndex(diary.Appointments.Rows.IndexOf(drAppt)), outlookAppointment)
+                                SetAppointmentRecurrance(appointments.GetAppointmentFromBindingListIndex(ExchangeServer.GetBindingListIndex(diary.Appointments, drAppt)), outlookAppointment)
 
                                 outlookAppointment.Save()
                             End If
@@ -354,10 +354,10 @@ Public Class OutlookLinks
                     'do not add the appointment if it has been removed from the appointments collection,
                     'it might simply have been moved to the deleted items list
 
-                    Dim app As Appointment = appointments.GetAppointmentFromBindingListIndex(diary.Appointments.Rows.IndexOf(drAppt))
-                    ' Return leaves the whole method, not just this row.
+                    Dim app As Appointment = appointments.GetAppointmentFromBindingListIndex(ExchangeServer.GetBindingListIndex(diary.Appointments, drAppt))
+                    ' Only this row is skipped; later rows are still synchronised.
                     If app Is Nothing OrElse app.IsRemoved Then
-                        Return
+                        Continue For
                     End If
 
                     'deal with the appointment being added
@@ -442,9 +442,9 @@ Public Class OutlookLinks
                         'do not add the appointment if it has been removed from the appointments collection,
                         'it might simply have been moved to the deleted items list
 
-                        Dim app As Appointment = appointments.GetAppointmentFromBindingListIndex(diary.Appointments.Rows.IndexOf(drAppt))
+                        Dim app As Appointment = appointments.GetAppointmentFromBindingListIndex(ExchangeServer.GetBindingListIndex(diary.Appointments, drAppt))
                         If app Is Nothing OrElse app.IsRemoved Then
-                            Return
+                            Continue For
                         End If
 
                         'No entry Id means the appointment has not been saved yet, and does not exist in outlook
@@ -480,8 +480,8 @@ Public Class OutlookLinks
         End If
         Dim outlookPattern As Outlook.RecurrencePattern = toAppointment.GetRecurrencePattern
 
-        outlookPattern.StartTime = fromAppointment.Recurrence.RangeStartDate
-        outlookPattern.EndTime = fromAppointment.Recurrence.RangeEndDate
+        outlookPattern.PatternStartDate = fromAppointment.Recurrence.RangeStartDate
+        outlookPattern.PatternEndDate = fromAppointment.Recurrence.RangeEndDate
         ' Frequencies other than these four leave the Outlook recurrence type as it is.
         If fromAppointment.Recurrence.PatternFrequency = RecurrencePatternFrequency.Daily Then
             outlookPattern.RecurrenceType = Outlook.OlRecurrenceType.olRecursDaily
@@ -504,11 +504,11 @@ Public Class OutlookLinks
             toAppointment.Recurrence = New AppointmentRecurrence
         End If
 
-        If outlookPattern.StartTime <> toAppointment.Recurrence.RangeStartDate Then
-            toAppointment.Recurrence.RangeStartDate = outlookPattern.StartTime
+        If outlookPattern.PatternStartDate <> toAppointment.Recurrence.RangeStartDate Then
+            toAppointment.Recurrence.RangeStartDate = outlookPattern.PatternStartDate
         End If
-        If outlookPattern.EndTime <> toAppointment.Recurrence.RangeEndDate Then
-            toAppointment.Recurrence.RangeEndDate = outlookPattern.EndTime
+        If outlookPattern.PatternEndDate <> toAppointment.Recurrence.RangeEndDate Then
+            toAppointment.Recurrence.RangeEndDate = outlookPattern.PatternEndDate
         End If
         ' Outlook types outside these four, such as olRecursMonthNth, leave the frequency
         ' unchanged.

@@ -271,6 +271,8 @@ Namespace Outlook
         Public Property RecurrenceType() As OlRecurrenceType
         Public Property StartTime() As Date
         Public Property EndTime() As Date
+        Public Property PatternStartDate() As Date
+        Public Property PatternEndDate() As Date
         Public Property NoEndDate() As Boolean = True
     End Class
 

@@ -93,4 +93,31 @@ Public Class OutlookLinksTests
         Assert.Equal(DataRowState.Modified, row.RowState)
     End Sub
 
+    <Fact>
+    Public Sub SyncronizeCalendar_SkipsAnAppointmentRemovedFromTheScheduleAndAddsTheNext()
+        Dim diary As New crmDBA.DiaryDataSet
+        Dim appointments As New AppointmentsCollection
+        Dim rows As New List(Of crmDBA.DiaryDataSet.AppointmentsRow)
+        For day As Integer = 5 To 6
+            Dim row As crmDBA.DiaryDataSet.AppointmentsRow = diary.Appointments.NewAppointmentsRow
+            row.Subject = "Call " & Guid.NewGuid.ToString("N")
+            row.StartDateTime = New Date(2030, 3, day, 9, 0, 0)
+            row.EndDateTime = New Date(2030, 3, day, 10, 0, 0)
+            row.AllDayEvent = False
+            row.ReminderEnabled = False
+            row.ReminderInterval = 0
+            row.EntryId = ""
+            diary.Appointments.AddAppointmentsRow(row)
+            rows.Add(row)
+            appointments.Add(New Appointment(row.StartDateTime, row.EndDateTime))
+        Next
+        appointments.Remove(appointments(0))
+
+        Dim links As New crmLinks.OutlookLinks
+        links.SyncronizeCalendar(diary, appointments)
+
+        Assert.Equal("", rows(0).EntryId)
+        Assert.NotEqual("", rows(1).EntryId)
+    End Sub
+
 End Class
