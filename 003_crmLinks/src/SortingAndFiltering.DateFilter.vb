@@ -129,7 +129,7 @@ Public Class DateFilter
         End With
 
 
-        Dim s As Array = System.Enum.GetValues(GetType(dateConditionsDisplayStrings))
+        Dim s As Array = System.Enum.GetNames(GetType(dateConditionsDisplayStrings))
         For Each Val As String In s
             Val = Val.Replace("_", " ")
             m_conditionCombo.Items().Add(Val)
@@ -157,7 +157,9 @@ Public Class DateFilter
 
     Private Sub m_filterSortControl_ClearAllClick(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles m_filterSortControl.ClearAllClick
 
-        Me.m_BindingManager.RemoveAt(Me.m_BindingManager.Position)
+        If Not m_DataGrid Is Nothing Then
+            CType(CType(m_BindingManager, CurrencyManager).List, DataView).RowFilter = String.Empty
+        End If
 
     End Sub
 
