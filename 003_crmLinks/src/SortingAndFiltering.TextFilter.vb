@@ -101,7 +101,9 @@ Public Class TextFilter
 
 
         initialiseFilterSortUserContorl()
-        m_BindingManager.RemoveAt(m_BindingManager.Position())
+        If Not m_DataGrid Is Nothing Then
+            CType(CType(m_BindingManager, CurrencyManager).List, DataView).RowFilter = ""
+        End If
 
     End Sub
 
@@ -121,7 +123,7 @@ Public Class TextFilter
 
         ' m_ConditionSelectedText is the text box returned by addFilterControl for the combo and
         ' value box pair.
-        m_StringsearchString = m_ConditionSelectedText.Text
+        m_StringsearchString = m_ConditionSelectedText.Text.Replace("'", "''")
         m_Comparison = CType(m_conditionCombo.SelectedIndex(), StringComparisonConditions)
 
 
@@ -137,8 +139,8 @@ Public Class TextFilter
 
 
     ''' <summary>
-    ''' The search text is inserted as typed. For example, "sollavik" with Starts with gives
-    ''' "ProviderName Like 'sollavik%'".
+    ''' The search text is inserted as typed, with single quotes doubled. For example, "sollavik"
+    ''' with Starts with gives "ProviderName Like 'sollavik%'".
     ''' </summary>
     Private Sub applyFilter()
 
