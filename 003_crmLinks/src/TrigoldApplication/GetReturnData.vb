@@ -124,7 +124,7 @@ Friend NotInheritable Class GetReturnData
     End Function
 
     ''' <summary>
-    ''' A failed load is only logged and does not rethrow, so FillQuotesXMLDoc still returns True.
+    ''' A failed load is logged and rethrown, so GetResults reports the load error and returns False.
     ''' </summary>
     Private Sub loadXMlDoc(ByVal file As String)
 
@@ -139,6 +139,7 @@ Friend NotInheritable Class GetReturnData
 
         Catch ex As Exception
             crmDBA.DataAccess.LogError("Trigold integration error problem reading  " & file & " " & ex.Message)
+            Throw
         End Try
     End Sub
 
