@@ -137,7 +137,7 @@ Namespace TrigoldApplication
                                                                     "" _
                                                                     )
                 'The application needs to be pointed at the administration install for the cd path options to work.
-                If Not IsNothing(programPath) Then
+                If Not String.IsNullOrEmpty(programPath) Then
                     path = programPath
                 End If
                 Return path
@@ -153,6 +153,7 @@ Namespace TrigoldApplication
             ' file is written.
             Dim form As FormWait = New FormWait(waitmessage, Path.GetDirectoryName(QuotesXmlFilePath) & "/quotes.xml", WaitMode.FileWritenTo)
             Dim result As DialogResult = form.ShowDialog
+            form.Dispose()
             If result = DialogResult.OK Then
                 Return getReturndata(MortgageDetails)
             ElseIf (result = DialogResult.Cancel) Then
@@ -660,8 +661,11 @@ Namespace TrigoldApplication
         ''' </summary>
         Private Shared Function GetDataSetFromMortgageSourcingInfo(ByRef MortgageDetails As MortgageSourcingInfo) As DataSet
             Dim ds As New DataSet()
+            Dim tempFile As String = ""
+            Dim file As String = ""
             Try
-                Dim file As String = IO.Path.ChangeExtension(My.Computer.FileSystem.GetTempFileName(), "xml")
+                tempFile = My.Computer.FileSystem.GetTempFileName()
+                file = IO.Path.ChangeExtension(tempFile, "xml")
                 CreateXmlFileFromMortageSourcingInfo(MortgageDetails, file)
                 Dim Doc As New Xml.XmlDocument
                 Doc.Load(file)
@@ -674,6 +678,8 @@ Namespace TrigoldApplication
                 ' the merge adds little or nothing.
                 DataAccess.MsgBox(ex.ToString(), MsgBoxStyle.Information, "The Key")
             End Try
+            If IO.File.Exists(tempFile) Then IO.File.Delete(tempFile)
+            If IO.File.Exists(file) Then IO.File.Delete(file)
             Return ds
         End Function
 
