@@ -120,6 +120,7 @@ Namespace crmCommon
       _AppColours.HeaderForeColor = Setcolor(Color.FromName("Lavender"))
       _AppColours.GridBackgroundColour = Setcolor(Color.FromName("Lavender"))
       _AppColours.BaseBackColor = Setcolor(Color.FromName("Gainsboro"))
+      _AppColours.MenuBackColour = Setcolor(Color.FromName("White"))
     End Sub
 
     ''' <summary>
