@@ -87,6 +87,7 @@ Module WinAppMiscFunctions
         Dim mailService As New sollaVik.MI
         Try
             rslt = mailService.SendEmail("YOUR_MAIL_SERVICE_KEY", address, subject, body)
+            SendEmailWSnoProxy = (rslt = "Success")
             If rslt <> "Success" Then
                 crmDBA.DataAccess.MsgBox("Error sending notification to " & address & _
                   ", " & rslt, MsgBoxStyle.Information, "The Key")
@@ -110,7 +111,13 @@ Friend Class EncryptionRC2
             Dim DecryptCryptoStream As New System.Security.Cryptography.CryptoStream _
               (DecryptMemStream, rc2.CreateDecryptor(mkey, mIV), System.Security.Cryptography.CryptoStreamMode.Read)
             Dim ReturnBuffer(bufferToDecrypt.Length) As Byte
-            DecryptCryptoStream.Read(ReturnBuffer, 0, ReturnBuffer.Length)
+            Dim total As Integer = 0
+            Dim readCount As Integer
+            Do
+                readCount = DecryptCryptoStream.Read(ReturnBuffer, total, ReturnBuffer.Length - total)
+                total += readCount
+            Loop While readCount > 0 AndAlso total < ReturnBuffer.Length
+            ReDim Preserve ReturnBuffer(total - 1)
             Return ReturnBuffer
         End If
     End Function 'Decrypt
@@ -230,7 +237,7 @@ Public Class Common
 
             'Delete the Merge.xml file and the schemes.xml file as we dont need them for any reason
             RemoveFile(configfilepath & "merge.xml")
-            RemoveFile(configfilepath & "schemes.xml")
+            RemoveFile(xmlpath)
 
         Catch ex As Exception
             Dim sErrormsg As New Text.StringBuilder

@@ -13,7 +13,8 @@ Friend Class EncryptionRC2
         Dim mstream As MemoryStream = New MemoryStream(bufferToDecrypt)
         Dim cstream As CryptoStream = New CryptoStream(mstream, dec.CreateDecryptor(mkey, mIV), CryptoStreamMode.Read)
         Dim tmp(bufferToDecrypt.Length) As Byte
-        cstream.Read(tmp, 0, tmp.Length)
+        Dim count As Integer = cstream.Read(tmp, 0, tmp.Length)
+        ReDim Preserve tmp(count - 1)
         Return tmp
     End Function
     Public Shared Function Encrypt(ByVal bufferToEncrypt() As Byte) As Byte()

@@ -28,7 +28,8 @@ Friend Class EncryptionRC2
         stream = New CryptoStream(memStream, cryptoProvider.CreateDecryptor(mkey, mIV), CryptoStreamMode.Read)
 
         Dim buf As Byte() = New Byte(bufferToDecrypt.Length) {}
-        stream.Read(buf, 0, buf.Length)
+        Dim count As Integer = stream.Read(buf, 0, buf.Length)
+        ReDim Preserve buf(count - 1)
         Return buf
 
     End Function

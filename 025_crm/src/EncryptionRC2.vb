@@ -17,7 +17,8 @@ Friend Class EncryptionRC2
         Dim ms As New MemoryStream(bufferToDecrypt)
         Dim stream As New CryptoStream(ms, RC2.CreateDecryptor(mkey, mIV), CryptoStreamMode.Read)
         Dim destStream As Byte() = New [Byte](bufferToDecrypt.Length) {}
-        stream.Read(destStream, 0, destStream.Length)
+        Dim count As Integer = stream.Read(destStream, 0, destStream.Length)
+        ReDim Preserve destStream(count - 1)
         Return destStream
     End Function
 
