@@ -114,7 +114,12 @@ Public Class frmAFDLookup
         'Open XML Doc
         oDoc = New XmlDocument
         oDoc.XmlResolver = Nothing
-        oDoc.Load(sCommand)
+        Try
+            oDoc.Load(sCommand)
+        Catch eg As Exception
+            crmDBA.DataAccess.MsgBox("Error " & eg.Message, MsgBoxStyle.Information, "The Key")
+            Exit Sub
+        End Try
 
         'get Postcode details
         txtOrg.Text = oDoc.SelectSingleNode("/AFDPostcodeEverywhere/Address/Organisation").InnerText
