@@ -54,22 +54,22 @@ Imports crmDBA
                     strWarning = "Warning"
                     ' Flags are taken largest first, e.g. 47 gives substitutions (15 left),
                     ' recoded (7), truncated (3) and elements lost. 16 adds no text.
-                    If (lngReturn - 32) > 0 Then
+                    If (lngReturn - 32) >= 0 Then
                         strWarning = strWarning & " : Subsitutions made"
                         lngReturn = (lngReturn - 32)
                     End If
-                    If (lngReturn - 16) > 0 Then
+                    If (lngReturn - 16) >= 0 Then
                         lngReturn = (lngReturn - 16)
                     End If
-                    If (lngReturn - 8) > 0 Then
+                    If (lngReturn - 8) >= 0 Then
                         strWarning = strWarning & " : Postcode Recoded"
                         lngReturn = (lngReturn - 8)
                     End If
-                    If (lngReturn - 4) > 0 Then
+                    If (lngReturn - 4) >= 0 Then
                         strWarning = strWarning & " : Address Field(s) Truncated"
                         lngReturn = (lngReturn - 4)
                     End If
-                    If (lngReturn - 2) > 0 Then
+                    If (lngReturn - 2) >= 0 Then
                         strWarning = strWarning & " : Address Element(s) Lost"
                     End If
                     If (strWarning <> "Warning") Then
