@@ -5,7 +5,7 @@ Public Class SelectQuote
     ''' that row.
     ''' </summary>
     Private Sub Quotes_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Quotes.CurrentCellChanged
-        If Quotes.VisibleRowCount >= 0 Then
+        If Quotes.VisibleRowCount > 0 Then
             Quotes.Select(Quotes.CurrentCell.RowNumber)
             Me.cmdOK.Focus()
 
