@@ -86,6 +86,7 @@ Public Class DBdata
             table = Nothing
             myDataRowsCommandBuilder = Nothing
         Catch ex As Exception
+            If myConnection IsNot Nothing Then myConnection.Close()
             ShowError(ex)
         End Try
     End Sub
