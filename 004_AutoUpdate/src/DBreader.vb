@@ -36,7 +36,7 @@ Public Class DBreader
 
     Public Sub close()
         Try
-            data.Close()
+            If data IsNot Nothing Then data.Close()
             myConnection.Close()
             data = Nothing
             myConnection = Nothing
