@@ -17,10 +17,12 @@ Public Class DBsql
                 Dim myConnection As New sqlclient.SqlConnection(Connectstring)
                 Dim myCommand As New SqlCommand(strSQL)
                 myCommand.Connection = myConnection
-                myConnection.Open()
-                myCommand.ExecuteNonQuery()
-                myCommand.Connection.Close()
-                myConnection.Close()
+                Try
+                    myConnection.Open()
+                    myCommand.ExecuteNonQuery()
+                Finally
+                    myConnection.Close()
+                End Try
                 myConnection = Nothing
                 Exit Sub
             Else
@@ -28,10 +30,12 @@ Public Class DBsql
                 Dim myConnection As New OleDb.OleDbConnection(Connectstring)
                 Dim myCommand As New OleDb.OleDbCommand(strSQL)
                 myCommand.Connection = myConnection
-                myConnection.Open()
-                myCommand.ExecuteNonQuery()
-                myCommand.Connection.Close()
-                myConnection.Close()
+                Try
+                    myConnection.Open()
+                    myCommand.ExecuteNonQuery()
+                Finally
+                    myConnection.Close()
+                End Try
                 myConnection = Nothing
 
             End If
