@@ -59,6 +59,7 @@ Public Module DataAccess
             ' This runs after success or failure, so a value that exists but is empty is also
             ' reported as not found.
             If ErrInfo = "" And tmpValue = "" Then ErrInfo = "No value found for requested registry key"
+            If Not regKey Is Nothing Then regKey.Close()
         End Try
         RegValue = tmpValue
     End Function
@@ -161,11 +162,12 @@ Public Module DataAccess
         Try
             Dim Xml_Serial As New XmlSerializer(savecls.GetType)
 
-            Dim writer As New StreamWriter(strFilename)
+            Using writer As New StreamWriter(strFilename)
 
-            ' Serialize using the StreamWriter.
-            Xml_Serial.Serialize(writer, savecls)
-            writer.Close()
+                ' Serialize using the StreamWriter.
+                Xml_Serial.Serialize(writer, savecls)
+                writer.Close()
+            End Using
         Catch ex As Exception
             ShowError(ex)
         End Try
@@ -178,13 +180,14 @@ Public Module DataAccess
     Public Sub LoadClass(ByVal strFilename As String, ByRef savecls As Object)
         Try
             Dim Xml_Serial As New XmlSerializer(savecls.GetType)
-            Dim fileIn As New FileStream(strFilename, FileMode.Open)
+            Using fileIn As New FileStream(strFilename, FileMode.Open)
 
-            ' Deserialize directly from the filestream
+                ' Deserialize directly from the filestream
 
-            savecls = Xml_Serial.Deserialize(fileIn)
+                savecls = Xml_Serial.Deserialize(fileIn)
 
-            fileIn.Close()
+                fileIn.Close()
+            End Using
         Catch ex As Exception
             ShowError(ex)
         End Try
@@ -205,7 +208,7 @@ Public Module DataAccess
             End If
             dr.Item(field) = value
         ElseIf dr.Item(field) Is DBNull.Value And value = "" Then
-        ElseIf dr.Item(field) <> value Then
+        ElseIf value = "" OrElse dr.Item(field) <> value Then
             ' A blank value clears the field to DBNull.
             If value = "" Then
                 dr.Item(field) = DBNull.Value
@@ -245,7 +248,7 @@ Public Module DataAccess
         ElseIf dr.Item(field) Is DBNull.Value And value = "" Then
         ElseIf dr.Item(field) IsNot DBNull.Value And value = "" Then
             dr.Item(field) = DBNull.Value
-        ElseIf dr.Item(field) <> value And IsDate(value) Then
+        ElseIf IsDate(value) AndAlso dr.Item(field) <> value Then
             If value = "" Then
                 dr.Item(field) = DBNull.Value
             Else
