@@ -37,7 +37,7 @@ Class Main
                 File.Copy(Application.StartupPath & "\" & "AutoUpdatenew.exe", Application.StartupPath & "\" & "AutoUpdate.exe", True)
                 Dim strNewFiles() As String = Directory.GetFiles(Application.StartupPath, "*.new", SearchOption.TopDirectoryOnly)
                 For Each sFile As String In strNewFiles
-                    Dim strOldFile As String = sFile.Replace(".new", "")
+                    Dim strOldFile As String = sFile.Substring(0, sFile.LastIndexOf(".new", StringComparison.OrdinalIgnoreCase))
                     Try
                         File.Copy(sFile, strOldFile, True)
                         File.Delete(sFile)
