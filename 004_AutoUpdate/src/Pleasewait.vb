@@ -69,6 +69,9 @@ Public Class Pleasewait
     End Sub
 
     Private Sub backgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles backgroundWorker1.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            MsgBox("Error updating: " & e.Error.Message)
+        End If
         Me.Close()
     End Sub
 
