@@ -466,6 +466,14 @@ Namespace Utility
         ' Only XsltException is turned into "". Other exception types propagate to the caller.
         result = ""
 
+      Finally
+        If File.Exists(TmpIndataFile) Then
+          File.Delete(TmpIndataFile)
+        End If
+        If File.Exists(TmpUtdataFile) Then
+          File.Delete(TmpUtdataFile)
+        End If
+
       End Try
 
       Return result
