@@ -57,7 +57,7 @@ Public Class XmlValidator
       Dim xmlReaderSettings As New XmlReaderSettings
       xmlReaderSettings.ValidationType = ValidationType.Schema
       ' Warnings land in ValidationErrors too and cannot be told apart from errors.
-      xmlReaderSettings.ValidationFlags = XmlSchemaValidationFlags.ReportValidationWarnings
+      xmlReaderSettings.ValidationFlags = xmlReaderSettings.ValidationFlags Or XmlSchemaValidationFlags.ReportValidationWarnings
       AddHandler xmlReaderSettings.ValidationEventHandler, AddressOf OnValidationEvent
       xmlReaderSettings.Schemas.Add(schema)
 
