@@ -5,6 +5,7 @@ Imports System.Text
 Imports System.Text.RegularExpressions
 Imports GalnoRix.Intergration
 Imports System.Reflection
+Imports System.Linq
 
 ''' <summary>
 ''' Holds a template whose attributes use "$name$" post-var references and MBL_ control attributes;
@@ -58,7 +59,7 @@ Imports System.Reflection
         Dim xElementList As XmlNodeList
         Try
             xElementList = Me.xPreProcessedXML.DocumentElement.SelectNodes("//*")
-            For Each oNodeColumn In xElementList
+            For Each oNodeColumn In xElementList.Cast(Of XmlElement)().ToList()
                 ' MBL_REPEAT holds either "$name$" or a literal count. An empty or non-numeric
                 ' result makes CInt throw, which aborts the whole template.
                 oElementRepeatNode = oNodeColumn.SelectSingleNode("@MBL_REPEAT")
@@ -392,7 +393,7 @@ Imports System.Reflection
                             ' unparsable gives empty, and 0 or below throws and is caught as
                             ' empty.
                             If oPI.Data.StartsWith("MBLInsuranceType") Then
-                                Dim sInsuranceTypeNumber As String = oPI.Data.Split("[]")(1)
+                                Dim sInsuranceTypeNumber As String = oPI.Data.Split(New Char() {"["c, "]"c})(1)
                                 Dim rInsuranceTypeNumber As Integer
                                 If Integer.TryParse(sInsuranceTypeNumber, rInsuranceTypeNumber) Then
                                     If rInsuranceTypeNumber <= Settings.LinkTypes.Count Then
@@ -556,7 +557,7 @@ Imports System.Reflection
         Try
             Dim x As XmlSerializer = New XmlSerializer(ObjectType)
             Dim memoryStream As New MemoryStream
-            Dim xtw As New XmlTextWriter(memoryStream, Encoding.UTF8)
+            Dim xtw As New XmlTextWriter(memoryStream, New UTF8Encoding(False))
             x.Serialize(xtw, objectToSerialize)
             memoryStream = xtw.BaseStream
             XmlizedString = UTF8ByteArrayToString(memoryStream.ToArray())

@@ -215,6 +215,26 @@ Public Class PlugInTests
     End Sub
 
     ''' <summary>
+    ''' A post variable may read the case by an XPath on its XML, or name a product's insurance type
+    ''' by its place in the settings' link types.
+    ''' </summary>
+    <Fact>
+    Public Sub WebCaptureReadsValuesByXPathAndInsuranceType()
+        Dim Settings As New WebCapture.claSettings With {.LinkTypes = New List(Of WebCapture.claLinkType)}
+        Settings.LinkTypes.Add(New WebCapture.claLinkType With {.eInsuranceType = eIntegrationType.UAIS})
+        For Each Var As String() In {New String() {"SURNAME", "Clients/Client[2]/Surname"}, New String() {"TYPE", "MBLInsuranceType[1]"}}
+            Dim PostVar As New WebCapture.claPostVar With {.Name = Var(0), .ProcessingInstructions = New List(Of WebCapture.claProcessingInstruction)}
+            PostVar.ProcessingInstructions.Add(New WebCapture.claProcessingInstruction With {.Instruction = "OBJECT_VALUE", .Data = Var(1)})
+            Settings.PostVars.Add(PostVar)
+        Next
+        Dim PostData As New WebCapture.claHTTPPostData
+        PostData.PreProcessedXML.LoadXml("<Quote Surname=""$SURNAME$"" Type=""$TYPE$"" />")
+
+        Assert.True(PostData.ProcessXML(NewClientInfo(), Settings, New WebCapture.claLogger(String.Empty)))
+        Assert.Equal("<Quote Surname=""Jones"" Type=""" & eIntegrationType.UAIS.ToString & """ />", PostData.ProcessedXML)
+    End Sub
+
+    ''' <summary>
     ''' Elmelia sends a new quote request built from the case, or, once the case holds the
     ''' insurer's quote number, an enquiry about that quote; with the service down Start fails.
     ''' Each request is written to the integration trace log.
