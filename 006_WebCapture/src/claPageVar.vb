@@ -60,8 +60,7 @@ Public Class claPageVar
         eLocate = 0
 
         If LineNo > -1 Then
-            ' A marker set to an empty pattern is still not Nothing. The line then counts as
-            ' RELATIVELINE even though REGEXMARKER is not added below.
+            ' A marker with a pattern makes the line count as RELATIVELINE.
             If rexMarkerRegEx Is Nothing Then
                 eLocate = eLocate Or LocateBy.ABSLINE
             Else
@@ -165,8 +164,12 @@ Public Class claPageVar
         End Get
 
         Set(ByVal value As String)
-            ' Throws on an invalid pattern or Nothing, like ValueRegEx.
-            rexMarkerRegEx = New Regex(value)
+            ' Throws on an invalid pattern, like ValueRegEx. An empty pattern or Nothing clears the marker.
+            If String.IsNullOrEmpty(value) Then
+                rexMarkerRegEx = Nothing
+            Else
+                rexMarkerRegEx = New Regex(value)
+            End If
 
             RaiseEvent VarChanged()
         End Set
@@ -298,7 +301,7 @@ Public Class claPageVar
 
         If (Not rexValueRegEx Is Nothing) Then
             If Array.Exists(rexValueRegEx.GetGroupNames, AddressOf RegExHasValueGroup) Then
-                s = rexValueRegEx.Match(sInputLine).Groups("VALUE").ToString
+                s = rexValueRegEx.Match(sInputLine).Groups(Array.Find(rexValueRegEx.GetGroupNames, AddressOf RegExHasValueGroup)).ToString
             Else
                 Return False
             End If
@@ -316,7 +319,7 @@ Public Class claPageVar
 
         If Not rexMarkerRegEx Is Nothing Then
             If Array.Exists(rexMarkerRegEx.GetGroupNames, AddressOf RegExHasValueGroup) Then
-                s = rexMarkerRegEx.Match(sInputLine).Groups("VALUE").ToString
+                s = rexMarkerRegEx.Match(sInputLine).Groups(Array.Find(rexMarkerRegEx.GetGroupNames, AddressOf RegExHasValueGroup)).ToString
             Else
                 Return False
             End If
