@@ -304,8 +304,11 @@ Public Class frmMain
 
         ' Replaces the whole Settings object, so any defaults set in memory are discarded.
         Dim ReadFileStream As New FileStream(sSettingsSource, FileMode.Open)
-        Settings = DirectCast(XmlSer.Deserialize(ReadFileStream), claSettings)
-        ReadFileStream.Close()
+        Try
+            Settings = DirectCast(XmlSer.Deserialize(ReadFileStream), claSettings)
+        Finally
+            ReadFileStream.Close()
+        End Try
 
         ReadFileStream = Nothing
         XmlSer = Nothing
@@ -480,20 +483,24 @@ Public Class frmMain
         tPopup.IsBackground = True
         ' The WebBrowser control requires a single-threaded apartment.
         tPopup.SetApartmentState(System.Threading.ApartmentState.STA)
+        IEPopup = Nothing
         tPopup.Start()
 
-        While IEPopup Is Nothing OrElse Not IEPopup.Created
+        Dim oNewPopup As frmIEPopup = IEPopup
+        While oNewPopup Is Nothing OrElse Not oNewPopup.Created
             Application.DoEvents()
+            oNewPopup = IEPopup
         End While
 
-        ppDisp = IEPopup.wbPopup.Application
+        ppDisp = oNewPopup.wbPopup.Application
     End Sub
 
     Private Sub LaunchPopupWindow()
-        IEPopup = New frmIEPopup
+        Dim oPopup As New frmIEPopup
+        IEPopup = oPopup
         ' Blocks this thread until the popup is closed.
-        Application.Run(IEPopup)
-        While Not IEPopup.Created
+        Application.Run(oPopup)
+        While oPopup.Created
             Application.DoEvents()
         End While
     End Sub
