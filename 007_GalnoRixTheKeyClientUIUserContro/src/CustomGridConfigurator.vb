@@ -412,7 +412,7 @@ Public Class CustomGridConfigurator
             RemoveItemFromGrid(s)
         Next
 
-        ' Renumbers both tables 1..n in Rows order, closing the gaps left by removed columns so
+        ' Renumbers both tables 1..n in display order, closing the gaps left by removed columns so
         ' the ±1 neighbour lookup in MoveUp/MoveDown finds a row.
         ReassignDisplayOrderForSelectedColumns()
         ReassignFormatColumn()
@@ -422,13 +422,13 @@ Public Class CustomGridConfigurator
     Private Sub ReassignDisplayOrderForSelectedColumns()
 
         Dim iDisplayOrder As Integer = 1
-        For Each drChildRows As DataRow In _SelectedColumnsDataset.Tables(0).Rows
+        For Each drChildRows As DataRow In _SelectedColumnsDataset.Tables(0).Select(String.Empty, "DisplayOrder ASC")
             drChildRows.Item("DisplayOrder") = iDisplayOrder
             iDisplayOrder = iDisplayOrder + 1
         Next
 
         iDisplayOrder = 1
-        For Each dr As DataRow In _MyColumnsAndFormatDataSet.Tables(0).Rows
+        For Each dr As DataRow In _MyColumnsAndFormatDataSet.Tables(0).Select(String.Empty, "DisplayOrder ASC")
             dr.Item("DisplayOrder") = iDisplayOrder
             iDisplayOrder = iDisplayOrder + 1
         Next
@@ -541,6 +541,7 @@ Public Class CustomGridConfigurator
     End Sub
 
     Private Sub MoveUpButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MoveUpButton.Click
+        Dim currentListBoxIndex As Integer
         Dim currentDisplayOrder As Integer
         Dim newDisplayOrder As Integer
         Dim selectedListBoxItem As DataRowView
@@ -564,6 +565,11 @@ Public Class CustomGridConfigurator
         ' contiguous, which ReassignDisplayOrderForSelectedColumns restores after a removal.
         _SelectedColumnsDataset.Tables(0).Select("DisplayOrder=" & newDisplayOrder)(0).Item("DisplayOrder") = currentDisplayOrder
         _SelectedColumnsDataset.Tables(0).Select("ColumnName='" & strSelectedItem & "'")(0).Item("DisplayOrder") = newDisplayOrder
+
+        ' Moves the selection with the item, so repeated presses keep moving the same column.
+        currentListBoxIndex = SelectedColumnsListBox.SelectedIndex
+        SelectedColumnsListBox.SetSelected(currentListBoxIndex, False)
+        SelectedColumnsListBox.SetSelected(currentListBoxIndex - 1, True)
 
         Me.RepositionItemsInGrid()
 
@@ -668,7 +674,7 @@ Public Class CustomGridConfigurator
                 ' A value like "1.5" passes IsNumeric but makes Convert.ToInt32 throw
                 ' FormatException, which the Catch below reports. MaxInputLength of 3 caps entries
                 ' at 999.
-                If Not IsNumeric(e.FormattedValue.ToString()) OrElse Convert.ToInt32(e.FormattedValue.ToString()) = 0 Then
+                If Not IsNumeric(e.FormattedValue.ToString()) OrElse Convert.ToInt32(e.FormattedValue.ToString()) <= 0 Then
                     ColumnHeadingsAndFormatDataGridView.Rows(e.RowIndex).ErrorText = "Column width must numeric and greater than 0"
                     MessageBox.Show(ColumnHeadingsAndFormatDataGridView.Rows(e.RowIndex).ErrorText, "Column width", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     e.Cancel = True

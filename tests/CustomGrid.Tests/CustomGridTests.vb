@@ -117,4 +117,28 @@ Public Class CustomGridTests
         form.Close()
     End Sub
 
+    ''' <summary>
+    ''' Ordering columns in the configurator: the order chosen in the list of shown columns holds
+    ''' when a column is then removed.
+    ''' </summary>
+    <Fact>
+    Public Sub ConfiguratorKeepsTheOrderChosenWhenAColumnIsRemoved()
+        Dim columns = {"ClientRef", "Surname", "Forename"}.Select(Function(name, i) "<Column name=""" & name & """ header=""" & name & """ width=""120"" sort=""none"" visible=""true"" displayorder=""" & (i + 1) & """><Format type=""System.String"" displayformat=""none"" align=""left"" /></Column>")
+        Dim xml = "<GridColumns resultId=""1"" resultType=""Client""><ConfigurableColumns>" & String.Concat(columns) & "</ConfigurableColumns></GridColumns>"
+        Dim configurator As New CustomGridConfigurator(CustomGridResultType.Client, xml, xml, MetadataFile, False)
+        configurator.Show()
+        Dim selected = CType(configurator.Controls.Find("SelectedColumnsListBox", True)(0), ListBox)
+        Dim press = Sub(name As String) CType(configurator.Controls.Find(name, True)(0), Button).PerformClick()
+        selected.ClearSelected()
+        selected.SelectedIndex = selected.FindString("Forename <")
+        press("MoveUpButton")
+        selected.ClearSelected()
+        selected.SelectedIndex = selected.FindString("ClientRef <")
+        press("RemoveSelectedButton")
+
+        Dim shown = CType(selected.DataSource, DataTable).DefaultView.Cast(Of DataRowView)().Select(Function(c) c("ColumnName") & " " & c("DisplayOrder")).ToArray()
+        configurator.Dispose()
+        Assert.Equal({"Forename 1", "Surname 2"}, shown)
+    End Sub
+
 End Class
