@@ -38,9 +38,9 @@ Public Class CustomisableDataGridView
     Private _MyCustomGridConfigXMLFileName As String = String.Empty
     Private _MyGridContextMenu As System.Windows.Forms.ContextMenu
     ''' <summary>
-    ''' Starts True and is set back to True by every ShowResults call. Only the grid's Enter
-    ''' handler clears it, so width, order and sort changes made while settings are applied
-    ''' raise no change events.
+    ''' Starts True and is set back to True by every ShowResults call. The grid's Enter
+    ''' handler clears it, as does the end of ShowResults when the grid already has focus, so
+    ''' width, order and sort changes made while settings are applied raise no change events.
     ''' </summary>
     Private _IsGridLoading As Boolean = True
     Private _AllowConfig As Boolean = True
@@ -448,6 +448,7 @@ Public Class CustomisableDataGridView
                 ShowResults(Me._MyResultContainer, Me._MyResultDataSet, Me._MyResultType, Me._MyUserRef, Me._MyResultsConfigXML, Me._MyCustomGridConfigXMLFileName, Me._MyGridContextMenu)
             End If
         End If
+        _CustomGridConfigurator.Dispose()
 
     End Sub
 
@@ -516,6 +517,11 @@ Public Class CustomisableDataGridView
         Else
             'If config xml is not passed in, then by logic default config xml will not be loaded
             Me._AllowConfig = False
+        End If
+
+        ' Layout changes are reported again at once if the grid already has focus.
+        If Me._MyDataGridView.ContainsFocus Then
+            Me._IsGridLoading = False
         End If
 
         ' The panel is added after the grid. WinForms docks the last-added control first, so
@@ -644,8 +650,8 @@ Public Class CustomisableDataGridView
     End Sub
 
     Private Sub _MyDataGridView_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles _MyDataGridView.Enter
-        ' The only place the loading flag is cleared. Layout changes made before the grid
-        ' first gets focus are not reported.
+        ' Clears the loading flag; ShowResults also clears it when the grid has focus. Layout
+        ' changes made before the grid first gets focus are not reported.
         Me._IsGridLoading = False
     End Sub
 
