@@ -19,7 +19,8 @@ Class EncryptionRC2
         Dim dataMemoryStream As New MemoryStream(bufferToDecrypt)
         Dim dataDecryptStream As New CryptoStream(dataMemoryStream, decryptor.CreateDecryptor(mkey, mIV), CryptoStreamMode.Read)
         Dim tmp(bufferToDecrypt.Length) As Byte
-        dataDecryptStream.Read(tmp, 0, tmp.Length)
+        Dim count As Integer = dataDecryptStream.Read(tmp, 0, tmp.Length)
+        ReDim Preserve tmp(count - 1)
         Return tmp
     End Function
     Public Shared Function Encrypt(ByVal bufferToEncrypt() As Byte) As Byte()
