@@ -163,6 +163,7 @@ Public Class Network
             start = m_Connections.DBSetting.Length
             ReDim Preserve m_Connections.DBSetting(start)
             m_Connections.DBSetting(start) = temp
+            SaveCurrent()
             loadData()
         End If
     End Sub
@@ -179,13 +180,15 @@ Public Class Network
     End Sub
 
     Private Function isConnectionDbOK() As String
-        Dim oConn As IDbConnection
+        Dim oConn As IDbConnection = Nothing
 
         Try
             oConn = New System.Data.OleDb.OleDbConnection(DBPath.Text)
             oConn.Open()
         Catch ex As Exception
             Return "Failed - " & ex.Message
+        Finally
+            If oConn IsNot Nothing Then oConn.Dispose()
         End Try
 
         Return "Connection OK"
