@@ -32,10 +32,11 @@ Public Class Support
             MsgBox("Please enter problem area and as much details as possible on what you were doing when the error occurred")
             Exit Sub
         End If
-        ' The email receives this path whether or not SendData is ticked.
-        Dim zipFilePath As String = System.IO.Path.GetTempPath() & "SystemInfo.zip"
+        ' The email receives this path only when SendData is ticked.
+        Dim zipFilePath As String = ""
 
         If SendData.Checked Then
+            zipFilePath = System.IO.Path.GetTempPath() & "SystemInfo.zip"
             ' Must run first: it writes SysInfo.txt, the first file added to the zip.
             CreateSysInfo()
 

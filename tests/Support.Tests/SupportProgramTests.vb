@@ -207,6 +207,31 @@ Public Class SupportProgramTests
     End Sub
 
     ''' <summary>
+    ''' Support Request with the diagnostics box unticked: the e-mail goes without a zip, though an
+    ''' earlier report left one.
+    ''' </summary>
+    <Fact>
+    Public Sub SupportReportWithoutDiagnosticsAttachesNoZip()
+        Dim zip As String = Path.GetTempPath() & "SystemInfo.zip"
+        File.WriteAllText(zip, "an earlier report")
+        Dim attached As String = Nothing
+        Using report As New Global.Support.Support, modals As New Modals
+            report.Show()
+            modals.OnForm = Function(f)
+                                If f.GetType.FullName <> "Outlook.ItemWindow" Then Return False
+                                attached = Find(Of TextBox)(f, "Attached").Text
+                                Find(Of Button)(f, "Send").PerformClick()
+                                Return True
+                            End Function
+            Find(Of TextBox)(report, "Problem").Text = "The client would not load"
+            Find(Of CheckBox)(report, "SendData").Checked = False
+            Find(Of Button)(report, "CmdSend").PerformClick()
+        End Using
+        File.Delete(zip)
+        Assert.Equal("", attached)
+    End Sub
+
+    ''' <summary>
     ''' Resubmit: the changes a failed save left in "&lt;ref&gt; Unsaved Client Changes.xml" are
     ''' sent again, behind the code, and the server then holds them.
     ''' </summary>
