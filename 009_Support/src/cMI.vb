@@ -63,6 +63,8 @@ Public Class cMI
             conn.Close()
             conn = Nothing
         Catch ex As Exception
+        Finally
+            If conn IsNot Nothing Then conn.Dispose()
         End Try
     End Sub
 
@@ -87,6 +89,8 @@ Public Class cMI
             Return logData
 
         Catch ex As Exception
+        Finally
+            If conn IsNot Nothing Then conn.Dispose()
         End Try
 
     End Function
