@@ -29,6 +29,7 @@ Public Class frmError
     Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
         Try
             'FONT THAT WILL BE USED FOR PRINTING
+            If printFont IsNot Nothing Then printFont.Dispose()
             printFont = New Font("Arial", 10)
             Dim pd As New Printing.PrintDocument
             AddHandler pd.PrintPage, AddressOf pd_PrintPage
@@ -37,6 +38,8 @@ Public Class frmError
             Dim prevDialog As New PrintPreviewDialog
             prevDialog.Document = pd
             prevDialog.ShowDialog()
+            prevDialog.Dispose()
+            pd.Dispose()
         Catch
             MsgBox("Printer Error")
         End Try

@@ -43,6 +43,7 @@ Public Class frmError
 
         Try
             ' Set the font used for printing.
+            If printFont IsNot Nothing Then printFont.Dispose()
             printFont = New Font("Arial", 10)
 
             ' Create a new PrintDocument. The PrintDocument is used to send output to
@@ -54,6 +55,8 @@ Public Class frmError
             Dim PrintPreviewDialog As New System.Windows.Forms.PrintPreviewDialog
             PrintPreviewDialog.Document = pd
             PrintPreviewDialog.ShowDialog()
+            PrintPreviewDialog.Dispose()
+            pd.Dispose()
         Catch
             GlobalFunctions.MsgBox("Printer Error", MsgBoxStyle.Information, "The Key", False)
         End Try
