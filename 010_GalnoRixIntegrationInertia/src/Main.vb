@@ -22,7 +22,11 @@ Public Class Main
         Dim ClientNo1 As New QuotationInformationClient1
         With ClientInfo.Clients(0)
             ClientNo1.Title1 = .Title
-            ClientNo1.Initials1 = .Forenames.Substring(0, 1)
+            If .Forenames <> "" Then
+                ClientNo1.Initials1 = .Forenames.Substring(0, 1)
+            Else
+                ClientNo1.Initials1 = ""
+            End If
             ClientNo1.Surname1 = .Surname
             ClientNo1.Sex1 = .Sex
             ClientNo1.EmployerName1 = ""
@@ -313,9 +317,9 @@ Public Class Main
     Private Function LoadClass(Of T)(ByVal strFilename As String, ByRef savecls As T) As Boolean
         Try
             Dim MySerializer As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(savecls.GetType())
-            Dim MyFileStream As FileStream = New FileStream(strFilename, FileMode.Open, FileAccess.Read)
-            savecls = CType(MySerializer.Deserialize(MyFileStream), T)
-            MyFileStream.Close()
+            Using MyFileStream As FileStream = New FileStream(strFilename, FileMode.Open, FileAccess.Read)
+                savecls = CType(MySerializer.Deserialize(MyFileStream), T)
+            End Using
         Catch ex As Exception
             _LastError = ex.Message
             Return False
@@ -383,6 +387,9 @@ Public Class Main
         Catch ex As Exception
             ErrInfo = ex.Message
         Finally
+            If Not ok Is Nothing Then
+                ok.Close()
+            End If
             ' ErrInfo also reports an empty value as an error, so callers cannot tell a missing
             ' key from an empty value.
             If ErrInfo = "" And strRes = "" Then

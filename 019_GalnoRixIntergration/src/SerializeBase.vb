@@ -10,9 +10,9 @@ Imports System.Xml.Serialization
     Public Function LoadFromXMLfile(Of T)(ByVal filename As String) As T
 
         Dim ser As New XmlSerializer(Me.GetType())
-        Dim fs As New IO.FileStream(filename, IO.FileMode.Open, IO.FileAccess.Read)
-        LoadFromXMLfile = CType(ser.Deserialize(fs), T)
-        fs.Close()
+        Using fs As New IO.FileStream(filename, IO.FileMode.Open, IO.FileAccess.Read)
+            LoadFromXMLfile = CType(ser.Deserialize(fs), T)
+        End Using
 
     End Function
 
@@ -22,9 +22,9 @@ Imports System.Xml.Serialization
     Public Function LoadFromXMLfile(ByVal filename As String) As Object
         Try
             Dim ser As New XmlSerializer(Me.GetType())
-            Dim fs As New IO.FileStream(filename, IO.FileMode.Open, IO.FileAccess.Read)
-            LoadFromXMLfile = ser.Deserialize(fs)
-            fs.Close()
+            Using fs As New IO.FileStream(filename, IO.FileMode.Open, IO.FileAccess.Read)
+                LoadFromXMLfile = ser.Deserialize(fs)
+            End Using
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try

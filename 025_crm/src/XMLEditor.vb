@@ -30,9 +30,9 @@ Public Class XMLEditor
     Public Sub Fill()
 
         Dim xmlSerial As XmlSerializer = New XmlSerializer(_TypeNameXMLObject)
-        Dim fs As System.IO.FileStream = New System.IO.FileStream(_XMLfilepath, System.IO.FileMode.Open, IO.FileAccess.Read)
-        PropertyGrid1.SelectedObject = xmlSerial.Deserialize(fs)
-        fs.Close()
+        Using fs As System.IO.FileStream = New System.IO.FileStream(_XMLfilepath, System.IO.FileMode.Open, IO.FileAccess.Read)
+            PropertyGrid1.SelectedObject = xmlSerial.Deserialize(fs)
+        End Using
 
     End Sub
 
