@@ -167,7 +167,7 @@ Imports mshtml
 
             For Each file In quoteinfo.Files
                 'Create a file for us to write to 
-                fs = New FileStream(TempFilePath(file.FileName), FileMode.OpenOrCreate)
+                fs = New FileStream(TempFilePath(file.FileName), FileMode.Create)
                 fs.Write(file.ZipFileBytes, 0, file.ZipFileBytes.Length())
                 fs.Flush()
                 fs.Close()
@@ -267,7 +267,7 @@ Imports mshtml
                 End With
 
                 For Each file4 In quote.Files
-                    fs2 = New FileStream(TempFilePath(file4.FileName), FileMode.OpenOrCreate)
+                    fs2 = New FileStream(TempFilePath(file4.FileName), FileMode.Create)
                     fs2.Write(file4.ZipFileBytes, 0, file4.ZipFileBytes.Length())
                     fs2.Flush()
                     fs2.Close()
@@ -315,6 +315,10 @@ Imports mshtml
                 .ToolBar = False
                 .Visible = True
 
+                Do While .Busy OrElse .ReadyState <> tagREADYSTATE.READYSTATE_COMPLETE
+                    System.Windows.Forms.Application.DoEvents()
+                Loop
+
                 Dim htmldoc As HTMLDocument = New HTMLDocumentClass
                 htmldoc = .Document
 
@@ -341,8 +345,8 @@ Imports mshtml
         If Not sr Is Nothing Then
             reader = New StreamReader(sr)
             CreateExtranetLinkingMessage = reader.ReadToEnd()
-            CreateExtranetLinkingMessage = CreateExtranetLinkingMessage.Replace("[ExwebLoginid]", Clientinfo.UserName)
-            CreateExtranetLinkingMessage = CreateExtranetLinkingMessage.Replace("[ExwebPassword]", Clientinfo.Password)
+            CreateExtranetLinkingMessage = CreateExtranetLinkingMessage.Replace("[ExwebLoginid]", System.Security.SecurityElement.Escape(Clientinfo.UserName))
+            CreateExtranetLinkingMessage = CreateExtranetLinkingMessage.Replace("[ExwebPassword]", System.Security.SecurityElement.Escape(Clientinfo.Password))
             ' Gets a new GUID for each message. The orchestration id on the next line is the one
             ' that ties this message to the web service calls.
             CreateExtranetLinkingMessage = CreateExtranetLinkingMessage.Replace("[GUID]", Guid.NewGuid.ToString)
@@ -392,9 +396,9 @@ Imports mshtml
 
     Private Function ConvertClientFromXML(ByVal Client As GalnoRix.Intergration.Client, ByVal counter As Integer, ByVal Body As String) As String
 
-        Body = Body.Replace("[C" & counter.ToString & "title]", Client.Title)
-        Body = Body.Replace("[C" & counter.ToString & "forenames]", Client.Forenames)
-        Body = Body.Replace("[C" & counter.ToString & "surname]", Client.Surname)
+        Body = Body.Replace("[C" & counter.ToString & "title]", System.Security.SecurityElement.Escape(Client.Title))
+        Body = Body.Replace("[C" & counter.ToString & "forenames]", System.Security.SecurityElement.Escape(Client.Forenames))
+        Body = Body.Replace("[C" & counter.ToString & "surname]", System.Security.SecurityElement.Escape(Client.Surname))
         Body = Body.Replace("[C" & counter.ToString & "sex]", Client.Sex)
         Dim strdate As String = Format(Client.Date_of_birth, "yyyy-MM-dd")
         ' An unset Date formats as 0001-01-01, and that is sent as an empty date of birth rather
@@ -445,8 +449,8 @@ Imports mshtml
                 .Destination = MainTempDir
                 .OverwriteFlag = True 'no real need for this as we are using temp directories for everything, there should no overwite issues.
                 .ActionDZ = CDUnZipNET.DUZACTION.UNZIP_EXTRACT
-                ' Only subfolders of the extract folder are scanned, so PDFs sitting directly in
-                ' it are not listed.
+                ' The extract folder itself and all its subfolders are scanned for PDFs.
+                Me.ListFiles(MainTempDir, filelist)
                 For Each i As String In IO.Directory.GetDirectories(MainTempDir)
                     Me.ListFiles(i, filelist)
                     WalkDirectories(i, filelist)

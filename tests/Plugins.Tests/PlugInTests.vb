@@ -157,6 +157,21 @@ Public Class PlugInTests
     End Sub
 
     ''' <summary>
+    ''' A password with an ampersand reaches the older Exchange plug-in's linking message as typed.
+    ''' </summary>
+    <Fact>
+    Public Sub ExchangeLinkingMessageKeepsAnAmpersandInThePassword()
+        Dim Info As ClientInformation = NewClientInfo()
+        Info.Password = "fish&chips"
+        Dim Build As MethodInfo = GetType(ExchangeIntegration).GetMethod("CreateExtranetLinkingMessage", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Dim Message As New XmlDocument
+        Using New WindowCloser
+            Message.LoadXml(CStr(Build.Invoke(New ExchangeIntegration, New Object() {Guid.NewGuid, Info})))
+        End Using
+        Assert.Equal("fish&chips", Message.SelectSingleNode("//initiator_password").InnerText)
+    End Sub
+
+    ''' <summary>
     ''' The newer Exchange plug-in: with the quote service down Start stops before posting, and
     ''' posting stops at the service; the linking message it posts holds both applicants of a joint
     ''' term request and the critical illness cover.

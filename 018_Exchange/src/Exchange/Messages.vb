@@ -10,8 +10,8 @@ Namespace Exchange
 Public Class Messages
 
     Private Sub SetMessageCommonData(ByRef body As StringBuilder)
-        body.Replace("[ExwebLoginid]", Integration.ClientInfo.UserName)
-        body.Replace("[ExwebPassword]", Integration.ClientInfo.Password)
+        body.Replace("[ExwebLoginid]", System.Security.SecurityElement.Escape(Integration.ClientInfo.UserName))
+        body.Replace("[ExwebPassword]", System.Security.SecurityElement.Escape(Integration.ClientInfo.Password))
 
         ' Every message gets its own Guid. The initiator token carries the run id instead.
         body.Replace("[GUID]", Guid.NewGuid().ToString())
@@ -212,9 +212,9 @@ Public Class Messages
 
         Dim sb As StringBuilder = New StringBuilder(Body)
 
-        sb.Replace("[C" & counter.ToString & "title]", Client.Title)
-        sb.Replace("[C" & counter.ToString & "forenames]", Client.Forenames)
-        sb.Replace("[C" & counter.ToString & "surname]", Client.Surname)
+        sb.Replace("[C" & counter.ToString & "title]", System.Security.SecurityElement.Escape(Client.Title))
+        sb.Replace("[C" & counter.ToString & "forenames]", System.Security.SecurityElement.Escape(Client.Forenames))
+        sb.Replace("[C" & counter.ToString & "surname]", System.Security.SecurityElement.Escape(Client.Surname))
         sb.Replace("[C" & counter.ToString & "sex]", GetSex(Client.Sex))
 
         ' The default Date, 0001-01-01, is taken to mean no date of birth and is sent empty.

@@ -172,10 +172,10 @@ Public Class PostData
 
     Private Shared Function CreateHTMLDoc(ByVal xmlmessage As String, ByVal TestMode As Boolean) As String
         Dim HTMLDoc As String = My.Resources.ExtranetPostMessage
-        ' Every occurrence of each placeholder is replaced, and the message goes in exactly as
-        ' given.
+        ' Every occurrence of each placeholder is replaced. The message is escaped for the
+        ' single-quoted value attribute, so the browser posts it exactly as given.
         HTMLDoc = HTMLDoc.Replace("{URL}", ExchangeUrl(TestMode))
-        HTMLDoc = HTMLDoc.Replace("{XML}", xmlmessage)
+        HTMLDoc = HTMLDoc.Replace("{XML}", System.Security.SecurityElement.Escape(xmlmessage))
         Return HTMLDoc
     End Function
 
