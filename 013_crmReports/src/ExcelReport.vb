@@ -48,6 +48,9 @@ Const TOPEND = " GROUP BY ClientProducts.Provider ORDER BY Sum(Commissions.Due_A
                         Dim ds As DataSet = GetSelect(GetSql(oRow.value, parm))
                         If ds Is Nothing Then
                             LastError = "Error loading data, Please check your network connection (see Error log for more details)"
+                            NAR(oRng) : oRng = Nothing : NAR(oWkSheet) : oWkSheet = Nothing
+                            oWkbk.Close(False) : NAR(oWkbk) : oWkbk = Nothing
+                            oXLApp.Quit() : NAR(oXLApp) : oXLApp = Nothing
                             Return False
                         End If
                         If ds.Tables.Count = 0 Then
@@ -79,6 +82,9 @@ Const TOPEND = " GROUP BY ClientProducts.Provider ORDER BY Sum(Commissions.Due_A
                                 oRng.Formula = oRow.value
                             Catch ex As Exception
                                 LastError = "Invalid formula " & oRow.value & "  " & ex.Message
+                                NAR(oRng) : oRng = Nothing : NAR(oWkSheet) : oWkSheet = Nothing
+                                oWkbk.Close(False) : NAR(oWkbk) : oWkbk = Nothing
+                                oXLApp.Quit() : NAR(oXLApp) : oXLApp = Nothing
                                 Return False
                             End Try
                         Else
@@ -276,8 +282,9 @@ Const TOPEND = " GROUP BY ClientProducts.Provider ORDER BY Sum(Commissions.Due_A
             oWkbk = Nothing
             oRng = Nothing
             oXLApp = Nothing
-        Catch ex As InvalidProgramException
+        Catch ex As Exception
             LastError = "Error occured - " & ex.Message
+            If Not oXLApp Is Nothing Then oXLApp.DisplayAlerts = False : oXLApp.Quit() : NAR(oXLApp) : oXLApp = Nothing
             Return False
         End Try
         Return True
