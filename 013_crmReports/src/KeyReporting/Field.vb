@@ -152,7 +152,7 @@ Public Class Field
                     lField.Type = EType.Numeric
                 ElseIf dataType = "ntext" OrElse dataType = "text" Then
                     lField.Type = EType.Text
-                ElseIf dataType = "Image" Then
+                ElseIf String.Equals(dataType, "Image", System.StringComparison.OrdinalIgnoreCase) Then
                     lField.Type = EType.Image
                 Else
                     ' Any other type, such as varchar, decimal or smallint, is treated as String.
