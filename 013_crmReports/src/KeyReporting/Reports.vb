@@ -720,6 +720,7 @@ Namespace KeyReporting
 
             Dim err As String = ""
             Dim ds As DataSet = Reports.DbSetting.GetSQLData(strSql, err)
+            If ds Is Nothing Then Throw New Exception("An error has occured - " & err)
             'keep hold of the database id so we can remove it from the database if required.
             _id = Convert.ToInt32(ds.Tables(0).Rows(0)(0))
 
