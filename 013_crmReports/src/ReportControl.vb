@@ -183,6 +183,7 @@ Public Class ReportControl
     End Sub
 
     Private Sub DeselectAllMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeselectAllMenuItem.Click
+        If _report Is Nothing Then Exit Sub
         _report.SelectedFields.Clear()
         SelectedFieldsBindingSource.ResetBindings(False)
     End Sub
@@ -364,6 +365,7 @@ Public Class ReportControl
         ControlState(False)
         dw.DisplayText.Text = "Getting data for " & _report.Name
         dw.ShowDialog()
+        dw.Dispose()
         ControlState(True)
     End Sub
 #End Region
