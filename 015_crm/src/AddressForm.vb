@@ -12,6 +12,7 @@ Public Class AddressForm
         InitializeComponent()
 
         AddressType = mode
+        isNonUkAddress = nonUkAddress
 
         PrevAddrDetail1.LoadAddresses(mode, app)
         ' A postcode of "Non UK" marks an address as outside the UK.
@@ -114,10 +115,12 @@ Public Class AddressForm
             btnSave.Enabled = False
         ElseIf PrevAddrDetail1.IsNewAddress Then
             btnSave.Text = BTN_ADD
+            btnSave.Enabled = True
             btnDelete.Visible = False
         Else
             ' Neither existing nor new means an address chosen to link to this applicant.
             btnSave.Text = BTN_LINK
+            btnSave.Enabled = True
             btnDelete.Visible = False
         End If
         If _hideDeleteButton Then
