@@ -70,7 +70,7 @@ Public Class ClientSummary
     Private Sub Email_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles Email.LinkClicked
         If GlobalApp.Links.OUTLOOK_enabled Then
             ' The subject is "C/" followed by the client reference.
-            GlobalApp.Outlook.CreateEmail(Me.Email.Text, "", "", "", "C/" & GlobalApp.ClientData.ClientRef, "", False)
+            GlobalApp.Outlook.CreateEmail(Me.Email.Text, "", "", "", "C/" & If(GlobalApp.ClientData Is Nothing, "", GlobalApp.ClientData.ClientRef), "", False)
         Else
             Process.Start("mailto:" & Me.Email.Text)
         End If
@@ -79,7 +79,7 @@ Public Class ClientSummary
 
     Private Sub Email2_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles Email2.LinkClicked
         If GlobalApp.Links.OUTLOOK_enabled Then
-            GlobalApp.Outlook.CreateEmail(Me.Email2.Text, "", "", "", "C/" & GlobalApp.ClientData.ClientRef, "", False)
+            GlobalApp.Outlook.CreateEmail(Me.Email2.Text, "", "", "", "C/" & If(GlobalApp.ClientData Is Nothing, "", GlobalApp.ClientData.ClientRef), "", False)
         Else
             Process.Start("mailto:" & Me.Email2.Text)
         End If
