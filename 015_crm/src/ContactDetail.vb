@@ -102,7 +102,7 @@ Public Class ContactDetail
         If GlobalApp.User.UserSettings().GetCDversion() = crmDBA.SystemInfo.UserSettings.eCDversion.Cobalt AndAlso GlobalApp.CurrentUser.CanAssignIntroducer = False Then
             Intro.Enabled = False
             IntroducerFields.Enabled = False
-            DisableAllControls = Intro.Checked
+            DisableAllControls = DisableAllControls OrElse Intro.Checked
         End If
 
         If GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Cobalt Then
