@@ -100,6 +100,7 @@ Public Class ContactView
             Me.ContactRef = frm.ContactRef
             RaiseEvent Contact_Changed()
         End If
+        frm.Dispose()
         frm = Nothing
         Exit Sub
 
@@ -157,6 +158,8 @@ Public Class ContactView
             Row = GlobalApp.ClientData.GetContactRow(m_contactRef)
             If Row Is Nothing Then
                 NameLabel.Text = "Not Found"
+                Me.Email.Text = ""
+                Me.ToolTip1.SetToolTip(Me.NameLabel, "")
             Else
                 NameLabel.Text = Row.Company_Name & Chr(13) & Chr(10) & Row.Contact_Name
                 Me.Email.Text = Row.Email
