@@ -140,7 +140,7 @@ Public Class DateLookup
         ' Like the past check, this is skipped when the text equals the last value set from code.
         If m_DontAllowFutureDates And txtDate.Text <> "" Then
             If txtDate.Text <> m_OrigValue Then
-                If CDate(txtDate.Text) > Today Then
+                If CDate(txtDate.Text).Date > Today Then
                     crmDBA.DataAccess.MsgBox("Please check date entered, date should not be in the future", vbInformation + vbOKOnly, "The Key")
                     e.Cancel = True
                     Exit Sub
