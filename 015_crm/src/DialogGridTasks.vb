@@ -75,6 +75,18 @@ Public Class DialogGridTasks
         Return value.Replace("<", " ").Replace(">", " ").Replace("&", " and ")
     End Function
 
+    Private Function CsvField(ByVal value As String) As String
+        If value.IndexOfAny(New Char() {","c, """"c, ControlChars.Cr, ControlChars.Lf}) >= 0 Then
+            Return """" & value.Replace("""", """""") & """"
+        End If
+        Return value
+    End Function
+
+    Private Function ElementName(ByVal name As String, ByVal index As Integer) As String
+        If name.Length = 0 Then name = "Column" & index.ToString()
+        Return XmlConvert.EncodeLocalName(name)
+    End Function
+
 #Region "as CSV"
 
     ''' <summary>
@@ -85,7 +97,7 @@ Public Class DialogGridTasks
         Dim csv As New StringBuilder
         For Each col As DataGridViewColumn In _gridview.Columns
             If col.Visible Then
-                csv.Append(col.HeaderText).Append(",")
+                csv.Append(CsvField(col.HeaderText)).Append(",")
             End If
         Next
         csv.AppendLine()
@@ -93,15 +105,17 @@ Public Class DialogGridTasks
             If row.Visible Then
                 For Each cell As DataGridViewCell In row.Cells
                     If cell.Visible Then
-                        csv.Append(cell.FormattedValue.ToString()).Append(",")
+                        csv.Append(CsvField(cell.FormattedValue.ToString())).Append(",")
                     End If
                 Next
                 csv.AppendLine()
             End If
         Next
         ' GetTempFileName creates an empty .tmp file. ChangeExtension only changes the path
-        ' string, so the .csv is a new file next to it.
-        Dim filepath As String = Path.ChangeExtension(My.Computer.FileSystem.GetTempFileName(), "csv")
+        ' string, so the .csv is a new file next to it, and the .tmp is deleted.
+        Dim tempfile As String = My.Computer.FileSystem.GetTempFileName()
+        Dim filepath As String = Path.ChangeExtension(tempfile, "csv")
+        File.Delete(tempfile)
         My.Computer.FileSystem.WriteAllText(filepath, csv.ToString(), False)
         ' Opens the file in whatever program the shell associates with its extension.
         Process.Start(filepath)
@@ -129,37 +143,42 @@ Public Class DialogGridTasks
                 headers.Add(col.Index, col.HeaderText)
             End If
         Next
-        Dim filepath As String = Path.ChangeExtension(My.Computer.FileSystem.GetTempFileName(), "xml")
+        Dim tempfile As String = My.Computer.FileSystem.GetTempFileName()
+        Dim filepath As String = Path.ChangeExtension(tempfile, "xml")
+        File.Delete(tempfile)
         Dim writer As New XmlTextWriter(filepath, System.Text.Encoding.UTF8)
-        writer.Indentation = 4
-        writer.Formatting = Formatting.Indented
-        writer.WriteStartDocument()
-        writer.WriteStartElement("Grid")
-        writer.WriteAttributeString("grid_name", _gridview.Name)
-        writer.WriteAttributeString("date_created", Now.ToString)
-        ' RowCount includes hidden rows, which are not written below.
-        writer.WriteAttributeString("total_rows", _gridview.RowCount.ToString)
-        writer.WriteComment("Data Export from the Key")
-        For Each row As DataGridViewRow In _gridview.Rows
-            If row.Visible Then
-                writer.WriteStartElement("Row")
-                ' The id is the row's grid index, so ids have gaps where rows are hidden.
-                writer.WriteAttributeString("id", row.Index.ToString())
-                For Each cell As DataGridViewCell In row.Cells
-                    If cell.Visible Then
-                        ' Spaces in a header become underscores to form the element name, e.g.
-                        ' "Loan Amount" becomes Loan_Amount.
-                        writer.WriteElementString(headers(cell.ColumnIndex).Replace(" ", "_"), Normalize(cell.FormattedValue.ToString()))
-                    End If
-                Next
-                writer.WriteEndElement()
-            End If
-        Next
-        writer.WriteEndElement()
-        writer.WriteEndDocument()
-        ' Flush and Close must run before Process.Start so the opened file is complete.
-        writer.Flush()
-        writer.Close()
+        Try
+            writer.Indentation = 4
+            writer.Formatting = Formatting.Indented
+            writer.WriteStartDocument()
+            writer.WriteStartElement("Grid")
+            writer.WriteAttributeString("grid_name", _gridview.Name)
+            writer.WriteAttributeString("date_created", Now.ToString)
+            ' RowCount includes hidden rows, which are not written below.
+            writer.WriteAttributeString("total_rows", _gridview.RowCount.ToString)
+            writer.WriteComment("Data Export from the Key")
+            For Each row As DataGridViewRow In _gridview.Rows
+                If row.Visible Then
+                    writer.WriteStartElement("Row")
+                    ' The id is the row's grid index, so ids have gaps where rows are hidden.
+                    writer.WriteAttributeString("id", row.Index.ToString())
+                    For Each cell As DataGridViewCell In row.Cells
+                        If cell.Visible Then
+                            ' Spaces in a header become underscores to form the element name, e.g.
+                            ' "Loan Amount" becomes Loan_Amount.
+                            writer.WriteElementString(ElementName(headers(cell.ColumnIndex).Replace(" ", "_"), cell.ColumnIndex), Normalize(cell.FormattedValue.ToString()))
+                        End If
+                    Next
+                    writer.WriteEndElement()
+                End If
+            Next
+            writer.WriteEndElement()
+            writer.WriteEndDocument()
+            ' Flush and Close must run before Process.Start so the opened file is complete.
+            writer.Flush()
+        Finally
+            writer.Close()
+        End Try
         Process.Start(filepath)
         Me.Close()
     End Sub
