@@ -25,8 +25,9 @@ Public Class ErrorFileData
     End Property
 
     Public Function LastError() As ErrorItem
-        If _ErrorFileData._errors.Count = 0 Then Return Nothing
-        Return _ErrorFileData._errors.Peek()
+        Dim CurrentErrors As Stack(Of ErrorItem) = _ErrorFileData._errors
+        If CurrentErrors Is Nothing OrElse CurrentErrors.Count = 0 Then Return Nothing
+        Return CurrentErrors.Peek()
     End Function
 
     Public ReadOnly Property ErrorFile() As String
@@ -51,10 +52,11 @@ Public Class ErrorFileData
     End Sub
 
     Private Sub FillFromErrorTextFile()
+        ' Built in a new stack and published after reading, so a failed read leaves an empty stack,
+        ' not stale entries, and a reader never sees a stack half filled.
+        Dim NewErrors As New Stack(Of ErrorItem)()
         Try
-            ' Replaced before reading, so a failed read leaves an empty stack, not stale entries.
             ' Entries are pushed in file order, so Peek returns the last one in the file.
-            _ErrorFileData._errors = New Stack(Of ErrorItem)()
             Dim FileContents As String = My.Computer.FileSystem.ReadAllText(_ErrorFileData.ErrorFile)
             If Not String.IsNullOrEmpty(FileContents) Then
                 Dim Entries As String() = Split(FileContents, "--------------------------------")
@@ -63,7 +65,7 @@ Public Class ErrorFileData
                     If String.IsNullOrEmpty(Entry) Then Continue For
                     Dim ErrorEntry As ErrorItem = New ErrorItem()
                     ErrorEntry.LoadFromErrorTextFillEntry(Entry)
-                    _errors.Push(ErrorEntry)
+                    NewErrors.Push(ErrorEntry)
                 Next Entry
             End If
         Catch ex As IO.IOException
@@ -71,6 +73,7 @@ Public Class ErrorFileData
         Catch ex As Exception
             crmDBA.DataAccess.MsgBox(ex.ToString, MsgBoxStyle.Information, "The Key")
         End Try
+        _ErrorFileData._errors = NewErrors
     End Sub
 
     Private Sub AddFileWatcherToErrorTextFile()
