@@ -10,6 +10,7 @@ Public Module FormValidate
         Dim frm As New ffNotes(ClientData, notesRef, description, SalesInfoUID)
         frm.ShowDialog()
         ' ShowDialog blocks until the form closes, and the form's Closing handler saves the note.
+        frm.Dispose()
         frm = Nothing
     End Sub
 
