@@ -29,8 +29,8 @@ Public Class ProductBasic
         Set(ByVal Value As Boolean)
             mReadOnly = Value
 
-            ' Cancel is excluded so it stays usable on a read-only form.
-            ScreenUtils.SetReadOnly(mReadOnly, Me, New Control() {Cancel})
+            ' Cancel and cmdClose are excluded so they stay usable on a read-only form.
+            ScreenUtils.SetReadOnly(mReadOnly, Me, New Control() {Cancel, cmdClose})
         End Set
     End Property
 
@@ -315,8 +315,8 @@ Public Class ProductBasic
         End If
 
         ' SubType is editable only when neither the form nor the client or current sale is
-        ' read-only.
-        Me.SubType.Enabled = Not mReadOnly And Not _objClientData.ClientReadOnly And Not _objClientData.IsCurrentSaleReadOnly
+        ' read-only, and the type is not Pensions.
+        Me.SubType.Enabled = Not mReadOnly And Not _objClientData.ClientReadOnly And Not _objClientData.IsCurrentSaleReadOnly And TypeList.Text <> "Pensions"
 
         If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor Then
             Me.ProductSummary1.ProviderContact.Visible = False
@@ -408,9 +408,9 @@ Public Class ProductBasic
         ' Read back Fields from ProductSummary
         GlobalApp.SaveProductSummary(ProductRow, ProductSummary1)
 
-        ' The stamp is written on every save. Once it is set, Cancel stays hidden and the discard
+        ' The stamp is written on the first save. Once it is set, Cancel stays hidden and the discard
         ' path in Closing is no longer offered for this row.
-        ProductRow.Created_Date = Date.Now
+        If ProductRow.IsCreated_DateNull Then ProductRow.Created_Date = Date.Now
 
         _objClientData.CreateffExistingProductsRow(ProductRow.ID)
     End Sub
