@@ -461,6 +461,7 @@ Public Class GlobalApp
 
             mCreateDoc_LastDocSaved = frmView.SaveOnClose
 
+            frmView.Dispose()
             frmView = Nothing
 
             Return True
@@ -513,6 +514,7 @@ Public Class GlobalApp
 
                     mCreateDoc_LastDocSaved = frmView.SaveOnClose
 
+                    frmView.Dispose()
                     frmView = Nothing
                 ElseIf template.Ext.ToUpper.StartsWith("XLS") Then
                     Dim oldLen As Int64
@@ -527,6 +529,7 @@ Public Class GlobalApp
                     ' changed is it attached without asking.
                     If oldLen = FileLen(fileName) Or oldDateTime = FileDateTime(fileName) Then
                         If DataAccess.MsgBox("Do you want to add this document to the client record?", MsgBoxStyle.YesNo, "The Key") = MsgBoxResult.No Then
+                            If System.IO.File.Exists(fileName) Then Kill(fileName)
                             Return False
                         End If
                     End If
@@ -571,6 +574,7 @@ Public Class GlobalApp
 
         Try
             res = ws.SendEmail("<EMAIL_SERVICE_KEY>", address, subject, body)
+            SendEmailWS = (res = "Success")
             If res <> "Success" Then
                 crmDBA.DataAccess.MsgBox("Error sending notification to " & address & ", " & res, MsgBoxStyle.Information, "The Key")
             End If
@@ -593,6 +597,7 @@ Public Class GlobalApp
         Try
             data = crmDBA.DataAccess.ReadFile(filename)
             res = ws.SendEmailWithAttach("<EMAIL_SERVICE_KEY>", address, subject, body, data, System.IO.Path.GetFileName(filename))
+            SendEmailWS = (res = "Success")
             If res <> "Success" Then
                 crmDBA.DataAccess.MsgBox("Error sending notification to " & address & ", " & res, MsgBoxStyle.Information, "The Key")
             End If
@@ -1199,7 +1204,7 @@ Public Class GlobalApp
                     Case ClientData.DB.Documents.TableName.ToLower
                         'Dont do anything for Docments as some documents are opened in the background as readonly, changes are made to documents when the word view is closed
                     Case Else
-                        table.AcceptChanges()
+                        table.RejectChanges()
                 End Select
 
             Next

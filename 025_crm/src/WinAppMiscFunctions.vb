@@ -21,6 +21,7 @@ Module WinAppMiscFunctions
         Dim f As New crm.sollaVik.MI
         Try
             returnC = f.SendEmail("YOUR_API_KEY", [address], [subject], body)
+            SendEmailWSnoProxy = (returnC = "Success")
             If Not returnC = "Success" Then
                 GlobalFunctions.MsgBox("Error sending notification to " & [address] & ", " & returnC, MsgBoxStyle.Information, "The Key", False)
             End If

@@ -127,6 +127,24 @@ Public Class ClientJobsTests
     End Sub
 
     ''' <summary>
+    ''' A client open read-only keeps its stored values: an edit is thrown away at the save, not
+    ''' left on screen as if it were kept.
+    ''' </summary>
+    <Fact>
+    Public Sub ReadOnlyClientsEditIsRejectedAtTheSave()
+        AddClient("Mrs", "Rita", "Readsmith")
+        Assert.True(crm.GlobalApp.SaveClient(False))
+        crm.GlobalApp.ClientData.ClientReadOnly = True
+        Try
+            crm.GlobalApp.ClientData.DB.Client(0).Surname_1 = "Changed"
+            Assert.True(crm.GlobalApp.SaveClient(False))
+            Assert.Equal("Readsmith", crm.GlobalApp.ClientData.DB.Client(0).Surname_1)
+        Finally
+            crm.GlobalApp.ClientData.ClientReadOnly = False
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' J10: the appointment button saves the contact screen and opens the diary page of the diary.
     ''' </summary>
     <Fact>
