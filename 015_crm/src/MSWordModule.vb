@@ -39,6 +39,12 @@ Public Module MSWordModule
                 End While
             End If
         Catch ex As Exception
+            If wordApp IsNot Nothing Then
+                Try
+                    wordApp.Quit(False)
+                Catch
+                End Try
+            End If
             MsgBox("Error loading MS Word doc, " & ex.Message, MsgBoxStyle.Information, "The Key")
             Return False
         End Try
