@@ -313,8 +313,10 @@ Public Class MandatoryExtender
                 AddHandler CType(ctrl, OptMore).ValueChanged, AddressOf Ctrl_ValueChanged
             End If
             If TypeOf ctrl Is System.Windows.Forms.CheckedListBox Then
-                ' A checked list box is revalidated when its selected index changes.
+                ' A checked list box is revalidated when its selected index or an item's check
+                ' state changes.
                 AddHandler CType(ctrl, System.Windows.Forms.CheckedListBox).SelectedIndexChanged, AddressOf CtrlCheckedListBox_SelectedIndexChanged
+                AddHandler CType(ctrl, System.Windows.Forms.CheckedListBox).ItemCheck, AddressOf CtrlCheckedListBox_ItemCheck
             End If
 
             _objExtendees.Item(ctrl) = objInfo
@@ -422,6 +424,18 @@ Public Class MandatoryExtender
     Private Sub Ctrl_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         If TypeOf sender Is System.Windows.Forms.Control Then
             ValidateCtrl(CType(sender, System.Windows.Forms.Control), True)
+        End If
+    End Sub
+
+    Private Delegate Sub ValidateCtrlDelegate(ByVal ctrl As System.Windows.Forms.Control, ByVal pblnRaiseEvent As Boolean)
+
+    Private Sub CtrlCheckedListBox_ItemCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckEventArgs)
+        ' ItemCheck is raised before the check state changes, so the check runs afterwards.
+        If TypeOf sender Is System.Windows.Forms.Control Then
+            Dim ctrl As System.Windows.Forms.Control = CType(sender, System.Windows.Forms.Control)
+            If ctrl.IsHandleCreated Then
+                ctrl.BeginInvoke(New ValidateCtrlDelegate(AddressOf ValidateCtrl), ctrl, True)
+            End If
         End If
     End Sub
 
