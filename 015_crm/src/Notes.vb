@@ -72,7 +72,7 @@ Public Property [ReadOnly]() As Boolean
     End Property
 
     Private Sub AddNote_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddNote.Click
-        If NewNote.Text <> "" Then
+        If NewNote.Text <> "" AndAlso (AddToComboBox.Text = "Client" OrElse AddToComboBox.Text = "Sale" OrElse AddToComboBox.Text = "Product") Then
             If chkText.Checked Then
                 ' Checked before sending, so an over-long message neither sends nor saves.
                 If NewNote.Text.Length > 160 Then
@@ -322,11 +322,12 @@ Public Property [ReadOnly]() As Boolean
     End Sub
 
     Private Sub Delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Delete.Click
-        Dim frmnotes As New DeleteNotes
-        ' The list is refreshed only when the dialog returns OK.
-        If frmnotes.ShowDialog = Windows.Forms.DialogResult.OK Then
-            PopulateProductNotesTextBox()
-        End If
+        Using frmnotes As New DeleteNotes
+            ' The list is refreshed only when the dialog returns OK.
+            If frmnotes.ShowDialog = Windows.Forms.DialogResult.OK Then
+                PopulateProductNotesTextBox()
+            End If
+        End Using
     End Sub
 
 End Class
