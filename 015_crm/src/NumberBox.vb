@@ -222,7 +222,7 @@ Imports System.drawing
                         'If there is already a period then select the whole thing
                         If PeriodLocation > 0 Then
                             'If text is selected, deselect
-                            Me.SelectedText = ""
+                            Me.SelectionLength = 0
                             'Put the cursor behind period
                             Me.SelectionStart = PeriodLocation
                             'Select through the ends of the decimal places
@@ -281,8 +281,8 @@ Imports System.drawing
                             SS = Me.SelectionStart
                             MyBase.Text = Mid(Me.Text, 2)
                             Me.SelectionStart = Math.Max(SS - 1, 0)
-                            e.Handled = True
                         End If
+                        e.Handled = True
                     Else
                         e.Handled = True
                     End If
@@ -290,6 +290,7 @@ Imports System.drawing
                     If mAllowNegative Then
                         If Strings.Left(Me.Text, 1) = "-" Then
                             ' don't permit key
+                            e.Handled = True
                         ElseIf Double.TryParse(NewNextText, dTest) And Me.SelectedText <> "" Then
                             ' don't permit key
                         Else
@@ -344,8 +345,9 @@ Imports System.drawing
     End Function
 
     ''' <summary>
-    ''' Hidden from the designer. Text is written only when SetValue reports a changed value. The
-    ''' TextChanged that follows then sees no change, so ValueChanged fires once.
+    ''' Hidden from the designer. Text is written when SetValue reports a changed value, or when
+    ''' there is still no value, so unparseable text can be cleared. The TextChanged that follows
+    ''' then sees no change, so ValueChanged fires once.
     ''' </summary>
     <Browsable(False)> _
     Public Overloads Property Text() As String
@@ -357,6 +359,8 @@ Imports System.drawing
             If SetValue(Value) Then
                 MyBase.Text = Value
                 RaiseEvent ValueChanged(Me, New System.EventArgs)
+            ElseIf Not mValue.HasValue Then
+                MyBase.Text = Value
             End If
         End Set
     End Property
