@@ -68,6 +68,7 @@ Public Class TimeLookup
             ' While no time is set, dtp is reset to midnight, so Hours, Minutes and TimeOfDay read
             ' 0.
             dtp.Value = New Date(1900, 1, 1, 0, 0, 0)
+            mIgnoreNextValueChangedEvent = False
         End If
     End Sub
 
@@ -265,8 +266,8 @@ Public Class TimeLookup
         ' setup the combo
         If mTimeIsSet Then
 
-            ' round down minutes to quarter hour
-            Dim RoundMin As Integer = (dtp.Value.Minute \ 15) * 15
+            ' round down minutes to half hour
+            Dim RoundMin As Integer = (dtp.Value.Minute \ 30) * 30
             cboTimes.Text = String.Format("{0:00}:{1:00}", dtp.Value.Hour, RoundMin)
 
         Else
