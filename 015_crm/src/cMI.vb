@@ -110,17 +110,21 @@ Public Class cMI
 
             'CREATE A NEW CONNECTION
             mAccessConnection = New OleDbConnection(sConnection)
-            'OPEN THE CONNECTION
-            mAccessConnection.Open()
-            'CREATE A NEW COMMAND
-            mAccessCommand = New OleDbCommand(sql)
-            'SET THE CONNECTION OF THE COMMAND TO THE CONNECTION OBJECT ABOVE
-            mAccessCommand.Connection = mAccessConnection
-            'EXECUTE THE COMMAND
-            mAccessCommand.ExecuteNonQuery()
+            Using mAccessConnection
+                'OPEN THE CONNECTION
+                mAccessConnection.Open()
+                'CREATE A NEW COMMAND
+                mAccessCommand = New OleDbCommand(sql)
+                Using mAccessCommand
+                    'SET THE CONNECTION OF THE COMMAND TO THE CONNECTION OBJECT ABOVE
+                    mAccessCommand.Connection = mAccessConnection
+                    'EXECUTE THE COMMAND
+                    mAccessCommand.ExecuteNonQuery()
+                End Using
 
-            'CLOSE THE CONNECTION TO THE DB
-            mAccessConnection.Close()
+                'CLOSE THE CONNECTION TO THE DB
+                mAccessConnection.Close()
+            End Using
 
             'DISPOSE OF CONNECTION AND COMMAND OBJECTS
             mAccessConnection = Nothing
@@ -135,13 +139,14 @@ Public Class cMI
             'NEEDS
             Dim sConnection As String = "Provider=Microsoft.JET.OLEDB.4.0;data source=" & MIDataFile()
             Dim sSQL As String = "select * from log"
-            Dim mAccessConnection As New OleDbConnection(sConnection)
-            'OPEN THE CONNECTION
-            mAccessConnection.Open()
+            Using mAccessConnection As New OleDbConnection(sConnection)
+                'OPEN THE CONNECTION
+                mAccessConnection.Open()
 
-            Dim da As New OleDbDataAdapter(sSQL, mAccessConnection)
-            da.Fill(ds, "log")
-            Return ds
+                Dim da As New OleDbDataAdapter(sSQL, mAccessConnection)
+                da.Fill(ds, "log")
+                Return ds
+            End Using
 
         Catch ex As Exception
         End Try
