@@ -89,7 +89,8 @@ Public Class WordView
             TXTextControl1.ButtonBar = Nothing
             TXTextControl1.RulerBar = Nothing
             _previewmode = Value
-            Me.Text = Me.Text & "(Preview Mode)"
+            Me.Text = Me.Text.Replace("(Preview Mode)", "")
+            If Value Then Me.Text = Me.Text & "(Preview Mode)"
         End Set
     End Property
 
@@ -162,6 +163,7 @@ Public Class WordView
                 ' one.
                 document.PrinterSettings.FromPage = 1
                 document.PrinterSettings.ToPage = 1
+                document.PrinterSettings.PrintRange = System.Drawing.Printing.PrintRange.SomePages
                 TXTextControl1.Print(document)
             Else
                 TXTextControl1.Print(Subject.Text)
@@ -507,7 +509,7 @@ Public Class WordView
                         DataAccess.MsgBox("No ending <RED> found", MsgBoxStyle.Information, "The Key")
                         bOK = False
                     Else
-                        .Select(index, (ePos - index + 6))
+                        .Select(index, (ePos - index + 5))
                         .Selection.ForeColor = Color.Red
                         .Selection.Text = .Selection.Text.Replace("<RED>", "")
                     End If
@@ -596,10 +598,11 @@ Public Class WordView
         If _runmode <> RunMode.TemplateEdit AndAlso AreManualFieldsComplete() = False Then Exit Sub
         Try
 
+            Dim attachPath As String = _filename
             If Read_Only = True Then
                 'file read only too so change to save as pdf
-                _filename = _filename.Replace(".doc", ".pdf")
-                TXTextControl1.Save(_filename, TXTextControl.StreamType.AdobePDF)
+                attachPath = System.IO.Path.ChangeExtension(_filename, ".pdf")
+                TXTextControl1.Save(attachPath, TXTextControl.StreamType.AdobePDF)
             Else
                 Dim ext As String = _filename.Substring(_filename.LastIndexOf(".") + 1)
                 If String.Compare(ext, "DOCX", True) = 0 Then
@@ -608,7 +611,7 @@ Public Class WordView
                     TXTextControl1.Save(_filename, TXTextControl.StreamType.WordprocessingML)
                 End If
             End If
-            GlobalApp.Outlook.CreateEmail(_email, Subject.Text, "", _filename, _productID, _taskID, False)
+            GlobalApp.Outlook.CreateEmail(_email, Subject.Text, "", attachPath, _productID, _taskID, False)
         Catch ex As Exception
             DataAccess.MsgBox("Error - " & ex.Message, MsgBoxStyle.Information, "The Key")
         End Try
@@ -861,8 +864,7 @@ Public Class WordView
             End Select
 
             Select Case value
-                Case Keys.Back, _
-                     Keys.Home
+                Case Keys.Home
 
                     isValid = True
             End Select
