@@ -41,7 +41,9 @@ Public Class MBDiskFile
 
         ' On a new instance FileBytes is still Nothing, so the file is read here every time.
         If FileBytes Is Nothing OrElse FileBytes.Length = 0 Then
-            Create()
+            If Create().StatusCode = mbStatusCode.FAIL Then
+                Throw (New ApplicationException("The supplied file could not be read."))
+            End If
         End If
     End Sub
 
