@@ -7,8 +7,8 @@ Partial Class DiagnosticsForm
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
+            If disposing AndAlso ZipFile IsNot Nothing Then ZipFile.Dispose()
             If disposing AndAlso components IsNot Nothing Then
-                ZipFile.Dispose()
                 components.Dispose()
 
             End If
