@@ -130,7 +130,10 @@ Public NotInheritable Class Integration
         Catch ex As Exception
             ' The trace gets the quote service's own errors for this id plus the full exception.
             ' LastError is then cut back to the message alone for the caller.
-            _LastError = _LastError & GetQuotePersist2LastErrors()
+            Try
+                _LastError = _LastError & GetQuotePersist2LastErrors()
+            Catch
+            End Try
             _LastError = _LastError + ex.ToString()
             AddTraceLog("ERROR! Last Error: " & LastError)
             _LastError = ex.Message()
@@ -221,7 +224,7 @@ Public NotInheritable Class Integration
     Handles ws.GetTheWholeStoryCompleted
 
         ' Only reached after GetStory, which runs in debug mode, so DebugForm has been created.
-        DebugForm.SetWholeStory(e.Result)
+        If e.Error Is Nothing AndAlso Not e.Cancelled Then DebugForm.SetWholeStory(e.Result)
         DebugForm.Show()
     End Sub
 #End Region
@@ -300,9 +303,11 @@ Public NotInheritable Class Integration
 
             fs = New System.IO.FileStream(ConfigFile, System.IO.FileMode.Open)
 
-            settings = CType(xs.Deserialize(fs), ExchangeSettings)
-
-            fs.Close()
+            Try
+                settings = CType(xs.Deserialize(fs), ExchangeSettings)
+            Finally
+                fs.Close()
+            End Try
 
         Catch ex As Exception
             MsgBox(ex.ToString)
