@@ -72,7 +72,8 @@ Public Class Messages
 
             If PostData.SelectedProduct.Type = ProductType.CIC Then
                 ' RemoveAll keeps the element but clears its children and attributes.
-                doc.SelectSingleNode("//risk_cover[//risk_event = 'Death']").RemoveAll()
+                Dim deathCover As Xml.XmlNode = doc.SelectSingleNode("//risk_cover[.//risk_event = 'Death']")
+                If Not deathCover Is Nothing Then deathCover.RemoveAll()
             End If
 
             If PostData.SelectedProduct.Category = ProductCategory.Family_Income_Benefit Then
