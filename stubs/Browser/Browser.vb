@@ -30,6 +30,7 @@ Namespace SHDocVw
 
         Public Event NavigateComplete(ByVal URL As String)
         Public Event Closed()
+        Public Event DocumentComplete(ByVal pDisp As Object, ByRef URL As Object)
 
         Private mDocument As New mshtml.HTMLDocument(Me)
         Private mUrl As String = "about:blank"
@@ -45,6 +46,8 @@ Namespace SHDocVw
         Public Property Height As Integer = 600
         Public Property Width As Integer = 800
         Public Property ReadyState As tagREADYSTATE = tagREADYSTATE.READYSTATE_UNINITIALIZED
+        ''' <summary>A page is loaded whole before Navigate2 or a submit returns.</summary>
+        Public ReadOnly Property Busy As Boolean = False
 
         Public ReadOnly Property Document As Object
             Get
@@ -127,6 +130,7 @@ Namespace SHDocVw
             ReadyState = tagREADYSTATE.READYSTATE_COMPLETE
             ShowPage()
             RaiseEvent NavigateComplete(Url)
+            RaiseEvent DocumentComplete(Me, CObj(Url))
         End Sub
 
         ''' <summary>

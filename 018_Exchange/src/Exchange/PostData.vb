@@ -10,6 +10,7 @@ Public Class PostData
 
     Private WithEvents InternetExplorer As InternetExplorerClass
     Private WithEvents FormWait As WaitForExchange
+    Private _ResponseError As ExchangeException
     Public Property DebugForm() As DiagnosticsForm
         Get
             Return _DebugForm
@@ -89,7 +90,13 @@ Public Class PostData
             FormWait = New WaitForExchange
             ' The dialog blocks until the browser's Closed handler sets OK or the user cancels;
             ' any other result quits the browser and returns False.
-            If FormWait.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Dim Result As Windows.Forms.DialogResult = Windows.Forms.DialogResult.Abort
+            If _ResponseError Is Nothing Then Result = FormWait.ShowDialog()
+            If Not _ResponseError Is Nothing Then
+                CloseIE()
+                Throw _ResponseError
+            End If
+            If Result = Windows.Forms.DialogResult.OK Then
                 AddTraceLog("09 User Closed Browser")
                 Return True
             Else
@@ -110,6 +117,7 @@ Public Class PostData
 
     Private Sub LaunchQuoteInBrowser(ByVal HtmlPage As String)
         Try
+            _ResponseError = Nothing
             InternetExplorer = New InternetExplorerClass
             With InternetExplorer
                 ' Loading about:blank first gives the browser a Document whose body the posting
@@ -122,6 +130,10 @@ Public Class PostData
                 .Height = My.Computer.Screen.WorkingArea.Height
                 .Width = My.Computer.Screen.WorkingArea.Width
                 .Visible = True
+
+                Do While .Busy OrElse Not .ReadyState.Equals(tagREADYSTATE.READYSTATE_COMPLETE)
+                    Windows.Forms.Application.DoEvents()
+                Loop
 
                 Dim Webdoc As HTMLDocument = New HTMLDocument
                 Webdoc = .Document
@@ -145,6 +157,10 @@ Public Class PostData
             CheckWebResponseIsOk()
         End If
 
+    End Sub
+
+    Private Sub InternetExplorer_DocumentComplete(ByVal pDisp As Object, ByRef URL As Object) Handles InternetExplorer.DocumentComplete
+        CheckWebResponseIsOk()
     End Sub
 
     Private Sub InternetExplorer_Closed() Handles InternetExplorer.Closed
@@ -189,7 +205,8 @@ Public Class PostData
         If Not HtmlDoc Is Nothing AndAlso Not HtmlDoc.body Is Nothing Then
             Dim BodyText As String = HtmlDoc.body.innerText
             If Not BodyText Is Nothing AndAlso BodyText.Contains("HTTP 403.6 - Forbidden:") Then
-                Throw New ExchangeException(BodyText)
+                _ResponseError = New ExchangeException(BodyText)
+                If (Not FormWait Is Nothing) Then FormWait.DialogResult = Windows.Forms.DialogResult.Abort
             End If
         End If
     End Sub
