@@ -62,9 +62,11 @@ Public Class ProcessResults
                 AddTraceLog("-1 Closed by user Good by.")
                 returnStatus = False
             End If
+            ErrorMessage = _errorMessage
             Return returnStatus
         Catch ex As Exception
             _errorMessage &= ex.ToString
+            ErrorMessage = _errorMessage
         End Try
     End Function
 
@@ -82,9 +84,13 @@ Public Class ProcessResults
         Try
             If (e.Error IsNot Nothing) Then
                 _errorMessage = e.Error.Message.ToString
-                ' Rethrown below, so no worker starts and the dialog is never closed by
-                ' Worker_RunWorkerCompleted.
-                Throw New ExchangeException(_errorMessage)
+                ' No worker starts, so the dialog is closed here and the call returns False.
+                returnStatus = False
+                If ReportProgressDialog IsNot Nothing Then
+                    ReportProgressDialog.DialogResult = DialogResult.Abort
+                    ReportProgressDialog.Close()
+                End If
+                Exit Sub
             End If
 
             _QuotePersist2QuoteInfo = e.Result
@@ -100,14 +106,16 @@ Public Class ProcessResults
             'handle progress for progress bar
 
             ProgressBarCounter = 0
-            ' One step per quote, plus one per quote file, plus one per top-level file. This
-            ' matches the ReportProgress calls in ExecuteJob and FillQuote. Example: 3 quotes with
-            ' 2 files each and 4 top-level files give 3*(1+2)+4 = 13.
-            For Each Quote As Quotepersist2.Quote In _QuotePersist2QuoteInfo.Quotes
-                ProgressBarCounter = ProgressBarCounter + 1
-                ProgressBarCounter = ProgressBarCounter + Quote.Files.Length
-            Next
-            ProgressBarCounter = ProgressBarCounter + _QuotePersist2QuoteInfo.Files.Length
+            If Not isQuoteReturnedFromQuotepersist2Empty() Then
+                ' One step per quote, plus one per quote file, plus one per top-level file. This
+                ' matches the ReportProgress calls in ExecuteJob and FillQuote. Example: 3 quotes with
+                ' 2 files each and 4 top-level files give 3*(1+2)+4 = 13.
+                For Each Quote As Quotepersist2.Quote In _QuotePersist2QuoteInfo.Quotes
+                    ProgressBarCounter = ProgressBarCounter + 1
+                    ProgressBarCounter = ProgressBarCounter + Quote.Files.Length
+                Next
+                ProgressBarCounter = ProgressBarCounter + _QuotePersist2QuoteInfo.Files.Length
+            End If
             ' Created here, on the thread that raised the completion event, so ProgressChanged and
             ' RunWorkerCompleted are marshalled back to it and can touch the dialog.
             Worker = New BackgroundWorker()
@@ -186,16 +194,19 @@ Public Class ProcessResults
 
     Private Shared Sub Worker_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles Worker.ProgressChanged
         ' Example: 13 steps at 8 each reach 104 on the last step. Anything above 100 is shown as
-        ' 0, which keeps the bar within 0 to 100.
+        ' 100, which keeps the bar within 0 to 100.
         Dim NetValue As Integer = e.ProgressPercentage * percentIncrement
         If NetValue > 100 Then
-            NetValue = 0
+            NetValue = 100
         End If
         ReportProgressDialog.ProgressBar1.Value = NetValue
     End Sub
 
 
     Private Shared Sub Worker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles Worker.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            returnStatus = False
+        End If
         If ReportProgressDialog IsNot Nothing Then
             ReportProgressDialog.DialogResult = DialogResult.OK
             ReportProgressDialog.Close()
