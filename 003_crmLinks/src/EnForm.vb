@@ -109,50 +109,14 @@ Public Class EnForm
   ''' Returns an empty string if reading fails. The error text goes back through ErrInfo.
   ''' </summary>
   Public Function GetFileContents(ByVal FullPath As String, Optional ByRef ErrInfo As String = "") As String
-
-    Dim strContents As String
-    Dim objReader As StreamReader = Nothing
-    strContents = String.Empty
-
-    Try
-      objReader = New StreamReader(FullPath)
-      strContents = objReader.ReadToEnd()
-      objReader.Close()
-    Catch Ex As Exception
-      ErrInfo = Ex.Message
-    Finally
-      If objReader IsNot Nothing Then objReader.Close()
-    End Try
-    Return strContents
-
+    Return DataAccess.GetFileContents(FullPath, ErrInfo)
   End Function
 
   ' Save Data to Text File with Error if couldn't save
 
   Public Function SaveTextToFile(ByVal strData As String, ByVal FullPath As String, Optional ByVal ErrInfo As String = "") As Boolean
-    ' Stays False unless the write completes. Every exception is caught, so the return value is
-    ' the caller's only sign of failure.
-    Dim bAns As Boolean = False
-    Dim objReader As StreamWriter = Nothing
-
-    Try
-      objReader = New StreamWriter(FullPath)
-      objReader.Write(strData)
-      objReader.Close()
-      bAns = True
-    Catch Ex As Exception
-      ErrInfo = Ex.Message
-
-    Finally
-      If objReader IsNot Nothing Then
-        Try
-          objReader.Close()
-        Catch
-        End Try
-      End If
-    End Try
-    Return bAns
-
+    ' Every exception is caught, so the return value is the caller's only sign of failure.
+    Return DataAccess.SaveTextToFile(strData, FullPath, ErrInfo)
   End Function
 
   Public Sub New(ByVal startupPath As String, ByRef user As SystemData, ByRef cd As Client, ByVal ProductID As String)
