@@ -111,13 +111,8 @@ Friend Class EncryptionRC2
             Dim DecryptCryptoStream As New System.Security.Cryptography.CryptoStream _
               (DecryptMemStream, rc2.CreateDecryptor(mkey, mIV), System.Security.Cryptography.CryptoStreamMode.Read)
             Dim ReturnBuffer(bufferToDecrypt.Length) As Byte
-            Dim total As Integer = 0
-            Dim readCount As Integer
-            Do
-                readCount = DecryptCryptoStream.Read(ReturnBuffer, total, ReturnBuffer.Length - total)
-                total += readCount
-            Loop While readCount > 0 AndAlso total < ReturnBuffer.Length
-            ReDim Preserve ReturnBuffer(total - 1)
+            Dim count As Integer = DecryptCryptoStream.Read(ReturnBuffer, 0, ReturnBuffer.Length)
+            ReDim Preserve ReturnBuffer(count - 1)
             Return ReturnBuffer
         End If
     End Function 'Decrypt
