@@ -451,12 +451,6 @@ Namespace Utility
         Catch ex As Exception
           result = ""
         Finally
-          If File.Exists(TmpIndataFile) Then
-            File.Delete(TmpIndataFile)
-          End If
-          If File.Exists(TmpUtdataFile) Then
-            File.Delete(TmpUtdataFile)
-          End If
           xslFirad = Nothing
           myXmlAnalys = Nothing
         End Try
