@@ -2,6 +2,7 @@ Imports System.IO
 Imports Microsoft.Win32
 Imports System.Runtime.InteropServices
 Imports System.Text
+Imports System.Linq
 Imports System.Reflection
 Imports System.Xml
 Imports System.Xml.Serialization
@@ -963,14 +964,8 @@ Retry:
 
         Dim sb As New StringBuilder(cmd.CommandText)
 
-        Dim params(cmd.Parameters.Count - 1) As SqlClient.SqlParameter
-        cmd.Parameters.CopyTo(params, 0)
-        Dim nameLengths(params.Length - 1) As Integer
-        For i As Integer = 0 To params.Length - 1
-            nameLengths(i) = -params(i).ParameterName.Length
-        Next
-        System.Array.Sort(nameLengths, params)
-        For Each param As SqlClient.SqlParameter In params
+        ' Longest names first, so @ID is not replaced inside @IDX.
+        For Each param As SqlClient.SqlParameter In cmd.Parameters.Cast(Of SqlClient.SqlParameter).OrderByDescending(Function(p) p.ParameterName.Length)
             Select Case param.SqlDbType
 
                 Case SqlDbType.Char, SqlDbType.NChar, SqlDbType.NVarChar, SqlDbType.VarChar
