@@ -174,9 +174,7 @@ Public Class Proxy
         End Try
         dataStream = oResponse.GetResponseStream()
         Try
-            Dim fStream As System.IO.FileStream = System.IO.File.Open(filename, System.IO.FileMode.Create, System.IO.FileAccess.Write)
-            Dim reader As New System.IO.BinaryWriter(fStream)
-            Try
+            Using fStream As System.IO.FileStream = System.IO.File.Open(filename, System.IO.FileMode.Create, System.IO.FileAccess.Write), reader As New System.IO.BinaryWriter(fStream)
                 Dim ArrayBuffer(2048) As Byte
                 Dim Size As Integer = 2048
                 Do
@@ -186,10 +184,7 @@ Public Class Proxy
                     End If
                 Loop Until Size <= 0
                 reader.Flush()
-            Finally
-                reader.Close()
-                fStream.Close()
-            End Try
+            End Using
         Finally
             oResponse.Close()
         End Try
@@ -229,9 +224,7 @@ Class Download
         Dim len As Long = oResponse.ContentLength
         dataStream = oResponse.GetResponseStream()
         Try
-            Dim fStream As System.IO.FileStream = System.IO.File.Open(filename, System.IO.FileMode.Create, System.IO.FileAccess.Write)
-            Dim reader As New System.IO.BinaryWriter(fStream)
-            Try
+            Using fStream As System.IO.FileStream = System.IO.File.Open(filename, System.IO.FileMode.Create, System.IO.FileAccess.Write), reader As New System.IO.BinaryWriter(fStream)
                 Dim ArrayBuffer(2048) As Byte
                 Dim Size As Integer = 2048
                 Do
@@ -252,10 +245,7 @@ Class Download
 
                 Loop Until Size <= 0
                 reader.Flush()
-            Finally
-                reader.Close()
-                fStream.Close()
-            End Try
+            End Using
         Finally
             oResponse.Close()
         End Try
