@@ -64,15 +64,16 @@ Public NotInheritable Class Product
 
         Try
 
-            ' On failure, parsing is retried with each space-separated piece proper-cased and
+            ' On failure, parsing is retried with each underscore-separated piece proper-cased and
             ' joined. A second failure lets the Enum.Parse exception reach the caller.
             Return CType([Enum].Parse(GetType(ProductCategory), productCategory), ProductCategory)
 
         Catch ex As Exception
 
             Dim str As String = String.Empty
-            For Each s As String In productCategory.Split(" "c)
+            For Each s As String In productCategory.Split("_"c)
 
+                If str.Length > 0 Then str &= "_"
                 str &= StrConv(s, VbStrConv.ProperCase)
 
             Next
@@ -140,7 +141,7 @@ Public NotInheritable Class Product
 
     Private Function SelectCategoryFromList() As Boolean
 
-        Dim selectorForm As New CategorySelector(Me._SelectedProduct.Type)
+        Using selectorForm As New CategorySelector(Me._SelectedProduct.Type)
 
         ' Any result other than OK, such as Cancel or closing the window, returns False and leaves
         ' Category unset.
@@ -152,6 +153,7 @@ Public NotInheritable Class Product
         Me._SelectedProduct.Category = selectorForm.ProductCategory
 
         Return True
+        End Using
     End Function
 
     Private Function ConvertClientInfoFromCategoryToExchangeCategory() As Boolean
