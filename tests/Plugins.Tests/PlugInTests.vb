@@ -295,4 +295,20 @@ Public Class PlugInTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The newer Exchange plug-in takes an applicant up to 87 at the next birthday, and a term up to
+    ''' 100 less that age: one who is 86 now, three weeks before that birthday, with a term of 13,
+    ''' passes its checks and Start stops only at the service.
+    ''' </summary>
+    <Fact>
+    Public Sub Exchange2TakesAnApplicantOfTheOldestNextBirthdayAge()
+        Dim Info As ClientInformation = NewClientInfo()
+        Info.IntegrationType = eIntegrationType.Term
+        Info.Clients(0).Date_of_birth = Today.AddYears(-87).AddDays(21)
+        Info.InsuranceRequest.Term = 13
+        Dim PlugIn As New Exchange.Integration
+        Assert.False(PlugIn.Start(Info))
+        Assert.StartsWith("The WebService isnt avaliable", PlugIn.LastError)
+    End Sub
+
 End Class

@@ -99,9 +99,9 @@ Public NotInheritable Class Validator
   ' changed to allow leap years
   Private Shared Function GetNextBirthdayAge(ByVal Birthday As Date) As Integer
     Dim Today As Date = System.DateTime.Today
-    ' Days since birth are divided by 364.75 and rounded up. For example, 10,000 days gives 27.42,
+    ' Days since birth are divided by 365.25 and rounded up. For example, 10,000 days gives 27.38,
     ' so 28. A birth date of today gives 0.
-    Return CInt(Math.Ceiling(Today.Subtract(Birthday).Days / 364.75))
+    Return CInt(Math.Ceiling(Today.Subtract(Birthday).Days / 365.25))
   End Function
 
 
