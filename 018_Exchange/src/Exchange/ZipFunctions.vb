@@ -31,8 +31,11 @@ Public Class ZipFunctions
     	    Return m_zipfile
     	End Get
     	Set(ByVal value As String)
-    	    ' Each assignment opens a new archive object for this path and drops the one held
+    	    ' Each assignment opens a new archive object for this path and disposes the one held
     	    ' before.
+    	    If _zipFile IsNot Nothing Then
+    	        _zipFile.Dispose()
+    	    End If
     	    _zipFile = New Ionic.Zip.ZipFile(value)
 
     	    m_zipfile = value
@@ -46,6 +49,14 @@ Public Class ZipFunctions
 
     MyBase.New()
 
+  End Sub
+
+  Protected Overrides Sub Dispose(ByVal disposeManagedResources As Boolean)
+    If disposeManagedResources AndAlso _zipFile IsNot Nothing Then
+      _zipFile.Dispose()
+      _zipFile = Nothing
+    End If
+    MyBase.Dispose(disposeManagedResources)
   End Sub
 #End Region
 
