@@ -272,9 +272,11 @@ Class Download
 
         Dim FileSize As Long = response.ContentLength
 
+        Dim f As System.IO.FileStream = Nothing
+        Try
         Dim rStream As System.IO.Stream = response.GetResponseStream
 
-        Dim f As System.IO.FileStream = IO.File.Open(filename, IO.FileMode.Create, IO.FileAccess.Write)
+        f = IO.File.Open(filename, IO.FileMode.Create, IO.FileAccess.Write)
 
         Dim Writer As New IO.BinaryWriter(f)
 
@@ -288,7 +290,7 @@ Class Download
             FullCount = FullCount + Len
             ' The percent is computed as a Double, then rounded to Integer. For example, 2048 of
             ' 4096 bytes gives 100 / 4096 * 2048 = 50.
-            Percent = 100 / FileSize * FullCount
+            Percent = If(FileSize > 0, 100 / FileSize * FullCount, 0)
             ' The event fires only when the rounded percent changes. _LastProgess is kept between
             ' calls on the same instance.
             If _LastProgess <> Percent Then
@@ -299,10 +301,10 @@ Class Download
 
         Writer.Flush()
         Writer.Close()
-
-
-        f.Close()
-        response.Close()
+        Finally
+            If f IsNot Nothing Then f.Close()
+            response.Close()
+        End Try
         Return True
     End Function
 

@@ -30,6 +30,7 @@ Friend Class Download
         Dim fs As IO.Stream = IO.File.Open(filename, IO.FileMode.Create, IO.FileAccess.Write)
 
         Dim bw As New IO.BinaryWriter(fs)
+        Try
         Dim buffer() As Byte = New Byte(2048) {}
         Dim readsize As Integer = 2048
         Do
@@ -37,7 +38,7 @@ Friend Class Download
             If readsize > 0 Then
                 bw.Write(buffer, 0, readsize)
                 total += readsize
-                Dim p As Integer = CInt(100 / size * total)
+                Dim p As Integer = If(size > 0, CInt(100 / size * total), 0)
                 If _LastProgess <> p Then
                     _LastProgess = p
                     RaiseEvent UpdateProgress(p)
@@ -46,9 +47,11 @@ Friend Class Download
         Loop While readsize > 0
 
         bw.Flush()
-        bw.Close()
-        fs.Close()
-        Response.Close()
+        Finally
+            bw.Close()
+            fs.Close()
+            Response.Close()
+        End Try
         Return True
     End Function
 End Class
