@@ -129,6 +129,7 @@ Public Class Proxy
     Public Shared Function SendMessage(ByVal URL As String, ByVal Content As String) As Boolean
         'Send Message
         Dim request As WebRequest = WebRequest.Create(URL)
+        If ProxyExist() And ProxyEnabled() Then request.Proxy = GetProxy()
         ' With empty Content no body is written and the request keeps its default method.
         If Content <> "" Then
             Dim byteContent() = System.Text.Encoding.UTF8.GetBytes(Content.ToCharArray)
@@ -139,8 +140,6 @@ Public Class Proxy
             os.Write(byteContent, 0, byteContent.Length)
             os.Close()
         End If
-
-        If ProxyExist() And ProxyEnabled() Then request.Proxy = GetProxy()
 
         Dim response As WebResponse
         Try
@@ -214,9 +213,11 @@ Public Class Proxy
             End If
 
         End Try
+        Dim f As System.IO.FileStream = Nothing
+        Try
         Dim rStream As System.IO.Stream = response.GetResponseStream
 
-        Dim f As System.IO.FileStream = IO.File.Open(filename, IO.FileMode.Create, IO.FileAccess.Write)
+        f = IO.File.Open(filename, IO.FileMode.Create, IO.FileAccess.Write)
 
         Dim Writer As New IO.BinaryWriter(f)
 
@@ -230,10 +231,10 @@ Public Class Proxy
 
         Writer.Flush()
         Writer.Close()
-
-
-        f.Close()
-        response.Close()
+        Finally
+            If f IsNot Nothing Then f.Close()
+            response.Close()
+        End Try
         Return True
     End Function
 

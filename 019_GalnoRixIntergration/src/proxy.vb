@@ -124,6 +124,10 @@ Public Class Proxy
 
       Dim request As WebRequest = WebRequest.Create(URL)
 
+      If (ProxyExist() And ProxyEnabled()) Then
+         request.Proxy = GetProxy()
+      End If
+
       If Content <> "" Then
          Dim byteArray As Byte() = Encoding.UTF8.GetBytes(Content.ToCharArray)
          request.Method = "POST"
@@ -136,9 +140,6 @@ Public Class Proxy
          dataStream1.Close()
       End If
 
-      If (ProxyExist() And ProxyEnabled()) Then
-         request.Proxy = GetProxy()
-      End If
       Dim Response As WebResponse
       Try
          Response = request.GetResponse
@@ -209,9 +210,11 @@ Public Class Proxy
          Return False
       End Try
 
+      Dim fs As IO.Stream = Nothing
+      Try
       Dim datasteam As IO.Stream = Response.GetResponseStream()
 
-      Dim fs As IO.Stream = IO.File.Open(filename, IO.FileMode.Create, IO.FileAccess.Write)
+      fs = IO.File.Open(filename, IO.FileMode.Create, IO.FileAccess.Write)
 
       Dim bw As New IO.BinaryWriter(fs)
       Dim buffer() As Byte = New Byte(2048) {}
@@ -228,5 +231,9 @@ Public Class Proxy
       fs.Close()
       Response.Close()
       Return True
+      Finally
+         If fs IsNot Nothing Then fs.Close()
+         Response.Close()
+      End Try
    End Function
 End Class
