@@ -206,7 +206,7 @@ Partial Class BuildingsContentsCtl
         Me.optBbusiness.Location = New System.Drawing.Point(300, 266)
         Me.optBbusiness.Name = "optBbusiness"
         Me.optBbusiness.NotesDescription = "Buildings Purposes"
-        Me.optBbusiness.NotesRef = "BuildingsClaims"
+        Me.optBbusiness.NotesRef = "BuildingsPurposes"
         Me.optBbusiness.SalesInfoUID = Nothing
         Me.optBbusiness.Size = New System.Drawing.Size(184, 16)
         Me.optBbusiness.TabIndex = 10
