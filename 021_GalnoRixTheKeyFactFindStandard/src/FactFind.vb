@@ -183,7 +183,7 @@ Public Class FactFind
             Else
                 '' Disable/enable as necessary.
                 Me.AddExistingProductButton.Enabled = (Controller.ClientData.GetProductsToAddToExistingPlans.Tables(0).Rows.Count > 0)
-                Me.RemoveExistingProductButton.Enabled = (GlobalApp.ClientData.GetProductsToRemoveFromExistingPlans.Tables(0).Rows.Count > 0)
+                Me.RemoveExistingProductButton.Enabled = (Controller.ClientData.GetProductsToRemoveFromExistingPlans.Tables(0).Rows.Count > 0)
                 ' This must come after the line above, because working offline turns removal
                 ' off even when there are products that could be removed.
                 If GlobalApp.WorkingOffline Then

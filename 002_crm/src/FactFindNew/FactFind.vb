@@ -193,7 +193,7 @@ Public Class FactFind
 				RemoveExistingProductButton.Enabled = False
 			Else
 				AddExistingProductButton.Enabled = (_objController.ClientData.GetProductsToAddToExistingPlans.Tables(0).Rows.Count > 0)
-				RemoveExistingProductButton.Enabled = (crm.GlobalApp.ClientData.GetProductsToRemoveFromExistingPlans.Tables(0).Rows.Count > 0)
+				RemoveExistingProductButton.Enabled = (_objController.ClientData.GetProductsToRemoveFromExistingPlans.Tables(0).Rows.Count > 0)
 				' When working offline, removal is always disabled, even if there are products to
 				' remove. Adding still follows the row count.
 				If crm.GlobalApp.WorkingOffline = True Then
