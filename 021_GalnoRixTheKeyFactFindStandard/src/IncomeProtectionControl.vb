@@ -338,8 +338,6 @@ Public Class IncomeProtectionControl
             Me.cboIPfor.Enabled = False
         End If
 
-        cboIPfor.Text = m_ClientData.GetSalesRelatedValue("IPcoverFor")
-
 
         'Contained old data string that is no longer used because the MB calc was better.  
         'Migrate data to a note and remove old data.

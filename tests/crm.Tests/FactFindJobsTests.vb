@@ -677,4 +677,30 @@ Public Class FactFindJobsTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' In the Standard fact find the income protection of a single client is for the first
+    ''' applicant, and is saved so, whatever the sale held from when the client was joint.
+    ''' </summary>
+    <Fact>
+    Public Sub StandardIncomeProtectionOfASingleClientIsForTheFirstApplicant()
+        Dim clientRef As String = AddClient("Ivan", "Incomesmith")
+        crm.GlobalApp.ClientData.SetSalesRelatedValue("IPcoverFor", "2nd App")
+        ChooseFactFind("GalnoRix.TheKey.FactFind.Standard.dll")
+        Try
+            Dim factFind As Control = OpenFactFind().FactFindPanel.Controls(0)
+            Find(Of CheckBox)(factFind, "chkGI").Checked = True
+            ShowTab(factFind, "TabInsure")
+            Find(Of crm.OptionYesNo)(factFind, "optASU1").SetValue(True)
+            Dim insurance As TabControl = Find(Of TabControl)(factFind, "tabControlIns")
+            insurance.SelectedTab = insurance.TabPages("TabIP")
+            Application.DoEvents()
+            Assert.Equal("1st App", Find(Of ComboBox)(factFind, "cboIPfor").Text)
+            Assert.False(Find(Of Control)(factFind, "App2IPGroupBox").Visible)
+            ShowTab(factFind, "TabNotes")
+            Assert.Equal("1st App", Reloaded(clientRef).GetSalesRelatedValue("IPcoverFor"))
+        Finally
+            ChooseFactFind("crmFactFind.dll")
+        End Try
+    End Sub
+
 End Class
