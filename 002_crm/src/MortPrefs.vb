@@ -660,6 +660,8 @@ Public Class MortPrefs : Inherits UserControl : Implements IFieldBinding
             ' Example: repay 40 gives interest-only 60.
             numIO.Text = 100 - Val(numRepay.Text)
 
+            CheckIODocument()
+
         End If
     End Sub
 

@@ -358,6 +358,8 @@ Public Class MortPrefs
             'HACK HERE TO MAKE SURE REALLY THE LOADING FIXES IT
 
             numIO.Text = 100 - Val(numRepay.Text)
+
+            CheckIODocument()
         End If
     End Sub
     ''' <summary>
