@@ -175,6 +175,7 @@ Public Class CardDetailsForm
             End Select
         Catch ex As Exception
             _lastErr = ex.Message
+            MsgBox(_lastErr)
         End Try
     End Sub
     Private Function getValue(ByVal reponse As String, ByVal SearchForValue As String) As String
