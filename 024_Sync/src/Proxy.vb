@@ -263,9 +263,11 @@ Public Class Proxy
         End Try
 
         webStream = webResp.GetResponseStream()
+        Try
         ' FileMode.Create truncates an existing file. It is opened only after a response
         ' arrives, so a failed request leaves the old file intact.
         outStream = System.IO.File.Open(filename, System.IO.FileMode.Create, System.IO.FileAccess.Write)
+        Try
 
         Dim mywriter As System.IO.BinaryWriter = New System.IO.BinaryWriter(outStream)
 
@@ -286,8 +288,12 @@ Public Class Proxy
 
         mywriter.Flush()
         mywriter.Close()
-        outStream.Close()
-        webResp.Close()
+        Finally
+            outStream.Close()
+        End Try
+        Finally
+            webResp.Close()
+        End Try
 
         Return True
     End Function
@@ -332,7 +338,9 @@ Class Download
         ' -1 when the server sends no length. No progress events are raised in that case.
         Dim contentlength As Long = webResp.ContentLength
         webStream = webResp.GetResponseStream()
+        Try
         outStream = System.IO.File.Open(filename, System.IO.FileMode.Create, System.IO.FileAccess.Write)
+        Try
 
         Dim mywriter As System.IO.BinaryWriter = New System.IO.BinaryWriter(outStream)
 
@@ -370,8 +378,12 @@ Class Download
 
         mywriter.Flush()
         mywriter.Close()
-        outStream.Close()
-        webResp.Close()
+        Finally
+            outStream.Close()
+        End Try
+        Finally
+            webResp.Close()
+        End Try
 
         Return True
     End Function
