@@ -227,6 +227,7 @@ Public Class Transfer
                                         bDone = bDone + 1 'Only sync activated branches
                                         Continue For
                                     End If
+retryDocument:
                                     sName = rw.Item("DocRef") & "." & rw.Item("Ext")
                                     If m_tableList(X) = "Documents" Then
                                         FileName = rw.Item("ClientRef")
@@ -268,10 +269,15 @@ Public Class Transfer
                                             End If
 
                                         Catch ex As Exception
-                                            If DataAccess.MsgBox("Error decompressing document. " & FileName & "\" & sName, MsgBoxStyle.AbortRetryIgnore, "The Key") = MsgBoxResult.Abort Then
+                                            Dim answer As MsgBoxResult = DataAccess.MsgBox("Error decompressing document. " & FileName & "\" & sName, MsgBoxStyle.AbortRetryIgnore, "The Key")
+                                            If answer = MsgBoxResult.Abort Then
                                                 lasterror = "Error saving document user clicked cancel"
                                                 GoTo syncfailed
+                                            ElseIf answer = MsgBoxResult.Retry Then
+                                                GoTo retryDocument
                                             End If
+                                            bDone = bDone + 1
+                                            Continue For
                                         End Try
                                         ' save the document
                                         If DataAccess.SaveFile(FilePath & "\" & sName, data) = False Then
@@ -316,6 +322,7 @@ Public Class Transfer
         syncDatabase = True
         Exit Function
 syncfailed:
+        If DataConn IsNot Nothing Then DataConn.Close()
         status.Close()
         syncDatabase = False
     End Function
@@ -378,6 +385,7 @@ syncfailed:
         Dim r As DataRow = Nothing
         Dim DataConn As New OleDb.OleDbConnection(DBsetting.ConnectString)
         DataConn.Open()
+        Try
         For Each r In x.Rows()
             If tablename = "Users" AndAlso GetSetting("thekey", "Login", "b" + r.Item("Branch"), "0") = "0" Then
                 Continue For
@@ -451,7 +459,9 @@ syncfailed:
                 End Try
             End If
         Next
-        DataConn.Close()
+        Finally
+            DataConn.Close()
+        End Try
 
         DataConn = Nothing
         r.AcceptChanges()
