@@ -113,7 +113,7 @@ Public Class AdvancedSettings
     End Sub
 
     Private Sub AdvancedSettings_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim passwordDialog As New Password()
+        Using passwordDialog As New Password()
         ' Settings load only after the password dialog returns OK. Otherwise the form closes
         ' during Load.
         If passwordDialog.ShowDialog() = DialogResult.OK Then
@@ -121,6 +121,7 @@ Public Class AdvancedSettings
         Else
             Close()
         End If
+        End Using
     End Sub
 
     Private Sub Bok_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Bok.Click
@@ -140,13 +141,15 @@ Public Class AdvancedSettings
         getTrigoldPathDisplayText()
     End Sub
     Private Sub ButtonInsuranceConfig_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonInsuranceConfig.Click
-        Dim xmlEditor1 As New XMLEditor(GetType(GalnoRix.IntergrationSDK.Integrations), My.Application.Info.DirectoryPath & "\" & "InsuranceConfig.xml")
+        Using xmlEditor1 As New XMLEditor(GetType(GalnoRix.IntergrationSDK.Integrations), My.Application.Info.DirectoryPath & "\" & "InsuranceConfig.xml")
         xmlEditor1.ShowDialog()
+        End Using
     End Sub
 
     Private Sub ButtonSystemColours_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSystemColours.Click
-        Dim appearanceSetup As New crm.Appearance
+        Using appearanceSetup As New crm.Appearance
         appearanceSetup.ShowDialog()
+        End Using
     End Sub
 
     Private Sub TabSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabSetup.Click
