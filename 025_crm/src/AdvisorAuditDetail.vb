@@ -44,6 +44,7 @@ Public Class AdvisorAuditDetail
             m_Completed = True
         End If
 
+        crmDBA.DataAccess.updateString(AuditRow, "AuditType", Me.cboType.Text)
         crmDBA.DataAccess.updateString(AuditRow, "Status", Me.cboStatus.Text)
         crmDBA.DataAccess.updateString(AuditRow, "Findings", Me.txtFindings.Text)
         crmDBA.DataAccess.updateString(AuditRow, "ActionPoints", Me.txtActoionPoints.Text)
@@ -60,7 +61,9 @@ Public Class AdvisorAuditDetail
     End Sub
 
     Private Sub AdvisorAuditDetail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.cboType.SelectedIndex = 0
+        If Me.cboType.SelectedIndex < 0 AndAlso Me.cboType.Text.Length = 0 Then
+            Me.cboType.SelectedIndex = 0
+        End If
 
     End Sub
 
