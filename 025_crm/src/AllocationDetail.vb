@@ -260,8 +260,10 @@ Public Class AllocationDetail
 
       _Amounts(i).Value = FormatCurrency(_total)
       If i = 0 Then
-        ' Val reads only the leading numeric text, so blank or non-numeric text adds 0.
-        _Amounts(i).Value = _Amounts(i).Value + Val(Me.txtIntroAmount.Text)
+        ' The text is read as a currency amount in the current culture; blank or non-numeric text adds 0.
+        Dim _IntroAmount As Decimal
+        Decimal.TryParse(Me.txtIntroAmount.Text, Globalization.NumberStyles.Currency, Globalization.CultureInfo.CurrentCulture, _IntroAmount)
+        _Amounts(i).Value = _Amounts(i).Value + _IntroAmount
       End If
       If i = 1 Then
         _Amounts(i).Value = _Amounts(i).Value + Me.txtAdvisor1Payment.GetDecimal
@@ -332,6 +334,7 @@ Public Class AllocationDetail
       _Detail.NewAmountReceivedIsDifferentRecalulateGrossAndStore(txtAmount.GetDecimal())
     End If
 
+    If Not IsNothing(Me.m_Product) AndAlso Not IsNothing(Me.m_CommissionRow) Then
     With Me.m_Product
 
       _User = GlobalApp.User.db.Users.FindByUserRef(.Advisor)
@@ -364,6 +367,7 @@ Public Class AllocationDetail
       _GrossCommissionAmount0 = _Detail.NetAmount.Value
 
     End With
+    End If
     _Detail = Nothing
     CalculateTotals()
   End Sub
