@@ -108,9 +108,9 @@ Friend Class NumericHandler
             oBox.Text = "0"
         End If
 
-        ' Implicit conversion to Double after removing the £ sign; text that will not convert,
-        ' such as a lone "-" or "1.2.3", throws here.
-        m_Value = Replace(oBox.Text, "£", Nothing)
+        ' Conversion to Double after removing the £ sign; text that will not convert,
+        ' such as a lone "-" or "1.2.3", is taken as 0.
+        If Not Double.TryParse(Replace(oBox.Text, "£", Nothing), m_Value) Then m_Value = 0
         oBox.Text = FormatAmount(m_Value)
         oBox = Nothing
     End Sub
