@@ -189,9 +189,9 @@ Public Class BisSource
 
             If myData Is Nothing Then Exit Sub
             For Each dr As System.Data.DataRow In myData.Tables(0).Rows
-                If cboBisCode.Items.IndexOf(dr.Item("Source_code")) = -1 Then
+                If IIf(m_UseList, lstCodeRef.Items.IndexOf(dr.Item("Source_code")), cboBisCode.Items.IndexOf(dr.Item("Source_code"))) = -1 Then
                     If m_UseList Then
-                        lstCodeRef.Items.Add(dr.Item("Source_code"))
+                        If Not IsDBNull(dr.Item("Source_code")) Then lstCodeRef.Items.Add(dr.Item("Source_code"))
                     Else
                         ' A null code appears as an empty entry.
                         If IsDBNull(dr.Item("Source_code")) Then
@@ -242,9 +242,10 @@ Public Class BisSource
             Return Not cboSource.Enabled
         End Get
         Set(ByVal Value As Boolean)
-            ' Only the two combo boxes are toggled. The getter reads cboSource alone.
+            ' The two combo boxes and the checked list are toggled. The getter reads cboSource alone.
             cboSource.Enabled = Not Value
             cboBisCode.Enabled = Not Value
+            lstCodeRef.Enabled = Not Value
         End Set
     End Property
 
@@ -258,7 +259,7 @@ Public Class BisSource
         If cd = UserSettings.eCDversion.Lanberen Then
             If cboSource.Text = "" Then Return False
 
-            If cboBisCode.Text = "" And cboBisCode.Visible = True Then Return False
+            If CodeRef = "" And cboBisCode.Visible = True Then Return False
 
         ElseIf cd = UserSettings.eCDversion.Intermediary Then
             If cboSource.Text = "" Then Return False
@@ -282,7 +283,7 @@ Public Class BisSource
                 ErrorProvider1.SetError(cboSource, "Please complete")
             End If
 
-            If cboBisCode.Text = "" And cboBisCode.Visible = True Then
+            If CodeRef = "" And cboBisCode.Visible = True Then
                 ErrorProvider1.SetError(cboBisCode, "Please complete")
             End If
         ElseIf cd = UserSettings.eCDversion.Intermediary Then
@@ -306,7 +307,7 @@ Public Class BisSource
 
             ' This check runs after the source check, so when both are empty the code box ends up
             ' with focus.
-            If cboBisCode.Text = "" And cboBisCode.Visible = True Then
+            If CodeRef = "" And cboBisCode.Visible = True Then
                 cboBisCode.Focus()
             End If
         ElseIf cd = UserSettings.eCDversion.Intermediary Then
