@@ -53,7 +53,7 @@ Public Class ClientAppointment
       If Not Boolean.Parse(GlobalApp.User.GetValue("ExchangeMailboxFormat", "False")) Then
         ' With ExchangeMailboxFormat unset or "False", only the part of the email before "@" is
         ' appended to the server address; otherwise the whole email is.
-        ExchangeServer.Mailbox = ExchangeServerAddress & y.Substring(0, y.IndexOf("@"))
+        ExchangeServer.Mailbox = ExchangeServerAddress & y.Split("@"c)(0)
       Else
         ExchangeServer.Mailbox = ExchangeServerAddress & y
       End If

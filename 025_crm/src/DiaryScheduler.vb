@@ -86,7 +86,7 @@ Public Class DiaryScheduler
         End If
         ' Boolean.Parse accepts only True or False, in any case; any other stored value throws.
         If Not Boolean.Parse(GlobalApp.User.GetValue("ExchangeMailboxFormat", "False")) Then
-            ExchangeServer.Mailbox = Me.ExchangeServerAddress & emailAddress.Substring(0, emailAddress.IndexOf("@"))
+            ExchangeServer.Mailbox = Me.ExchangeServerAddress & emailAddress.Split("@"c)(0)
         Else
             ExchangeServer.Mailbox = Me.ExchangeServerAddress & emailAddress
         End If
