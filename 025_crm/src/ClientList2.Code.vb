@@ -281,8 +281,9 @@ Public Class ClientList2
                 ColumnName = ConfigColumnXmlNode.Attributes("name").Value
 
                 Dim HiddenColumnNode As Xml.XmlNode
-                ' The four fixed names are only tested inside this loop, so they are left out only
-                ' when the system config lists at least one hidden column for the client result.
+                ' The four fixed names are left out whatever the system config lists, along with
+                ' any hidden column for the client result.
+                IsAvailable = (ColumnName = "PresentAddress_PostCode_1" Or ColumnName = "Surname_1" Or ColumnName = "dob_1" Or ColumnName = "AdvisorUserName")
                 For Each HiddenColumnNode In standardGridConfigXmlNode.SelectNodes("/GridConfig/HiddenColumns/Result[@resultId='" + Convert.ToInt32(ResultsType.Client).ToString + "']/Column")
                     If HiddenColumnNode.Attributes("name").Value = ColumnName Or ColumnName = "PresentAddress_PostCode_1" Or ColumnName = "Surname_1" Or ColumnName = "dob_1" Or ColumnName = "AdvisorUserName" Then
                         IsAvailable = True
@@ -635,7 +636,13 @@ Public Class ClientList2
         If User.UserSettings.GetCDversion = 370 Then
 
             Dim sql As String
-            Dim selectedClientRef As String = CustomClientSearchGridView.GetValueFromGrid(Of String)("ClientRef")
+            Dim selectedClientRef As String
+            Try
+                selectedClientRef = CustomClientSearchGridView.GetValueFromGrid(Of String)("ClientRef")
+            Catch ex As Exception
+                MsgBox("No client selected", MsgBoxStyle.Information, "The Key", False)
+                Exit Sub
+            End Try
             sql = "If Exists (Select clientref from sesameinsurancedetails where clientref = '" & selectedClientRef.Replace("'", "''") & "')  Or Exists (Select clientref from sesamemortgagedetails where clientref = '" & selectedClientRef.Replace("'", "''") & "')  select 1 as result Else select 0 as result"
 
             ' The result is "1" when either details table holds the client ref, which blocks
@@ -660,6 +667,7 @@ Public Class ClientList2
     Private Sub mnuMoveClient_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuMoveClient.Click
         Dim MoveClients As New MoveClients
         MoveClients.ShowDialog()
+        MoveClients.Dispose()
         MoveClients = Nothing
     End Sub
 
@@ -739,16 +747,22 @@ Public Class ClientList2
 
     ''' <summary>
     ''' Exports every client to one zip each under TempFilePath\ExportedDocuments, named from title,
-    ''' first name and surname. Each client is loaded into ClientData in turn, so the last one
+    ''' first name and surname, with the client ref added when that name is already used in this
+    ''' run. Each client is loaded into ClientData in turn, so the last one
     ''' processed stays loaded.
     ''' </summary>
     Private Sub SaveDocs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveDocs.Click
         Dim MyDataSet As DataSet = ClientData.GetSQLData("SELECT Client.ClientRef, Client.Title_1, Client.FirstName_1, Client.Surname_1 FROM Client", "")
+        If MyDataSet Is Nothing Then
+            MsgBox("Error loading client list", MsgBoxStyle.Information, "The Key", False)
+            Exit Sub
+        End If
         If MyDataSet.Tables.Count = 0 Then
             Exit Sub
         End If
         Dim title As Text.StringBuilder
         Dim clientRef As String
+        Dim usedNames As New System.Collections.Generic.List(Of String)
         Dim row As DataRow
         IO.Directory.CreateDirectory(ClientData.DBsetting.TempFilePath & "ExportedDocuments")
         For Each row In MyDataSet.Tables(0).Rows
@@ -767,6 +781,10 @@ Public Class ClientList2
             ElseIf title.Length > 0 Then
                 title.Remove(title.Length - 1, 1)
             End If
+            If usedNames.Contains(title.ToString.ToLowerInvariant) Then
+                title.Append(" ").Append(clientRef)
+            End If
+            usedNames.Add(title.ToString.ToLowerInvariant)
 
             Dim loadError As String = Nothing
             If Not ClientData.Load(clientRef, loadError) Then
@@ -903,6 +921,7 @@ Public Class ClientList2
         End If
         Dim DataImportWizard As New DataImport.DataImportWizard()
         DataImportWizard.ShowDialog()
+        DataImportWizard.Dispose()
     End Sub
 
     Private Sub pType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles pType.SelectedIndexChanged

@@ -1045,4 +1045,21 @@ Public Class ClientJobsTests
         Assert.Empty(Answered(AddressOf Ok, Sub() list.btnSearchProduct.PerformClick()))
     End Sub
 
+    ''' <summary>
+    ''' J8: the documents export (a support user's menu) writes a zip of its own for each of two
+    ''' clients of the same name, so neither client's documents are lost.
+    ''' </summary>
+    <Fact>
+    Public Sub DocumentsOfClientsOfTheSameNameAreExportedEachToItsOwnZip()
+        Dim letter As String = Path.Combine(m_Program.Folder, "namesake " & Guid.NewGuid.ToString("N") & ".txt")
+        IO.File.WriteAllText(letter, "Dear Mr Namesakesmith")
+        For Each client As Integer In {1, 2}
+            AddClient("Mr", "Nat", "Namesakesmith")
+            Assert.True(crm.GlobalApp.ClientData.ImportDoc(letter, "Letter"))
+        Next
+        Dim list As crm.ClientList2 = MoveTo(Of crm.ClientList2)("ClientList")
+        Answered(AddressOf Ok, Sub() list.SaveDocs.PerformClick())
+        Assert.Equal(2, Directory.GetFiles(crm.GlobalApp.DBsettings.TempFilePath & "ExportedDocuments", "Mr Nat Namesakesmith*.zip").Length)
+    End Sub
+
 End Class
