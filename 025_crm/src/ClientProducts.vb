@@ -158,5 +158,6 @@ Public Class ClientProducts
             End If
 
         End If
+        oFrm.Dispose()
     End Sub
 End Class
