@@ -105,7 +105,7 @@ Public Class CloseProducts
             Select Case e.ColumnIndex
                 Case ProductsView_Select.Index
                     Me.ProductsView_SelectValue(e.RowIndex) = Not Me.ProductsView_SelectValue(e.RowIndex)
-                    If (Me.ProductsView_SelectValue(e.RowIndex) = True) Then
+                    If (Me.ProductsView_SelectValue(e.RowIndex) = True) AndAlso (Me.Status.SelectedIndex > -1) Then
                         Me.ProductsView_StatusValue(e.RowIndex) = Me.Status.Text
                     End If
             End Select
