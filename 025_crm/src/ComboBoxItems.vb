@@ -42,7 +42,9 @@ Public Class ComboBoxItems
     End Sub
 
     Public Sub RemoveById(ByVal Id As Integer)
-        mCombobox.Items.Remove(Find(Id))
+        Dim Item As ComboBoxItem = Find(Id)
+        mCombobox.Items.Remove(Item)
+        MyBase.Remove(Item)
     End Sub
 
     ''' <summary>
