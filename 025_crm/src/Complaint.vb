@@ -113,6 +113,7 @@ Public Class Complaint
         End If
         Dim frm As New ComplaintDetail(clientRef, UID)
         frm.ShowDialog()
+        frm.Dispose()
         frm = Nothing
         ' The list of every client's complaints is read from the database, so the change is saved
         ' first, as a delete is.
