@@ -39,12 +39,12 @@ Public Class ComplaintDetail
         Me.Detail.DataBindings.Add("Text", m_ComRec, "Details")
         If Not m_ComRec.IsRedress_PaidNull Then Me.txtRedress.Text = m_ComRec.Redress_Paid
         If Not m_ComRec.IsMade_DateNull Then Me.dteMade.DateValue = m_ComRec.Made_Date
-        If Not m_ComRec.IsClosed_DateNull Then Me.dteClosed.DateValue = m_ComRec.Closed_Date
-        If Not m_ComRec.IsUpheld_DateNull Then Me.dteUpheld.DateValue = m_ComRec.Upheld_Date
         If Not m_ComRec.IsRedress_Paid_DateNull Then Me.dteRedress.DateValue = m_ComRec.Redress_Paid_Date
         If Not m_ComRec.IsOutComeNull Then Me.OutCome.SelectedItem = m_ComRec.OutCome
         If Not m_ComRec.IsWithdrawnNull Then Me.Withdrawn.Checked = m_ComRec.Withdrawn
         Me.Status.SelectedItem = m_ComRec.Status
+        If Not m_ComRec.IsClosed_DateNull Then Me.dteClosed.DateValue = m_ComRec.Closed_Date
+        If Not m_ComRec.IsUpheld_DateNull Then Me.dteUpheld.DateValue = m_ComRec.Upheld_Date
         Me.cboCustType.Text = m_ComRec.Customer_Type
         Me.cboBusType.Text = m_ComRec.Business_Type
         Me.cboCompType.Text = m_ComRec.Complaint_Type
@@ -133,6 +133,7 @@ Public Class ComplaintDetail
         End If
 
         If Not m_ComRec.IsPIINotifiedNull AndAlso m_ComRec.PIINotified Then
+            Me.PIINotified.Checked = True
             If Not m_ComRec.IsPIINotifiedDateNull Then Me.DatePIINotified.DateValue = m_ComRec.PIINotifiedDate
             If Not m_ComRec.IsPIIApprovedDateNull Then Me.DateApprovedByPII.DateValue = m_ComRec.PIIApprovedDate
         End If
@@ -177,6 +178,7 @@ Public Class ComplaintDetail
         ' any edit.
         dteClosed_Changed(dteClosed)
         dteMade_Changed(dteMade)
+        dteUpheld_Changed(dteUpheld)
     End Sub
 
 
@@ -254,7 +256,9 @@ Public Class ComplaintDetail
         ' SelectedIndex -1 means the text was typed rather than picked from the user list. Exactly
         ' one of ComplaintAgainst or ComplaintAgainst_UserRef is kept and the other is set null,
         ' matching the load order in ComplaintDetail_Load.
-        If Me.ComplaintAgainst.SelectedIndex = -1 Then
+        If Me.ComplaintAgainst.DataSource Is Nothing AndAlso Me.ComplaintAgainst.Text.Length = 0 AndAlso Not m_ComRec.IsComplaintAgainst_UserRefNull Then
+            ' The user list did not load and no name was typed, so the stored user is left as it is.
+        ElseIf Me.ComplaintAgainst.SelectedIndex = -1 Then
             m_ComRec.ComplaintAgainst = Me.ComplaintAgainst.Text
             m_ComRec.SetComplaintAgainst_UserRefNull()
         Else
@@ -406,7 +410,7 @@ Public Class ComplaintDetail
                     Deadline.Text = "Complaint has exceeded 8 week deadline"
             End Select
         Else
-            WeeksTakenToResolve.Text = Nothing
+            Deadline.Text = Nothing
         End If
     End Sub
 
@@ -421,11 +425,12 @@ Public Class ComplaintDetail
     End Sub
 
     ''' <summary>
-    ''' Any text change in Outcome clears the upheld date, including text typed in rather than
-    ''' picked from the list.
+    ''' Text typed in Outcome, rather than picked from the list, clears the upheld date.
     ''' </summary>
     Private Sub OutCome_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OutCome.TextChanged
-        Me.dteUpheld.Clear()
-        dteUpheld_Changed(dteUpheld)
+        If Me.OutCome.SelectedIndex = -1 Then
+            Me.dteUpheld.Clear()
+            dteUpheld_Changed(dteUpheld)
+        End If
     End Sub
 End Class

@@ -743,4 +743,40 @@ Public Class AdminJobsTests
         Next
     End Sub
 
+    ''' <summary>
+    ''' J30: a complaint closed on an earlier day, with the PII notified, keeps its closed date, its
+    ''' PII tick and the PII date when it is opened again and closed.
+    ''' </summary>
+    <Fact>
+    Public Sub ClosedComplaintOpenedAgainKeepsItsClosedDateAndPiiNotification()
+        Assert.True(crm.GlobalApp.LoadClient(NewClient("Complainedbefore").ClientRef))
+        Dim admin As crm.ClientAdmin = MoveTo(Of crm.ClientAdmin)("ClientAdmin")
+        Dim closed As Date = Today.AddDays(-3)
+        Answer(Sub() admin.Complaint1.NewItem.PerformClick(), Function(f)
+                                                                  Dim detail As crm.ComplaintDetail = TryCast(f, crm.ComplaintDetail)
+                                                                  If detail Is Nothing Then Return False
+                                                                  detail.Status.SelectedItem = "Closed"
+                                                                  detail.dteClosed.DateValue = closed
+                                                                  detail.PIINotified.Checked = True
+                                                                  detail.DatePIINotified.DateValue = closed
+                                                                  detail.CloseWin.PerformClick()
+                                                                  Return True
+                                                              End Function)
+        Assert.Empty(Messages)
+        admin.Complaint1.FilterComplaint.SelectedItem = "All"
+        Dim grid As DataGridView = admin.Complaint1.ComGrid1
+        grid.CurrentCell = grid.Rows(0).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+        Answer(Sub() admin.Complaint1.OpenItem.PerformClick(), Function(f)
+                                                                   Dim detail As crm.ComplaintDetail = TryCast(f, crm.ComplaintDetail)
+                                                                   If detail Is Nothing Then Return False
+                                                                   detail.CloseWin.PerformClick()
+                                                                   Return True
+                                                               End Function)
+        Assert.Empty(Messages)
+        Dim complaint As ClientDataSet.ComplaintRow = crm.GlobalApp.ClientData.DB.Complaint(0)
+        Assert.Equal(closed, complaint.Closed_Date.Date)
+        Assert.True(complaint.PIINotified)
+        Assert.Equal(closed, complaint.PIINotifiedDate.Date)
+    End Sub
+
 End Class
