@@ -103,8 +103,9 @@ Public Class WorkListTaskDetail
             RadioButtonTaskForAdmin.Checked = _task.TaskFor.ToLower.Contains("administrator")
 
             GlobalApp.User.FillTemplateCombo(ComboBoxTemplateList, _task.DocRef)
+        Else
+            GlobalApp.User.FillTemplateCombo(ComboBoxTemplateList, String.Empty)
         End If
-        GlobalApp.User.FillTemplateCombo(ComboBoxTemplateList, String.Empty)
 
         TextBoxDescription.AutoCompleteCustomSource = WorkListTaskDetailController.getAutoCompleteList("Description")
         HelperFillStatusItems()
