@@ -88,7 +88,7 @@ Public Class WorkListTaskDetailController
         Dim AdminTemplateItemsList As New List(Of AdminTemplateItemsRow)(WorkListDetailController.GetWorkListTaskItems(TemplateID))
         Dim Seq As Integer = 0
         For Each NewTask As AdminTemplateItemsRow In AdminTemplateItemsList
-            If NewTask.Seq >= Seq Then
+            If Not NewTask.IsSeqNull AndAlso NewTask.Seq >= Seq Then
                 Seq = NewTask.Seq + 1
             End If
         Next
