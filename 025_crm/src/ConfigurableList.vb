@@ -181,7 +181,7 @@ Public Class ConfigurableListDetail
                                 ' otherwise.
                                 Select Case IsNumeric(FieldValue)
                                     Case True
-                                        chk.CheckState = row.XmlDataValue(f.DbDataName)
+                                        chk.CheckState = FieldValue
                                     Case False
                                         chk.CheckState = IIf(f.Optionality = ListsDetailFieldOptionality.Required, CheckState.Indeterminate, CheckState.Unchecked)
                                 End Select
