@@ -385,7 +385,7 @@ Public Class ConfigurableListFactory
                 '.......................
 
             Catch ex As Exception
-
+                MessageBox.Show("Business Source values could not be loaded." & vbCrLf & vbCrLf & ex.Message, ld.Title, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End Try
 
 
