@@ -80,8 +80,8 @@ Public Class ControllerConfigurableListSelectValuesList
             Else
                 Instructions = ""
             End If
-            m_ViewValues.ShowStatusColumn = Not IsNothing(cld.GetFieldByScreenLabelText(ConfigurableListFactory.RecordStatusScreenLabel))
-            m_ViewValues.ShowSequenceColumn = Not IsNothing(cld.GetFieldByScreenLabelText(ConfigurableListFactory.DisplaySequenceScreenLabel))
+            m_ViewValues.ShowStatusColumn = Not IsNothing(cld) AndAlso Not IsNothing(cld.GetFieldByScreenLabelText(ConfigurableListFactory.RecordStatusScreenLabel))
+            m_ViewValues.ShowSequenceColumn = Not IsNothing(cld) AndAlso Not IsNothing(cld.GetFieldByScreenLabelText(ConfigurableListFactory.DisplaySequenceScreenLabel))
             ' This filter also sets the scope for the sequencing methods and for the new-row
             ' sequence, so only rows of the selected group are ever renumbered.
             m_Data.DefaultView.RowFilter = String.Format("GroupName='{0}'", mListsRowSelected.GroupName)
