@@ -34,6 +34,9 @@ Public Class DataImportWizard
                 Me.mWizardData.Save(filePath)
             Catch ex As Exception
                 GlobalFunctions.LogError(ex.ToString, False, False)
+                GlobalFunctions.MsgBox("The specification could not be saved" & Environment.NewLine & Environment.NewLine & _
+                    ex.Message, MsgBoxStyle.Exclamation, "The Key", False)
+                Exit Sub
             End Try
         End If
 
@@ -197,6 +200,7 @@ Public Class DataImportWizard
 
             Catch ex As Exception
                 errorMessage = ex.Message
+                numberOfRecordsImported = -1
                 GlobalFunctions.LogError(ex.Message, False, True)
             End Try
 
