@@ -350,7 +350,12 @@ Public Class DataImportWizard_ColumnMappings
   ''' </summary>
   Private Sub ColumnMappingsView_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ColumnMappingsView.KeyUp
     If e.KeyCode = Keys.Delete AndAlso Me.ColumnMappingsView.CurrentRow IsNot Nothing Then
+      Dim freedName As String = ColumnMappingsView_DestinationColumnNameValue(Me.ColumnMappingsView.CurrentRow.Index)
       ColumnMappingsView_DestinationColumnNameValue(Me.ColumnMappingsView.CurrentRow.Index) = Nothing
+      If freedName IsNot Nothing Then
+        If Not Me.DestinationColumnNames.Items.Contains(freedName) Then Me.DestinationColumnNames.Items.Add(freedName)
+        If freedName = Me._destinationColumnNameToRemoveOnHide Then Me._destinationColumnNameToRemoveOnHide = Nothing
+      End If
     End If
 
   End Sub
