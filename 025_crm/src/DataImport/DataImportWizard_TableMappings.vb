@@ -172,17 +172,25 @@ Public Class DataImportWizard_TableMappings
             Select Case e.ColumnIndex
                 Case 0
                     ' Ticking a row with no destination picks the destination named like the
-                    ' source table, else the first destination table.
+                    ' source table, else the first destination table; only tables offered in
+                    ' the destination list are picked.
                     If Me.TableMappingsView_UseTableMappingValue(e.RowIndex) Then
                         If Me.TableMappingsView_DestinationTableValue(e.RowIndex) Is Nothing OrElse Me.TableMappingsView_DestinationTableValue(e.RowIndex).Length = 0 Then
                             Dim table As crmDBA.DataImportDataSet.DestinationTablesRow = Me.mWizardData.DataImport.GetDestinationTableByVirtualTableName(Me.TableMappingsView_SourceTableValue(e.RowIndex))
 
+                            If Not table Is Nothing AndAlso Not Me.DestinationTableNames.Items.Contains(table.VirtualTableName) Then
+                                table = Nothing
+                            End If
+
                             If table Is Nothing Then
                                 Dim tables() As crmDBA.DataImportDataSet.DestinationTablesRow = Me.mWizardData.DataImport.GetDestinationTables()
 
-                                If tables.Length > 0 Then
-                                    table = tables(0)
-                                End If
+                                For Each candidate As crmDBA.DataImportDataSet.DestinationTablesRow In tables
+                                    If Me.DestinationTableNames.Items.Contains(candidate.VirtualTableName) Then
+                                        table = candidate
+                                        Exit For
+                                    End If
+                                Next
                             End If
 
                             If Not table Is Nothing Then
