@@ -24,13 +24,13 @@ Public Class DiaryScheduler
 #Region " Public Calendar functions "
 
     ''' <summary>
-    ''' Under Exchange this logs to the daily timing file and pushes the selected owner's
+    ''' Under Exchange this logs to the daily timing file and pushes the loaded owner's
     ''' appointments to their mailbox. Otherwise it syncs Outlook first, so the database update
     ''' writes the dataset as the sync left it.
     ''' </summary>
     Public Sub SaveDiary()
         If UseExchangeServer Then
-            Dim diaryUser As crmDBA.UserData.UsersRow = GlobalApp.User.GetUser(GlobalApp.User.FindUserByFullName(CStr(Me.DiaryOwner.SelectedItem)))
+            Dim diaryUser As crmDBA.UserData.UsersRow = GlobalApp.User.GetUser(GlobalApp.User.FindUserByFullName(Me.PreviousSelectedDiaryOwner))
             If diaryUser Is Nothing Then
                 Exit Sub
             End If
@@ -305,16 +305,15 @@ Public Class DiaryScheduler
 
             If Me.ultraDayView1.Visible Then
                 button = Me.ultraToolbarsManager1.Tools("Day")
-                Exit Sub
             ElseIf Me.ultraWeekView1.Visible Then
                 button = Me.ultraToolbarsManager1.Tools("Week")
             Else
                 If Me.ultraMonthViewSingle1.Visible Then
                     button = Me.ultraToolbarsManager1.Tools("Month")
                 End If
-
-                If Not button Is Nothing Then button.Checked = True
             End If
+
+            If Not button Is Nothing Then button.Checked = True
         Finally
             Me._suspendStateButtonProcessing = False
         End Try
@@ -1224,6 +1223,7 @@ Public Class DiaryScheduler
                 If row.ContactHistoryUID.Length = 0 AndAlso row.ClientRef.Length > 0 AndAlso DateTime.Compare(row.StartDateTime, System.DateTime.Today) < 0 Then
                     Dim headingDialog As New AppointmentContactHistoryDialog(row.Description, row.StartDateTime)
                     Dim result As DialogResult = headingDialog.ShowDialog()
+                    headingDialog.Dispose()
                     If result = Windows.Forms.DialogResult.Abort Then
                         Exit For
                     ElseIf result = Windows.Forms.DialogResult.Yes Then
@@ -1347,7 +1347,7 @@ Public Class DiaryScheduler
             If ClientRef.Length = 0 Then Exit Sub
             If Not rowAppointment.KeyAppointment Then Exit Sub
 
-            Dim appointmentDialog As New ClientAppointment(appointment)
+            Using appointmentDialog As New ClientAppointment(appointment)
             Dim advisor As crmDBA.UserData.UsersRow = GlobalApp.User.GetUser(rowAppointment.UserRef)
             Dim advisorName As New System.Text.StringBuilder
             ' Builds "Firstname Surname" to match the advisor picker's items. With no surname the
@@ -1401,6 +1401,7 @@ Public Class DiaryScheduler
             GlobalFunctions.CreateAppointmentReScheduledTasks(appointmentDialog.ProductID, newOwner.UserRef, appointmentDialog.StartDateTime, appointmentDialog.AppointmentUID, appointmentDialog.AppointmentLocation.Text)
 
             GlobalFunctions.SendAppointmentReScheduleConfirmationEmails(newOwner, GlobalApp.ClientData.DB.Client(0), newLocation, appointmentDialog.StartDateTime, "Re-schedule confirmation of appointment for " & appointmentDialog.StartDateTime.ToString)
+            End Using
         End If
 
     End Sub
