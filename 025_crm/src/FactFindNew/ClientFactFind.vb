@@ -135,6 +135,8 @@ Public Class ClientFactFind
             sb.Append("<?xml version='1.0' encoding='utf-8'?>")
             sb.Append("<OnlineFactFindTabs>")
             sb.Append("<ClientTabs name='" & User.UserSettings.GetCDversion.ToString() & "' id='" & Convert.ToInt32(CInt(User.UserSettings.GetCDversion)) & "'>" & vbNewLine)
+        Else
+            sb.Replace("</ClientTabs></OnlineFactFindTabs>", "")
         End If
 
         ' Only the first child of FactFindPanel is searched, so the panel must hold at least one
@@ -142,9 +144,9 @@ Public Class ClientFactFind
         For Each Control As Control In FactFindPanel.Controls(0).Controls
             If Control.[GetType]() Is GetType(TabControl) Then
                 For Each Page As TabPage In DirectCast(Control, TabControl).TabPages
-                    ' Tabs whose name already appears in the text are skipped, so clicking again
+                    ' Tabs whose tab element is already in the text are skipped, so clicking again
                     ' does not duplicate them.
-                    If Not sb.ToString().Contains(Page.Name) Then
+                    If Not sb.ToString().Contains("' id='" & Page.Name & "'/>") Then
                         sb.Append("<tab name='" & Page.Text & "' id='" & Page.Name & "'/>" & vbNewLine)
                     End If
                 Next
