@@ -28,6 +28,7 @@ Public Class FindInDGVParams
             objFindInDGVParams.StartRow = Me.StartRow
             objFindInDGVParams.Direction = Me.Direction
             objFindInDGVParams.FoundRow = Me.FoundRow
+            objFindInDGVParams.ShowNotFoundMsgs = Me.ShowNotFoundMsgs
             Return objFindInDGVParams
         End Get
     End Property
