@@ -115,7 +115,7 @@ Public Class FirmDetail
     Private Sub txtBranch_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtBranch.Validating
         ' Branch required - checked via manadatory flag
         ' Check for single quote
-        If txtBranch.Text.IndexOf("'") > 0 Then
+        If txtBranch.Text.IndexOf("'") >= 0 Then
             MessageBox.Show("Single quote character is not valid", "Branch", MessageBoxButtons.OK, MessageBoxIcon.Error)
             e.Cancel = True
         End If
@@ -136,7 +136,7 @@ Public Class FirmDetail
     Private Sub txtCompanyName_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtCompanyName.Validating
         ' Check for single quote
         If GlobalApp.User.UserSettings.GetCDversion = eCDversion.Obbenor Then
-            If txtCompanyName.Text.IndexOf("'") > 0 Then
+            If txtCompanyName.Text.IndexOf("'") >= 0 Then
                 MessageBox.Show("Single quote character is not valid", "Company Name", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 e.Cancel = True
             End If
