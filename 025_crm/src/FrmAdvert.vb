@@ -31,7 +31,7 @@ Public Class FrmAdvert
         serverPath = String.Format("{0}{1}.xml", My.Settings.AdvertsURL, CStr(CdVersion))
 
         Dim myWebRequest As System.Net.WebRequest = System.Net.WebRequest.Create(serverPath)
-        myWebRequest.Timeout = -1
+        myWebRequest.Timeout = 100000
 
         If (crmDBA.Proxy.ProxyExist()) Then
             Dim myProxy As New System.Net.WebProxy(crmDBA.Proxy.getAddress())
@@ -55,25 +55,30 @@ Public Class FrmAdvert
 
         Dim myBinaryWriter As BinaryWriter = New BinaryWriter(myFileStream)
 
-        Dim buffer As [Byte]() = New [Byte](2048) {}
-        Dim iRead As Integer
-        iRead = 2048
-        While (iRead > 0)
+        Try
+            Dim buffer As [Byte]() = New [Byte](2048) {}
+            Dim iRead As Integer
+            iRead = 2048
+            While (iRead > 0)
 
-            ' Read from the network stream
-            iRead = mywebStream.Read(buffer, 0, buffer.Length)
+                ' Read from the network stream
+                iRead = mywebStream.Read(buffer, 0, buffer.Length)
 
-            ' Write to the local file
-            myBinaryWriter.Write(buffer, 0, iRead)
-            tRead += iRead
+                ' Write to the local file
+                myBinaryWriter.Write(buffer, 0, iRead)
+                tRead += iRead
 
-        End While
+            End While
 
 
-        myBinaryWriter.Flush()
-        myBinaryWriter.Close()
-        myFileStream.Close()
-        myWebResponse.Close()
+            myBinaryWriter.Flush()
+        Finally
+            myBinaryWriter.Close()
+            myFileStream.Close()
+            myWebResponse.Close()
+        End Try
+        ' Overwriting keeps a file's creation time, which CheckLocalFile reads as the download date.
+        File.SetCreationTime(localPath, Now)
 
         SetUpNewFile()
 
@@ -89,6 +94,7 @@ Public Class FrmAdvert
             g.SetValue("MaxAdvertCounter", AdvertCount)
             g.SetValue("Counter", CurrentCounter)
         End If
+        g.Close()
 
         x = Nothing
 
@@ -122,7 +128,7 @@ Public Class FrmAdvert
 
         ' Is the file less than 7 days old
         Dim f As FileInfo = New FileInfo(localPath)
-        If f.CreationTime > Now.AddDays(7) Then
+        If f.CreationTime < Now.AddDays(-7) Then
             Return returnState.New_File_Required
         Else
             Return returnState.File_Ok
@@ -156,8 +162,9 @@ Public Class FrmAdvert
                 CurrentCounter = 0
                 ' and download a new file?
                 If CheckLocalFile() = returnState.New_File_Required Then
+                    g.Close()
                     DownLoadNewFile()
-                    Exit Function
+                    Return True
                 End If
             End If
 
@@ -169,10 +176,12 @@ Public Class FrmAdvert
             g.SetValue("Counter", CurrentCounter)
 
         Else
+            g.Close()
             x = Nothing
             Return False
         End If
 
+        g.Close()
         x = Nothing
         Return True
 
@@ -184,7 +193,9 @@ Public Class FrmAdvert
             Me.PictureAdvert.Cursor = Cursors.Hand
         End If
         Dim ms As New MemoryStream(CurrentAdvert.FileData, 0, CurrentAdvert.FileData.Length)
+        Dim oldImage As Image = Me.PictureAdvert.Image
         Me.PictureAdvert.Image = Image.FromStream(ms)
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
         Me.Height = Me.PictureAdvert.Image.Height + 30
         Me.Width = Me.PictureAdvert.Image.Width + 9
@@ -223,6 +234,7 @@ Public Class FrmAdvert
                     msgTxt.Append(stValue).Append(" = ").Append(g.GetValue(stValue, 0))
                     msgTxt.AppendLine()
                 Next
+                g.Close()
                 msgTxt.AppendLine()
                 msgTxt.Append("File info:")
                 msgTxt.AppendLine()
@@ -272,7 +284,10 @@ Public Class FrmAdvert
         If (System.Windows.Forms.Control.ModifierKeys And Keys.Shift) = Keys.Shift Then
 
             If e.Button = MouseButtons.Left Then
-                CurrentCounter = CurrentCounter - 1
+                CurrentCounter = Math.Max(CurrentCounter - 2, 0)
+                Using g As RegistryKey = Registry.CurrentUser.CreateSubKey(regKeySub)
+                    g.SetValue("Counter", CurrentCounter)
+                End Using
                 ShowNextAdvert()
             End If
 

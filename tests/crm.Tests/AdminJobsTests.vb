@@ -779,4 +779,22 @@ Public Class AdminJobsTests
         Assert.Equal(closed, complaint.PIINotifiedDate.Date)
     End Sub
 
+    ''' <summary>
+    ''' J35: an advert file fetched more than a week ago is due to be fetched again.
+    ''' </summary>
+    <Fact>
+    Public Sub AdvertFileOlderThanAWeekIsFetchedAgain()
+        Dim file As String = crm.FileLocations.ConfigFilePath & "adverts.xml"
+        If Not IO.File.Exists(file) Then Call New crm.Adverts().SaveToFile(file)
+        ' Mono reads a file's creation time from its last write.
+        IO.File.SetCreationTime(file, Now.AddDays(-8))
+        IO.File.SetLastWriteTime(file, Now.AddDays(-8))
+        Try
+            Assert.Equal(crm.returnState.New_File_Required, crm.FrmAdvert.CheckLocalFile)
+        Finally
+            IO.File.SetCreationTime(file, Now)
+            IO.File.SetLastWriteTime(file, Now)
+        End Try
+    End Sub
+
 End Class
