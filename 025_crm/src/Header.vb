@@ -35,13 +35,14 @@ Public Class Header
     End Sub
 
     Private Sub Header_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Click
-        ' The sender is the header itself, so this tests its parent's parent.
-        If CType(sender, Control).Parent.Parent.GetType Is GetType(SetupGeneral) Then ShowAdvancedSettings()
+        ' The sender is the header itself, so this tests its own parent.
+        If CType(sender, Control).Parent.GetType Is GetType(SetupGeneral) Then ShowAdvancedSettings()
     End Sub
 
     Private Sub ShowAdvancedSettings()
-        Dim f As New AdvancedSettings
-        f.ShowDialog()
+        Using f As New AdvancedSettings
+            f.ShowDialog()
+        End Using
     End Sub
 
 End Class
