@@ -23,7 +23,7 @@ Public Class IDDdoc
     Private Const INSURE_COVER As String = "Insurance advising and arranging is covered for 100 per cent of the first £20,000 and 90 per cent of the remainder of the claim, without an upper limit."
 
     Private Const MORTGAGE_COVER As String = "Mortgage advising and arranging is covered for 100% of the first £30,000 and 90% of the next £20,000 so the maximum compensation is £48,000."
-    Private Const LIFETIME_COVER As String = "Mortgage advising and arranging is covered for 100% of the first £30,000 and 90% of the next £20,000 so the maximum compensation is £48,000. 48,000. Home reversion schemes are not covered by the FSCS."
+    Private Const LIFETIME_COVER As String = "Mortgage advising and arranging is covered for 100% of the first £30,000 and 90% of the next £20,000 so the maximum compensation is £48,000. Home reversion schemes are not covered by the FSCS."
 
 
     ''' <summary>
