@@ -26,7 +26,7 @@ Public Class IntegrationPicker
 
     Public Function GetProvider() As String
 
-        Dim picker As New InsurancePicker
+        Using picker As New InsurancePicker
         ' The items come from the data source, so Count reflects the configured providers.
         picker.lstProvider.DataSource = GetIntegrations()
         If picker.lstProvider.Items.Count = 0 Then
@@ -42,6 +42,7 @@ Public Class IntegrationPicker
                 Return picker.lstProvider.SelectedItem.ToString.Trim
             End If
         End If
+        End Using
         ' An empty string means no provider was chosen: either none are configured or the dialog
         ' was cancelled.
         Return ""
