@@ -203,6 +203,7 @@ Public Class MBUSubmission
         ''//closing the tab for the case is the natural completion of the process. Unfortunately we cannot 
         ''//automatically close the screen, as it's synchronous
         form.ShowDialog()
+        form.Dispose()
         Dim errors As String = Nothing
         ' Runs only after the dialog closes. A failed load shows the error text and stays on this
         ' screen.
