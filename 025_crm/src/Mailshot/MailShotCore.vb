@@ -13,6 +13,8 @@ Public NotInheritable Class MailShotCore
   Private WithEvents backgroundworker As BackgroundWorker
   Private WithEvents _progress As ProgressBarWithCancel
   Private ClosedByUser As Boolean
+  Private RunFailed As Boolean
+  Private Delegate Sub CreateCommunicationItemCallback(ByVal row As DataRow, ByVal isLetter As Boolean)
   Private templateFilepath As String
   Private templateDescription As String
   ''' <summary>
@@ -50,6 +52,7 @@ Public NotInheritable Class MailShotCore
 
       ' RunWorkerAsync returns straight away, so Run finishes before any rows are processed. This
       ' Try only covers setup. The outcome is reported in RunWorkerCompleted.
+      RunFailed = False
       backgroundworker.RunWorkerAsync(MailShotInfo)
 
     Catch ex As Exception
@@ -122,10 +125,12 @@ Public NotInheritable Class MailShotCore
       End If
 
       Dim wv As WordView = InitializeWordViewer(ID, email, row)
-      SetWordViewer(wv, isLetter)
-
-      ' One viewer is made and closed per row, so nothing is held between rows.
-      wv.Close()
+      Try
+        SetWordViewer(wv, isLetter)
+      Finally
+        ' One viewer is made and closed per row, so nothing is held between rows.
+        wv.Close()
+      End Try
       wv = Nothing
 
     Catch ex As Exception
@@ -329,7 +334,8 @@ Public NotInheritable Class MailShotCore
 
       'Create the letters or emails
       If MailShotInfo.CreateCommunication Then
-        CreateCommunicationItem(row, MailShotInfo.CommunicationMethod = CommunicationMethod.Letter)
+        ' Word viewer forms are created on the UI thread.
+        _progress.Invoke(New CreateCommunicationItemCallback(AddressOf CreateCommunicationItem), row, MailShotInfo.CommunicationMethod = CommunicationMethod.Letter)
       End If
 
       'create any folow up tasks
@@ -341,6 +347,7 @@ Public NotInheritable Class MailShotCore
           If LoadClient(row("ClientRef")) = False Then
             _logger.Write("Error ", "Client not save")
             ' A failed load ends the loop, and the remaining rows are skipped.
+            RunFailed = True
             Exit For
           End If
         End If
@@ -381,6 +388,7 @@ Public NotInheritable Class MailShotCore
         MsgBox("not saved", MsgBoxStyle.Information, "The Key", False)
         _logger.Write("Error ", "Client not save")
         ' A failed save also stops the whole run at this row.
+        RunFailed = True
         Exit For
       End If
 
@@ -420,16 +428,20 @@ Public NotInheritable Class MailShotCore
 
     'finished
     _progress.Close()
-    ' A run that ended early through Exit For still reports "Complete.", because only cancellation
-    ' sets ClosedByUser.
+    ' A run that ended early through an error or a failed load or save reports that it did not
+    ' complete.
     Dim msg As String = "Complete."
 
-    'Cancelled by user
-    If ClosedByUser Then
+    If e.Error IsNot Nothing OrElse RunFailed Then
+      msg = "Mailshot did not complete."
+      If e.Error IsNot Nothing Then _logger.Write("Error ", e.Error.ToString)
+      _logger.Write("Mailshot did not complete", "exit")
+    ElseIf ClosedByUser Then
+      'Cancelled by user
       msg = "Cancelled by user."
       _logger.Write("Mailshot cancelled by user", "exit")
     Else
-      ' The MI entry is recorded only when the run was not cancelled.
+      ' The MI entry is recorded only when the run was not cancelled and did not fail.
       _logger.Write("Mailshot Complete ", _rows.Length.ToString)
       ' Log the MI
       GlobalApp.AddMI(cMI.MiEventTypes.MailShot, _logger.ToString)
