@@ -265,9 +265,10 @@ Partial Public Class MarketingMailShotReportSelector
         crmReports.KeyReporting.Reports.SetUserRestrictions(GlobalApp.CurrentUser.View_BranchWorkOnly, GlobalApp.CurrentUser.View_OwnWorkOnly)
         crmReports.KeyReporting.Reports.UserName = GlobalApp.CurrentUser.UserRef
 
-        Dim FrmWait As New crmReports.DialogWait
-        FrmWait.DisplayText.Text = "Reports performing initial load "
-        FrmWait.ShowDialog()
+        Using FrmWait As New crmReports.DialogWait
+            FrmWait.DisplayText.Text = "Reports performing initial load "
+            FrmWait.ShowDialog()
+        End Using
 
     End Sub
 
