@@ -76,6 +76,7 @@ Namespace Mailshot
             End Select
 
             screen.ShowDialog()
+            screen.Dispose()
             screen = Nothing
         End Sub
 
