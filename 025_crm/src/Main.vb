@@ -431,7 +431,7 @@ ConitnueLogin:
                 Case "-telsearch"
                     Dim tel_sql As String = IIf(GlobalApp.DBsettings.isAccessDb(), My.Resources.ClientSelectionAccessQuery, My.Resources.ClientSelectionSQLQuery)
                     tel_sql &= " Where Client.Home_Tel_No_1=" & DataAccess.dbS(args(1))
-                    tel_sql &= " OR Client.Home_Tel_No_1=" & DataAccess.dbS(args(1))
+                    tel_sql &= " OR Client.Home_Tel_No_2=" & DataAccess.dbS(args(1))
                     tel_sql &= " OR Client.Mobile_Tel_No_1=" & DataAccess.dbS(args(1))
                     tel_sql &= " OR Client.Mobile_Tel_No_2=" & DataAccess.dbS(args(1))
 
@@ -905,6 +905,11 @@ endMoveToSceen:
             name = leftScreenName
             leftScreenName = ""
             GoTo openMoveToScreen
+        End If
+        ' With no screen to go back to, the start screen opens.
+        If Screen Is Nothing OrElse Screen.IsDisposed Then
+            name = "Start"
+            Screen = New Start
         End If
 
         Screen.Dock = DockStyle.Fill
