@@ -61,6 +61,7 @@ Public Class MainMenu
         ' Remove the commissions menu option if working offline or this user is not allowed to view commissions
         If WorkingOffline Or (Not CurrentUser.View_Commissions) Then
             If Not CommisNode Is Nothing Then
+                HideMenuItems(CommisNode)
                 TreeView1.Nodes.Remove(CommisNode)
             End If
         End If
@@ -68,8 +69,14 @@ Public Class MainMenu
         ' Working offline needs to be taken off some menus
         If WorkingOffline Then
             'Setup menu
-            If Not ReportNode Is Nothing Then TreeView1.Nodes.Remove(ReportNode)
-            If Not SetupNode Is Nothing Then TreeView1.Nodes.Remove(SetupNode)
+            If Not ReportNode Is Nothing Then
+                HideMenuItems(ReportNode)
+                TreeView1.Nodes.Remove(ReportNode)
+            End If
+            If Not SetupNode Is Nothing Then
+                HideMenuItems(SetupNode)
+                TreeView1.Nodes.Remove(SetupNode)
+            End If
 
             'remove online functionality for general purpose module
             removeNode("Complaints")
@@ -89,10 +96,10 @@ Public Class MainMenu
         'secondary instances should not have access to setups
         RemoveSetUpNodeIfSecondInstance()
 
-        ' Needs a "Reports" branch in menu.xml, because ReportNode is not checked for Nothing
-        ' here. A branch removed above is still referenced, so collapsing it has no visible
+        ' Collapses the "Reports" branch when menu.xml has one. A branch removed above is still
+        ' referenced, so collapsing it has no visible
         ' effect.
-        ReportNode.Collapse()
+        If Not ReportNode Is Nothing Then ReportNode.Collapse()
 
         LogAction("Main Menu Form Load Complete")
     End Sub
@@ -143,7 +150,18 @@ Public Class MainMenu
         Dim nodes() As TreeNode = Me.TreeView1.Nodes.Find(Name, True)
 
         If nodes IsNot Nothing AndAlso nodes.Length > 0 Then
+            HideMenuItems(nodes(0))
             Me.TreeView1.Nodes.Remove(nodes(0))
+        End If
+    End Sub
+
+    Private Sub HideMenuItems(ByVal node As TreeNode)
+        If node.Parent Is Nothing Then
+            For Each child As TreeNode In node.Nodes
+                IsMenuItemVisible(node.Name & ":" & child.Name) = False
+            Next
+        Else
+            IsMenuItemVisible(node.Parent.Name & ":" & node.Name) = False
         End If
     End Sub
 
