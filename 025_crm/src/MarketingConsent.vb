@@ -29,7 +29,9 @@ Public Class MarketingConsent
     Public Sub RefreshData()
         ' Does nothing until a row has been given through LoadData.
         If Not _Data Is Nothing Then
+            isloading = True
             LoadData()
+            isloading = False
         End If
     End Sub
     Public Sub LoadData(ByVal Data As crmDBA.ClientDataSet.ClientRow) Implements IDetailInterface(Of crmDBA.ClientDataSet.ClientRow).LoadData
