@@ -45,6 +45,7 @@ Public Class MonthlyCosts
                 ' visible form.
                 frmMe.Hide()
                 frmMe.ShowDialog()
+                frmMe.Dispose()
             End If
         End If
     End Sub
