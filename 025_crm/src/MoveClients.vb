@@ -181,6 +181,8 @@ Public Class MoveClients
 
         Next
 
+        File.Delete(strTempPath)
+
         ' This message is shown even when some clients failed. Failures are only in the error file
         ' and in the optional message boxes.
         MsgBox("Import complete. Please check error.txt on the target server to check for errors.", MsgBoxStyle.Information, "The Key", False)
