@@ -17,6 +17,8 @@ Public Class News
 
 #End Region
 
+    Private boldFont As Font
+
     Private Sub News_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadNews()
         ' The New and Delete buttons are hidden in the designer and shown only to users who may
@@ -52,7 +54,10 @@ Public Class News
         Dim f As Font
         Dim li() As ListViewItem
 
-        f = New Font(Me.newsList.Font, FontStyle.Bold)
+        If boldFont Is Nothing Then
+            boldFont = New Font(Me.newsList.Font, FontStyle.Bold)
+        End If
+        f = boldFont
         lvi.Text = Format(dateCreated, "dd/MM/yy") & ", " & title
         ' Every row of a bulletin carries the same UID, so selecting any of its lines opens it.
         ' The gap row has no tag, so selecting it yields no bulletin.
@@ -79,19 +84,20 @@ Public Class News
 
             i = 0
 
+            Using g As Graphics = Me.newsList.CreateGraphics
             '-- get next line
             Dim lineFits As Boolean = False
             Dim LineEnd As Integer = value.IndexOf(Environment.NewLine)
             If LineEnd > -1 Then
                 ' If the text up to the first line break fits, the piece ends there. Trim later
                 ' removes break characters left at either end of the shown text.
-                If Me.newsList.CreateGraphics.MeasureString(value.Substring(0, LineEnd + 1), Me.newsList.Font).Width <= maxWidth Then
+                If g.MeasureString(value.Substring(0, LineEnd + 1), Me.newsList.Font).Width <= maxWidth Then
                     i = LineEnd + 1
                     lineFits = True
                 End If
             End If
             If Not lineFits Then
-                If Me.newsList.CreateGraphics.MeasureString(value.Substring(0, value.Length), Me.newsList.Font).Width <= maxWidth Then
+                If g.MeasureString(value.Substring(0, value.Length), Me.newsList.Font).Width <= maxWidth Then
                     '-- whole string fits on line
                     i = value.Length
                 Else
@@ -99,13 +105,14 @@ Public Class News
                     ' Tries prefixes from longest to shortest, so the first match is the longest
                     ' one that fits. Lines are cut mid-word rather than at spaces.
                     For d = value.Length To 1 Step -1
-                        If Me.newsList.CreateGraphics.MeasureString(value.Substring(0, d), Me.newsList.Font).Width <= maxWidth Then
+                        If g.MeasureString(value.Substring(0, d), Me.newsList.Font).Width <= maxWidth Then
                             i = d
                             Exit For
                         End If
                     Next
                 End If
             End If
+            End Using
             '-- return this item + remaining items
 
             '-- create array with first item
@@ -173,6 +180,7 @@ Public Class News
     Private Sub OpenItem(ByVal newsRef As String)
         Dim f As New NewsDetail(newsRef)
         f.ShowDialog()
+        f.Dispose()
         f = Nothing
     End Sub
 

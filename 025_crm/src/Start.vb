@@ -186,6 +186,7 @@ Public Class Start
         ' ShowDialog blocks until the news detail form closes.
         Dim frm As New NewsDetail(newsUID)
         frm.ShowDialog()
+        frm.Dispose()
         frm = Nothing
     End Sub
 
