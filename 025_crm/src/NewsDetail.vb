@@ -60,7 +60,9 @@ Public Class NewsDetail
 
     Private Sub NewsDetail_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         ' Runs on every close, including for read-only users.
-        DataAccess.updateString(m_NewRec, "NewsText", txtNews.Text)
-        DataAccess.updateString(m_NewRec, "NewsTitle", txtTitle.Text)
+        If Not m_NewRec Is Nothing Then
+            DataAccess.updateString(m_NewRec, "NewsText", txtNews.Text)
+            DataAccess.updateString(m_NewRec, "NewsTitle", txtTitle.Text)
+        End If
     End Sub
 End Class
