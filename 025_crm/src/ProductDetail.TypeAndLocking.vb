@@ -357,6 +357,9 @@ Partial Public Class ProductDetail
                 Me.MortProperty.PropType.Text = crmDBA.DataAccess.dbnonull(m_MortgageRec("Property_Type"))
                 Me.ValuationType.SelectedItem = m_MortgageRec.ValuationType
 
+                ' The list is rebuilt on each type change, with the designer's blank entry first.
+                Me.BusinessType.Items.Clear()
+                Me.BusinessType.Items.Add("")
                 For Each dataRow In GlobalApp.User.GetListRowsByGroupName("MortBusinessType")
                     Me.BusinessType.Items.Add(dataRow.ToString)
                 Next
