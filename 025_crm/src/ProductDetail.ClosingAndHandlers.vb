@@ -38,9 +38,15 @@ Partial Public Class ProductDetail
             End If
         End If
 
-        ' The status is read before SaveData, so the check further down can tell whether the
-        ' status changed while this window was open.
-        currentProductStatus = m_ProductRec.Status
+        ' The status is read before the first SaveData of this window, so the check further down
+        ' can tell whether the status changed while this window was open.
+        Static statusAtFirstClose As String
+        Static statusAtFirstCloseRead As Boolean
+        If Not statusAtFirstCloseRead Then
+            statusAtFirstClose = m_ProductRec.Status
+            statusAtFirstCloseRead = True
+        End If
+        currentProductStatus = statusAtFirstClose
 
         If User.UserSettings().isSesame() AndAlso isMortgageOrInsuranceProduct() AndAlso NewBusiness.Checked AndAlso DBsettings.IsOnlineDB Then
             ' A null code is written back as -2 so it takes the not-submitted path below. This
@@ -48,7 +54,7 @@ Partial Public Class ProductDetail
             If m_ProductRec.IsCorporateSubmissionStatusCodeNull() Then m_ProductRec.CorporateSubmissionStatusCode = -2
             If m_ProductRec.CorporateSubmissionStatusCode = -2 Then
                 'App date must be entered
-                If Not InsSum.AppDate.Text = String.Empty Then
+                If (TypeList.Text = "Mortgage" AndAlso Not AppDate.Text = String.Empty) OrElse (TypeList.Text <> "Mortgage" AndAlso Not InsSum.AppDate.Text = String.Empty) Then
                     ' The default button is No, so pressing Enter keeps the window open. Only an
                     ' explicit Yes lets the close continue.
                     e.Cancel = MessageBox.Show("You have not submitted the eNBS data. Are you sure you want to exit?", Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.No
@@ -133,12 +139,12 @@ Partial Public Class ProductDetail
                                         CancelCloseForm = True
                                     End If
                                     'MortgageAmount
-                                    Dim mortgageAmount As Integer
+                                    Dim mortgageAmount As Double
                                     Dim s As New Text.StringBuilder
-                                    ' A failed parse leaves 0, which counts as not entered. For
-                                    ' example, "150,000" or "150000.50" fail the Integer parse, so
-                                    ' they are reported as a missing Loan Amount.
-                                    Integer.TryParse(Me.LoanAmount.Text, mortgageAmount)
+                                    ' A failed parse leaves 0, which counts as not entered.
+                                    ' Thousands separators and decimals such as "150,000" or
+                                    ' "150000.50" are accepted.
+                                    Double.TryParse(Me.LoanAmount.Text, mortgageAmount)
                                     If mortgageAmount = 0 Then
                                         Me.ErrorProv.SetError(Me.LoanAmount, "Please enter Loan Amount")
                                         s.AppendLine("Please enter Loan Amount")
@@ -163,8 +169,8 @@ Partial Public Class ProductDetail
                                     End If
                                     'Terms
                                     Dim term As Integer
-                                    ' The same applies to the term: "25.5" does not parse as an
-                                    ' Integer, so it reads as 0 and is reported as missing.
+                                    ' A term such as "25.5" does not parse as an Integer, so it
+                                    ' reads as 0 and is reported as missing.
                                     Integer.TryParse(Me.Term.Text, term)
                                     If term = 0 Then
                                         Me.ErrorProv.SetError(Me.Term, "Please enter the Loan Term")
