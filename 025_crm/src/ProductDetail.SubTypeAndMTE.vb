@@ -499,11 +499,12 @@ Partial Public Class ProductDetail
             FormID = list(0).FormID
 
         Else
-            Dim frm As New FrmSelect(list, "Please choose a form")
-            If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                Dim form As MBLapplication.MTE.MTEform = DirectCast(frm.SelectedOject, MBLapplication.MTE.MTEform)
-                FormID = form.FormID
-            End If
+            Using frm As New FrmSelect(list, "Please choose a form")
+                If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                    Dim form As MBLapplication.MTE.MTEform = DirectCast(frm.SelectedOject, MBLapplication.MTE.MTEform)
+                    FormID = form.FormID
+                End If
+            End Using
         End If
 
         If FormID > 0 Then
