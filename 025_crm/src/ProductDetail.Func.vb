@@ -66,7 +66,7 @@ Partial Public Class ProductDetail
 #Region " Controls & Events "
 
     Private Sub CaseAccGrid_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CaseAccGrid.CurrentCellChanged
-        If CaseAccGrid.VisibleRowCount >= 0 Then
+        If CaseAccGrid.VisibleRowCount > 0 Then
             ' The whole row of the current cell is selected so the highlight follows the cell.
             Me.CaseAccGrid.Select(CaseAccGrid.CurrentCell.RowNumber)
         End If
@@ -142,7 +142,7 @@ Partial Public Class ProductDetail
             Double.TryParse(InterestOnlyAmt.Text, interestOnlyAmount)
 
             ' Example: 120000 interest only against a loan of 100000 is rejected.
-            If interestOnlyAmount > LoanAmount.ValueAsDouble Then
+            If interestOnlyAmount >= LoanAmount.ValueAsDouble Then
                 GlobalFunctions.MsgBox("The Interest Only Amount should not be equal to or exceed the loan amount", MsgBoxStyle.Exclamation, "The Key", False)
                 Return False
             ElseIf interestOnlyAmount = 0.0 Then

@@ -89,7 +89,7 @@ Public Class UserLogin
     End Sub
 
     Private Sub LoginsGrid_CurrentCellChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoginsGrid.CurrentCellChanged
-        If Me.LoginsGrid.VisibleRowCount >= 0 Then
+        If Me.LoginsGrid.VisibleRowCount > 0 Then
             LoginsGrid.Select(LoginsGrid.CurrentCell.RowNumber)
             OpenLogin.Focus()
         End If
