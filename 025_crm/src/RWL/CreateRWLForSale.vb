@@ -24,9 +24,13 @@ Public Class CreateRWLForSale
     Private Function GetTabName(ByVal NewTabName As String, ByRef newIndex As Integer) As String
         For Each t As TabPage In TabControl.TabPages
             If t.Text = NewTabName Then
-                Dim end_txt As String = NewTabName.Substring(NewTabName.Length - 1)
+                Dim digits As Integer = 0
+                While digits < 9 AndAlso digits < NewTabName.Length AndAlso NewTabName(NewTabName.Length - 1 - digits) >= "0"c AndAlso NewTabName(NewTabName.Length - 1 - digits) <= "9"c
+                    digits += 1
+                End While
+                Dim end_txt As String = NewTabName.Substring(NewTabName.Length - digits)
                 If IsNumeric(end_txt) Then
-                    Dim start_txt As String = NewTabName.Substring(0, NewTabName.Length - 1)
+                    Dim start_txt As String = NewTabName.Substring(0, NewTabName.Length - digits)
                     newIndex = CInt(end_txt) + 1
                     NewTabName = start_txt & newIndex.ToString
                 Else
