@@ -419,6 +419,51 @@ Public Class DocumentJobsTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The reason-why letter's paragraphs are shown for a product type and a group whose names
+    ''' hold an apostrophe, as prose headings do.
+    ''' </summary>
+    <Fact>
+    Public Sub ReasonWhyLetterShowsAGroupNamedWithAnApostrophe()
+        AddTemplate("Apostrophe reason letter", "<<RWL>>")
+        Dim user As crmDBA.SystemData = crm.GlobalApp.User
+        user.SetValue("RWLTemplate", user.FindDocByDescription("Apostrophe reason letter").DocRef)
+        Dim paragraph As DataRow = user.db.Tables("rwl").NewRow
+        paragraph("UID") = DataAccess.uniqueKey
+        paragraph("Seq") = 1
+        paragraph("ProductType") = "Landlord's cover"
+        paragraph("GroupName") = "The client's needs"
+        paragraph("GroupSelectionRequired") = False
+        paragraph("TreeText") = "Rental income"
+        paragraph("TreeType") = "print only"
+        paragraph("OutputText") = "The cover protects the rent."
+        user.db.Tables("rwl").Rows.Add(paragraph)
+        AddClient("Mrs", "Ada", "Landlord")
+        Dim productID As String = crm.GlobalApp.ClientData.CreateProduct("Mortgage")
+
+        Dim groups As New List(Of String)
+        Dim failure As String = Nothing
+        ProgramFixture.Answering(Sub(f)
+                                     Dim rwl As crm.RWL.CreateRWLForProduct = TryCast(f, crm.RWL.CreateRWLForProduct)
+                                     If rwl Is Nothing Then
+                                         f.Close()
+                                         Return
+                                     End If
+                                     Try
+                                         rwl.cboPType.SelectedItem = "Landlord's cover"
+                                         For Each group As TreeNode In ProgramFixture.Find(Of TreeView)(rwl, "Tree1").Nodes
+                                             groups.Add(group.Text & ": " & group.Nodes.Count)
+                                         Next
+                                     Catch ex As Exception
+                                         failure = ex.Message
+                                     End Try
+                                     rwl.Close()
+                                 End Sub, Sub() crm.RWL.Processing.CreateRWLForProduct(productID))
+
+        Assert.Null(failure)
+        Assert.Equal({"The client's needs: 1"}, groups)
+    End Sub
+
 End Class
 
 ''' <summary>

@@ -162,6 +162,7 @@ Public Class LetterControl
         GlobalApp.ClientData.RWLCompleted = Now
         GlobalApp.AddMI(cMI.MiEventTypes.RwlCreated, "")
         template.ShowDialog()
+        template.Dispose()
         template = Nothing
     End Sub
     ''' <summary>
@@ -293,7 +294,7 @@ Public Class LetterControl
             treeGroup = New UltraTreeNode(rwlGroup, rwlGroup)
             treeGroup.Tag = "Header"
 
-            Dim dataRow() As DataRow = Processing.ParagraphsDataSet.Tables("rwl").Select("ProductType = '" & paragraphSet & "' AND GroupName ='" & rwlGroup & "'", "Seq")
+            Dim dataRow() As DataRow = Processing.ParagraphsDataSet.Tables("rwl").Select("ProductType = '" & paragraphSet.Replace("'", "''") & "' AND GroupName ='" & rwlGroup.Replace("'", "''") & "'", "Seq")
 
             Dim rwlDataRow As DataRow
             For Each rwlDataRow In dataRow
