@@ -9,9 +9,9 @@ Friend Class ParagraphControl
     Public ReadOnly Property isDirty() As Boolean Implements IDetailInterface(Of System.Data.DataRow).isDirty
         Get
             ' A row that was never loaded always counts as dirty. Null columns read as empty text,
-            ' so they match empty controls.
+            ' or an unticked box, so they match empty controls.
             If temp Is Nothing Then Return True
-            If (temp.Item("Seq").ToString = Seq.Text) AndAlso (temp.Item("ProductType").ToString = cboType.Text) AndAlso (temp.Item("GroupName").ToString = cboGroup.Text) AndAlso (temp.Item("TreeType").ToString = cboTreeType.Text) AndAlso (temp.Item("OutputText").ToString = OutputText.Text) AndAlso (temp.Item("TreeText").ToString = TreeText.Text) AndAlso (temp.Item("SelectWhere").ToString = SelectWhere.Text) AndAlso (CBool(temp.Item("GroupSelectionRequired")) = chkSelectionRequired.Checked) Then Return False
+            If (temp.Item("Seq").ToString = Seq.Text) AndAlso (temp.Item("ProductType").ToString = cboType.Text) AndAlso (temp.Item("GroupName").ToString = cboGroup.Text) AndAlso (temp.Item("TreeType").ToString = cboTreeType.Text) AndAlso (temp.Item("OutputText").ToString = OutputText.Text) AndAlso (temp.Item("TreeText").ToString = TreeText.Text) AndAlso (temp.Item("SelectWhere").ToString = SelectWhere.Text) AndAlso ((Not IsDBNull(temp.Item("GroupSelectionRequired")) AndAlso CBool(temp.Item("GroupSelectionRequired"))) = chkSelectionRequired.Checked) Then Return False
             Return True
         End Get
     End Property
@@ -42,7 +42,7 @@ Friend Class ParagraphControl
         Seq.Text = crmDBA.DataAccess.dbnonull(Data.Item("Seq"))
         cboType.Text = crmDBA.DataAccess.dbnonull(Data.Item("ProductType"))
         cboGroup.Text = crmDBA.DataAccess.dbnonull(Data.Item("GroupName"))
-        chkSelectionRequired.Checked = CBool(crmDBA.DataAccess.dbnonull(Data.Item("GroupSelectionRequired")))
+        chkSelectionRequired.Checked = Not IsDBNull(Data.Item("GroupSelectionRequired")) AndAlso CBool(Data.Item("GroupSelectionRequired"))
         cboTreeType.Text = crmDBA.DataAccess.dbnonull(Data.Item("TreeType"))
         OutputText.Text = crmDBA.DataAccess.dbnonull(Data.Item("OutputText"))
         TreeText.Text = crmDBA.DataAccess.dbnonull(Data.Item("TreeText"))
