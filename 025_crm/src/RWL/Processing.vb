@@ -66,12 +66,14 @@ Public Class Processing
             If GlobalApp.User.getDoc(Setting) Then
                 Dim MyCreateRWLForSale As New CreateRWLForSale(Setting.DocRef & "." & Setting.Ext, MyAssociateProductsWithRWL.GetAssociatedProducts)
                 MyCreateRWLForSale.ShowDialog()
+                MyCreateRWLForSale.Dispose()
             Else
                 ' Records the user layer's last error before logging the failure.
                 GlobalApp.AddMIerror(GlobalApp.User.m_lastError, "")
                 LogError("Error loading template " & Setting.Description & ", Please check your network connection", False, True)
             End If
         End If
+        MyAssociateProductsWithRWL.Dispose()
     End Sub
 
     Public Shared Sub CreateRWLForProduct(ByVal ProductID As String)
@@ -86,6 +88,7 @@ Public Class Processing
         If GlobalApp.User.getDoc(Setting) Then
             MyCreateRWLForProduct = New CreateRWLForProduct(ProductID, Setting.DocRef & "." & Setting.Ext)
             MyCreateRWLForProduct.ShowDialog()
+            MyCreateRWLForProduct.Dispose()
             MyCreateRWLForProduct = Nothing
         Else
             GlobalApp.AddMIerror(GlobalApp.User.m_lastError, "")
