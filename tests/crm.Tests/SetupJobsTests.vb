@@ -812,4 +812,47 @@ Public Class SetupJobsTests
     End Sub
 
 
+    ''' <summary>
+    ''' In the reason-why letter set-up, a group heading picked under one product type is
+    ''' forgotten when another type is shown: Delete then asks for a paragraph, and the group of
+    ''' the same name under the shown type keeps its paragraphs.
+    ''' </summary>
+    <Fact>
+    Public Sub RwlGroupPickedUnderAnotherProductTypeIsNotDeleted()
+        Dim rwl As DataTable = crm.GlobalApp.User.db.Tables("rwl")
+        For Each productType As String In New String() {"Rwl first type", "Rwl second type"}
+            Dim paragraph As DataRow = rwl.NewRow
+            paragraph("UID") = DataAccess.uniqueKey
+            paragraph("Seq") = 1
+            paragraph("ProductType") = productType
+            paragraph("GroupName") = "Shared group"
+            paragraph("GroupSelectionRequired") = False
+            paragraph("TreeText") = "Rate"
+            paragraph("TreeType") = "checkbox"
+            rwl.Rows.Add(paragraph)
+        Next
+        crm.GlobalApp.User.SetValue("RWLStandard", False)
+        Dim messages As List(Of String)
+        Using setUp As New crm.RWL.SetUpDetail
+            messages = Driving(Function(f)
+                                   If f Is setUp Then
+                                       Dim types As ComboBox = Control(Of ComboBox)(f, "cboFilterByType")
+                                       types.SelectedIndex = types.FindStringExact("Rwl first type")
+                                       Dim tree As TreeView = Control(Of TreeView)(f, "Tree1")
+                                       tree.SelectedNode = tree.Nodes(0)
+                                       types.SelectedIndex = types.FindStringExact("Rwl second type")
+                                       Control(Of Button)(f, "btnDelete").PerformClick()
+                                       f.Close()
+                                   ElseIf Described(f).StartsWith("Are you sure") Then
+                                       f.DialogResult = DialogResult.Yes
+                                   Else
+                                       Return False
+                                   End If
+                                   Return True
+                               End Function, Sub() setUp.ShowDialog())
+        End Using
+        Assert.Equal({"Please select a paragraph"}, messages)
+        Assert.Single(rwl.Select("ProductType = 'Rwl second type' AND GroupName = 'Shared group'"))
+    End Sub
+
 End Class

@@ -43,14 +43,16 @@ Public Class SetUpDetail
     End Sub
 
     ''' <summary>
-    ''' Rebuilding the tree drops the selected node, so the selected UID and the status text are
-    ''' cleared to match.
+    ''' Rebuilding the tree drops the selected node, so the selected UID, group and the status text
+    ''' are cleared to match.
     ''' </summary>
     Private Sub RefreashData(Optional ByVal productType As String = "")
         _RWLDataSet = User.db
         SelectParagraphs.BuildScreen(productType, Nothing, 0)
         ToolStripStatusLabelDescription.Text = String.Empty
         _CurrentEditingRowUID = String.Empty
+        _CurrentGroup = String.Empty
+        isCurrentNodeAGroupHeading = False
     End Sub
 
     ''' <summary>
