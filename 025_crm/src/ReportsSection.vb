@@ -222,14 +222,14 @@ Public Class ReportsSection
 
         Dim rFunc As New ReportFunc
 
-        Dim sql As String = ReportFunc.GetSql(rep.sql, parm)
-        Dim ds As DataSet = GlobalApp.ClientData.GetSQLData(sql, "")
-        ds.Tables(0).TableName = rep.tablename
-
         ' Report files are resolved from the Reports folder under the startup path.
         Dim reportDir As String = Application.StartupPath & "\Reports\"
         Dim rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument
         Try
+            Dim sql As String = ReportFunc.GetSql(rep.sql, parm)
+            Dim ds As DataSet = GlobalApp.ClientData.GetSQLData(sql, "")
+            ds.Tables(0).TableName = rep.tablename
+
             rpt = KCrystalReports.CreateCrystalReport(reportDir & rep.filename, ds, parm)
 
             Dim rptViewer As New ReportViewer(rpt)
@@ -238,6 +238,7 @@ Public Class ReportsSection
         Catch exc As System.IO.FileNotFoundException
             Dim rptNotFound As New CrystalReportsNotFound
             rptNotFound.ShowDialog()
+            BtnRun.Enabled = True
             Me.Cursor = System.Windows.Forms.Cursors.Default
             Exit Sub
         Catch exc As Exception
@@ -253,8 +254,7 @@ Public Class ReportsSection
 
 
     ''' <summary>
-    ''' This only catches FileNotFoundException from code outside the inner Try, such as GetSql or
-    ''' GetSQLData.
+    ''' This only catches FileNotFoundException from code outside the inner Try.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRun.Click
         Try
