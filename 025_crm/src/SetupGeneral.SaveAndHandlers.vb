@@ -82,28 +82,28 @@ Partial Public Class SetupGeneral
 
         ' Clearing a slot blanks both the template ref and its name, so a stale template cannot
         ' remain attached to an empty slot.
-        If TemplateList1.Text <> "" Then
+        If TemplateList1.Text <> "" AndAlso GlobalApp.User.FindDocByDescription(TemplateList1.Text) IsNot Nothing Then
             GlobalApp.User.SetValue("IDDTemplate1", GlobalApp.User.FindDocByDescription(TemplateList1.Text).DocRef)
             GlobalApp.User.SetValue("IDDName1", TemplateList1.Text)
         Else
             GlobalApp.User.SetValue("IDDTemplate1", "")
             GlobalApp.User.SetValue("IDDName1", "")
         End If
-        If TemplateList2.Text <> "" Then
+        If TemplateList2.Text <> "" AndAlso GlobalApp.User.FindDocByDescription(TemplateList2.Text) IsNot Nothing Then
             GlobalApp.User.SetValue("IDDTemplate2", GlobalApp.User.FindDocByDescription(TemplateList2.Text).DocRef)
             GlobalApp.User.SetValue("IDDName2", TemplateList2.Text)
         Else
             GlobalApp.User.SetValue("IDDTemplate2", "")
             GlobalApp.User.SetValue("IDDName2", "")
         End If
-        If TemplateList3.Text <> "" Then
+        If TemplateList3.Text <> "" AndAlso GlobalApp.User.FindDocByDescription(TemplateList3.Text) IsNot Nothing Then
             GlobalApp.User.SetValue("IDDTemplate3", GlobalApp.User.FindDocByDescription(TemplateList3.Text).DocRef)
             GlobalApp.User.SetValue("IDDName3", TemplateList3.Text)
         Else
             GlobalApp.User.SetValue("IDDTemplate3", "")
             GlobalApp.User.SetValue("IDDName3", "")
         End If
-        If cboRWLTemplate.Text <> "" Then
+        If cboRWLTemplate.Text <> "" AndAlso GlobalApp.User.FindDocByDescription(cboRWLTemplate.Text) IsNot Nothing Then
             GlobalApp.User.SetValue("RWLTemplate", GlobalApp.User.FindDocByDescription(cboRWLTemplate.Text).DocRef)
         Else
             GlobalApp.User.SetValue("RWLTemplate", "")
@@ -400,7 +400,7 @@ Partial Public Class SetupGeneral
     Private Sub AddValuationTypeProperty_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddValuationTypeProperty.Click
 
 
-        Dim frm As New ValuationTypeProperties
+        Using frm As New ValuationTypeProperties
 
         ' Cancel returns before a row is created, so the table is left untouched.
         If frm.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
@@ -419,12 +419,13 @@ Partial Public Class SetupGeneral
         ' list.
         Me.ValuationTypeProperties.DataSource = Nothing
         DataBindValuationTypeProperties()
+        End Using
 
     End Sub
 
     Private Sub EditValuationTypeProperty_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditValuationTypeProperty.Click
 
-        Dim frm As New ValuationTypeProperties
+        Using frm As New ValuationTypeProperties
 
         ' Maps the grid's bound item back to the table row by UID, so the edits land on the row
         ' stored in the table.
@@ -462,6 +463,7 @@ Partial Public Class SetupGeneral
         valuationTypePropertyRow.InstructionFee = frm.InstructionFee
         Me.ValuationTypeProperties.DataSource = Nothing
         DataBindValuationTypeProperties()
+        End Using
 
     End Sub
 
@@ -528,7 +530,7 @@ Partial Public Class SetupGeneral
                     ' Each id is found by value and then ticked at the resulting SelectedIndex, so
                     ' the ids must match the list's "id" column exactly.
                     chklstOnlineFFscreens.SelectedValue = sTabID
-                    chklstOnlineFFscreens.SetItemChecked(chklstOnlineFFscreens.SelectedIndex, True)
+                    If chklstOnlineFFscreens.SelectedIndex <> -1 Then chklstOnlineFFscreens.SetItemChecked(chklstOnlineFFscreens.SelectedIndex, True)
                 Next
             Catch ex As Exception
             Finally
