@@ -396,6 +396,7 @@ Public Class SetupIntegrations
         DataAccess.SaveClass(Of Links)(FileLocations.DataFilePath & "links.xml", GlobalApp.Links)
         ' The scan options choice is stored in the local registry, not in the user settings.
         SaveSetting("thekey", "Links", "ShowScanOptions", chkScanShowUI.Checked)
+        SaveSetting("thekey", "Links", "Enforms", chkEnforms.Checked)
 
     End Sub
 
