@@ -45,7 +45,7 @@ Public Class SnapShotViewer
 
         If Me.Controls.Count > 0 Then
             For Each cl As Control In Me.Controls
-                If cl.GetType Is GetType(ClientFactFind) Then Me.Controls.Remove(cl)
+                If cl.GetType Is GetType(ClientFactFind) Then Me.Controls.Remove(cl) : cl.Dispose()
             Next
         End If
 
@@ -103,6 +103,10 @@ Public Class SnapShotViewer
                     SaveSnapshot()
                 End If
             End If
+        End If
+        If Not e.Cancel AndAlso SaveButton.Enabled Then
+            GlobalApp.IsFactFindSnapshotEditing = False
+            MyClientDataSet.ClientReadOnly = True
         End If
     End Sub
 
