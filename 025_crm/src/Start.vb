@@ -489,6 +489,7 @@ Public Class Start
         ' also cannot be opened.
         Try
             System.Diagnostics.Process.Start(Application.StartupPath & "\" & "error.txt")
+            Exit Sub
         Catch ex As Exception
         End Try
 
