@@ -171,7 +171,9 @@ Public Class StatusActionDialog
 
     Private Sub EmailTemplate_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmailTemplate.SelectedIndexChanged
         'Refresh the stored copy of the email
-        EmailText.Text = Nothing
+        If EmailTemplate.SelectedIndex > -1 Then
+            EmailText.Text = Nothing
+        End If
     End Sub
 
     Private Sub EmailText_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmailText.TextChanged
