@@ -10,6 +10,7 @@ Public Class UserLogin
         Dim rec As crmDBA.UserData.UserLoginsRow
 
         Dim UserLoginsDetailForm As New UserLoginsDetail
+        Try
         UserLoginsDetailForm.LoadDescriptions()
         If NewRecord = True Then
             If UserLoginsDetailForm.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -66,6 +67,9 @@ Public Class UserLogin
 
         RefreshUL()
         rec = Nothing
+        Finally
+            UserLoginsDetailForm.Dispose()
+        End Try
         UserLoginsDetailForm = Nothing
     End Sub
 
