@@ -10,4 +10,7 @@ Public Class ValidationException
     Public Sub New(ByVal message As String)
         MyBase.New(message)
     End Sub
+    Protected Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+        MyBase.New(info, context)
+    End Sub
 End Class
