@@ -43,8 +43,8 @@ Public Class VersionViewer
 
         ' CheckedItems follow list order, so item 0 is the entry higher in the list. "Current" is
         ' first, then snapshots newest first.
-        Dim ds1 As DataSet = getDataset(lstDocs.CheckedItems.Item(0).docRef)
-        Dim ds2 As DataSet = getDataset(lstDocs.CheckedItems.Item(1).docRef)
+        Dim ds1 As DataSet = getDataset(lstDocs.CheckedItems.Item(1).docRef)
+        Dim ds2 As DataSet = getDataset(lstDocs.CheckedItems.Item(0).docRef)
 
         If ds1 Is Nothing Or ds2 Is Nothing Then
             GlobalFunctions.MsgBox("Error loading snapshot", MsgBoxStyle.Information, "The Key", False)
@@ -84,8 +84,8 @@ Public Class VersionViewer
 
                 Dim rresult() As DataRow
 
-                ' Rows are matched on UID, so a row in the second checked item with no match in
-                ' the first is listed with a blank old value. A row that exists only in the first
+                ' Rows are matched on UID, so a row in the newer checked item with no match in
+                ' the older is listed with a blank old value. A row that exists only in the older
                 ' item is never listed.
                 rresult = ds1.Tables(dt.TableName).Select("[UID] = " & DataAccess.dbS(DataAccess.dbnonull(dr("uid"))))
 
@@ -96,7 +96,7 @@ Public Class VersionViewer
                     ' Nothing in original.. add row to grid
                     If rresult.Length > 0 Then
                         Try
-                            ' If a column exists only in the second item's table, the field is
+                            ' If a column exists only in the newer item's table, the field is
                             ' skipped rather than reported.
                             If Not ds1.Tables(dt.TableName).Columns.IndexOf(Col.ColumnName) = -1 Then
 
@@ -193,6 +193,9 @@ Public Class VersionViewer
                 Catch ex As Exception
                     GlobalApp.AddMIerror("Snapshot load error - " & ex.Message, "")
                     GlobalFunctions.LogError("Error loading snapshot", False, True)
+                    If row.RowState = DataRowState.Unchanged Then
+                        System.IO.File.Delete(GlobalApp.GetTempPath & row.DocRef & "." & row.ext)
+                    End If
 
                     Return Nothing
                 End Try
@@ -249,6 +252,7 @@ Public Class VersionViewer
         frm.ViewData(c)
         frm.Text = "Fact Find Snapshot taken " & lstDocs.CheckedItems.Item(0).Text
         frm.ShowDialog()
+        frm.Dispose()
 
         ' Rebuilds the list after the viewer closes, then re-checks the viewed entry by its text.
         VersionViewer_Load(Nothing, Nothing)

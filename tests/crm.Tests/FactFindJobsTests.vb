@@ -703,4 +703,40 @@ Public Class FactFindJobsTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' J13: the previous versions compare the current fact find with a snapshot taken before, the
+    ''' snapshot's value as the old one and the current value as the new.
+    ''' </summary>
+    <Fact>
+    Public Sub PreviousVersionsCompareShowsTheSnapshotsValueAsTheOldOne()
+        crm.GlobalApp.User.SetValue("FFsnapChanges", "True")
+        Try
+            AddClient("Colin", "Comparesmith")
+            Dim screen As crm.FactFindNew.ClientFactFind = OpenFactFind()
+            Find(Of CheckBox)(screen.FactFindPanel.Controls(0), "chkMortgage").Checked = True
+            For Each income As String In {"30000", "40000"}
+                Find(Of crm.NumberBox)(screen.FactFindPanel.Controls(0), "numGrossIncome1").Text = income
+                MoveTo(Of crm.ClientFactFindSelector)("ClientFactfind")
+                screen = OpenFactFind()
+            Next
+            Dim changes As DataTable = Nothing
+            Answered(Sub(f)
+                         Dim versions As crm.VersionViewer = TryCast(f, crm.VersionViewer)
+                         If versions IsNot Nothing AndAlso changes Is Nothing Then
+                             ' The current fact find and the oldest snapshot, on the second tab.
+                             versions.TabControl1.SelectedTab = versions.TabPage2
+                             versions.lstDocs.SetItemChecked(0, True)
+                             versions.lstDocs.SetItemChecked(versions.lstDocs.Items.Count - 1, True)
+                             versions.btnCompare.PerformClick()
+                             changes = DirectCast(versions.DataGrid1.DataSource, DataSet).Tables("Changes")
+                         End If
+                         f.Close()
+                     End Sub, Sub() ClickLink(screen.lnkPrevoius))
+            Dim changed As DataRow = changes.Select("Data = 'TotalIncomePA'").Single
+            Assert.Equal({"30000", "40000"}, {CStr(changed("Old Value")), CStr(changed("New Value"))})
+        Finally
+            crm.GlobalApp.User.SetValue("FFsnapChanges", "")
+        End Try
+    End Sub
+
 End Class
