@@ -26,6 +26,7 @@ Public Class ViewBranchDropdownList
             ' becomes a single fixed entry and the combo is disabled.
             Case String.Compare(ViewBranch, "all", True) = 0
                 cboBranch.Items.Add("All")
+                cboBranch.Enabled = Not mReadOnly
                 GlobalApp.User.FillBranchCombo(cboBranch)
                 cboBranch.SelectedIndex = 0
             Case Else
