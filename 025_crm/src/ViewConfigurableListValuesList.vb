@@ -57,8 +57,8 @@ Public Class ViewConfigurableListValuesList
             If System.ComponentModel.LicenseManager.UsageMode = System.ComponentModel.LicenseUsageMode.Designtime Then
                 Exit Property
             End If
-            If value Is Nothing Then Exit Property
             m_tb = value
+            If value Is Nothing Then Exit Property
             bs.DataSource = m_tb
             DoBestSort()
         End Set
@@ -140,10 +140,10 @@ Public Class ViewConfigurableListValuesList
         System.Windows.Forms.Cursor.Current = Windows.Forms.Cursors.Default
         Try
             If (mDragTargetIndicatorLastPosY > -1) Then
-                Dim g As Graphics
                 Dim r As Rectangle = dgv.GetCellDisplayRectangle(0, 0, True)
-                g = Graphics.FromHwnd(dgv.Handle)
-                g.DrawLine(New Pen(dgv.BackColor), r.X, mDragTargetIndicatorLastPosY, r.Width, mDragTargetIndicatorLastPosY) ' Draw The Dragble line indicator
+                Using g As Graphics = Graphics.FromHwnd(dgv.Handle), pn As New Pen(dgv.BackColor)
+                    g.DrawLine(pn, r.X, mDragTargetIndicatorLastPosY, r.Width, mDragTargetIndicatorLastPosY) ' Draw The Dragble line indicator
+                End Using
             End If
         Catch ex As Exception
             'Not important, general graphics exception
@@ -185,7 +185,11 @@ Public Class ViewConfigurableListValuesList
         PlaceDraggedAboveMouseOverDestination = r.Contains(p)                                   'Yes there is a math method to do this .. but, I like my way better! ;-)
         Dim g As Graphics = Graphics.FromHwnd(dgv.Handle)
         ' Erases the previous indicator by redrawing it in the background colour.
-        If (mDragTargetIndicatorLastPosY > -1) Then g.DrawLine(New Pen(dgv.BackColor), r.X, mDragTargetIndicatorLastPosY, r.Width, mDragTargetIndicatorLastPosY) 'Remove the last line drawn
+        If (mDragTargetIndicatorLastPosY > -1) Then
+            Using pn As New Pen(dgv.BackColor)
+                g.DrawLine(pn, r.X, mDragTargetIndicatorLastPosY, r.Width, mDragTargetIndicatorLastPosY) 'Remove the last line drawn
+            End Using
+        End If
         ' Worked example: a row with Y = 40 and height 22. A mouse at Y = 55 gives a probe point
         ' at 44, inside the row, so the line goes to the row's bottom at 62. A mouse at Y = 45
         ' gives 34, outside the row, so the line goes to its top at 40.
@@ -194,13 +198,16 @@ Public Class ViewConfigurableListValuesList
         ' A line on the dragged row's own top or bottom edge would not move it. Resetting to -1
         ' makes the drop raise nothing.
         If (Not mDragTargetIndicatorLastPosY = rDraggedSourceRow.Top) And (Not mDragTargetIndicatorLastPosY = rDraggedSourceRow.Bottom) Then
-            g.DrawLine(New Pen(Color.Red), r.X, mDragTargetIndicatorLastPosY, r.Width, mDragTargetIndicatorLastPosY) ' Draw The Dragble line indicator
+            Using pn As New Pen(Color.Red)
+                g.DrawLine(pn, r.X, mDragTargetIndicatorLastPosY, r.Width, mDragTargetIndicatorLastPosY) ' Draw The Dragble line indicator
+            End Using
             ' The target's sequence, plus 1 when the line is at its bottom edge. With a target
             ' sequence of 5, a drop in its lower half gives 6 and one in its upper half gives 5.
             mDragSourceNewDisplaySequence = dgv.Rows(MouseOverRowIndex).Cells("DisplaySequence").Value + IIf(PlaceDraggedAboveMouseOverDestination, 1, 0) 'When OnDragDrop - Do the chaneg of sequence
         Else
             mDragTargetIndicatorLastPosY = -1
         End If
+        g.Dispose()
     End Sub
 
     Private Sub dgv_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgv.KeyDown
@@ -217,7 +224,7 @@ Public Class ViewConfigurableListValuesList
             Case Else
                 ' For letter and digit keys, KeyCode equals the character code of the uppercase
                 ' letter or the digit.
-                If Chr(e.KeyCode) Like "[A-Z,a-z,0-9]" Then
+                If Chr(e.KeyCode) Like "[A-Z0-9]" Then
                     Dim r As ListsRow
                     ' The loop does not stop at a match. The last matching row in table order
                     ' wins, not the first row shown in the grid.
