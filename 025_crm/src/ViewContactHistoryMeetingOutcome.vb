@@ -56,6 +56,7 @@ Public Class ViewContactHistoryMeetingOutcome
                 Case ContactHistoryMeetingOutcome.SignUp, ContactHistoryMeetingOutcome.AppliedFor, ContactHistoryMeetingOutcome.FurtherMeeting, ContactHistoryMeetingOutcome.NoOutcome
                     ' Each outcome's enum value must be one above its list position for this to
                     ' pick the right item.
+                    cbo_Populate()
                     cbo.SelectedIndex = Value - 1
                 Case Else
                     cbo.SelectedIndex = -1
