@@ -41,9 +41,9 @@ Public Class ViewContactHistoryType
                     End If
                 Next
                 ' A stored text no longer in the list is added at the top so it still shows. It
-                ' counts as a meeting when it contains "meeting".
+                ' counts as a meeting when it contains "meeting" in any letter case.
                 If found = False Then
-                    Dim tmp As New ContactHistory(Value, InStr(Value, "meeting") > 0)
+                    Dim tmp As New ContactHistory(Value, InStr(Value, "meeting", CompareMethod.Text) > 0)
                     cbo.Items.Insert(0, tmp)
                     cbo.SelectedItem = tmp
                 End If
