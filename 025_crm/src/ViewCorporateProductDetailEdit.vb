@@ -88,13 +88,13 @@ Public Class ViewCorporateProductDetailEdit
 
     ''' <summary>
     ''' Ticking one type disables the other, so at most one can be ticked; unticking it enables the
-    ''' other again.
+    ''' other again while editing.
     ''' </summary>
     Private Sub cbxGIProduct_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbxGIProduct.CheckedChanged
-        cbxRepaymentType.Enabled = Not cbxGIProduct.Checked
+        cbxRepaymentType.Enabled = EditMode AndAlso Not cbxGIProduct.Checked
     End Sub
 
     Private Sub cbxRepaymentType_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbxRepaymentType.CheckedChanged
-        cbxGIProduct.Enabled = Not cbxRepaymentType.Checked
+        cbxGIProduct.Enabled = EditMode AndAlso Not cbxRepaymentType.Checked
     End Sub
 End Class
