@@ -73,8 +73,8 @@ Public Class ViewCorporateProductDetailEdit
     End Property
     Public ReadOnly Property IsValid() As Boolean Implements IViewDetailEdit(Of CorporateProductRow).IsValid
         Get
-            If txtCode.Text.Length <= 0 Then Return False
-            If txtDescription.Text.Length <= 0 Then Return False
+            If txtCode.Text.Trim().Length <= 0 Then Return False
+            If txtDescription.Text.Trim().Length <= 0 Then Return False
             ' At least one product type must be ticked.
             If (Not cbxGIProduct.Checked) AndAlso (Not cbxRepaymentType.Checked) Then Return False
             Return True

@@ -84,8 +84,8 @@ Public Class ViewCorporateProviderDetailEdit
 
     Public ReadOnly Property IsValid() As Boolean Implements IViewDetailEdit(Of CorporateProviderRow).IsValid
         Get
-            If txtCode.Text.Length <= 0 Then Return False
-            If txtDescription.Text.Length <= 0 Then Return False
+            If txtCode.Text.Trim().Length <= 0 Then Return False
+            If txtDescription.Text.Trim().Length <= 0 Then Return False
             ' At least one role must be set.
             If Not cbxLender.Checked AndAlso _
                Not cbxInsurer.Checked AndAlso _
@@ -110,31 +110,31 @@ Public Class ViewCorporateProviderDetailEdit
     ''' unchecked.
     ''' </summary>
     Private Sub cbxLender_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cbxLender.CheckedChanged
-        cbxPackager.Enabled = Not (cbxLender.Checked Or cbxInsurer.Checked)
-        cbxGINetwork.Enabled = Not (cbxLender.Checked Or cbxInsurer.Checked)
+        cbxPackager.Enabled = EditMode AndAlso Not (cbxLender.Checked Or cbxInsurer.Checked)
+        cbxGINetwork.Enabled = EditMode AndAlso Not (cbxLender.Checked Or cbxInsurer.Checked)
     End Sub
 
     Private Sub cbxInsurer_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cbxInsurer.CheckedChanged
-        cbxPackager.Enabled = Not (cbxLender.Checked Or cbxInsurer.Checked)
-        cbxGINetwork.Enabled = Not (cbxLender.Checked Or cbxInsurer.Checked)
+        cbxPackager.Enabled = EditMode AndAlso Not (cbxLender.Checked Or cbxInsurer.Checked)
+        cbxGINetwork.Enabled = EditMode AndAlso Not (cbxLender.Checked Or cbxInsurer.Checked)
     End Sub
 
     ''' <summary>
     ''' Packager excludes every other role, and unchecking it enables them again.
     ''' </summary>
     Private Sub cbxPackager_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cbxPackager.CheckedChanged
-        cbxLender.Enabled = Not cbxPackager.Checked
-        cbxInsurer.Enabled = Not cbxPackager.Checked
-        cbxGINetwork.Enabled = Not cbxPackager.Checked
+        cbxLender.Enabled = EditMode AndAlso Not cbxPackager.Checked
+        cbxInsurer.Enabled = EditMode AndAlso Not cbxPackager.Checked
+        cbxGINetwork.Enabled = EditMode AndAlso Not cbxPackager.Checked
     End Sub
 
     ''' <summary>
     ''' GI Network excludes every other role in the same way.
     ''' </summary>
     Private Sub cbxGINetwork_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cbxGINetwork.CheckedChanged
-        cbxLender.Enabled = Not cbxGINetwork.Checked
-        cbxInsurer.Enabled = Not cbxGINetwork.Checked
-        cbxPackager.Enabled = Not cbxGINetwork.Checked
+        cbxLender.Enabled = EditMode AndAlso Not cbxGINetwork.Checked
+        cbxInsurer.Enabled = EditMode AndAlso Not cbxGINetwork.Checked
+        cbxPackager.Enabled = EditMode AndAlso Not cbxGINetwork.Checked
     End Sub
 
 End Class

@@ -85,10 +85,10 @@ Public Class ViewSourcingSystemProviderDetailEdit
     Public ReadOnly Property IsValid() As Boolean Implements IViewDetailEdit(Of crmDBA.dsCorporate.SourcingSystemProviderRow).IsValid
         Get
 
-            ' A valid entry needs both text fields non-empty and a selected system whose Id is
-            ' above zero.
-            If txtProviderDescription.Text.Length <= 0 Then Return False
-            If txtProviderCode.Text.Length <= 0 Then Return False
+            ' A valid entry needs both text fields non-empty once trimmed, as Data stores them, and
+            ' a selected system whose Id is above zero.
+            If txtProviderDescription.Text.Trim.Length <= 0 Then Return False
+            If txtProviderCode.Text.Trim.Length <= 0 Then Return False
             If (mSourcingSystemItems.SelectedItem Is Nothing) OrElse (mSourcingSystemItems.SelectedItem.Id <= 0) Then Return False
 
             Return True

@@ -811,6 +811,24 @@ Public Class SetupJobsTests
         Assert.True(outcomeEnabled)
     End Sub
 
+    ''' <summary>
+    ''' J44's provider dialog: a code of spaces alone, which the dialog would store trimmed to
+    ''' nothing, leaves Save disabled.
+    ''' </summary>
+    <Fact>
+    Public Sub ProviderWithABlankCodeCannotBeSaved()
+        Assert.Empty(Open("SetupCorporateMaintenance"))
+        Dim screen As crm.CorporateMaintenance = Assert.IsType(Of crm.CorporateMaintenance)(crm.Main.CurrentScreen)
+        Dim saveEnabled As Boolean = True
+        Assert.Empty(Driving(Of crm.frmCorporateProviderDetailEdit)(Sub(f)
+                                                                         Control(Of TextBox)(f, "txtCode").Text = "   "
+                                                                         Control(Of TextBox)(f, "txtDescription").Text = "Blank Building Society"
+                                                                         Control(Of CheckBox)(f, "cbxLender").Checked = True
+                                                                         saveEnabled = Control(Of Button)(f, "btnSave").Enabled
+                                                                         Control(Of Button)(f, "btnCancel").PerformClick()
+                                                                     End Sub, Sub() Control(Of Button)(screen, "NewProvider").PerformClick()))
+        Assert.False(saveEnabled)
+    End Sub
 
     ''' <summary>
     ''' In the reason-why letter set-up, a group heading picked under one product type is
