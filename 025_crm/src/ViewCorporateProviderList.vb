@@ -119,7 +119,7 @@ Public Class ViewCorporateProviderList
             Case Else
                 If e.KeyCode = Keys.F And e.Control Then
                     FindInDGV.ShowDialog(mFindInDGVParams, Me.FindForm)
-                ElseIf Chr(e.KeyCode) Like "[A-Z,a-z,0-9]" Then
+                ElseIf (e.KeyCode >= Keys.A AndAlso e.KeyCode <= Keys.Z) OrElse (e.KeyCode >= Keys.D0 AndAlso e.KeyCode <= Keys.D9) Then
                     ' A clone is used so the typed letter does not replace the value that F3
                     ' repeats, and no not-found message pops up while typing.
                     sTmp = mFindInDGVParams.Clone

@@ -127,7 +127,7 @@ Public Class ViewSourcingSystemProviderList
             Case Else
                 If e.KeyCode = Keys.F And e.Control Then
                     FindInDGV.ShowDialog(mFindInDGVParams, Me.FindForm)
-                ElseIf Chr(e.KeyCode) Like "[A-Z,a-z,0-9]" Then
+                ElseIf (e.KeyCode >= Keys.A AndAlso e.KeyCode <= Keys.Z) OrElse (e.KeyCode >= Keys.D0 AndAlso e.KeyCode <= Keys.D9) Then
                     ' Works on a copy so the saved find text and the not-found messages are kept.
                     fp = mFindInDGVParams.Clone
                     With fp
