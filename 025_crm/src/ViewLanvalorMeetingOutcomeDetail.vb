@@ -180,7 +180,7 @@ Public Class ViewLanvalorMeetingOutcomeDetail
         'SUNP type
         gbxSUNP.ForeColor = IIf(SUNPTypeRequired, SystemColors.Highlight, SystemColors.GrayText)
         rbAIP.Enabled = SUNPTypeRequired
-        rbAIP.ForeColor = IIf(mRequired, SystemColors.ControlText, SystemColors.GrayText)
+        rbAIP.ForeColor = IIf(SUNPTypeRequired, SystemColors.ControlText, SystemColors.GrayText)
         rbPAM.Enabled = SUNPTypeRequired
         rbPAM.ForeColor = rbAIP.ForeColor
         lnkHeadStartCard.Enabled = SUNPTypeRequired
