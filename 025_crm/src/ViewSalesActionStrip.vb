@@ -70,7 +70,7 @@ Partial Public Class ViewSalesActionStrip
         End Set
     End Property
 
-    <System.ComponentModel.DefaultValue(False)> _
+    <System.ComponentModel.DefaultValue(True)> _
     Public Property DeleteVisible() As Boolean
         Get
             Return btnDelete.Visible
