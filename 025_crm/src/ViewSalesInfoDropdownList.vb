@@ -16,6 +16,7 @@ Public Class ViewSalesInfoDropdownList
 
     Private Sub ViewSalesInfoDropdownList_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         mSaleItems = New SaleItems(cboSale)
+        PopulateSaleDropdownlist(mShowOptionForAll)
     End Sub
 
     <System.ComponentModel.Browsable(True)> _
@@ -53,17 +54,16 @@ Public Class ViewSalesInfoDropdownList
             bs.DataSource = ds
             ' In the designer the binding stays on the empty designer dataset.
             If System.ComponentModel.LicenseManager.UsageMode = System.ComponentModel.LicenseUsageMode.Designtime Then Exit Property
-            If value Is Nothing Then Exit Property
             m_tb = value
-            bs.DataSource = m_tb
+            If value IsNot Nothing Then bs.DataSource = m_tb
             PopulateSaleDropdownlist(mShowOptionForAll)
         End Set
     End Property
 
     Private Sub PopulateSaleDropdownlist(ByVal ShowOptionForAll As Boolean)
         mPopulatingSaleDropdownlist = True
-        ' mSaleItems is created only in Load. Until then, setting Data or ShowOptionForAll leaves
-        ' the dropdown empty.
+        ' mSaleItems is created only in Load. Until then nothing is added here; Load fills the
+        ' dropdown.
         If Not mSaleItems Is Nothing Then
             mSaleItems.Clear()
             If ShowOptionForAll Then
