@@ -89,6 +89,7 @@ Public Class ViewSourcingSystemProviderDetailEdit
             ' a selected system whose Id is above zero.
             If txtProviderDescription.Text.Trim.Length <= 0 Then Return False
             If txtProviderCode.Text.Trim.Length <= 0 Then Return False
+            If mSourcingSystemItems Is Nothing Then Return False
             If (mSourcingSystemItems.SelectedItem Is Nothing) OrElse (mSourcingSystemItems.SelectedItem.Id <= 0) Then Return False
 
             Return True
