@@ -55,6 +55,7 @@ Public Class ViewTaskList
         ' When GlobalApp.User is Nothing, the grid keeps its designer styles.
         If GlobalApp.User Is Nothing Then Exit Sub
         GridStyles.SetGridStyle(dgv, False, True)
+        PriorityColors.Load()
     End Sub
 
     Private mProductId As String = String.Empty
