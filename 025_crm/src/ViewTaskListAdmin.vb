@@ -82,6 +82,9 @@ Public Class ViewTaskListAdmin
         End Sub
 
         Private Sub m_ViewEditStrip_OnNewClick() Handles m_ViewEditStrip.OnNewClick, m_ViewList.OnNew
+            If mReadOnly Then
+                Exit Sub
+            End If
             ' The task is created before the dialog opens, so it exists even if the dialog is
             ' closed without saving.
             Dim TaskID As String = GlobalApp.ClientData.CreateTask(mProductId)
@@ -115,7 +118,7 @@ Public Class ViewTaskListAdmin
             Set(ByVal value As Boolean)
                 mReadOnly = value
                 ' Only New and Delete are blocked; Edit stays tied to the selection.
-                m_ViewEditStrip.NewEnabled = Not value
+                m_ViewEditStrip.NewEnabled = Not value AndAlso GlobalApp.ClientData IsNot Nothing
                 m_ViewEditStrip.DeleteEnabled = Not value
             End Set
         End Property
