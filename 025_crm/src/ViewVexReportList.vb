@@ -86,12 +86,12 @@ Public Class ViewVexReportList
     Private Sub ViewXMLReceived()
         If SelectedRow Is Nothing Then Return
         Dim VEx As New VExData(GlobalApp.DBsettings, Nothing)
-        DisplayData(VEx.GetCallbackXML_ByCallbackID(SelectedRow.CallbackID), String.Format("XML Received {0:dd MMM yyyy hh:mm}", SelectedRow.Received))
+        DisplayData(VEx.GetCallbackXML_ByCallbackID(SelectedRow.CallbackID), String.Format("XML Received {0:dd MMM yyyy HH:mm}", SelectedRow.Received))
     End Sub
     Private Sub ViewErrorMessage()
         If SelectedRow Is Nothing Then Return
         Dim VEx As New VExData(GlobalApp.DBsettings, Nothing)
-        DisplayData(VEx.GetCallbackErrorMessage_ByCallbackID(SelectedRow.CallbackID), String.Format("Error message for XML Received {0:dd MMM yyyy hh:mm}", SelectedRow.Received))
+        DisplayData(VEx.GetCallbackErrorMessage_ByCallbackID(SelectedRow.CallbackID), String.Format("Error message for XML Received {0:dd MMM yyyy HH:mm}", SelectedRow.Received))
     End Sub
     Private Sub btnCloseData_Click(sender As Object, e As EventArgs) Handles btnCloseData.Click
         HideData()

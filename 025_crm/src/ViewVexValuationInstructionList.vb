@@ -90,7 +90,7 @@ Public Class ViewVexValuationInstructionList : Implements IViewList(Of VExValuat
             Case "1"
                 Dim valInstWD As New KeyValuationInstructionWizardData(New crmDBA.VEx.Instruction)
                 crmDBA.DataAccess.LoadClassFromXML(valuationInstructionXML, valInstWD)
-                DisplayData(crmDBA.DataAccess.SaveClass(valInstWD.Instruction), String.Format("XML Submitted {0:dd MMM yyyy hh:mm}", SelectedRow.LastUpdated))
+                DisplayData(crmDBA.DataAccess.SaveClass(valInstWD.Instruction), String.Format("XML Submitted {0:dd MMM yyyy HH:mm}", SelectedRow.LastUpdated))
         End Select
 
     End Sub
@@ -99,7 +99,7 @@ Public Class ViewVexValuationInstructionList : Implements IViewList(Of VExValuat
         If Me.SelectedRow Is Nothing Then Return
         Dim vexClass As crmDBA.VEx.VExData = New crmDBA.VEx.VExData(GlobalApp.DBsettings, Nothing)
         Dim errorMsg As String = vexClass.GetValuationInstructionErrorMessage(SelectedRow.ClientRef, SelectedRow.ID)
-        DisplayData(errorMsg, String.Format("Error message {0:dd MMM yyyy hh:mm}", SelectedRow.LastUpdated))
+        DisplayData(errorMsg, String.Format("Error message {0:dd MMM yyyy HH:mm}", SelectedRow.LastUpdated))
 
     End Sub
 
