@@ -99,14 +99,14 @@ Public Class ViewVexStatusList
     Private Sub ViewXMLReceived()
         If SelectedRow IsNot Nothing Then
             Dim BR As crmDBA.VEx.VExData = New crmDBA.VEx.VExData(GlobalApp.DBsettings, Nothing)
-            DisplayData(BR.GetCallbackXML_ByCallbackID(SelectedRow.CallbackID), String.Format("XML Received {0:dd MMM yyyy hh:mm}", SelectedRow.Received))
+            DisplayData(BR.GetCallbackXML_ByCallbackID(SelectedRow.CallbackID), String.Format("XML Received {0:dd MMM yyyy HH:mm}", SelectedRow.Received))
         End If
     End Sub
 
     Private Sub ViewErrorMessage()
         If SelectedRow IsNot Nothing Then
             Dim BR As crmDBA.VEx.VExData = New crmDBA.VEx.VExData(GlobalApp.DBsettings, Nothing)
-            DisplayData(BR.GetCallbackErrorMessage_ByCallbackID(SelectedRow.CallbackID), String.Format("Error message for XML Received {0:dd MMM yyyy hh:mm}", SelectedRow.Received))
+            DisplayData(BR.GetCallbackErrorMessage_ByCallbackID(SelectedRow.CallbackID), String.Format("Error message for XML Received {0:dd MMM yyyy HH:mm}", SelectedRow.Received))
         End If
     End Sub
 
