@@ -39,8 +39,8 @@ Public Class ViewWizardPage_InstructionProperty
                     With mData.KeyInstruction.Instruction.InsertInstruction
                         With .[New].Address
                             Me.lblStreet.Text = .Street
-                            Me.lblArea.Text = .District
-                            Me.lblDistrict.Text = .Area
+                            Me.lblArea.Text = .Area
+                            Me.lblDistrict.Text = .District
                             Me.lblCity.Text = .City
                             Me.lblPostcode.Text = .PostCode
                         End With
