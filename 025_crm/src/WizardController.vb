@@ -149,7 +149,7 @@ Public Class WizardController
         If myEventArgs.Cancel = False Then
             ' Only a page assigned by a handler is checked against the list. A target of Nothing
             ' ends the wizard instead of switching pages.
-            If myEventArgs.TargetPageWasSet = True Then
+            If myEventArgs.TargetPageWasSet = True AndAlso myEventArgs.TargetPage IsNot Nothing Then
                 VerifyPage(myEventArgs.TargetPage)
             End If
 
