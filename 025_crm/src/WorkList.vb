@@ -50,6 +50,7 @@ Public Class WorkList
                 AdminTree.Nodes.Clear()
                 Me.Enabled = False
             Else
+                Me.Enabled = True
                 ' A null NewBusiness flag is treated as new business.
                 If m_ProductRec.IsNewBusinessNull Then
                     BizComplete.Enabled = True
@@ -187,7 +188,6 @@ Final:
                 AdminNode.ImageIndex = 1
                 AdminNode.ForeColor = Color.Red
                 If row.TaskID <> "" Then
-                    AdminNode.Text &= ", task due "
                     TaskRow = GlobalApp.ClientData.DB.ClientTasks.FindByClientRefProductIDTaskID(GlobalApp.ClientData.ClientRef, m_ProductID, row.TaskID)
                     If Not TaskRow Is Nothing Then
                         If TaskRow.Status = "Not Required" Then
@@ -195,7 +195,7 @@ Final:
                             AdminNode.ForeColor = Color.Gray
                             AdminNode.Text &= ", not required"
                         Else
-                            AdminNode.Text &= TaskRow.DateDue
+                            AdminNode.Text &= ", task due " & TaskRow.DateDue
                             AdminNode.BackColor = Color.Yellow
                             FoundTask = False
                         End If
@@ -257,7 +257,8 @@ Final:
         Me.Complete.Enabled = False
         Me.ReasonForClosing.Enabled = False
 
-        Complete.Text = NewBusinessComplete
+        Complete.Text = "Re Open"
+        BizComplete.Text = "New Business Complete " & NewBusinessComplete
 
         ds = GlobalApp.ClientData.GetTasksByProduct(m_ProductID)
 
@@ -275,6 +276,7 @@ Final:
         ds = Nothing
     End Sub
     Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
+        MyBase.OnLoad(e)
         If GlobalApp.CurrentUser Is Nothing Then
             Return
         End If
@@ -294,9 +296,11 @@ Final:
         If AdminTree.SelectedNode Is Nothing Then
             GlobalFunctions.MsgBox("Please select the worklist you wish to delete", MsgBoxStyle.Information, "The Key", False)
         Else
-            If GlobalFunctions.MsgBox("Are you sure you want to delete the worklist '" & AdminTree.SelectedNode.Text & "'?", MsgBoxStyle.YesNo, "The Key", False) = MsgBoxResult.Yes Then
-                ' The selected node's text is passed as the worklist name.
-                GlobalApp.ClientData.DeleteAdminItems(m_ProductID, AdminTree.SelectedNode.Text)
+            Dim GroupNode As TreeNode = AdminTree.SelectedNode
+            If GroupNode.Parent IsNot Nothing Then GroupNode = GroupNode.Parent
+            If GlobalFunctions.MsgBox("Are you sure you want to delete the worklist '" & GroupNode.Text & "'?", MsgBoxStyle.YesNo, "The Key", False) = MsgBoxResult.Yes Then
+                ' The selected group node's text is passed as the worklist name.
+                GlobalApp.ClientData.DeleteAdminItems(m_ProductID, GroupNode.Text)
                 RefreshAdmin()
             End If
         End If
