@@ -33,6 +33,7 @@ Public Class CaseFees
     End Sub
 
     Private Sub ValidateInput()
+        btnOK.Enabled = False
         If (Not PaidIn.Checked And Not PaidOut.Checked) Then Return
         If Not IsNumeric(txtAmount.Text) Then Return
         If cboType.Text = "" Or cboMethod.Text = "" Then Return
