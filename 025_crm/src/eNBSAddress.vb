@@ -3,6 +3,8 @@ Partial Public Class eNBSAddress
 
     Private WithEvents _AddressLine1Textbox As System.Windows.Forms.TextBox
     Private WithEvents _AddressLine2Textbox As System.Windows.Forms.TextBox
+    Private WithEvents _AddressLine3Textbox As System.Windows.Forms.TextBox
+    Private WithEvents _AddressLine4Textbox As System.Windows.Forms.TextBox
     Private WithEvents _PostCodeTextbox As System.Windows.Forms.TextBox
 
     Public Event DataChanged()
@@ -34,6 +36,8 @@ Partial Public Class eNBSAddress
 
         Me._AddressLine1Textbox = Me.Address1.Line1
         Me._AddressLine2Textbox = Me.Address1.Line2
+        Me._AddressLine3Textbox = Me.Address1.Line3
+        Me._AddressLine4Textbox = Me.Address1.Line4
         Me._PostCodeTextbox = Me.Address1.TxtPostCode
 
         ' This is a case-sensitive substring match, so any loan purpose containing "Buy To Let"
@@ -68,9 +72,15 @@ Partial Public Class eNBSAddress
         End Get
         Set(ByVal Value As Boolean)
             Me._readOnly = Value
-            ' Setting this to False leaves the boxes disabled.
+            ' Setting this to False enables the boxes again.
             If Me._readOnly = True Then
                 SetReadonly()
+            Else
+                Me.Address1.Line1.Enabled = True
+                Me.Address1.Line2.Enabled = True
+                Me.Address1.Line3.Enabled = True
+                Me.Address1.Line4.Enabled = True
+                Me.Address1.TxtPostCode.Enabled = Not Me.Address1.chkNonUK.Checked
             End If
         End Set
     End Property
@@ -118,7 +128,7 @@ Partial Public Class eNBSAddress
 
     End Sub
 
-    Private Sub Address_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles _AddressLine1Textbox.TextChanged, _AddressLine2Textbox.TextChanged, _PostCodeTextbox.TextChanged
+    Private Sub Address_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles _AddressLine1Textbox.TextChanged, _AddressLine2Textbox.TextChanged, _AddressLine3Textbox.TextChanged, _AddressLine4Textbox.TextChanged, _PostCodeTextbox.TextChanged
         Me._isDirty = True
         isValid()
         RaiseEvent DataChanged()
