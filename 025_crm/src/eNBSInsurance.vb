@@ -48,6 +48,7 @@ Public Class eNBSInsurance
             Dim ldt As ClientDataSet.InsuranceDetailsRow = GlobalApp.ClientData.DB.InsuranceDetails.FindByClientRefID(Data.ClientRef, Data.ID)
             ' FindStringExact returns -1 when there is no match, which leaves nothing selected.
             Me.ComboBoxPassporting.SelectedIndex = Me.ComboBoxPassporting.FindStringExact(ldt.Country_Advice_Given_In)
+            _isdirty = False
         End If
     End Sub
 
@@ -107,8 +108,8 @@ Public Class eNBSInsurance
     End Sub
 
     ''' <summary>
-    ''' LoadData's SelectedIndex assignments also run this handler, so loading can mark the panel
-    ''' dirty. Validation runs on every change so the error icons stay current.
+    ''' LoadData's SelectedIndex assignments also run this handler; LoadData clears the dirty flag
+    ''' afterwards. Validation runs on every change so the error icons stay current.
     ''' </summary>
     Private Sub ControlValue_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumberBoxClientFee.TextChanged, NumberBoxPremium.TextChanged, NumberBoxProcfeeAmount.TextChanged, ComboBoxBasisOfAdvice.SelectedIndexChanged, ComboBoxFrequency.SelectedIndexChanged, ComboBoxPassporting.SelectedIndexChanged
         _isdirty = True
@@ -177,7 +178,7 @@ Public Class eNBSInsurance
         Dim clientenbsPersonalMaxValue As String = GlobalApp.User.GetValue("MaxENBSPremiumAmount", "25000")
         ' The warning fires only when the premium is strictly above this limit.
         Dim MaxClientENBSAmount As Decimal = 25000
-        Decimal.TryParse(clientenbsPersonalMaxValue, MaxClientENBSAmount)
+        If Not Decimal.TryParse(clientenbsPersonalMaxValue, MaxClientENBSAmount) Then MaxClientENBSAmount = 25000
         If Me.NumberBoxPremium.GetDecimal() > MaxClientENBSAmount Then
             MessageBox.Show("Your premium amount is " & ChrW(163) & Me.NumberBoxPremium.Text.ToString & " please check this is ok ?", "High Premium Warning [greater than " & ChrW(163) & MaxClientENBSAmount.ToString & "]", MessageBoxButtons.OK, MessageBoxIcon.Information)
             PremiumWarningOk = True
