@@ -132,7 +132,9 @@ Public Class frmConfigurableListDetail
                     .AutoSize = True
                     .Location = New Point(frmConfigurableListDetail.XMARGIN, yPos)
                     .ForeColor = SystemColors.ActiveCaption
-                    .Width = Me.CreateGraphics.MeasureString(.Text, Me.Font).Width
+                    Using g As Graphics = Me.CreateGraphics
+                        .Width = g.MeasureString(.Text, Me.Font).Width
+                    End Using
                     yPos += (.Size.Height + frmConfigurableListDetail.YGAP)
                     .TabIndex = tabIndex
                     tabIndex += 1
@@ -160,7 +162,9 @@ Public Class frmConfigurableListDetail
                         '..Measure maximum label width if label exists on control
                         If blnResetPosition = False Then
                             'Get the maximum label width
-                            aSize = Me.CreateGraphics.MeasureString(objListField.ScreenLabelText.ToString, Me.Font).Width
+                            Using g As Graphics = Me.CreateGraphics
+                                aSize = g.MeasureString(objListField.ScreenLabelText.ToString, Me.Font).Width
+                            End Using
                             If aSize > maxLabelWidth Then
                                 maxLabelWidth = aSize
                             End If
