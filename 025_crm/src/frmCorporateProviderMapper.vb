@@ -98,9 +98,9 @@ Public Class frmCorporateProviderMapper
 
         mController.LoadData(CurrentRow, True)
         ' These flags are set after LoadData, so edit events raised during the load do not change
-        ' tracking. mRowChanging stays True until the first row selection clears it.
+        ' tracking. mRowChanging starts False so the user's own edits change tracking at once.
         mAdding = True
-        mRowChanging = True
+        mRowChanging = False
         mTrackProviderDescription = True
 
         If Me.ShowDialog() = Windows.Forms.DialogResult.OK Then
