@@ -11,12 +11,14 @@ Public Class frmFindInDGV
     Private Shared mParams As FindInDGVParams = Nothing
 
     ''' <summary>
-    ''' Closing only hides the form. The single instance FindInDGV keeps is then reused, and its
+    ''' Closing by the user only hides the form. The single instance FindInDGV keeps is then reused, and its
     ''' column list and typed text survive until the next Display.
     ''' </summary>
     Private Sub frmFindInDGV_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        e.Cancel = True
-        Me.Visible = False
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Visible = False
+        End If
     End Sub
 
     Public Sub Display(ByVal Params As FindInDGVParams, Optional ByVal Owner As Windows.Forms.Form = Nothing)
