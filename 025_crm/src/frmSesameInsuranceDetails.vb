@@ -15,6 +15,7 @@ Public Class frmSesameInsuranceDetails
     Private _isDirty As Boolean
     Private _readonly As Boolean
     Private _isSaving As Boolean = False
+    Private _eNBSSaved As Boolean = False
 
     Public Sub ReadOnlyLoad(ByVal drProduct As crmDBA.ClientDataSet.ClientProductsRow) Implements Controller.ISubmiteNBS.ReadOnlyLoad
         ' While _isLoading is True, DataChanged events raised by the loads below do not mark the
@@ -153,7 +154,9 @@ Public Class frmSesameInsuranceDetails
         ' sets the dialog result.
         SaveToeNBS(Data)
 
-        Data.CorporateSubmissionStatusCode = -1 'Stop the eNBS indicator being shown in sourcing if we return to that screen
+        If _eNBSSaved Then
+            Data.CorporateSubmissionStatusCode = -1 'Stop the eNBS indicator being shown in sourcing if we return to that screen
+        End If
 
         _isDirty = False
 
@@ -259,7 +262,9 @@ Public Class frmSesameInsuranceDetails
 
 
         'Save the new data for this item
+        _eNBSSaved = False
         If InsuranceDetails_Insert(drInsuranceDetail) Then
+            _eNBSSaved = True
             ' Notification is only attempted after a successful insert. A blank recipient setting
             ' is treated the same as a failed send and falls through to the message box.
             If mMappingEmailMsg <> String.Empty Then
@@ -281,9 +286,11 @@ Public Class frmSesameInsuranceDetails
         End If
 
         ' Clears the whole table that owns the row, whether the insert succeeded or failed. The
-        ' snapshot below is also taken in both cases.
+        ' snapshot below is only taken when the insert succeeded.
         drInsuranceDetail.Table.Clear()
-        GlobalApp.ClientData.SaveFactFindSnaphot("eNBS submitted")
+        If _eNBSSaved Then
+            GlobalApp.ClientData.SaveFactFindSnaphot("eNBS submitted")
+        End If
     End Sub
 
     Private Function GetInsuranceDetailsByClientProduct(drProduct As crmDBA.ClientDataSet.ClientProductsRow) As dsSesame.InsuranceDetailsRow
