@@ -157,7 +157,7 @@ Public Class frmSesameMortgageDetails
                 If .DateLookupApplicationDate.HasValue Then
                     Data.Application_Date = .DateLookupApplicationDate.DateValue
                 Else
-                    Data.Application_Date = Nothing
+                    Data.SetApplication_DateNull()
                 End If
             End If
         End With
@@ -257,6 +257,7 @@ Public Class frmSesameMortgageDetails
         crmDBA.SesameData.DBSetting = GlobalApp.DBsettings
         If crmDBA.SesameData.MortgageDetails_Save(drMortgage) Then
             SaveToKey(drProduct)
+            GlobalApp.ClientData.SaveFactFindSnaphot("eNBS submitted")
 
             ' The email goes only when mMappingEmailMsg is non-empty. With no address configured,
             ' e stays False and the warning box is shown instead.
@@ -275,10 +276,9 @@ Public Class frmSesameMortgageDetails
         Else
             System.Windows.Forms.MessageBox.Show("An unexpected error occurred when saving eNBS Mortgage Details.", "eNBS Mortgage Details", System.Windows.Forms.MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
-        ' This runs whether or not the save succeeded. It empties the whole table holding the row,
-        ' and the snapshot is taken even after a failed save.
+        ' This runs whether or not the save succeeded. It empties the whole table holding the row.
+        ' The snapshot is taken only after a successful save.
         drMortgage.Table.Clear()
-        GlobalApp.ClientData.SaveFactFindSnaphot("eNBS submitted")
 
     End Sub
     Private _isLoading As Boolean
