@@ -55,7 +55,9 @@ Partial Public Module DataAccess
         Dim _stream As System.IO.Stream = _assembly.GetManifestResourceStream(strName)
         If _stream IsNot Nothing Then
             _textStreamReader = New System.IO.StreamReader(_stream)
-            Return _textStreamReader.ReadToEnd()
+            Using _textStreamReader
+                Return _textStreamReader.ReadToEnd()
+            End Using
         End If
         Return ""
     End Function

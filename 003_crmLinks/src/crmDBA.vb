@@ -76,8 +76,9 @@ Module WinAppMiscFunctions
         Dim mystream As Stream
         mystream = System.Reflection.Assembly.GetExecutingAssembly().GetManifestResourceStream(strName)
         If Not (mystream Is Nothing) Then
-            Dim mystreamreader As StreamReader = New StreamReader(mystream)
-            Return mystreamreader.ReadToEnd
+            Using mystreamreader As StreamReader = New StreamReader(mystream)
+                Return mystreamreader.ReadToEnd
+            End Using
         Else
             Return ""
         End If

@@ -8,8 +8,9 @@ Module WinAppMiscFunctions
         Dim currentAssembly As [Assembly] = [Assembly].GetExecutingAssembly()
         Dim file As Stream = currentAssembly.GetManifestResourceStream(strName)
         If Not file Is Nothing Then
-            Dim sr As StreamReader = New StreamReader(file)
-            strReturn = sr.ReadToEnd()
+            Using sr As StreamReader = New StreamReader(file)
+                strReturn = sr.ReadToEnd()
+            End Using
             Return (strReturn)
         End If
 
