@@ -14,6 +14,10 @@ Public Class frmError
     End Sub
 
     Private printFont As System.Drawing.Font
+    ''' <summary>
+    ''' The report lines not yet printed; filled as each print run begins.
+    ''' </summary>
+    Private printReader As IO.StringReader
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Clipboard.SetDataObject(txtError.Text)
     End Sub
@@ -32,6 +36,7 @@ Public Class frmError
             If printFont IsNot Nothing Then printFont.Dispose()
             printFont = New Font("Arial", 10)
             Dim pd As New Printing.PrintDocument
+            AddHandler pd.BeginPrint, AddressOf pd_BeginPrint
             AddHandler pd.PrintPage, AddressOf pd_PrintPage
 
             'PRINT PREVIEW DIALOG
@@ -45,6 +50,10 @@ Public Class frmError
         End Try
     End Sub
 
+    Private Sub pd_BeginPrint(ByVal sender As Object, ByVal ev As PrintEventArgs)
+        printReader = New IO.StringReader(Now() & vbCrLf & txtError.Text)
+    End Sub
+
     Private Sub pd_PrintPage(ByVal sender As Object, ByVal ev As PrintPageEventArgs)
         Dim I As Integer = 0
         Dim LeftMargin As Single = ev.MarginBounds.Left
@@ -52,15 +61,16 @@ Public Class frmError
         Dim PageText As String = Nothing
         Dim Left As Single = 0
         Dim YPos As Single = 0
-        PageText = Now() & vbCrLf & txtError.Text
-        YPos = TopMargin + (I * printFont.GetHeight(ev.Graphics))
+        ' Line by line; the lines that do not fit on this page go on the next one.
+        While I < ev.MarginBounds.Height / printFont.GetHeight(ev.Graphics) AndAlso printReader.Peek() <> -1
+            PageText = printReader.ReadLine()
+            YPos = TopMargin + (I * printFont.GetHeight(ev.Graphics))
 
-        ev.Graphics.DrawString(PageText, printFont, Brushes.Black, LeftMargin, YPos, New StringFormat)
+            ev.Graphics.DrawString(PageText, printFont, Brushes.Black, LeftMargin, YPos, New StringFormat)
 
-        I += 1
-
-        ' Only one page is ever produced.
-        ev.HasMorePages = False
+            I += 1
+        End While
+        ev.HasMorePages = printReader.Peek() <> -1
     End Sub
 
 End Class

@@ -39,6 +39,10 @@ Public Class frmError
     ''' Set in cmdPrint_Click before the preview renders; pd_PrintPage depends on it.
     ''' </summary>
     Private printFont As Font
+    ''' <summary>
+    ''' The report lines not yet printed; filled as each print run begins.
+    ''' </summary>
+    Private printReader As IO.StringReader
     Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
 
         Try
@@ -49,6 +53,7 @@ Public Class frmError
             ' Create a new PrintDocument. The PrintDocument is used to send output to
             ' the printer.
             Dim pd As New System.Drawing.Printing.PrintDocument
+            AddHandler pd.BeginPrint, AddressOf pd_BeginPrint
             AddHandler pd.PrintPage, AddressOf pd_PrintPage
 
             ' Show the document in a print preview.
@@ -62,6 +67,10 @@ Public Class frmError
         End Try
     End Sub
 
+    Private Sub pd_BeginPrint(ByVal sender As System.Object, ByVal ev As PrintEventArgs)
+        printReader = New IO.StringReader(Now & vbCrLf & txtError.Text)
+    End Sub
+
     Private Sub pd_PrintPage(ByVal sender As System.Object, _
         ByVal ev As System.Drawing.Printing.PrintPageEventArgs)
 
@@ -72,19 +81,20 @@ Public Class frmError
         Dim topMargin As Single = ev.MarginBounds.Top
         Dim line As String = Nothing
 
-        ' The timestamp and the whole report are drawn as one string on a single page, since
-        ' HasMorePages is always False.
-        line = Now & vbCrLf & txtError.Text
+        ' The timestamp and the report are drawn line by line; the lines that do not fit on this
+        ' page go on the next one.
+        linesPerPage = ev.MarginBounds.Height / printFont.GetHeight(ev.Graphics)
+        While count < linesPerPage AndAlso printReader.Peek() <> -1
+            line = printReader.ReadLine()
+            YPosition = topMargin + (count * printFont.GetHeight(ev.Graphics))
 
-        ' count is always 0 here, so drawing starts at the top margin.
-        YPosition = topMargin + (count * printFont.GetHeight(ev.Graphics))
+            ev.Graphics.DrawString(line, printFont, System.Drawing.Brushes.Black, _
+                leftMargin, YPosition, New StringFormat)
 
-        ev.Graphics.DrawString(line, printFont, System.Drawing.Brushes.Black, _
-            leftMargin, YPosition, New StringFormat)
-
-        ' Increment the line count.
-        count = count + 1
-        ev.HasMorePages = False
+            ' Increment the line count.
+            count = count + 1
+        End While
+        ev.HasMorePages = printReader.Peek() <> -1
 
     End Sub
 
