@@ -61,12 +61,11 @@ Public Class Budget
         If m_Client2.IsRentAmount_1Null = False Or m_Client2.IsRentAmount_2Null = False Then
             ' numRent is locked as soon as either rent amount is present, even when both amounts
             ' are 0.
-            Dim rent1 As Long = 0
-            Dim rent2 As Long = 0
+            Dim rent1 As Double = 0
+            Dim rent2 As Double = 0
             If m_Client2.IsRentAmount_1Null = False Then rent1 = m_Client2.RentAmount_1
-            ' Weekly rent becomes monthly as amount times 52 over 12, and storing it back in a
-            ' Long rounds it: 100 a week gives 433.33, kept as 433. Any other frequency is taken
-            ' as already monthly.
+            ' Weekly rent becomes monthly as amount times 52 over 12: 100 a week gives 433.33.
+            ' Any other frequency is taken as already monthly.
             If rent1 > 0 Then If m_Client2.IsRentFeq_1Null = False Then If m_Client2.RentFeq_1 = "Week" Then rent1 = rent1 * 52 / 12
 
             If m_Client2.IsRentAmount_2Null = False Then rent2 = m_Client2.RentAmount_2

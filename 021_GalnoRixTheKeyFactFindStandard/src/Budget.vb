@@ -63,17 +63,17 @@ Partial Public Class Budget
 
         Me.numBudget13.Text = Me.m_ClientData.GetDataValue("Budget_Leisure")
 
-        Dim MonthlyRent As Long
-        Dim Rent1 As Long
-        Dim Rent2 As Long
+        Dim MonthlyRent As Double
+        Dim Rent1 As Double
+        Dim Rent2 As Double
         ' Rent is only derived, and the box locked, when at least one rent amount is stored.
         ' Otherwise the box stays editable.
         If Not Me.m_Client2.IsRentAmount_1Null Or Not Me.m_Client2.IsRentAmount_2Null Then
             Rent1 = 0 : Rent2 = 0
             If Not Me.m_Client2.IsRentAmount_1Null Then _
                 Rent1 = Me.m_Client2.RentAmount_1
-            ' Weekly rent becomes monthly as 52 weeks over 12 months, then rounds into the Long.
-            ' Example: 100 a week gives 5200 / 12 = 433.33, stored as 433.
+            ' Weekly rent becomes monthly as 52 weeks over 12 months.
+            ' Example: 100 a week gives 5200 / 12 = 433.33.
             If Rent1 > 0 AndAlso Not Me.m_Client2.IsRentFeq_1Null AndAlso Me.m_Client2.RentFeq_1 = "Week" Then _
                 Rent1 = Rent1 * 52 / 12
             If Not Me.m_Client2.IsRentAmount_2Null Then _
