@@ -31,22 +31,22 @@ Friend Class Download
 
         Dim bw As New IO.BinaryWriter(fs)
         Try
-        Dim buffer() As Byte = New Byte(2048) {}
-        Dim readsize As Integer = 2048
-        Do
-            readsize = datasteam.Read(buffer, 0, buffer.Length)
-            If readsize > 0 Then
-                bw.Write(buffer, 0, readsize)
-                total += readsize
-                Dim p As Integer = If(size > 0, CInt(100 / size * total), 0)
-                If _LastProgess <> p Then
-                    _LastProgess = p
-                    RaiseEvent UpdateProgress(p)
+            Dim buffer() As Byte = New Byte(2048) {}
+            Dim readsize As Integer = 2048
+            Do
+                readsize = datasteam.Read(buffer, 0, buffer.Length)
+                If readsize > 0 Then
+                    bw.Write(buffer, 0, readsize)
+                    total += readsize
+                    Dim p As Integer = If(size > 0, CInt(100 / size * total), 0)
+                    If _LastProgess <> p Then
+                        _LastProgess = p
+                        RaiseEvent UpdateProgress(p)
+                    End If
                 End If
-            End If
-        Loop While readsize > 0
+            Loop While readsize > 0
 
-        bw.Flush()
+            bw.Flush()
         Finally
             bw.Close()
             fs.Close()

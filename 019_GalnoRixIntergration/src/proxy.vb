@@ -212,25 +212,25 @@ Public Class Proxy
 
       Dim fs As IO.Stream = Nothing
       Try
-      Dim datasteam As IO.Stream = Response.GetResponseStream()
+          Dim datasteam As IO.Stream = Response.GetResponseStream()
 
-      fs = IO.File.Open(filename, IO.FileMode.Create, IO.FileAccess.Write)
+          fs = IO.File.Open(filename, IO.FileMode.Create, IO.FileAccess.Write)
 
-      Dim bw As New IO.BinaryWriter(fs)
-      Dim buffer() As Byte = New Byte(2048) {}
-      Dim size As Integer = 2048
-      Do
-         size = datasteam.Read(buffer, 0, buffer.Length)
-         If size > 0 Then
-            bw.Write(buffer, 0, size)
-         End If
-      Loop While size > 0
+          Dim bw As New IO.BinaryWriter(fs)
+          Dim buffer() As Byte = New Byte(2048) {}
+          Dim size As Integer = 2048
+          Do
+             size = datasteam.Read(buffer, 0, buffer.Length)
+             If size > 0 Then
+                bw.Write(buffer, 0, size)
+             End If
+          Loop While size > 0
 
-      bw.Flush()
-      bw.Close()
-      fs.Close()
-      Response.Close()
-      Return True
+          bw.Flush()
+          bw.Close()
+          fs.Close()
+          Response.Close()
+          Return True
       Finally
          If fs IsNot Nothing Then fs.Close()
          Response.Close()

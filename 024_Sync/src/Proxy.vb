@@ -264,33 +264,33 @@ Public Class Proxy
 
         webStream = webResp.GetResponseStream()
         Try
-        ' FileMode.Create truncates an existing file. It is opened only after a response
-        ' arrives, so a failed request leaves the old file intact.
-        outStream = System.IO.File.Open(filename, System.IO.FileMode.Create, System.IO.FileAccess.Write)
-        Try
+            ' FileMode.Create truncates an existing file. It is opened only after a response
+            ' arrives, so a failed request leaves the old file intact.
+            outStream = System.IO.File.Open(filename, System.IO.FileMode.Create, System.IO.FileAccess.Write)
+            Try
 
-        Dim mywriter As System.IO.BinaryWriter = New System.IO.BinaryWriter(outStream)
+                Dim mywriter As System.IO.BinaryWriter = New System.IO.BinaryWriter(outStream)
 
 
-        Buffer = New Byte(2048) {}
+                Buffer = New Byte(2048) {}
 
-        ReadCount = 2048
+                ReadCount = 2048
 
-        While True
-            ReadCount = webStream.Read(Buffer, 0, Buffer.Length)
+                While True
+                    ReadCount = webStream.Read(Buffer, 0, Buffer.Length)
 
-            If ReadCount > 0 Then
-                mywriter.Write(Buffer, 0, ReadCount)
-            Else
-                Exit While
-            End If
-        End While
+                    If ReadCount > 0 Then
+                        mywriter.Write(Buffer, 0, ReadCount)
+                    Else
+                        Exit While
+                    End If
+                End While
 
-        mywriter.Flush()
-        mywriter.Close()
-        Finally
-            outStream.Close()
-        End Try
+                mywriter.Flush()
+                mywriter.Close()
+            Finally
+                outStream.Close()
+            End Try
         Finally
             webResp.Close()
         End Try
@@ -339,48 +339,48 @@ Class Download
         Dim contentlength As Long = webResp.ContentLength
         webStream = webResp.GetResponseStream()
         Try
-        outStream = System.IO.File.Open(filename, System.IO.FileMode.Create, System.IO.FileAccess.Write)
-        Try
+            outStream = System.IO.File.Open(filename, System.IO.FileMode.Create, System.IO.FileAccess.Write)
+            Try
 
-        Dim mywriter As System.IO.BinaryWriter = New System.IO.BinaryWriter(outStream)
-
-
-        Buffer = New Byte(2048) {}
-
-        ReadCount = 2048
-
-        While True
-            ReadCount = webStream.Read(Buffer, 0, Buffer.Length)
-
-            If ReadCount > 0 Then
-                mywriter.Write(Buffer, 0, ReadCount)
+                Dim mywriter As System.IO.BinaryWriter = New System.IO.BinaryWriter(outStream)
 
 
-                'Raise an event to inform the program about progress
-                Total = Total + ReadCount
-                If contentlength > 0 Then
-                    ' Computed as a Double and rounded by CInt. For example, 2049 of 3000
-                    ' bytes gives 68.3, which becomes 68.
-                    Dim Percent As Integer = CInt(100 / contentlength * Total)
+                Buffer = New Byte(2048) {}
 
-                    ' Raised only when the whole percent changes, so at most about 101 events
-                    ' per download.
-                    If Not _LastProgess = Percent Then
-                        _LastProgess = Percent
-                        RaiseEvent UpdateProgress(Percent)
+                ReadCount = 2048
+
+                While True
+                    ReadCount = webStream.Read(Buffer, 0, Buffer.Length)
+
+                    If ReadCount > 0 Then
+                        mywriter.Write(Buffer, 0, ReadCount)
+
+
+                        'Raise an event to inform the program about progress
+                        Total = Total + ReadCount
+                        If contentlength > 0 Then
+                            ' Computed as a Double and rounded by CInt. For example, 2049 of 3000
+                            ' bytes gives 68.3, which becomes 68.
+                            Dim Percent As Integer = CInt(100 / contentlength * Total)
+
+                            ' Raised only when the whole percent changes, so at most about 101 events
+                            ' per download.
+                            If Not _LastProgess = Percent Then
+                                _LastProgess = Percent
+                                RaiseEvent UpdateProgress(Percent)
+                            End If
+                        End If
+
+                    Else
+                        Exit While
                     End If
-                End If
+                End While
 
-            Else
-                Exit While
-            End If
-        End While
-
-        mywriter.Flush()
-        mywriter.Close()
-        Finally
-            outStream.Close()
-        End Try
+                mywriter.Flush()
+                mywriter.Close()
+            Finally
+                outStream.Close()
+            End Try
         Finally
             webResp.Close()
         End Try

@@ -386,79 +386,79 @@ syncfailed:
         Dim DataConn As New OleDb.OleDbConnection(DBsetting.ConnectString)
         DataConn.Open()
         Try
-        For Each r In x.Rows()
-            If tablename = "Users" AndAlso GetSetting("thekey", "Login", "b" + r.Item("Branch"), "0") = "0" Then
-                Continue For
-            ElseIf tablename = "DocTemplates" AndAlso Not (IsDBNull(r.Item("Branch")) OrElse String.IsNullOrEmpty(CStr(r.Item("Branch")))) AndAlso GetSetting("thekey", "Login", "b" + r.Item("Branch"), "0") = "0" Then
-                Dim fileToDelete As Object = DBsetting.DocumentsFilePath & "\Templates\" & r.Item("DocRef") + "." + r.Item("Ext")
-                If IsInsideFolder(DBsetting.DocumentsFilePath & "\Templates", CStr(fileToDelete)) AndAlso File.Exists(CStr(fileToDelete)) Then File.Delete(CStr(fileToDelete))
-                Continue For
-            Else
-                Dim oc As New OleDbCommand
-                Dim ColList As String = ""
-                Dim insertValueList As String = ""
-                Dim colNames As String = ""
-                Dim seenid As Boolean = False
-
-                Dim ds As New DataSet
-                Dim da As New OleDb.OleDbDataAdapter
-                da.SelectCommand = New OleDbCommand("select * from [" & tablename & "] where [UID] =" & DataAccess.dbS(r.Item("uid")), DataConn)
-                da.Fill(ds, tablename)
-                Dim DestExisting() As DataRow = ds.Tables(tablename).Select("[UID] = " & DataAccess.dbS(r.Item("uid")))
-                For Each c As DataColumn In x.Columns
-                    Dim cDestValue As String = String.Empty
-                    If DestExisting.Length > 0 Then
-                        cDestValue = DataAccess.dbnonull(DestExisting(0).Item(c.ColumnName))
-                    End If
-                    If DataAccess.dbnonull(r.Item(c)) <> cDestValue Then
-
-                        Dim param As New OleDbParameter
-
-                        param.ParameterName = "&" & c.ColumnName
-                        param.Value = r.Item(c)
-                        If param.Value.GetType Is "string".GetType Then
-                            param.OleDbType = Data.OleDb.OleDbType.Char
-                        ElseIf param.Value.GetType Is Now.GetType Then
-                            param.OleDbType = Data.OleDb.OleDbType.Date
-                        ElseIf param.Value.GetType Is 1.GetType Then
-                            param.OleDbType = Data.OleDb.OleDbType.Numeric
-                        End If
-                        oc.Parameters.Add(param)
-                        If Not ColList = "" Then ColList = ColList & ","
-                        If Not insertValueList = "" Then insertValueList = insertValueList & ","
-                        If DBsetting.ConnectString.LastIndexOf("SQLOLEDB") > 0 Then
-                            ColList = ColList & " [" & c.ColumnName & "] = ?" & c.ColumnName & "?"
-                            insertValueList = insertValueList & "?" & c.ColumnName & "?"
-                        Else
-                            ColList = ColList & " [" & c.ColumnName & "] = @" & c.ColumnName
-                            insertValueList = insertValueList & "@" & c.ColumnName
-                        End If
-
-                        If Not colNames = "" Then colNames = colNames & ","
-                        colNames = colNames & "[" & c.ColumnName & "]"
-                    End If
-                Next
-                If DestExisting.Length > 0 Then
-                    If Not ColList = "" Then oc.CommandText = "update [" & tablename & "] SET " & ColList & " Where [UID] = " & DataAccess.dbS(r.Item("uid"))
+            For Each r In x.Rows()
+                If tablename = "Users" AndAlso GetSetting("thekey", "Login", "b" + r.Item("Branch"), "0") = "0" Then
+                    Continue For
+                ElseIf tablename = "DocTemplates" AndAlso Not (IsDBNull(r.Item("Branch")) OrElse String.IsNullOrEmpty(CStr(r.Item("Branch")))) AndAlso GetSetting("thekey", "Login", "b" + r.Item("Branch"), "0") = "0" Then
+                    Dim fileToDelete As Object = DBsetting.DocumentsFilePath & "\Templates\" & r.Item("DocRef") + "." + r.Item("Ext")
+                    If IsInsideFolder(DBsetting.DocumentsFilePath & "\Templates", CStr(fileToDelete)) AndAlso File.Exists(CStr(fileToDelete)) Then File.Delete(CStr(fileToDelete))
+                    Continue For
                 Else
-                    oc.CommandText = "INSERT INTO " & tablename & " (" & colNames & ") VALUES (" & insertValueList & ")"
-                End If
-                Try
-                    oc.Connection = DataConn
-                    If oc.CommandText <> "" Then
-                        oc.ExecuteNonQuery()
-                    End If
-                    oc = Nothing
-                Catch ex As OleDb.OleDbException
-                    Dim sparams As String = ""
-                    For Each p As OleDbParameter In oc.Parameters()
-                        sparams = sparams & p.ParameterName & " = " & p.Value.ToString & vbCrLf
+                    Dim oc As New OleDbCommand
+                    Dim ColList As String = ""
+                    Dim insertValueList As String = ""
+                    Dim colNames As String = ""
+                    Dim seenid As Boolean = False
+
+                    Dim ds As New DataSet
+                    Dim da As New OleDb.OleDbDataAdapter
+                    da.SelectCommand = New OleDbCommand("select * from [" & tablename & "] where [UID] =" & DataAccess.dbS(r.Item("uid")), DataConn)
+                    da.Fill(ds, tablename)
+                    Dim DestExisting() As DataRow = ds.Tables(tablename).Select("[UID] = " & DataAccess.dbS(r.Item("uid")))
+                    For Each c As DataColumn In x.Columns
+                        Dim cDestValue As String = String.Empty
+                        If DestExisting.Length > 0 Then
+                            cDestValue = DataAccess.dbnonull(DestExisting(0).Item(c.ColumnName))
+                        End If
+                        If DataAccess.dbnonull(r.Item(c)) <> cDestValue Then
+
+                            Dim param As New OleDbParameter
+
+                            param.ParameterName = "&" & c.ColumnName
+                            param.Value = r.Item(c)
+                            If param.Value.GetType Is "string".GetType Then
+                                param.OleDbType = Data.OleDb.OleDbType.Char
+                            ElseIf param.Value.GetType Is Now.GetType Then
+                                param.OleDbType = Data.OleDb.OleDbType.Date
+                            ElseIf param.Value.GetType Is 1.GetType Then
+                                param.OleDbType = Data.OleDb.OleDbType.Numeric
+                            End If
+                            oc.Parameters.Add(param)
+                            If Not ColList = "" Then ColList = ColList & ","
+                            If Not insertValueList = "" Then insertValueList = insertValueList & ","
+                            If DBsetting.ConnectString.LastIndexOf("SQLOLEDB") > 0 Then
+                                ColList = ColList & " [" & c.ColumnName & "] = ?" & c.ColumnName & "?"
+                                insertValueList = insertValueList & "?" & c.ColumnName & "?"
+                            Else
+                                ColList = ColList & " [" & c.ColumnName & "] = @" & c.ColumnName
+                                insertValueList = insertValueList & "@" & c.ColumnName
+                            End If
+
+                            If Not colNames = "" Then colNames = colNames & ","
+                            colNames = colNames & "[" & c.ColumnName & "]"
+                        End If
                     Next
-                    RaiseEvent MIerror("Sync Error " & ex.ToString, "")
-                    DataAccess.ShowError(ex, "Error in Function sync properUpdate UID=" & r.Item("uid") & vbCrLf & oc.CommandText & vbCrLf & sparams)
-                End Try
-            End If
-        Next
+                    If DestExisting.Length > 0 Then
+                        If Not ColList = "" Then oc.CommandText = "update [" & tablename & "] SET " & ColList & " Where [UID] = " & DataAccess.dbS(r.Item("uid"))
+                    Else
+                        oc.CommandText = "INSERT INTO " & tablename & " (" & colNames & ") VALUES (" & insertValueList & ")"
+                    End If
+                    Try
+                        oc.Connection = DataConn
+                        If oc.CommandText <> "" Then
+                            oc.ExecuteNonQuery()
+                        End If
+                        oc = Nothing
+                    Catch ex As OleDb.OleDbException
+                        Dim sparams As String = ""
+                        For Each p As OleDbParameter In oc.Parameters()
+                            sparams = sparams & p.ParameterName & " = " & p.Value.ToString & vbCrLf
+                        Next
+                        RaiseEvent MIerror("Sync Error " & ex.ToString, "")
+                        DataAccess.ShowError(ex, "Error in Function sync properUpdate UID=" & r.Item("uid") & vbCrLf & oc.CommandText & vbCrLf & sparams)
+                    End Try
+                End If
+            Next
         Finally
             DataConn.Close()
         End Try

@@ -114,13 +114,13 @@ Public Class AdvancedSettings
 
     Private Sub AdvancedSettings_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Using passwordDialog As New Password()
-        ' Settings load only after the password dialog returns OK. Otherwise the form closes
-        ' during Load.
-        If passwordDialog.ShowDialog() = DialogResult.OK Then
-            LoadData()
-        Else
-            Close()
-        End If
+            ' Settings load only after the password dialog returns OK. Otherwise the form closes
+            ' during Load.
+            If passwordDialog.ShowDialog() = DialogResult.OK Then
+                LoadData()
+            Else
+                Close()
+            End If
         End Using
     End Sub
 
@@ -142,13 +142,13 @@ Public Class AdvancedSettings
     End Sub
     Private Sub ButtonInsuranceConfig_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonInsuranceConfig.Click
         Using xmlEditor1 As New XMLEditor(GetType(GalnoRix.IntergrationSDK.Integrations), My.Application.Info.DirectoryPath & "\" & "InsuranceConfig.xml")
-        xmlEditor1.ShowDialog()
+            xmlEditor1.ShowDialog()
         End Using
     End Sub
 
     Private Sub ButtonSystemColours_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSystemColours.Click
         Using appearanceSetup As New crm.Appearance
-        appearanceSetup.ShowDialog()
+            appearanceSetup.ShowDialog()
         End Using
     End Sub
 

@@ -1348,59 +1348,59 @@ Public Class DiaryScheduler
             If Not rowAppointment.KeyAppointment Then Exit Sub
 
             Using appointmentDialog As New ClientAppointment(appointment)
-            Dim advisor As crmDBA.UserData.UsersRow = GlobalApp.User.GetUser(rowAppointment.UserRef)
-            Dim advisorName As New System.Text.StringBuilder
-            ' Builds "Firstname Surname" to match the advisor picker's items. With no surname the
-            ' trailing space is removed, so Firstname "A" gives "A".
-            If Not advisor.IsFirstnameNull AndAlso advisor.Firstname.Length > 0 Then
-                advisorName.Append(advisor.Firstname).Append(" ")
-            End If
-            If Not advisor.IsSurnameNull Then
-                advisorName.Append(advisor.Surname)
-            ElseIf advisorName.Length > 0 Then
-                advisorName.Remove(advisorName.Length - 1, 1)
-            End If
+                Dim advisor As crmDBA.UserData.UsersRow = GlobalApp.User.GetUser(rowAppointment.UserRef)
+                Dim advisorName As New System.Text.StringBuilder
+                ' Builds "Firstname Surname" to match the advisor picker's items. With no surname the
+                ' trailing space is removed, so Firstname "A" gives "A".
+                If Not advisor.IsFirstnameNull AndAlso advisor.Firstname.Length > 0 Then
+                    advisorName.Append(advisor.Firstname).Append(" ")
+                End If
+                If Not advisor.IsSurnameNull Then
+                    advisorName.Append(advisor.Surname)
+                ElseIf advisorName.Length > 0 Then
+                    advisorName.Remove(advisorName.Length - 1, 1)
+                End If
 
-            appointmentDialog.Advisor.SelectedItem = advisorName.ToString
-            Dim StartDateTime As DateTime = appointment.StartDateTime
-            Dim FinishDateTime As DateTime = appointment.EndDateTime
-            Dim Location As String = appointment.Location
+                appointmentDialog.Advisor.SelectedItem = advisorName.ToString
+                Dim StartDateTime As DateTime = appointment.StartDateTime
+                Dim FinishDateTime As DateTime = appointment.EndDateTime
+                Dim Location As String = appointment.Location
 
-            If appointmentDialog.ShowDialog() = DialogResult.Cancel Then
+                If appointmentDialog.ShowDialog() = DialogResult.Cancel Then
 
-                Exit Sub
-            End If
+                    Exit Sub
+                End If
 
-            Dim strError As String = Nothing
-            If Not GlobalApp.ClientData.Load(ClientRef, strError) Then
+                Dim strError As String = Nothing
+                If Not GlobalApp.ClientData.Load(ClientRef, strError) Then
 
-                Exit Sub
-            End If
+                    Exit Sub
+                End If
 
-            Dim newOwner As crmDBA.UserData.UsersRow = GlobalApp.User.GetUserByFullName(CStr(appointmentDialog.Advisor.SelectedItem))
-            Dim newLocation As crmDBA.UserData.ListsRow = CType(appointmentDialog.AppointmentLocation.SelectedItem, crmDBA.UserData.ListsRow)
+                Dim newOwner As crmDBA.UserData.UsersRow = GlobalApp.User.GetUserByFullName(CStr(appointmentDialog.Advisor.SelectedItem))
+                Dim newLocation As crmDBA.UserData.ListsRow = CType(appointmentDialog.AppointmentLocation.SelectedItem, crmDBA.UserData.ListsRow)
 
-            ' A change of advisor removes the appointment from this diary.
-            If String.Compare(advisor.UserRef, newOwner.UserRef, True) <> 0 Then appointment.IsRemoved = True
-            ' When start, finish, advisor and location are all unchanged, no reschedule tasks or
-            ' emails are produced.
-            If DateTime.Compare(StartDateTime, appointmentDialog.StartDateTime) = 0 AndAlso DateTime.Compare(FinishDateTime, appointmentDialog.FinishDateTime) = 0 AndAlso _
-                String.Compare(newOwner.UserRef, advisor.UserRef, True) = 0 AndAlso String.Compare(Location, newLocation.ItemValue, True) = 0 Then
-                Exit Sub
-            End If
+                ' A change of advisor removes the appointment from this diary.
+                If String.Compare(advisor.UserRef, newOwner.UserRef, True) <> 0 Then appointment.IsRemoved = True
+                ' When start, finish, advisor and location are all unchanged, no reschedule tasks or
+                ' emails are produced.
+                If DateTime.Compare(StartDateTime, appointmentDialog.StartDateTime) = 0 AndAlso DateTime.Compare(FinishDateTime, appointmentDialog.FinishDateTime) = 0 AndAlso _
+                    String.Compare(newOwner.UserRef, advisor.UserRef, True) = 0 AndAlso String.Compare(Location, newLocation.ItemValue, True) = 0 Then
+                    Exit Sub
+                End If
 
-            ' will remind us in 15 minutes before  appointment, usefull when ringing before appointment.
-            appointmentDialog.Appointment.Reminder.Enabled = True
-            appointmentDialog.Appointment.Reminder.DisplayInterval = 15
+                ' will remind us in 15 minutes before  appointment, usefull when ringing before appointment.
+                appointmentDialog.Appointment.Reminder.Enabled = True
+                appointmentDialog.Appointment.Reminder.DisplayInterval = 15
 
 
-            ' Create the rescheduled tasks,
-            ' 
-            ' If we are rescheduling product stage then something new needs to happen it may mean we have to change the task as not
-            ' done to pick up new appointment date or product stage stuff is valid whereever we customise it.
-            GlobalFunctions.CreateAppointmentReScheduledTasks(appointmentDialog.ProductID, newOwner.UserRef, appointmentDialog.StartDateTime, appointmentDialog.AppointmentUID, appointmentDialog.AppointmentLocation.Text)
+                ' Create the rescheduled tasks,
+                ' 
+                ' If we are rescheduling product stage then something new needs to happen it may mean we have to change the task as not
+                ' done to pick up new appointment date or product stage stuff is valid whereever we customise it.
+                GlobalFunctions.CreateAppointmentReScheduledTasks(appointmentDialog.ProductID, newOwner.UserRef, appointmentDialog.StartDateTime, appointmentDialog.AppointmentUID, appointmentDialog.AppointmentLocation.Text)
 
-            GlobalFunctions.SendAppointmentReScheduleConfirmationEmails(newOwner, GlobalApp.ClientData.DB.Client(0), newLocation, appointmentDialog.StartDateTime, "Re-schedule confirmation of appointment for " & appointmentDialog.StartDateTime.ToString)
+                GlobalFunctions.SendAppointmentReScheduleConfirmationEmails(newOwner, GlobalApp.ClientData.DB.Client(0), newLocation, appointmentDialog.StartDateTime, "Re-schedule confirmation of appointment for " & appointmentDialog.StartDateTime.ToString)
             End Using
         End If
 

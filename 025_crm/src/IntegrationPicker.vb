@@ -27,21 +27,21 @@ Public Class IntegrationPicker
     Public Function GetProvider() As String
 
         Using picker As New InsurancePicker
-        ' The items come from the data source, so Count reflects the configured providers.
-        picker.lstProvider.DataSource = GetIntegrations()
-        If picker.lstProvider.Items.Count = 0 Then
-            ' With no providers, the message is shown and the function returns an empty string.
-            GlobalFunctions.MsgBox("Sorry no Providers have been selected. Please see system setup to configure.", MsgBoxStyle.Information, "The Key", False)
-        ElseIf (picker.lstProvider.Items.Count = 1) Then
-            ' A single provider is returned without showing the dialog.
-            Return CStr(picker.lstProvider.Items(0))
-        Else
-            picker.Text = GetDialogBoxTitleText()
+            ' The items come from the data source, so Count reflects the configured providers.
+            picker.lstProvider.DataSource = GetIntegrations()
+            If picker.lstProvider.Items.Count = 0 Then
+                ' With no providers, the message is shown and the function returns an empty string.
+                GlobalFunctions.MsgBox("Sorry no Providers have been selected. Please see system setup to configure.", MsgBoxStyle.Information, "The Key", False)
+            ElseIf (picker.lstProvider.Items.Count = 1) Then
+                ' A single provider is returned without showing the dialog.
+                Return CStr(picker.lstProvider.Items(0))
+            Else
+                picker.Text = GetDialogBoxTitleText()
 
-            If picker.ShowDialog() = DialogResult.OK Then
-                Return picker.lstProvider.SelectedItem.ToString.Trim
+                If picker.ShowDialog() = DialogResult.OK Then
+                    Return picker.lstProvider.SelectedItem.ToString.Trim
+                End If
             End If
-        End If
         End Using
         ' An empty string means no provider was chosen: either none are configured or the dialog
         ' was cancelled.

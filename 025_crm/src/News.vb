@@ -85,33 +85,33 @@ Public Class News
             i = 0
 
             Using g As Graphics = Me.newsList.CreateGraphics
-            '-- get next line
-            Dim lineFits As Boolean = False
-            Dim LineEnd As Integer = value.IndexOf(Environment.NewLine)
-            If LineEnd > -1 Then
-                ' If the text up to the first line break fits, the piece ends there. Trim later
-                ' removes break characters left at either end of the shown text.
-                If g.MeasureString(value.Substring(0, LineEnd + 1), Me.newsList.Font).Width <= maxWidth Then
-                    i = LineEnd + 1
-                    lineFits = True
+                '-- get next line
+                Dim lineFits As Boolean = False
+                Dim LineEnd As Integer = value.IndexOf(Environment.NewLine)
+                If LineEnd > -1 Then
+                    ' If the text up to the first line break fits, the piece ends there. Trim later
+                    ' removes break characters left at either end of the shown text.
+                    If g.MeasureString(value.Substring(0, LineEnd + 1), Me.newsList.Font).Width <= maxWidth Then
+                        i = LineEnd + 1
+                        lineFits = True
+                    End If
                 End If
-            End If
-            If Not lineFits Then
-                If g.MeasureString(value.Substring(0, value.Length), Me.newsList.Font).Width <= maxWidth Then
-                    '-- whole string fits on line
-                    i = value.Length
-                Else
-                    Dim d As Integer
-                    ' Tries prefixes from longest to shortest, so the first match is the longest
-                    ' one that fits. Lines are cut mid-word rather than at spaces.
-                    For d = value.Length To 1 Step -1
-                        If g.MeasureString(value.Substring(0, d), Me.newsList.Font).Width <= maxWidth Then
-                            i = d
-                            Exit For
-                        End If
-                    Next
+                If Not lineFits Then
+                    If g.MeasureString(value.Substring(0, value.Length), Me.newsList.Font).Width <= maxWidth Then
+                        '-- whole string fits on line
+                        i = value.Length
+                    Else
+                        Dim d As Integer
+                        ' Tries prefixes from longest to shortest, so the first match is the longest
+                        ' one that fits. Lines are cut mid-word rather than at spaces.
+                        For d = value.Length To 1 Step -1
+                            If g.MeasureString(value.Substring(0, d), Me.newsList.Font).Width <= maxWidth Then
+                                i = d
+                                Exit For
+                            End If
+                        Next
+                    End If
                 End If
-            End If
             End Using
             '-- return this item + remaining items
 

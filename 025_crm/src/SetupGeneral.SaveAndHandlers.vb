@@ -402,23 +402,23 @@ Partial Public Class SetupGeneral
 
         Using frm As New ValuationTypeProperties
 
-        ' Cancel returns before a row is created, so the table is left untouched.
-        If frm.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
-        Dim valuationTypePropertyRow As crmDBA.UserData.ValuationTypePropertiesRow = GlobalApp.User.db.ValuationTypeProperties.NewValuationTypePropertiesRow
-        ' Each row gets its own key, which Edit later uses with FindByUID.
-        valuationTypePropertyRow.UID = uniqueKey()
-        valuationTypePropertyRow.PropertyValueFrom = frm.PropertyValueFrom
-        valuationTypePropertyRow.PropertyValueTo = frm.PropertyValueTo
-        valuationTypePropertyRow.FeeType = frm.FeeType
-        valuationTypePropertyRow.ClientFee = frm.ClientFee
-        valuationTypePropertyRow.InstructionFee = frm.InstructionFee
-        ' The new row belongs to whichever valuation type is selected when the dialog closes.
-        valuationTypePropertyRow.ValuationType = CType(ValuationType.SelectedItem, String)
-        GlobalApp.User.db.ValuationTypeProperties.AddValuationTypePropertiesRow(valuationTypePropertyRow)
-        ' Unbinding first makes the grid take the freshly queried rows instead of keeping the old
-        ' list.
-        Me.ValuationTypeProperties.DataSource = Nothing
-        DataBindValuationTypeProperties()
+            ' Cancel returns before a row is created, so the table is left untouched.
+            If frm.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
+            Dim valuationTypePropertyRow As crmDBA.UserData.ValuationTypePropertiesRow = GlobalApp.User.db.ValuationTypeProperties.NewValuationTypePropertiesRow
+            ' Each row gets its own key, which Edit later uses with FindByUID.
+            valuationTypePropertyRow.UID = uniqueKey()
+            valuationTypePropertyRow.PropertyValueFrom = frm.PropertyValueFrom
+            valuationTypePropertyRow.PropertyValueTo = frm.PropertyValueTo
+            valuationTypePropertyRow.FeeType = frm.FeeType
+            valuationTypePropertyRow.ClientFee = frm.ClientFee
+            valuationTypePropertyRow.InstructionFee = frm.InstructionFee
+            ' The new row belongs to whichever valuation type is selected when the dialog closes.
+            valuationTypePropertyRow.ValuationType = CType(ValuationType.SelectedItem, String)
+            GlobalApp.User.db.ValuationTypeProperties.AddValuationTypePropertiesRow(valuationTypePropertyRow)
+            ' Unbinding first makes the grid take the freshly queried rows instead of keeping the old
+            ' list.
+            Me.ValuationTypeProperties.DataSource = Nothing
+            DataBindValuationTypeProperties()
         End Using
 
     End Sub
@@ -427,42 +427,42 @@ Partial Public Class SetupGeneral
 
         Using frm As New ValuationTypeProperties
 
-        ' Maps the grid's bound item back to the table row by UID, so the edits land on the row
-        ' stored in the table.
-        Dim valuationTypePropertyRow As crmDBA.UserData.ValuationTypePropertiesRow = GlobalApp.User.db.ValuationTypeProperties.FindByUID(CType(Me.ValuationTypeProperties.SelectedRows(0).DataBoundItem, crmDBA.UserData.ValuationTypePropertiesRow).UID)
+            ' Maps the grid's bound item back to the table row by UID, so the edits land on the row
+            ' stored in the table.
+            Dim valuationTypePropertyRow As crmDBA.UserData.ValuationTypePropertiesRow = GlobalApp.User.db.ValuationTypeProperties.FindByUID(CType(Me.ValuationTypeProperties.SelectedRows(0).DataBoundItem, crmDBA.UserData.ValuationTypePropertiesRow).UID)
 
-        ' Null columns are skipped, so the dialog keeps its own defaults for them instead of
-        ' reading a null.
-        If Not valuationTypePropertyRow.IsPropertyValueFromNull Then
-            frm.PropertyValueFrom = valuationTypePropertyRow.PropertyValueFrom
-        End If
+            ' Null columns are skipped, so the dialog keeps its own defaults for them instead of
+            ' reading a null.
+            If Not valuationTypePropertyRow.IsPropertyValueFromNull Then
+                frm.PropertyValueFrom = valuationTypePropertyRow.PropertyValueFrom
+            End If
 
-        If Not valuationTypePropertyRow.IsPropertyValueToNull Then
-            frm.PropertyValueTo = valuationTypePropertyRow.PropertyValueTo
-        End If
+            If Not valuationTypePropertyRow.IsPropertyValueToNull Then
+                frm.PropertyValueTo = valuationTypePropertyRow.PropertyValueTo
+            End If
 
-        If Not valuationTypePropertyRow.IsFeeTypeNull Then
-            frm.FeeType = valuationTypePropertyRow.FeeType
-        End If
+            If Not valuationTypePropertyRow.IsFeeTypeNull Then
+                frm.FeeType = valuationTypePropertyRow.FeeType
+            End If
 
-        If Not valuationTypePropertyRow.IsClientFeeNull Then
-            frm.ClientFee = CType(valuationTypePropertyRow.ClientFee, Single)
-        End If
+            If Not valuationTypePropertyRow.IsClientFeeNull Then
+                frm.ClientFee = CType(valuationTypePropertyRow.ClientFee, Single)
+            End If
 
-        If Not valuationTypePropertyRow.IsInstructionFeeNull Then
-            frm.InstructionFee = CType(valuationTypePropertyRow.InstructionFee, Single)
-        End If
+            If Not valuationTypePropertyRow.IsInstructionFeeNull Then
+                frm.InstructionFee = CType(valuationTypePropertyRow.InstructionFee, Single)
+            End If
 
-        ' Cancel returns before anything is written back, so the row keeps its previous values.
-        If frm.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
+            ' Cancel returns before anything is written back, so the row keeps its previous values.
+            If frm.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
 
-        valuationTypePropertyRow.PropertyValueFrom = frm.PropertyValueFrom
-        valuationTypePropertyRow.PropertyValueTo = frm.PropertyValueTo
-        valuationTypePropertyRow.FeeType = frm.FeeType
-        valuationTypePropertyRow.ClientFee = frm.ClientFee
-        valuationTypePropertyRow.InstructionFee = frm.InstructionFee
-        Me.ValuationTypeProperties.DataSource = Nothing
-        DataBindValuationTypeProperties()
+            valuationTypePropertyRow.PropertyValueFrom = frm.PropertyValueFrom
+            valuationTypePropertyRow.PropertyValueTo = frm.PropertyValueTo
+            valuationTypePropertyRow.FeeType = frm.FeeType
+            valuationTypePropertyRow.ClientFee = frm.ClientFee
+            valuationTypePropertyRow.InstructionFee = frm.InstructionFee
+            Me.ValuationTypeProperties.DataSource = Nothing
+            DataBindValuationTypeProperties()
         End Using
 
     End Sub

@@ -794,43 +794,43 @@ Public Class ClientJobsTests
                 If TypeOf f Is DataImport.DataImportWizard Then
                     Dim wizard As DataImport.DataImportWizard = DirectCast(f, DataImport.DataImportWizard)
                     Try
-                    Dim nextPage As Action = Sub()
-                                                 Assert.True(wizard.DataImportWizardButtonStrip1.NextStep.Enabled, "Next is not offered on " & wizard.HeaderLabel.Text)
-                                                 wizard.DataImportWizardButtonStrip1.NextStep.PerformClick()
-                                                 Application.DoEvents()
-                                                 pages.Add(wizard.HeaderLabel.Text)
-                                             End Sub
-                    If Not reloading Then
-                        ' A new specification from the CSV file.
-                        wizard.DataImportWizard_ImportSpecification1.CreateNewImport.Checked = True
-                        nextPage()
-                        Dim source As DataImport.DataImportWizard_DataSourceConfiguration = wizard.DataImportWizard_DataSourceConfiguration1
-                        source.cboSource.SelectedItem = DataImportWizardDataSource.CSV
-                        Dim settings As DataImport.TextSettings = DirectCast(source.SettingsGrid.SelectedObject, DataImport.TextSettings)
-                        settings.FullFileName = csv
-                        settings.Delimiter = "(COMMA)"
-                        InvokeHandler(source, "SettingsGrid_PropertyValueChanged")
-                        nextPage()
-                        Dim tables As DataImport.DataImportWizard_TableMappings = wizard.DataImportWizard_SourceTableConfiguration1
-                        ClickCell(tables, "TableMappingsView_CellClick", 0, 0)
-                        ClickCell(tables, "TableMappingsView_CellClick", 3, 0)
-                        tables.TableMappingsView.Rows(0).Selected = True
-                        tables.TableMappingsView.CurrentCell = tables.TableMappingsView.Rows(0).Cells(1)
-                        tables.Preview.PerformClick()
-                        nextPage()
-                        wizard.DataImportWizard_Advisor1.Advisor.Text = "Ada Advisor"
-                        nextPage()
-                        nextPage()
-                        wizard.DataImportWizard_SaveImportSpecification1.Description.Text = specification
-                        wizard.DataImportWizardButtonStrip1.Finish.PerformClick()
-                    Else
-                        ' The saved specification.
-                        Dim choice As DataImport.DataImportWizard_ImportSpecification = wizard.DataImportWizard_ImportSpecification1
-                        choice.FileNames.SelectedItem = specification
-                        nextPage()
-                        reloaded = DirectCast(wizard.DataImportWizard_DataSourceConfiguration1.Data, DataImport.DataImportWizardData)
-                        wizard.DataImportWizardButtonStrip1.Cancel.PerformClick()
-                    End If
+                        Dim nextPage As Action = Sub()
+                                                     Assert.True(wizard.DataImportWizardButtonStrip1.NextStep.Enabled, "Next is not offered on " & wizard.HeaderLabel.Text)
+                                                     wizard.DataImportWizardButtonStrip1.NextStep.PerformClick()
+                                                     Application.DoEvents()
+                                                     pages.Add(wizard.HeaderLabel.Text)
+                                                 End Sub
+                        If Not reloading Then
+                            ' A new specification from the CSV file.
+                            wizard.DataImportWizard_ImportSpecification1.CreateNewImport.Checked = True
+                            nextPage()
+                            Dim source As DataImport.DataImportWizard_DataSourceConfiguration = wizard.DataImportWizard_DataSourceConfiguration1
+                            source.cboSource.SelectedItem = DataImportWizardDataSource.CSV
+                            Dim settings As DataImport.TextSettings = DirectCast(source.SettingsGrid.SelectedObject, DataImport.TextSettings)
+                            settings.FullFileName = csv
+                            settings.Delimiter = "(COMMA)"
+                            InvokeHandler(source, "SettingsGrid_PropertyValueChanged")
+                            nextPage()
+                            Dim tables As DataImport.DataImportWizard_TableMappings = wizard.DataImportWizard_SourceTableConfiguration1
+                            ClickCell(tables, "TableMappingsView_CellClick", 0, 0)
+                            ClickCell(tables, "TableMappingsView_CellClick", 3, 0)
+                            tables.TableMappingsView.Rows(0).Selected = True
+                            tables.TableMappingsView.CurrentCell = tables.TableMappingsView.Rows(0).Cells(1)
+                            tables.Preview.PerformClick()
+                            nextPage()
+                            wizard.DataImportWizard_Advisor1.Advisor.Text = "Ada Advisor"
+                            nextPage()
+                            nextPage()
+                            wizard.DataImportWizard_SaveImportSpecification1.Description.Text = specification
+                            wizard.DataImportWizardButtonStrip1.Finish.PerformClick()
+                        Else
+                            ' The saved specification.
+                            Dim choice As DataImport.DataImportWizard_ImportSpecification = wizard.DataImportWizard_ImportSpecification1
+                            choice.FileNames.SelectedItem = specification
+                            nextPage()
+                            reloaded = DirectCast(wizard.DataImportWizard_DataSourceConfiguration1.Data, DataImport.DataImportWizardData)
+                            wizard.DataImportWizardButtonStrip1.Cancel.PerformClick()
+                        End If
                     Catch ex As Exception
                         failure = ex
                     Finally

@@ -143,16 +143,16 @@ Public NotInheritable Class Product
 
         Using selectorForm As New CategorySelector(Me._SelectedProduct.Type)
 
-        ' Any result other than OK, such as Cancel or closing the window, returns False and leaves
-        ' Category unset.
-        If selectorForm.ShowDialog <> DialogResult.OK Then
-            Integration.AddTraceLog("00 Product selection form cancelled by user.")
-            Return False
-        End If
+            ' Any result other than OK, such as Cancel or closing the window, returns False and leaves
+            ' Category unset.
+            If selectorForm.ShowDialog <> DialogResult.OK Then
+                Integration.AddTraceLog("00 Product selection form cancelled by user.")
+                Return False
+            End If
 
-        Me._SelectedProduct.Category = selectorForm.ProductCategory
+            Me._SelectedProduct.Category = selectorForm.ProductCategory
 
-        Return True
+            Return True
         End Using
     End Function
 

@@ -109,7 +109,7 @@ Public Class ZipFunctions
 
 	If Not Directory.Exists(destinationPath) Then
 	  Try
-		Directory.CreateDirectory(destinationPath)
+    		Directory.CreateDirectory(destinationPath)
 	  Catch ex
 		MsgBox(ex.ToString, MsgBoxStyle.OkOnly, "Zip Function")
         Return False
