@@ -213,26 +213,22 @@ Public Class Proxy
             End If
 
         End Try
-        Dim f As System.IO.FileStream = Nothing
         Try
             Dim rStream As System.IO.Stream = response.GetResponseStream
 
-            f = IO.File.Open(filename, IO.FileMode.Create, IO.FileAccess.Write)
+            Using f As System.IO.FileStream = IO.File.Open(filename, IO.FileMode.Create, IO.FileAccess.Write), Writer As New IO.BinaryWriter(f)
 
-            Dim Writer As New IO.BinaryWriter(f)
+                Dim DATA() As Byte = New [Byte](2048) {}
+                Dim Len As Integer = 2048
 
-            Dim DATA() As Byte = New [Byte](2048) {}
-            Dim Len As Integer = 2048
+                Do
+                    Len = rStream.Read(DATA, 0, DATA.Length)
+                    Writer.Write(DATA, 0, Len)
+                Loop Until Len <= 0
 
-            Do
-                Len = rStream.Read(DATA, 0, DATA.Length)
-                Writer.Write(DATA, 0, Len)
-            Loop Until Len <= 0
-
-            Writer.Flush()
-            Writer.Close()
+                Writer.Flush()
+            End Using
         Finally
-            If f IsNot Nothing Then f.Close()
             response.Close()
         End Try
         Return True
@@ -273,37 +269,33 @@ Class Download
 
         Dim FileSize As Long = response.ContentLength
 
-        Dim f As System.IO.FileStream = Nothing
         Try
             Dim rStream As System.IO.Stream = response.GetResponseStream
 
-            f = IO.File.Open(filename, IO.FileMode.Create, IO.FileAccess.Write)
+            Using f As System.IO.FileStream = IO.File.Open(filename, IO.FileMode.Create, IO.FileAccess.Write), Writer As New IO.BinaryWriter(f)
 
-            Dim Writer As New IO.BinaryWriter(f)
+                Dim DATA() As Byte = New [Byte](2048) {}
+                Dim Len As Integer = 2048
+                Dim Percent As Integer
+                Do
+                    Len = rStream.Read(DATA, 0, DATA.Length)
+                    If Len <= 0 Then Exit Do
+                    Writer.Write(DATA, 0, Len)
+                    FullCount = FullCount + Len
+                    ' The percent is computed as a Double, then rounded to Integer. For example, 2048 of
+                    ' 4096 bytes gives 100 / 4096 * 2048 = 50.
+                    Percent = If(FileSize > 0, 100 / FileSize * FullCount, 0)
+                    ' The event fires only when the rounded percent changes. _LastProgess is kept between
+                    ' calls on the same instance.
+                    If _LastProgess <> Percent Then
+                        _LastProgess = Percent
+                        RaiseEvent UpdateProgress(Percent)
+                    End If
+                Loop
 
-            Dim DATA() As Byte = New [Byte](2048) {}
-            Dim Len As Integer = 2048
-            Dim Percent As Integer
-            Do
-                Len = rStream.Read(DATA, 0, DATA.Length)
-                If Len <= 0 Then Exit Do
-                Writer.Write(DATA, 0, Len)
-                FullCount = FullCount + Len
-                ' The percent is computed as a Double, then rounded to Integer. For example, 2048 of
-                ' 4096 bytes gives 100 / 4096 * 2048 = 50.
-                Percent = If(FileSize > 0, 100 / FileSize * FullCount, 0)
-                ' The event fires only when the rounded percent changes. _LastProgess is kept between
-                ' calls on the same instance.
-                If _LastProgess <> Percent Then
-                    _LastProgess = Percent
-                    RaiseEvent UpdateProgress(Percent)
-                End If
-            Loop
-
-            Writer.Flush()
-            Writer.Close()
+                Writer.Flush()
+            End Using
         Finally
-            If f IsNot Nothing Then f.Close()
             response.Close()
         End Try
         Return True

@@ -267,9 +267,7 @@ Public Class Proxy
             ' FileMode.Create truncates an existing file. It is opened only after a response
             ' arrives, so a failed request leaves the old file intact.
             outStream = System.IO.File.Open(filename, System.IO.FileMode.Create, System.IO.FileAccess.Write)
-            Try
-
-                Dim mywriter As System.IO.BinaryWriter = New System.IO.BinaryWriter(outStream)
+            Using mywriter As New System.IO.BinaryWriter(outStream)
 
 
                 Buffer = New Byte(2048) {}
@@ -287,10 +285,7 @@ Public Class Proxy
                 End While
 
                 mywriter.Flush()
-                mywriter.Close()
-            Finally
-                outStream.Close()
-            End Try
+            End Using
         Finally
             webResp.Close()
         End Try
@@ -340,9 +335,7 @@ Class Download
         webStream = webResp.GetResponseStream()
         Try
             outStream = System.IO.File.Open(filename, System.IO.FileMode.Create, System.IO.FileAccess.Write)
-            Try
-
-                Dim mywriter As System.IO.BinaryWriter = New System.IO.BinaryWriter(outStream)
+            Using mywriter As New System.IO.BinaryWriter(outStream)
 
 
                 Buffer = New Byte(2048) {}
@@ -377,10 +370,7 @@ Class Download
                 End While
 
                 mywriter.Flush()
-                mywriter.Close()
-            Finally
-                outStream.Close()
-            End Try
+            End Using
         Finally
             webResp.Close()
         End Try

@@ -145,45 +145,43 @@ Public Class FrmAdvert
         End If
 
 
-        Dim g As RegistryKey = Registry.CurrentUser.CreateSubKey(regKeySub)
+        Using g As RegistryKey = Registry.CurrentUser.CreateSubKey(regKeySub)
 
-        Dim x As Adverts = Adverts.LoadFromFile(localPath)
+            Dim x As Adverts = Adverts.LoadFromFile(localPath)
 
-        If Not x.a Is Nothing Then
+            If Not x.a Is Nothing Then
 
-            x.DeCompressAdverts()
+                x.DeCompressAdverts()
 
-            CurrentCounter = g.GetValue("Counter", 0)
-            AdvertCount = x.a.Length - 1
+                CurrentCounter = g.GetValue("Counter", 0)
+                AdvertCount = x.a.Length - 1
 
-            ' Have we reached the end of the file
-            If CurrentCounter > AdvertCount Then
-                ' go to top
-                CurrentCounter = 0
-                ' and download a new file?
-                If CheckLocalFile() = returnState.New_File_Required Then
-                    g.Close()
-                    DownLoadNewFile()
-                    Return True
+                ' Have we reached the end of the file
+                If CurrentCounter > AdvertCount Then
+                    ' go to top
+                    CurrentCounter = 0
+                    ' and download a new file?
+                    If CheckLocalFile() = returnState.New_File_Required Then
+                        DownLoadNewFile()
+                        Return True
+                    End If
                 End If
+
+                CurrentAdvert = x.a(CurrentCounter)
+                Call Me.CreateImage()
+
+                ' Increment counter
+                CurrentCounter += 1
+                g.SetValue("Counter", CurrentCounter)
+
+            Else
+                x = Nothing
+                Return False
             End If
 
-            CurrentAdvert = x.a(CurrentCounter)
-            Call Me.CreateImage()
-
-            ' Increment counter
-            CurrentCounter += 1
-            g.SetValue("Counter", CurrentCounter)
-
-        Else
-            g.Close()
             x = Nothing
-            Return False
-        End If
-
-        g.Close()
-        x = Nothing
-        Return True
+            Return True
+        End Using
 
     End Function
 
