@@ -13,7 +13,6 @@ namespace crmResources
             ResourceManager resManager;
             Assembly asm = Assembly.Load("crmResources");
             resManager = new ResourceManager("crmResources.Strings", asm);
-            string strReturn;
             string str = resManager.GetString(name);
             // The string is already read, so releasing resources here is safe; each call builds a
             // new manager anyway.
@@ -25,8 +24,7 @@ namespace crmResources
             {
                 throw new Exception("Resource String is either empty or dosent exist " + name);
             }
-            strReturn = str;
-            return strReturn;
+            return str;
         }
 
 
@@ -35,12 +33,10 @@ namespace crmResources
             ResourceManager resManager;
             Assembly asm = Assembly.Load("crmResources");
             resManager = new ResourceManager("crmResources.Strings", asm);
-            string strReturn;
             // Unlike GetString, this returns null or empty without throwing.
             string str = resManager.GetString(name);
             resManager.ReleaseAllResources();
-            strReturn = str;
-            return strReturn;
+            return str;
         }
 
     }
