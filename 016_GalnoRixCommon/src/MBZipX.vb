@@ -520,14 +520,12 @@ Public Class MBZipX
     Public Function UnZipToByteArray(ByRef files As MBDiskFile()) As mbStatus
 
         Dim mbs As mbStatus = Nothing
-        Dim decompressedData As Byte()
         Try
 
             mbs = New mbStatus
             mbs.StatusCode = mbStatusCode.OK
             For Each f As MBDiskFile In files
-                decompressedData = XceedCompressedStream.Decompress(f.FileBytes)
-                f.FileBytes = decompressedData
+                f.FileBytes = XceedCompressedStream.Decompress(f.FileBytes)
             Next
 
         Catch ex As Exception
