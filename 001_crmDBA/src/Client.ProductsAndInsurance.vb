@@ -177,14 +177,10 @@ Partial Public Class Client
     Public Function GetProductsByStatus(ByVal status As String, Optional ByVal ForCurrentSaleOnly As Boolean = True) As ClientDataSet.ClientProductsRow()
 
         Dim filter As String = String.Format("Status={0}", DataAccess.dbS(status))
-        Dim filter1 As String
         If ForCurrentSaleOnly Then
-            filter1 = String.Format("SalesInfoUID={0} and ", dbS(Me.CurrentSalesInfoUID))
-            filter = filter1 & filter
+            filter = String.Format("SalesInfoUID={0} and ", dbS(Me.CurrentSalesInfoUID)) & filter
         End If
-        Dim Select1() As ClientDataSet.ClientProductsRow
-        Select1 = DB.ClientProducts.Select(filter)
-        Return Select1
+        Return DB.ClientProducts.Select(filter)
     End Function
 
     Public Function GetProductByProductId(ByVal productId As String) As ClientDataSet.ClientProductsRow
