@@ -508,7 +508,7 @@ skipClientLock:
                     ' Changes are taken here, before n12.Update further down, because Update
                     ' accepts the changes. After that call GetChanges would return nothing and
                     ' no document files would be written.
-                    Dim changedDocs As DataTable = CType(clientDs.Documents.GetChanges, DataTable)
+                    Dim changedDocs As DataTable = clientDs.Documents.GetChanges
                     If Not changedDocs Is Nothing Then
                         Dim Cr As ClientDataSet.DocumentsRow
                         For Each Cr In changedDocs.Rows

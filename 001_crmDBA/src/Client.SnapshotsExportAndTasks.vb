@@ -538,7 +538,7 @@ RetryTheClientLoad:
             End Select
 
             'set this so this client shows up in the adviser dashboard of pending fact finds !
-            FactFindReviewed = CType(Now, DateTime)
+            FactFindReviewed = Now
 
             thisClient = Nothing
 
