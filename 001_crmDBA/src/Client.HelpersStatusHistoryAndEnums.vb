@@ -485,7 +485,7 @@ Partial Public Class Client
         DB.ClientAddress.AddClientAddressRow(address)
         Dim mLinkRec As ClientDataSet.ClientAddressesRow = DB.ClientAddresses.NewClientAddressesRow()
         mLinkRec.ClientAddressUID = address.UID
-        mLinkRec.Client = 1
+        mLinkRec.Client = Applicant.App1
         mLinkRec.Address_Type = AddressTypes.Previous_Address.ToString
         mLinkRec.UID = uniqueKey()
         mLinkRec.ClientRef = ClientRef
@@ -512,7 +512,7 @@ Partial Public Class Client
             mLinkRec = DB.ClientAddresses.NewClientAddressesRow
 
             mLinkRec.ClientAddressUID = addressClient2.UID
-            mLinkRec.Client = 2
+            mLinkRec.Client = Applicant.App2
             mLinkRec.Address_Type = AddressTypes.Previous_Address.ToString
             mLinkRec.UID = uniqueKey()
             mLinkRec.ClientRef = ClientRef
