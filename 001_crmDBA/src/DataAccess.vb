@@ -651,11 +651,11 @@ Retry:
     Function SaveClass(ByVal savecls As Object) As String
         Try
             Dim xser As New XmlSerializer(savecls.GetType())
-            Dim sw As New MemoryStream
-            Dim tw As New StreamWriter(sw)
+            Dim ms As New MemoryStream
+            Dim tw As New StreamWriter(ms)
             xser.Serialize(tw, savecls)
             tw.Close()
-            Return Encoding.UTF8.GetString(sw.ToArray)
+            Return Encoding.UTF8.GetString(ms.ToArray)
         Catch ex As Exception
             ShowError(New ApplicationException("Unable to Serialize/Save the class [" & savecls.ToString() & "] to a string", ex))
             Return ""
@@ -682,8 +682,8 @@ Retry:
     Function LoadClass(ByVal strFilename As String, ByRef savecls As Object) As Boolean
         Try
             Dim xser As New XmlSerializer(savecls.GetType)
-            Using sw As New FileStream(strFilename, FileMode.Open, FileAccess.Read)
-                savecls = xser.Deserialize(sw)
+            Using fs As New FileStream(strFilename, FileMode.Open, FileAccess.Read)
+                savecls = xser.Deserialize(fs)
             End Using
             Return True
         Catch ex As Exception
@@ -737,8 +737,8 @@ Retry:
     Public Function SaveTextToFile(ByVal strData As String, ByVal FullPath As String, Optional ByVal ErrInfo As String = "") As Boolean
         Dim bAns As Boolean = False
         Try
-            Using objReader As New System.IO.StreamWriter(FullPath)
-                objReader.Write(strData)
+            Using objWriter As New System.IO.StreamWriter(FullPath)
+                objWriter.Write(strData)
             End Using
             bAns = True
         Catch Ex As Exception

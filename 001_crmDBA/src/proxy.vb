@@ -174,16 +174,16 @@ Public Class Proxy
         End Try
         dataStream = oResponse.GetResponseStream()
         Try
-            Using fStream As System.IO.FileStream = System.IO.File.Open(filename, System.IO.FileMode.Create, System.IO.FileAccess.Write), reader As New System.IO.BinaryWriter(fStream)
+            Using fStream As System.IO.FileStream = System.IO.File.Open(filename, System.IO.FileMode.Create, System.IO.FileAccess.Write), writer As New System.IO.BinaryWriter(fStream)
                 Dim ArrayBuffer(2048) As Byte
                 Dim Size As Integer = 2048
                 Do
                     Size = dataStream.Read(ArrayBuffer, 0, ArrayBuffer.Length)
                     If Size > 0 Then
-                        reader.Write(ArrayBuffer, 0, Size)
+                        writer.Write(ArrayBuffer, 0, Size)
                     End If
                 Loop Until Size <= 0
-                reader.Flush()
+                writer.Flush()
             End Using
         Finally
             oResponse.Close()
@@ -224,13 +224,13 @@ Class Download
         Dim len As Long = oResponse.ContentLength
         dataStream = oResponse.GetResponseStream()
         Try
-            Using fStream As System.IO.FileStream = System.IO.File.Open(filename, System.IO.FileMode.Create, System.IO.FileAccess.Write), reader As New System.IO.BinaryWriter(fStream)
+            Using fStream As System.IO.FileStream = System.IO.File.Open(filename, System.IO.FileMode.Create, System.IO.FileAccess.Write), writer As New System.IO.BinaryWriter(fStream)
                 Dim ArrayBuffer(2048) As Byte
                 Dim Size As Integer = 2048
                 Do
                     Size = dataStream.Read(ArrayBuffer, 0, ArrayBuffer.Length)
                     If Size > 0 Then
-                        reader.Write(ArrayBuffer, 0, Size)
+                        writer.Write(ArrayBuffer, 0, Size)
 
                         p += Size
                         If len > 0 Then
@@ -244,7 +244,7 @@ Class Download
                     End If
 
                 Loop Until Size <= 0
-                reader.Flush()
+                writer.Flush()
             End Using
         Finally
             oResponse.Close()
