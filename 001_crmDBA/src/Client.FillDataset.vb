@@ -29,44 +29,44 @@ Partial Public Class Client
         ' off. They are never switched back on here, so DB keeps this setting.
         clientDs.EnforceConstraints = False
 
-        Dim n As OleDb.OleDbDataAdapter
-        Dim n3 As New OleDb.OleDbDataAdapter
-        Dim n4 As New OleDb.OleDbDataAdapter
-        Dim n5 As New OleDb.OleDbDataAdapter
-        Dim n7 As New OleDb.OleDbDataAdapter
-        Dim n9 As New OleDb.OleDbDataAdapter
-        Dim n10 As New OleDb.OleDbDataAdapter
-        Dim n11 As New OleDb.OleDbDataAdapter
-        Dim n12 As New OleDb.OleDbDataAdapter
-        Dim n13 As New OleDb.OleDbDataAdapter
-        Dim n14 As New OleDb.OleDbDataAdapter
-        Dim n15 As New OleDb.OleDbDataAdapter
-        Dim n17 As New OleDb.OleDbDataAdapter
-        Dim n18 As New OleDb.OleDbDataAdapter
-        Dim n19 As New OleDb.OleDbDataAdapter
-        Dim n6 As New OleDb.OleDbDataAdapter
-        Dim n25 As New OleDb.OleDbDataAdapter
-        Dim n24 As New OleDb.OleDbDataAdapter
-        Dim n23 As New OleDb.OleDbDataAdapter
-        Dim n22 As New OleDb.OleDbDataAdapter
-        Dim na25 As New OleDb.OleDbDataAdapter
-        Dim n16 As New OleDb.OleDbDataAdapter
-        Dim n20 As New OleDb.OleDbDataAdapter
-        Dim n21 As New OleDb.OleDbDataAdapter
-        Dim n28 As New OleDb.OleDbDataAdapter
+        Dim clientAdapter As OleDb.OleDbDataAdapter
+        Dim client2Adapter As New OleDb.OleDbDataAdapter
+        Dim clientProductsAdapter As New OleDb.OleDbDataAdapter
+        Dim mortgageDetailsAdapter As New OleDb.OleDbDataAdapter
+        Dim clientTasksAdapter As New OleDb.OleDbDataAdapter
+        Dim clientAdminAdapter As New OleDb.OleDbDataAdapter
+        Dim clientCustomAdapter As New OleDb.OleDbDataAdapter
+        Dim commissionsAdapter As New OleDb.OleDbDataAdapter
+        Dim documentsAdapter As New OleDb.OleDbDataAdapter
+        Dim contactsAdapter As New OleDb.OleDbDataAdapter
+        Dim customFieldsAdapter As New OleDb.OleDbDataAdapter
+        Dim historyAdapter As New OleDb.OleDbDataAdapter
+        Dim notesAdapter As New OleDb.OleDbDataAdapter
+        Dim complaintAdapter As New OleDb.OleDbDataAdapter
+        Dim insuranceDetailsAdapter As New OleDb.OleDbDataAdapter
+        Dim clientProductAccAdapter As New OleDb.OleDbDataAdapter
+        Dim ffInsuranceAdapter As New OleDb.OleDbDataAdapter
+        Dim ffPropertyAdapter As New OleDb.OleDbDataAdapter
+        Dim ffCommitmentsAdapter As New OleDb.OleDbDataAdapter
+        Dim ffMortgageAdapter As New OleDb.OleDbDataAdapter
+        Dim salesInfoAdapter As New OleDb.OleDbDataAdapter
+        Dim clientDataAdapter As New OleDb.OleDbDataAdapter
+        Dim productCommissionAdapter As New OleDb.OleDbDataAdapter
+        Dim clientFundsAdapter As New OleDb.OleDbDataAdapter
+        Dim productStatusHistoryAdapter As New OleDb.OleDbDataAdapter
         ' Holds the name of the current step, a table or a stage such as "DoMerge" or "Save
         ' Doc files", so the error messages say where loading or saving stopped.
         Dim Table As String = String.Empty
-        Dim n26 As New OleDb.OleDbDataAdapter
-        Dim n8 As New OleDb.OleDbDataAdapter
-        Dim n27 As New OleDb.OleDbDataAdapter
-        Dim n2 As New OleDb.OleDbDataAdapter
-        Dim n29 As New OleDb.OleDbDataAdapter
-        Dim n30 As New OleDb.OleDbDataAdapter
-        Dim n31 As New OleDb.OleDbDataAdapter
-        Dim n32 As New OleDb.OleDbDataAdapter
-        Dim n33 As New OleDb.OleDbDataAdapter
-        Dim n34 As New OleDb.OleDbDataAdapter
+        Dim clientAddressAdapter As New OleDb.OleDbDataAdapter
+        Dim clientAddressesAdapter As New OleDb.OleDbDataAdapter
+        Dim mteAdapter As New OleDb.OleDbDataAdapter
+        Dim contactHistoryAdapter As New OleDb.OleDbDataAdapter
+        Dim lanvalorContactHistoryAdapter As New OleDb.OleDbDataAdapter
+        Dim factFindChangeHistoryAdapter As New OleDb.OleDbDataAdapter
+        Dim incomeExpenditureTypesAdapter As New OleDb.OleDbDataAdapter
+        Dim clientIncomeExpenditureMonitorAdapter As New OleDb.OleDbDataAdapter
+        Dim commissionSplitAdapter As New OleDb.OleDbDataAdapter
+        Dim ffExistingProductsAdapter As New OleDb.OleDbDataAdapter
 
         Try
             conn = New OleDb.OleDbConnection(m_DBsetting.ConnectString)
@@ -82,9 +82,9 @@ Partial Public Class Client
         Try
             ' This adapter is kept for the save path, where it writes the Client table.
             Table = "Client"
-            n = New OleDb.OleDbDataAdapter
-            n.SelectCommand = New OleDb.OleDbCommand("select * from [client] where [ClientRef] = " & dbS(m_ClientRef), conn)
-            n.Fill(clientDs, "Client")
+            clientAdapter = New OleDb.OleDbDataAdapter
+            clientAdapter.SelectCommand = New OleDb.OleDbCommand("select * from [client] where [ClientRef] = " & dbS(m_ClientRef), conn)
+            clientAdapter.Fill(clientDs, "Client")
 
             Dim L As String
 
@@ -141,165 +141,165 @@ Partial Public Class Client
             End If
 skipClientLock:
             Table = "Client2"
-            n3.SelectCommand = New OleDb.OleDbCommand("select * from [Client2] where [ClientRef] = " & dbS(m_ClientRef), conn)
-            n3.Fill(clientDs, "Client2")
+            client2Adapter.SelectCommand = New OleDb.OleDbCommand("select * from [Client2] where [ClientRef] = " & dbS(m_ClientRef), conn)
+            client2Adapter.Fill(clientDs, "Client2")
 
             Table = "ClientProducts"
-            n4.SelectCommand = New OleDb.OleDbCommand("select * from [ClientProducts] where [ClientRef] = " & dbS(m_ClientRef), conn)
-            n4.Fill(clientDs, "ClientProducts")
+            clientProductsAdapter.SelectCommand = New OleDb.OleDbCommand("select * from [ClientProducts] where [ClientRef] = " & dbS(m_ClientRef), conn)
+            clientProductsAdapter.Fill(clientDs, "ClientProducts")
 
             Table = "MortgageDetails"
-            n5.SelectCommand = New OleDb.OleDbCommand("select * from [MortgageDetails] where [ClientRef] = " & dbS(m_ClientRef), conn)
-            n5.Fill(clientDs, "MortgageDetails")
+            mortgageDetailsAdapter.SelectCommand = New OleDb.OleDbCommand("select * from [MortgageDetails] where [ClientRef] = " & dbS(m_ClientRef), conn)
+            mortgageDetailsAdapter.Fill(clientDs, "MortgageDetails")
 
 
             Table = "ClientTasks"
-            n7.SelectCommand = New OleDb.OleDbCommand("select * from [ClientTasks] where [ClientRef] = " & dbS(m_ClientRef), conn)
-            n7.Fill(clientDs, "ClientTasks")
+            clientTasksAdapter.SelectCommand = New OleDb.OleDbCommand("select * from [ClientTasks] where [ClientRef] = " & dbS(m_ClientRef), conn)
+            clientTasksAdapter.Fill(clientDs, "ClientTasks")
 
 
             Table = "ClientAdmin"
-            n9.SelectCommand = New OleDb.OleDbCommand("select * from [ClientAdmin] where [ClientRef] = " & dbS(m_ClientRef), conn)
-            n9.Fill(clientDs, "ClientAdmin")
+            clientAdminAdapter.SelectCommand = New OleDb.OleDbCommand("select * from [ClientAdmin] where [ClientRef] = " & dbS(m_ClientRef), conn)
+            clientAdminAdapter.Fill(clientDs, "ClientAdmin")
 
             Table = "ClientCustom"
-            n10.SelectCommand = New OleDb.OleDbCommand("select * from [ClientCustom] where [ClientRef] = " & dbS(m_ClientRef), conn)
-            n10.Fill(clientDs, "ClientCustom")
+            clientCustomAdapter.SelectCommand = New OleDb.OleDbCommand("select * from [ClientCustom] where [ClientRef] = " & dbS(m_ClientRef), conn)
+            clientCustomAdapter.Fill(clientDs, "ClientCustom")
 
             Table = "Commissions"
-            n11.SelectCommand = New OleDb.OleDbCommand("select * from [Commissions] where [ClientRef] = " & dbS(m_ClientRef), conn)
-            n11.Fill(clientDs, "Commissions")
+            commissionsAdapter.SelectCommand = New OleDb.OleDbCommand("select * from [Commissions] where [ClientRef] = " & dbS(m_ClientRef), conn)
+            commissionsAdapter.Fill(clientDs, "Commissions")
 
             Table = "Documents"
-            n12.SelectCommand = New OleDb.OleDbCommand("select * from [Documents] where [ClientRef] = " & dbS(m_ClientRef), conn)
-            n12.Fill(clientDs, "Documents")
+            documentsAdapter.SelectCommand = New OleDb.OleDbCommand("select * from [Documents] where [ClientRef] = " & dbS(m_ClientRef), conn)
+            documentsAdapter.Fill(clientDs, "Documents")
 
             Table = "Contacts"
             ' Contacts is not filtered by client. Linked contacts are added later by
             ' addContactP from the references in the loaded rows.
-            n13.SelectCommand = New OleDb.OleDbCommand("select * from [Contacts] where [contactRef] = ''", conn)
-            n13.Fill(clientDs, "Contacts")
+            contactsAdapter.SelectCommand = New OleDb.OleDbCommand("select * from [Contacts] where [contactRef] = ''", conn)
+            contactsAdapter.Fill(clientDs, "Contacts")
 
 
             Table = "Custom_Fields"
             ' Custom_Fields is filtered on key, not on ClientRef, yet it is still written back
             ' on save.
-            n14.SelectCommand = New OleDb.OleDbCommand("select * from [Custom_Fields] where [key] = '1'", conn)
-            n14.Fill(clientDs, "Custom_Fields")
+            customFieldsAdapter.SelectCommand = New OleDb.OleDbCommand("select * from [Custom_Fields] where [key] = '1'", conn)
+            customFieldsAdapter.Fill(clientDs, "Custom_Fields")
 
             Table = "History"
-            n15.SelectCommand = New OleDb.OleDbCommand("select * from [History] where [ClientRef] = " & dbS(m_ClientRef), conn)
-            n15.Fill(clientDs, "History")
+            historyAdapter.SelectCommand = New OleDb.OleDbCommand("select * from [History] where [ClientRef] = " & dbS(m_ClientRef), conn)
+            historyAdapter.Fill(clientDs, "History")
 
 
             Table = "Notes"
-            n17.SelectCommand = New OleDb.OleDbCommand("select * from [Notes] where [ClientRef] = " & dbS(m_ClientRef), conn)
-            n17.Fill(clientDs, "Notes")
+            notesAdapter.SelectCommand = New OleDb.OleDbCommand("select * from [Notes] where [ClientRef] = " & dbS(m_ClientRef), conn)
+            notesAdapter.Fill(clientDs, "Notes")
 
             Table = "Complaint"
-            n18.SelectCommand = New OleDb.OleDbCommand("select * from [Compliaint] where [ClientRef] = " & dbS(m_ClientRef), conn)
-            n18.Fill(clientDs, "Complaint")
+            complaintAdapter.SelectCommand = New OleDb.OleDbCommand("select * from [Compliaint] where [ClientRef] = " & dbS(m_ClientRef), conn)
+            complaintAdapter.Fill(clientDs, "Complaint")
 
             Table = "InsuranceDetails"
-            n19.SelectCommand = New OleDb.OleDbCommand("select * from [InsuranceDetails] where [ClientRef] = " & dbS(m_ClientRef), conn)
-            n19.Fill(clientDs, "InsuranceDetails")
+            insuranceDetailsAdapter.SelectCommand = New OleDb.OleDbCommand("select * from [InsuranceDetails] where [ClientRef] = " & dbS(m_ClientRef), conn)
+            insuranceDetailsAdapter.Fill(clientDs, "InsuranceDetails")
 
             Table = "ClientProductAcc"
-            n6.SelectCommand = New OleDb.OleDbCommand("select * from [ClientProductAcc] where [ClientRef] = " & dbS(m_ClientRef), conn)
-            n6.Fill(clientDs, "ClientProductAcc")
+            clientProductAccAdapter.SelectCommand = New OleDb.OleDbCommand("select * from [ClientProductAcc] where [ClientRef] = " & dbS(m_ClientRef), conn)
+            clientProductAccAdapter.Fill(clientDs, "ClientProductAcc")
 
 
             Table = "ffMortgage"
-            n22.SelectCommand = New OleDb.OleDbCommand("select * from [ffMortgage] where [ClientRef] = " & dbS(m_ClientRef), conn)
-            n22.Fill(clientDs, "ffMortgage")
+            ffMortgageAdapter.SelectCommand = New OleDb.OleDbCommand("select * from [ffMortgage] where [ClientRef] = " & dbS(m_ClientRef), conn)
+            ffMortgageAdapter.Fill(clientDs, "ffMortgage")
 
 
             Table = "ffCommitments"
-            n23.SelectCommand = New OleDb.OleDbCommand("select * from [ffCommitments] where [ClientRef] = " & dbS(m_ClientRef), conn)
-            n23.Fill(clientDs, "ffCommitments")
+            ffCommitmentsAdapter.SelectCommand = New OleDb.OleDbCommand("select * from [ffCommitments] where [ClientRef] = " & dbS(m_ClientRef), conn)
+            ffCommitmentsAdapter.Fill(clientDs, "ffCommitments")
 
 
             Table = "ffProperty"
-            n24.SelectCommand = New OleDb.OleDbCommand("select * from [ffProperty] where [ClientRef] = " & dbS(m_ClientRef), conn)
-            n24.Fill(clientDs, "ffProperty")
+            ffPropertyAdapter.SelectCommand = New OleDb.OleDbCommand("select * from [ffProperty] where [ClientRef] = " & dbS(m_ClientRef), conn)
+            ffPropertyAdapter.Fill(clientDs, "ffProperty")
 
             'ffInsurance
             Table = "ffInsurance"
-            n25.SelectCommand = New OleDb.OleDbCommand("select * from [ffInsurance] where [ClientRef] = " & dbS(m_ClientRef), conn)
-            n25.Fill(clientDs, "ffInsurance")
+            ffInsuranceAdapter.SelectCommand = New OleDb.OleDbCommand("select * from [ffInsurance] where [ClientRef] = " & dbS(m_ClientRef), conn)
+            ffInsuranceAdapter.Fill(clientDs, "ffInsurance")
 
             Table = "SalesInfo"
-            na25.SelectCommand = New OleDb.OleDbCommand("select * from [SalesInfo] where [ClientRef] = " & dbS(m_ClientRef), conn)
-            na25.Fill(clientDs, "SalesInfo")
+            salesInfoAdapter.SelectCommand = New OleDb.OleDbCommand("select * from [SalesInfo] where [ClientRef] = " & dbS(m_ClientRef), conn)
+            salesInfoAdapter.Fill(clientDs, "SalesInfo")
 
             Table = "ClientData"
-            n16.SelectCommand = New OleDb.OleDbCommand("select * from [ClientData] where [ClientRef] = " & dbS(m_ClientRef), conn)
-            n16.Fill(clientDs, "ClientData")
+            clientDataAdapter.SelectCommand = New OleDb.OleDbCommand("select * from [ClientData] where [ClientRef] = " & dbS(m_ClientRef), conn)
+            clientDataAdapter.Fill(clientDs, "ClientData")
 
             Table = "ProductCommission"
-            n20.SelectCommand = New OleDb.OleDbCommand("select * from [ProductCommission] where [ClientRef] = " & dbS(m_ClientRef), conn)
-            n20.Fill(clientDs, "ProductCommission")
+            productCommissionAdapter.SelectCommand = New OleDb.OleDbCommand("select * from [ProductCommission] where [ClientRef] = " & dbS(m_ClientRef), conn)
+            productCommissionAdapter.Fill(clientDs, "ProductCommission")
 
             Table = "ClientFunds"
-            n21.SelectCommand = New OleDb.OleDbCommand("select * from [ClientFunds] where [ClientRef] = " & dbS(m_ClientRef), conn)
-            n21.Fill(clientDs, "ClientFunds")
+            clientFundsAdapter.SelectCommand = New OleDb.OleDbCommand("select * from [ClientFunds] where [ClientRef] = " & dbS(m_ClientRef), conn)
+            clientFundsAdapter.Fill(clientDs, "ClientFunds")
 
 
             Table = "ClientAddresses"
-            n8.SelectCommand = New OleDb.OleDbCommand("Select * from [ClientAddresses] where [ClientRef] = " & dbS(m_ClientRef), conn)
-            n8.Fill(clientDs, Table)
+            clientAddressesAdapter.SelectCommand = New OleDb.OleDbCommand("Select * from [ClientAddresses] where [ClientRef] = " & dbS(m_ClientRef), conn)
+            clientAddressesAdapter.Fill(clientDs, Table)
 
             Table = "ClientAddress"
-            n26.SelectCommand = New OleDb.OleDbCommand("Select * from [ClientAddress] where [ClientRef] = " & dbS(m_ClientRef), conn)
-            n26.Fill(clientDs, Table)
+            clientAddressAdapter.SelectCommand = New OleDb.OleDbCommand("Select * from [ClientAddress] where [ClientRef] = " & dbS(m_ClientRef), conn)
+            clientAddressAdapter.Fill(clientDs, Table)
 
             Table = "MTE"
-            n27.SelectCommand = New OleDb.OleDbCommand("Select * from [MTE] where [ClientRef] = " & dbS(m_ClientRef), conn)
-            n27.Fill(clientDs, Table)
+            mteAdapter.SelectCommand = New OleDb.OleDbCommand("Select * from [MTE] where [ClientRef] = " & dbS(m_ClientRef), conn)
+            mteAdapter.Fill(clientDs, Table)
             Table = "ProductStatusHistory"
 
             ' ProductStatusHistory is filtered on UID, not on ClientRef. Rows added to it are
             ' still written back on save.
-            n28.SelectCommand = New OleDb.OleDbCommand("Select * from [ProductStatusHistory] where ([UID] = 'no Records')", conn)
-            n28.Fill(clientDs, Table)
+            productStatusHistoryAdapter.SelectCommand = New OleDb.OleDbCommand("Select * from [ProductStatusHistory] where ([UID] = 'no Records')", conn)
+            productStatusHistoryAdapter.Fill(clientDs, Table)
 
 
             Table = "ContactHistory"
-            n2.SelectCommand = New OleDb.OleDbCommand("select * from [ContactHistory] where [ClientRef] = " & dbS(m_ClientRef), conn)
-            n2.Fill(clientDs, Table)
+            contactHistoryAdapter.SelectCommand = New OleDb.OleDbCommand("select * from [ContactHistory] where [ClientRef] = " & dbS(m_ClientRef), conn)
+            contactHistoryAdapter.Fill(clientDs, Table)
             ' The Lanvalor table is loaded, merged and updated only under this same version
             ' check, so its adapter never runs against a table that was not filled.
             If Me.SystemData.UserSettings.GetCDversion = SystemInfo.UserSettings.eCDversion.Lanvalor Then
 
                 Table = "LanvalorContactHistory"
-                n29.SelectCommand = New OleDb.OleDbCommand("select * from [LanvalorContactHistory] where [ClientRef] = " & dbS(m_ClientRef), conn)
-                n29.Fill(clientDs, Table)
+                lanvalorContactHistoryAdapter.SelectCommand = New OleDb.OleDbCommand("select * from [LanvalorContactHistory] where [ClientRef] = " & dbS(m_ClientRef), conn)
+                lanvalorContactHistoryAdapter.Fill(clientDs, Table)
             End If
 
 
             Table = "FactFindChangeHistory"
-            n30.SelectCommand = New OleDb.OleDbCommand("select * from [FactFindChangeHistory] where [ClientRef] = " & dbS(m_ClientRef), conn)
-            n30.Fill(clientDs, Table)
+            factFindChangeHistoryAdapter.SelectCommand = New OleDb.OleDbCommand("select * from [FactFindChangeHistory] where [ClientRef] = " & dbS(m_ClientRef), conn)
+            factFindChangeHistoryAdapter.Fill(clientDs, Table)
 
 
             Table = "IncomeExpenditureTypes"
             ' IncomeExpenditureTypes is loaded whole, without a client filter, so a save
             ' writes back any change made to that whole table.
-            n31.SelectCommand = New OleDb.OleDbCommand("select * from [IncomeExpenditureTypes]", conn)
-            n31.Fill(clientDs, Table)
+            incomeExpenditureTypesAdapter.SelectCommand = New OleDb.OleDbCommand("select * from [IncomeExpenditureTypes]", conn)
+            incomeExpenditureTypesAdapter.Fill(clientDs, Table)
 
 
             Table = "ClientIncomeExpenditureMonitor"
-            n32.SelectCommand = New OleDb.OleDbCommand("select * from [ClientIncomeExpenditureMonitor] where [ClientRef] = " & dbS(m_ClientRef), conn)
-            n32.Fill(clientDs, Table)
+            clientIncomeExpenditureMonitorAdapter.SelectCommand = New OleDb.OleDbCommand("select * from [ClientIncomeExpenditureMonitor] where [ClientRef] = " & dbS(m_ClientRef), conn)
+            clientIncomeExpenditureMonitorAdapter.Fill(clientDs, Table)
 
             Table = "CommissionSplit"
-            n33.SelectCommand = New OleDb.OleDbCommand("select * from [CommissionSplit] where [ClientRef] = " & dbS(m_ClientRef), conn)
-            n33.Fill(clientDs, Table)
+            commissionSplitAdapter.SelectCommand = New OleDb.OleDbCommand("select * from [CommissionSplit] where [ClientRef] = " & dbS(m_ClientRef), conn)
+            commissionSplitAdapter.Fill(clientDs, Table)
 
             Table = "ffExistingProducts"
-            n34.SelectCommand = New OleDb.OleDbCommand("select * from [ffExistingProducts] where [ClientRef] = " & dbS(m_ClientRef), conn)
-            n34.Fill(clientDs, Table)
+            ffExistingProductsAdapter.SelectCommand = New OleDb.OleDbCommand("select * from [ffExistingProducts] where [ClientRef] = " & dbS(m_ClientRef), conn)
+            ffExistingProductsAdapter.Fill(clientDs, Table)
 
 
         Catch ex As Exception
@@ -313,43 +313,43 @@ skipClientLock:
             If Save Then
                 ' Each command builder generates the insert, update and delete commands for
                 ' its adapter from that adapter's select. The builders must exist before the
-                ' Update calls, even though the variables are never read. n13 (Contacts) gets
+                ' Update calls, even though the variables are never read. contactsAdapter gets
                 ' no builder and no Update, so contacts loaded here are never written back.
-                Dim commandBuilder1 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n)
-                Dim commandBuilder2 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n3)
-                Dim commandBuilder13 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n4)
-                Dim commandBuilder4 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n5)
-                Dim commandBuilder6 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n9)
-                Dim commandBuilder5 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n7)
-                Dim commandBuilder7 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n10)
-                Dim commandBuilder8 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n11)
-                Dim commandBuilder9 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n12)
-                Dim commandBuilder10 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n14)
-                Dim commandBuilder11 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n15)
-                Dim commandBuilder2_1 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n17)
-                Dim commandBuilder19 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n18)
-                Dim commandBuilder22 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n19)
-                Dim commandBuilder3 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n6)
-                Dim commandBuilder21 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n22)
-                Dim commandBuilder18 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n23)
-                Dim commandBuilder22_1 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n24)
-                Dim commandBuilder20 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n25)
-                Dim commandBuilder26 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(na25)
-                Dim commandBuilder14 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n16)
-                Dim commandBuilder23 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n20)
-                Dim commandBuilder15 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n21)
-                Dim commandBuilder24 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n26)
-                Dim commandBuilder17 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n8)
-                Dim commandBuilder1_1 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n27)
-                Dim commandBuilder25 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n28)
+                Dim clientBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(clientAdapter)
+                Dim client2Builder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(client2Adapter)
+                Dim clientProductsBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(clientProductsAdapter)
+                Dim mortgageDetailsBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(mortgageDetailsAdapter)
+                Dim clientAdminBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(clientAdminAdapter)
+                Dim clientTasksBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(clientTasksAdapter)
+                Dim clientCustomBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(clientCustomAdapter)
+                Dim commissionsBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(commissionsAdapter)
+                Dim documentsBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(documentsAdapter)
+                Dim customFieldsBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(customFieldsAdapter)
+                Dim historyBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(historyAdapter)
+                Dim notesBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(notesAdapter)
+                Dim complaintBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(complaintAdapter)
+                Dim insuranceDetailsBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(insuranceDetailsAdapter)
+                Dim clientProductAccBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(clientProductAccAdapter)
+                Dim ffMortgageBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(ffMortgageAdapter)
+                Dim ffCommitmentsBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(ffCommitmentsAdapter)
+                Dim ffPropertyBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(ffPropertyAdapter)
+                Dim ffInsuranceBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(ffInsuranceAdapter)
+                Dim salesInfoBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(salesInfoAdapter)
+                Dim clientDataBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(clientDataAdapter)
+                Dim productCommissionBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(productCommissionAdapter)
+                Dim clientFundsBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(clientFundsAdapter)
+                Dim clientAddressBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(clientAddressAdapter)
+                Dim clientAddressesBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(clientAddressesAdapter)
+                Dim mteBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(mteAdapter)
+                Dim productStatusHistoryBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(productStatusHistoryAdapter)
 
-                Dim V1 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n2)
-                Dim V2 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n29)
-                Dim V3 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n30)
-                Dim V4 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n31)
-                Dim V5 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n32)
-                Dim V6 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n33)
-                Dim V7 As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(n34)
+                Dim contactHistoryBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(contactHistoryAdapter)
+                Dim lanvalorContactHistoryBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(lanvalorContactHistoryAdapter)
+                Dim factFindChangeHistoryBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(factFindChangeHistoryAdapter)
+                Dim incomeExpenditureTypesBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(incomeExpenditureTypesAdapter)
+                Dim clientIncomeExpenditureMonitorBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(clientIncomeExpenditureMonitorAdapter)
+                Dim commissionSplitBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(commissionSplitAdapter)
+                Dim ffExistingProductsBuilder As OleDb.OleDbCommandBuilder = New OleDb.OleDbCommandBuilder(ffExistingProductsAdapter)
 
                 Table = "Client"
                 properUpdate(clientDs, CD, "Client", m_DBsetting)
@@ -418,94 +418,94 @@ skipClientLock:
                     ' last. If one table fails, the tables updated before it stay saved and
                     ' the handler below reports the failing table.
                     Table = "Client"
-                    n.Update(clientDs, "Client")
+                    clientAdapter.Update(clientDs, "Client")
                     Table = "Client2"
-                    n3.Update(clientDs, "Client2")
+                    client2Adapter.Update(clientDs, "Client2")
                     Table = "ClientProducts"
-                    n4.Update(clientDs, "ClientProducts")
+                    clientProductsAdapter.Update(clientDs, "ClientProducts")
                     Table = "MortgageDetails"
-                    n5.Update(clientDs, "MortgageDetails")
+                    mortgageDetailsAdapter.Update(clientDs, "MortgageDetails")
                     Table = "InsuranceDetails"
-                    n19.Update(clientDs, "InsuranceDetails")
+                    insuranceDetailsAdapter.Update(clientDs, "InsuranceDetails")
                     Table = "ClientTasks"
-                    n7.Update(clientDs, "ClientTasks")
+                    clientTasksAdapter.Update(clientDs, "ClientTasks")
                     Table = "ClientCustom"
-                    n10.Update(clientDs, "ClientCustom")
+                    clientCustomAdapter.Update(clientDs, "ClientCustom")
                     Table = "ClientAdmin"
-                    n9.Update(clientDs, "ClientAdmin")
+                    clientAdminAdapter.Update(clientDs, "ClientAdmin")
 
                     Table = "Commissions"
-                    n11.Update(clientDs, "Commissions")
+                    commissionsAdapter.Update(clientDs, "Commissions")
                     Table = "Custom_Fields"
-                    n14.Update(clientDs, "Custom_Fields")
+                    customFieldsAdapter.Update(clientDs, "Custom_Fields")
                     Table = "Notes"
-                    n17.Update(clientDs, "Notes")
+                    notesAdapter.Update(clientDs, "Notes")
 
                     Table = "Complaint"
-                    n18.Update(clientDs, "Complaint")
+                    complaintAdapter.Update(clientDs, "Complaint")
 
 
                     Table = "ClientProductAcc"
-                    n6.Update(clientDs, "ClientProductAcc")
+                    clientProductAccAdapter.Update(clientDs, "ClientProductAcc")
 
                     Table = "ffMortgage"
-                    n22.Update(clientDs, "ffMortgage")
+                    ffMortgageAdapter.Update(clientDs, "ffMortgage")
 
                     Table = "ffCommitments"
-                    n23.Update(clientDs, "ffCommitments")
+                    ffCommitmentsAdapter.Update(clientDs, "ffCommitments")
 
                     Table = "ffProperty"
-                    n24.Update(clientDs, "ffProperty")
+                    ffPropertyAdapter.Update(clientDs, "ffProperty")
 
                     Table = "ffInsurance"
-                    n25.Update(clientDs, "ffInsurance")
+                    ffInsuranceAdapter.Update(clientDs, "ffInsurance")
 
                     Table = "History"
 
-                    n15.Update(clientDs, "History")
+                    historyAdapter.Update(clientDs, "History")
 
 
                     Table = "SalesInfo"
-                    na25.Update(clientDs, "SalesInfo")
+                    salesInfoAdapter.Update(clientDs, "SalesInfo")
 
                     Table = "ClientData"
-                    n16.Update(clientDs, "ClientData")
+                    clientDataAdapter.Update(clientDs, "ClientData")
 
                     'ProductCommission
                     Table = "ProductCommission"
-                    n20.Update(clientDs, "ProductCommission")
+                    productCommissionAdapter.Update(clientDs, "ProductCommission")
 
                     Table = "ClientFunds"
-                    n21.Update(clientDs, "ClientFunds")
+                    clientFundsAdapter.Update(clientDs, "ClientFunds")
 
                     Table = "ClientAddresses"
-                    n8.Update(clientDs, Table)
+                    clientAddressesAdapter.Update(clientDs, Table)
 
                     Table = "ClientAddress"
-                    n26.Update(clientDs, Table)
+                    clientAddressAdapter.Update(clientDs, Table)
                     Table = "MTE"
-                    n27.Update(clientDs, Table)
+                    mteAdapter.Update(clientDs, Table)
                     Table = "ContactHistory"
-                    n2.Update(clientDs, Table)
+                    contactHistoryAdapter.Update(clientDs, Table)
                     If Me.SystemData.UserSettings.GetCDversion = SystemInfo.UserSettings.eCDversion.Lanvalor Then
                         Table = "LanvalorContactHistory"
-                        n29.Update(clientDs, Table)
+                        lanvalorContactHistoryAdapter.Update(clientDs, Table)
                     End If
                     Table = "ProductStatusHistory"
-                    n28.Update(clientDs, Table)
+                    productStatusHistoryAdapter.Update(clientDs, Table)
                     Table = "FactFindChangeHistory"
-                    n30.Update(clientDs, Table)
+                    factFindChangeHistoryAdapter.Update(clientDs, Table)
                     Table = "IncomeExpenditureTypes"
-                    n31.Update(clientDs, Table)
+                    incomeExpenditureTypesAdapter.Update(clientDs, Table)
                     Table = "ClientIncomeExpenditureMonitor"
-                    n32.Update(clientDs, Table)
+                    clientIncomeExpenditureMonitorAdapter.Update(clientDs, Table)
                     Table = "CommissionSplit"
-                    n33.Update(clientDs, Table)
+                    commissionSplitAdapter.Update(clientDs, Table)
                     Table = "ffExistingProducts"
-                    n34.Update(clientDs, Table)
+                    ffExistingProductsAdapter.Update(clientDs, Table)
 
                     Table = "Save Doc files"
-                    ' Changes are taken here, before n12.Update further down, because Update
+                    ' Changes are taken here, before documentsAdapter.Update further down, because Update
                     ' accepts the changes. After that call GetChanges would return nothing and
                     ' no document files would be written.
                     Dim changedDocs As DataTable = clientDs.Documents.GetChanges
@@ -515,7 +515,7 @@ skipClientLock:
 
                             ' A modified row with no file in the temp folder means only the
                             ' document's details changed. The file copy is skipped, but the
-                            ' row is still written by n12.Update.
+                            ' row is still written by documentsAdapter.Update.
                             If Cr.RowState = DataRowState.Modified Then
                                 Dim strFileName As String = Cr.DocRef & "." & Cr.ext
                                 If Not (IO.File.Exists(GetTempPath() & strFileName)) Then
@@ -573,7 +573,7 @@ skipClientLock:
                     End If
                     Table = "Documents"
 
-                    n12.Update(clientDs, "Documents")
+                    documentsAdapter.Update(clientDs, "Documents")
 
                 End If
             Else
