@@ -26,7 +26,7 @@ Namespace Compression
             If mbStatus.StatusCode = mbStatusCode.[True] Then
                 Return Value
             Else
-                DataAccess.MsgBox(CType(mbStatus.MBError, mbError).ErrorDescription(), MsgBoxStyle.Information, "The Key")
+                DataAccess.MsgBox(mbStatus.MBError.ErrorDescription(), MsgBoxStyle.Information, "The Key")
                 ' Failure returns Nothing rather than raising an exception.
                 Return Nothing
             End If
@@ -50,7 +50,7 @@ Namespace Compression
             If mbStatus.StatusCode = mbStatusCode.[True] Then
                 Return value
             Else
-                DataAccess.MsgBox(CType(mbStatus.MBError, mbError).ErrorDescription(), MsgBoxStyle.Information, "The Key")
+                DataAccess.MsgBox(mbStatus.MBError.ErrorDescription(), MsgBoxStyle.Information, "The Key")
                 Return Nothing
             End If
         End Function
@@ -138,7 +138,7 @@ Namespace Compression
             If mbStatus.StatusCode = mbStatusCode.[True] Then
                 Return True
             Else
-                DataAccess.MsgBox(CType(mbStatus.MBError, mbError).ErrorDescription(), MsgBoxStyle.Information, "The Key")
+                DataAccess.MsgBox(mbStatus.MBError.ErrorDescription(), MsgBoxStyle.Information, "The Key")
                 Return False
             End If
         End Function
@@ -176,7 +176,7 @@ Namespace Compression
             If mbStatus.StatusCode = mbStatusCode.[True] Then
                 Return True
             Else
-                DataAccess.MsgBox(CType(mbStatus.MBError, mbError).ErrorDescription(), MsgBoxStyle.Information, "The Key")
+                DataAccess.MsgBox(mbStatus.MBError.ErrorDescription(), MsgBoxStyle.Information, "The Key")
                 Return False
             End If
 
