@@ -373,18 +373,18 @@ Partial Public Class Client
     End Function
 
     Public Function GetCommissionGrossAmount(ByVal productUID As String, ByVal Basis As Client.CommissionBasis) As Decimal
-        Dim t1 = GetComsByProduct(productUID)
+        Dim commissionsDs = GetComsByProduct(productUID)
         Dim total As Decimal
-        For Each row As DataRow In t1.Tables(0).Rows
+        For Each row As DataRow In commissionsDs.Tables(0).Rows
             total += CommissionRowToGrossAmount(row, Basis)
         Next
         Return total
     End Function
 
     Public Function GetCommissionNetAmount(ByVal productId As String, ByVal clientFee As Boolean) As Decimal
-        Dim t1 = GetComsByProduct(productId)
+        Dim commissionsDs = GetComsByProduct(productId)
         Dim total As Decimal = 0
-        For Each row As DataRow In t1.Tables(0).Rows
+        For Each row As DataRow In commissionsDs.Tables(0).Rows
             ' With clientFee True only "Client Fee" rows count. With False every other basis
             ' counts, including an empty one. Rows of Client Fee 100 and Proc Fee 250 give 100 and
             ' 250.
@@ -393,7 +393,7 @@ Partial Public Class Client
                 total += IIf(row("Net_Amount") Is System.DBNull.Value, 0D, row("Net_Amount"))
             End If
         Next
-        t1 = Nothing
+        commissionsDs = Nothing
         Return total
     End Function
 
