@@ -400,18 +400,18 @@ Partial Public Class Client
 
 #Region "Submit"
     Public Function SubmitOnline(ByRef dbChanges As ClientDataSet, Optional ByVal ShowErrors As Boolean = True) As Boolean
-        Dim temp As crmWS = DataAccess.GetWS(m_DBsetting)
+        Dim ws As crmWS = DataAccess.GetWS(m_DBsetting)
         Dim dbDocs As DataTable
         dbDocs = dbChanges.Documents.GetChanges(DataRowState.Added Or DataRowState.Modified)
         If Not dbDocs Is Nothing Then
             ' Document files are sent before the dataset. A failed file upload aborts the save.
-            If Not SubmitDocumentFiles(dbDocs, dbChanges, temp, ShowErrors) Then Return False
+            If Not SubmitDocumentFiles(dbDocs, dbChanges, ws, ShowErrors) Then Return False
         End If
 
         Do
             Try
                 ' The token is fetched again on each pass, so a renewed token is used on retry.
-                Dim OK As SaveResult = temp.saveClient2(LoginToken.GetToken(), m_ClientRef, dbChanges)
+                Dim OK As SaveResult = ws.saveClient2(LoginToken.GetToken(), m_ClientRef, dbChanges)
                 ' A failure reported by the server returns False with no retry and no change file
                 ' written. The reason is kept in m_lastError.
                 If Not OK.Success Then

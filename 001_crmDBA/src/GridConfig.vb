@@ -138,20 +138,20 @@ Public Class GridConfig
         Dim cb As OleDb.OleDbCommandBuilder
         Dim cbu As OleDb.OleDbCommandBuilder
 
-        Dim TempString As String = String.Empty
+        Dim operation As String = String.Empty
 
         Try
-            ' TempString names the step in progress so the error message says where it failed.
-            TempString = "Open Connection"
+            ' operation names the step in progress so the error message says where it failed.
+            operation = "Open Connection"
             cn = New OleDb.OleDbConnection(_DBSetting.ConnectString)
             cn.Open()
 
-            TempString = "Open Grid Config"
+            operation = "Open Grid Config"
             da = New OleDb.OleDbDataAdapter()
             da.SelectCommand = New OleDb.OleDbCommand("select * from [GridConfig]", CType(cn, OleDb.OleDbConnection))
             da.Fill(GridConfigDataSetTemp, "GridConfig")
 
-            TempString = "Open User Grid Config"
+            operation = "Open User Grid Config"
             dau = New OleDb.OleDbDataAdapter()
             dau.SelectCommand = New OleDb.OleDbCommand("select * from [UserGridConfig] where userref = " & DataAccess.dbS(CurrentUserRef), CType(cn, OleDb.OleDbConnection))
             dau.Fill(GridConfigDataSetTemp, "UserGridConfig")
@@ -165,26 +165,26 @@ Public Class GridConfig
                 cbu = New OleDb.OleDbCommandBuilder(dau)
 
                 ' Proper update both tables with progressivly changed id's from new records
-                TempString = "ProperUpdate GridConfig"
+                operation = "ProperUpdate GridConfig"
                 DataAccess.properUpdate(GridConfigDataSetTemp, GridConfigDataSetToSave, "GridConfig", _DBSetting)
 
-                TempString = "ProperUpdate UserGridConfig"
+                operation = "ProperUpdate UserGridConfig"
                 DataAccess.properUpdate(GridConfigDataSetTemp, GridConfigDataSetToSave, "UserGridConfig", _DBSetting)
 
                 If GridConfigDataSetTemp.HasChanges Then
-                    TempString = "Update GridConfig"
+                    operation = "Update GridConfig"
                     ' GridConfig is written before UserGridConfig, matching the order of the
                     ' properUpdate calls above.
                     da.Update(GridConfigDataSetTemp, "GridConfig")
 
-                    TempString = "Update UserGridConfig"
+                    operation = "Update UserGridConfig"
                     dau.Update(GridConfigDataSetTemp, "UserGridConfig")
                 End If
             End If
 
         Catch ex As Exception
             _LastError = ex.ToString
-            DataAccess.ShowError(ex, "Error in User FillDataset on operation " & TempString)
+            DataAccess.ShowError(ex, "Error in User FillDataset on operation " & operation)
             If SaveChanges Then
                 ' Ticks in the file name give every failed save its own file, so repeated failures
                 ' do not overwrite each other.

@@ -138,17 +138,17 @@ TryClientReassignWork:
             If Not itemUIDs Is Nothing AndAlso itemUIDs.Length > 0 Then
                 Dim itemDS As DataSet = client.Search.GetProductList(status, FromUserRef)
                 Dim sbFilter As New StringBuilder
-                Dim tmp As String
+                Dim uidColumn As String
                 ' A client selection holds client refs, so products are matched on ClientRef.
                 ' Otherwise the uids are product IDs.
                 If Transfer = ItemsToTransfer.Clients Then
-                    tmp = "ClientRef"
+                    uidColumn = "ClientRef"
                 Else
-                    tmp = "ID"
+                    uidColumn = "ID"
                 End If
 
                 For Each uid As String In itemUIDs
-                    sbFilter.Append(tmp & " = '" & uid & "' OR ")
+                    sbFilter.Append(uidColumn & " = '" & uid & "' OR ")
                 Next
                 If sbFilter.Length > 0 Then sbFilter.Remove(sbFilter.Length - 4, 4)
 
@@ -192,19 +192,19 @@ TryProductReassignWork:
         If Not itemUIDs Is Nothing AndAlso itemUIDs.Length > 0 Then
             Dim itemDS As DataSet = client.Search.GetTaskList(status, FromUserRef)
             Dim sbFilter As New StringBuilder
-            Dim tmp As String
+            Dim uidColumn As String
             ' The uid column depends on what was selected: client refs, product IDs or task IDs.
             Select Case Transfer
                 Case ItemsToTransfer.Clients
-                    tmp = "ClientRef"
+                    uidColumn = "ClientRef"
                 Case ItemsToTransfer.Products
-                    tmp = "ProductID"
+                    uidColumn = "ProductID"
                 Case Else
-                    tmp = "TaskID"
+                    uidColumn = "TaskID"
             End Select
 
             For Each uid As String In itemUIDs
-                sbFilter.Append(tmp & " = '" & uid & "' OR ")
+                sbFilter.Append(uidColumn & " = '" & uid & "' OR ")
             Next
             If sbFilter.Length > 0 Then sbFilter.Remove(sbFilter.Length - 4, 4)
 

@@ -103,25 +103,25 @@ Namespace SystemInfo
         Public Function GetCDversion() As eCDversion
             ' The stored value must be numeric. When it is missing, the result is Standard, and a
             ' non-numeric value makes CInt throw.
-            Dim strVersion As Integer = CInt(m_sysData.GetValue(CDVERSION, CStr(eCDversion.Standard)))
+            Dim storedVersion As Integer = CInt(m_sysData.GetValue(CDVERSION, CStr(eCDversion.Standard)))
 
-            If strVersion = eCDversion.Standard Then
+            If storedVersion = eCDversion.Standard Then
                 Return eCDversion.Standard
-            ElseIf strVersion = eCDversion.SELNOVAN Then
+            ElseIf storedVersion = eCDversion.SELNOVAN Then
                 Return eCDversion.SELNOVAN
-            ElseIf strVersion = eCDversion.Cobalt Then
+            ElseIf storedVersion = eCDversion.Cobalt Then
                 Return eCDversion.Cobalt
-            ElseIf strVersion = eCDversion.Valbeno Then
+            ElseIf storedVersion = eCDversion.Valbeno Then
                 Return eCDversion.Valbeno
-            ElseIf strVersion = eCDversion.Pink OrElse strVersion = 221 Then
+            ElseIf storedVersion = eCDversion.Pink OrElse storedVersion = 221 Then
                 Return eCDversion.Pink
-            ElseIf strVersion = eCDversion.Sesame OrElse strVersion = 371 Then
+            ElseIf storedVersion = eCDversion.Sesame OrElse storedVersion = 371 Then
                 Return eCDversion.Sesame
-            ElseIf strVersion = eCDversion.FenvaDor Then
+            ElseIf storedVersion = eCDversion.FenvaDor Then
                 Return eCDversion.FenvaDor
-            ElseIf strVersion = eCDversion.BelrodorInternational Then
+            ElseIf storedVersion = eCDversion.BelrodorInternational Then
                 Return eCDversion.BelrodorInternational
-            ElseIf strVersion = eCDversion.Lanvalor Then
+            ElseIf storedVersion = eCDversion.Lanvalor Then
                 Return eCDversion.Lanvalor
             Else
                 ' Any unlisted value falls back to Standard, including All (-1) and None (0), so
