@@ -195,9 +195,9 @@ Partial Public Class Client
 					End If
 				End If
 				mortFFR = Nothing
-                Dim test() As DataRow = DB.ffMortgage.Select("ClientRef = " & DataAccess.dbS(ClientRef) & " AND SalesInfoUID = " & DataAccess.dbS(CurrentSalesInfoUID))
-                If test.Length > 0 Then
-                    Dim thisMort As ClientDataSet.ffMortgageRow = test(0)
+                Dim mortgageRows() As DataRow = DB.ffMortgage.Select("ClientRef = " & DataAccess.dbS(ClientRef) & " AND SalesInfoUID = " & DataAccess.dbS(CurrentSalesInfoUID))
+                If mortgageRows.Length > 0 Then
+                    Dim thisMort As ClientDataSet.ffMortgageRow = mortgageRows(0)
                     If Not thisMort.IsLoan_AmountNull AndAlso Not thisMort.IsPurchase_PriceNull Then
                         ' LTV is loan divided by purchase price, times 100, formatted "#.00". For
                         ' example 150000 / 200000 gives "75.00". Rows(0) is the row imported

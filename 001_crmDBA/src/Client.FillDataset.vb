@@ -86,7 +86,7 @@ Partial Public Class Client
             clientAdapter.SelectCommand = New OleDb.OleDbCommand("select * from [client] where [ClientRef] = " & dbS(m_ClientRef), conn)
             clientAdapter.Fill(clientDs, "Client")
 
-            Dim L As String
+            Dim lockedByName As String
 
             ' Locking applies only when locking is enabled, the record is being loaded rather
             ' than saved, and the client row exists. In every other case the client opens
@@ -98,11 +98,11 @@ Partial Public Class Client
                     ' the update below.
                     If clientDs.Client(0).LockDateTime.Date = Today And clientDs.Client(0).LockedBy <> m_UserRef Then
                         Try
-                            L = String.Empty
+                            lockedByName = String.Empty
                             ' If LockedBy is not found among the users, the lookup throws, and
                             ' the lock is reported as the client's online questionnaire.
-                            L = m_UserData.Users.FindByUserRef(clientDs.Client(0).LockedBy).User_Name
-                            m_LastErrorUserMessage = "Client locked by " & L & ", at " & clientDs.Client(0).LockDateTime
+                            lockedByName = m_UserData.Users.FindByUserRef(clientDs.Client(0).LockedBy).User_Name
+                            m_LastErrorUserMessage = "Client locked by " & lockedByName & ", at " & clientDs.Client(0).LockDateTime
                         Catch ex As Exception
                             m_LastErrorUserMessage = "Your client is currently editing the online mortgage questionnaire"
                         End Try

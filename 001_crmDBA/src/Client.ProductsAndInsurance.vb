@@ -286,9 +286,9 @@ Partial Public Class Client
 
             If Not IsDBNull(cpr("CorporateSubmissionStatusCode")) Then
                 ' The code is numeric, so it goes into the filter without quoting.
-                Dim things() As System.Data.DataRow = CorporateSubmissionStatusCodes.Tables(0).Select("Id = " & cpr("CorporateSubmissionStatusCode"))
-                If things.Length > 0 Then
-                    cpr("SubmissionStatus") = things(0)("Description")
+                Dim statusCodeRows() As System.Data.DataRow = CorporateSubmissionStatusCodes.Tables(0).Select("Id = " & cpr("CorporateSubmissionStatusCode"))
+                If statusCodeRows.Length > 0 Then
+                    cpr("SubmissionStatus") = statusCodeRows(0)("Description")
                 End If
             End If
 

@@ -299,9 +299,9 @@ Partial Public Class Client
         ' cleared. Later reads come from the sale-scoped row.
         If FieldName.Trim.ToLower.Equals("iomortquest_datetime") Then
             ' This block of code is to save MQ_datetime value from unattached field and set empty. 
-            Dim stron As String = GetDataValue(FieldName)
-            If stron <> String.Empty Then
-                SetSalesRelatedValue(FieldName, stron)
+            Dim unattachedValue As String = GetDataValue(FieldName)
+            If unattachedValue <> String.Empty Then
+                SetSalesRelatedValue(FieldName, unattachedValue)
                 SetDataValue(FieldName, String.Empty)
             End If
         End If
