@@ -203,7 +203,7 @@ Class Download
         Dim oResponse As System.Net.WebResponse
         Dim p As Long
         wRequest = System.Net.WebRequest.Create(URL)
-        wRequest.Timeout = -1
+        wRequest.Timeout = System.Threading.Timeout.Infinite
         If Proxy.ProxyExist And Proxy.ProxyEnabled Then
 
             wRequest.Proxy = Proxy.GetProxy()
