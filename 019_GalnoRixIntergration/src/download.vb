@@ -4,7 +4,7 @@ Friend Class Download
     Public Event UpdateProgress(ByVal Percent As Integer)
     Public Function DownloadFile(ByVal URL As String, ByVal filename As String, Optional ByVal url2 As String = "") As Boolean
         Dim request As Net.WebRequest = Net.WebRequest.Create(URL)
-        request.Timeout = -1
+        request.Timeout = System.Threading.Timeout.Infinite
         If Proxy.ProxyExist() And Proxy.ProxyEnabled() Then
             request.Proxy = Proxy.GetProxy()
         End If
