@@ -92,7 +92,6 @@ Public Class EncryptionRC2
         Dim crypt As New RijndaelManaged()
         Dim msDecrypt As New MemoryStream(Convert.FromBase64String([encrypted]))
         ReDim bytevalue(Convert.FromBase64String([encrypted]).Length - 1)
-        Dim DecryptValue As String
         Dim dectransform As ICryptoTransform = crypt.CreateDecryptor(mKey, init_vector)
         Dim CryptStream As New CryptoStream(msDecrypt, dectransform, CryptoStreamMode.Read)
         CryptStream.Read(bytevalue, 0, bytevalue.Length)
@@ -100,8 +99,7 @@ Public Class EncryptionRC2
         CryptStream.Close()
         Dim s As String = Encoding.UTF8.GetString(bytevalue)
 
-        DecryptValue = s.Replace(vbNullChar, "")
-        Return DecryptValue
+        Return s.Replace(vbNullChar, "")
     End Function
 
     Public Overloads Shared Function The_Sieve_Of_Eratosthenes(ByVal minNumber As Integer, ByVal maxNumber As Integer) As List(Of Integer)
