@@ -184,10 +184,10 @@ Partial Public Class Client
     End Function
 
     Public Function GetProductByProductId(ByVal productId As String) As ClientDataSet.ClientProductsRow
-        Dim Select1() As ClientDataSet.ClientProductsRow
-        Select1 = DB.ClientProducts.Select("ID = " & dbS(productId))
+        Dim productRows() As ClientDataSet.ClientProductsRow
+        productRows = DB.ClientProducts.Select("ID = " & dbS(productId))
 
-        If Select1.Length > 0 Then Return Select1(0)
+        If productRows.Length > 0 Then Return productRows(0)
         Return Nothing
     End Function
 
