@@ -43,7 +43,7 @@ Partial Public Class NewMortgage
         ' Tenure is set before the lease years; the tenure handler only shows the lease panel for
         ' "Leasehold".
         If Not m_ffProp.IsTenureNull Then cboTenure.Text = m_ffProp.Tenure
-        If Not m_ffProp.IsLeaseYearsNull Then txtLease.Value = CInt(m_ffProp.LeaseYears)
+        If Not m_ffProp.IsLeaseYearsNull Then txtLease.Value = m_ffProp.LeaseYears
 
         If Not m_ffMort.IsPurchase_PriceNull() Then numHouseAmount.Value = m_ffMort.Purchase_Price
         If Not m_ffMort.IsLoan_AmountNull() Then numLoanAmount.Value = m_ffMort.Loan_Amount
@@ -187,7 +187,7 @@ Partial Public Class NewMortgage
         optClearOthMort.SetValue(m_ffProp.Clear_Other_Mortgages_1)
 
 
-        If CType(crm.GlobalApp.User.UserSettings().GetCDversion, crmDBA.SystemInfo.UserSettings.eCDversion) = crmDBA.SystemInfo.UserSettings.eCDversion.cdGold Then
+        If crm.GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.cdGold Then
             MortProperty.HideCopyOptions()
         End If
 
@@ -433,7 +433,7 @@ Partial Public Class NewMortgage
                 cboLoanType.Items.Add("Right To Buy")
                 cboLoanType.Items.Add("Further Advance")
 
-                If CType(crm.GlobalApp.User.UserSettings().GetCDversion, crmDBA.SystemInfo.UserSettings.eCDversion) = crmDBA.SystemInfo.UserSettings.eCDversion.Pink Then
+                If crm.GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Pink Then
                     ' screens are different here write the Black CD code so full data is loaded
                     pnlPink.Visible = True
                     pnlPink.Enabled = True
@@ -464,7 +464,7 @@ Partial Public Class NewMortgage
                 cboLoanType.Items.Add("Home Improvement")
 
 
-                If CType(crm.GlobalApp.User.UserSettings().GetCDversion, crmDBA.SystemInfo.UserSettings.eCDversion) = crmDBA.SystemInfo.UserSettings.eCDversion.Pink Then
+                If crm.GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Pink Then
                     ' screens are different here write the Black CD code so full data is loaded
 
                     pnlSecuredLoan.Visible = True
@@ -488,7 +488,7 @@ Partial Public Class NewMortgage
             ' For a protection-only Pink fact find, the whole panel is made optional and disabled,
             ' then revalidated so the dropped requirements stop showing errors. Otherwise all
             ' eight Pink fields become mandatory.
-            If CType(crm.GlobalApp.User.UserSettings().GetCDversion, crmDBA.SystemInfo.UserSettings.eCDversion) = crmDBA.SystemInfo.UserSettings.eCDversion.Pink Then
+            If crm.GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Pink Then
                 If crm.FormValidate.IsProtectionOnly(m_FactFindType) Then
                     mandatoryExtenderNewMortgage.SetAllControls(pnlPink, False)
                     pnlPink.Enabled = False
@@ -670,12 +670,12 @@ Partial Public Class NewMortgage
 
         ' Items added here are lost if FactFindType later rebuilds the list, since it clears the
         ' items first.
-        If CType(crm.GlobalApp.User.UserSettings().GetCDversion, crmDBA.SystemInfo.UserSettings.eCDversion) = crmDBA.SystemInfo.UserSettings.eCDversion.cdBlue Then
+        If crm.GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.cdBlue Then
             cboLoanType.Items.Add("Let To Buy")
             cboLoanType.Items.Add("Buy To Let Remortgage")
         End If
 
-        If CType(crm.GlobalApp.User.UserSettings().GetCDversion, crmDBA.SystemInfo.UserSettings.eCDversion) = crmDBA.SystemInfo.UserSettings.eCDversion.cdGold Then
+        If crm.GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.cdGold Then
             ' "Consolidation" is not among the items added in this file. Removing an item that is
             ' not in the list has no effect.
             cboLoanType.Items.Remove("LifeTime")
@@ -721,7 +721,7 @@ Partial Public Class NewMortgage
     Private Sub MortProperty_TypeChanged(ByVal newType As String) Handles MortProperty.TypeChanged
         ' The flat questions can only be edited in the Pink edition when the property type is
         ' exactly "Flat".
-        If CType(crm.GlobalApp.User.UserSettings().GetCDversion, crmDBA.SystemInfo.UserSettings.eCDversion) = crmDBA.SystemInfo.UserSettings.eCDversion.Pink AndAlso _
+        If crm.GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Pink AndAlso _
            newType = "Flat" Then
 
             Me.optAboveCP.Enabled = True
