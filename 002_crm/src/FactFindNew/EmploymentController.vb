@@ -230,9 +230,7 @@ Public Class EmploymentController
             Dim App1Employed As Boolean
             Dim App2Employed As Boolean
 
-            ' CInt throws InvalidCastException when the version setting does not convert to an
-            ' integer.
-            Select Case CInt(GlobalApp.User.UserSettings.GetCDversion)
+            Select Case GlobalApp.User.UserSettings.GetCDversion
 
                 Case crmDBA.SystemInfo.UserSettings.eCDversion.Sesame
                     If Me.App1EmploymentListBox.CheckedIndices.Count = 0 Then Return False
@@ -272,7 +270,7 @@ Public Class EmploymentController
 
                     If Me.ClientData.isJoint AndAlso Me.App2RetirementAge.Text = "" Then Return False
 
-                    If CInt(GlobalApp.User.UserSettings.GetCDversion) = crmDBA.SystemInfo.UserSettings.eCDversion.Cobalt Then
+                    If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Cobalt Then
                         If Me.App1InProbationRadioBtn.IsNull Then Return False
                         If Me.ClientData.isJoint AndAlso Me.App2InProbationRadioBtn.IsNull Then Return False
                     End If
@@ -818,7 +816,7 @@ Public Class EmploymentController
 
         ' Version 220 shows the hours fields here; the basis handler later narrows them to
         ' applicants in contract.
-        If CInt(GlobalApp.User.UserSettings.GetCDversion) = crmDBA.SystemInfo.UserSettings.eCDversion.Pink Then
+        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Pink Then
             ' Show the input fields as they would not be validated against the option radio buttons
             ' =======================================================================================
             HoursWorkedLabel.Visible = True
@@ -830,7 +828,7 @@ Public Class EmploymentController
 
         ' Version 340 swaps the free-text probation period for a yes/no; other versions show the
         ' text fields and hide the yes/no.
-        If CInt(GlobalApp.User.UserSettings.GetCDversion) = crmDBA.SystemInfo.UserSettings.eCDversion.Cobalt Then
+        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Cobalt Then
 
             EmploymentBasisLabel.Text = "Contract Status"
             Me.App1EmpBasisCombo.Items.Add("Part Time")
@@ -901,7 +899,7 @@ Public Class EmploymentController
 
         ' The hours fields follow the contract basis only in version 220. Other versions leave
         ' their visibility alone here.
-        If CInt(GlobalApp.User.UserSettings.GetCDversion) = crmDBA.SystemInfo.UserSettings.eCDversion.Pink Then
+        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Pink Then
             Me.HoursWorkedLabel.Visible = bContract
             Me.HoursWorkedLabel.Enabled = bContract
 
@@ -1100,7 +1098,7 @@ Public Class EmploymentController
     ''' keep free notes under "Occ_PE1".
     ''' </summary>
     Protected Overridable Sub App1MorePreviousEmploymentButtonClickHandler(ByVal sender As Object, ByVal e As System.EventArgs)
-        If CInt(GlobalApp.User.UserSettings.GetCDversion) = crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
+        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
 
             Dim dlgPrevEmployment As New crm.PreviousEmployment("(App 1)", _objPrevEmp11, _objPrevEmp12, _objPrevEmp13, Me.Employment.ReadOnly)
             If dlgPrevEmployment.ShowDialog() = DialogResult.OK Then
@@ -1119,7 +1117,7 @@ Public Class EmploymentController
     ''' "Occ_PE2".
     ''' </summary>
     Protected Overridable Sub App2MorePreviousEmploymentButtonClickHandler(ByVal sender As Object, ByVal e As System.EventArgs)
-        If CInt(GlobalApp.User.UserSettings.GetCDversion) = crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
+        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
 
             Dim dlgPrevEmployment As New crm.PreviousEmployment("(App 2)", _objPrevEmp21, _objPrevEmp22, _objPrevEmp23, Me.Employment.ReadOnly)
             If dlgPrevEmployment.ShowDialog() = DialogResult.OK Then
@@ -1312,7 +1310,7 @@ Public Class EmploymentController
 
         ' The probation yes/no exists only in version 340, which loads and saves it under these
         ' keys.
-        If CInt(GlobalApp.User.UserSettings.GetCDversion) = crmDBA.SystemInfo.UserSettings.eCDversion.Cobalt Then
+        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Cobalt Then
             Me.App1InProbationRadioBtn.SetValue(Me.ClientData.GetDataValue("App1InProbation"))
             Me.App2InProbationRadioBtn.SetValue(Me.ClientData.GetDataValue("App2InProbation"))
         End If
@@ -1320,7 +1318,7 @@ Public Class EmploymentController
         ' Version 370 reads up to three extra previous employments per applicant, keyed by
         ' applicant then slot. A slot is read only when the slot before it has an occupation, so
         ' an empty occupation in slot 1 skips slots 2 and 3.
-        If CInt(GlobalApp.User.UserSettings.GetCDversion) = crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
+        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
             Dim app1Occ1 As String = Me.ClientData.GetDataValue("MorePrevOcc1.1")
             If app1Occ1.Equals(String.Empty) = False Or app1Occ1 <> "" Then
                 _objPrevEmp11 = New crm.PreviousEmploymentRecord(app1Occ1, Me.ClientData.GetDataValue("MorePreEmp1.1"), Me.ClientData.GetDateDataValue("MorePrevEmpStart1.1"), Me.ClientData.GetDateDataValue("MorePrevEmpLeft1.1"))
@@ -1436,14 +1434,14 @@ Public Class EmploymentController
         Me.ClientData.SetDataValue("Basic_Hours_Worked_1", Me.App1BasicHoursWorked.Text)
         Me.ClientData.SetDataValue("Basic_Hours_Worked_2", Me.App2BasicHoursWorked.Text)
 
-        If CInt(GlobalApp.User.UserSettings.GetCDversion) = crmDBA.SystemInfo.UserSettings.eCDversion.Cobalt Then
+        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Cobalt Then
             Me.ClientData.SetDataValue("App1InProbation", Me.App1InProbationRadioBtn.GetValueString)
             Me.ClientData.SetDataValue("App2InProbation", Me.App2InProbationRadioBtn.GetValueString)
         End If
 
         ' Version 370 writes the three structured previous employment slots per applicant. A slot
         ' that is Nothing or empty clears its stored occupation.
-        If CInt(GlobalApp.User.UserSettings.GetCDversion) = crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
+        If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
 
             ' Save previous employment 1
             '===================================================================
