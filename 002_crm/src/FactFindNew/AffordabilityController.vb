@@ -282,7 +282,7 @@ Namespace FactFindNew
                 If Not pobjClientRow.IsDOB_2Null And sExtendingPast65 = String.Empty Then sExtendingPast65 = FactFindNew.Lanvalor.Validations.RetirementAgeValidation(pobjClientRow.DOB_2, mAffordabilityCalculator.Term)
 
                 If sExtendingPast65 <> String.Empty Then _
-                    MessageBox.Show(sExtendingPast65, "Mortgage term ends after " & 65.ToString & "th birthday", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    MessageBox.Show(sExtendingPast65, "Mortgage term ends after " & FactFindNew.Lanvalor.Validations.iRetirementAge.ToString & "th birthday", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If
         End Sub
 #Region " IDisposable Support "

@@ -1615,7 +1615,7 @@ Public Class EmploymentController
 
                             Exit Select
                         End If
-                        Me._bClearApp2EmploymentDetails = crmDBA.DataAccess.MsgBox("The employment status has changed for applicant 2" & Chr(13) + Chr(10) + "Do you wish to delete the employment details for this applicant?", MsgBoxStyle.YesNo, "Applicant 2 employment status changed") = MsgBoxResult.Yes
+                        Me._bClearApp2EmploymentDetails = crmDBA.DataAccess.MsgBox("The employment status has changed for applicant 2" & vbCrLf + "Do you wish to delete the employment details for this applicant?", MsgBoxStyle.YesNo, "Applicant 2 employment status changed") = MsgBoxResult.Yes
                         If Me._bClearApp2EmploymentDetails = False Then ' revert the employment list changes
                             crm.GlobalApp.SetCheckList(Me._lstEmploy2, app2EmploymentStatusWas)
 

@@ -22,10 +22,10 @@ Partial Public Class NewMortgage
 
 #Region "Binding code"
     Public Sub BindField(ByVal sender As Object, ByVal pobjFieldBinding As FieldBinding, ByVal pintApplicant As Integer, ByVal pobjValue As Object, ByVal pobjValueType As System.Type) Implements IFieldBinding.BindField
-        ' Only the loan amount (3) and the term (4) are taken from the binding; every other field
+        ' Only the loan amount and the term are taken from the binding; every other field
         ' value is ignored.
         Select Case pobjFieldBinding
-            Case 3
+            Case FieldBinding.LoanAmount
                 Try
                     ' VB's CDbl turns Nothing into 0, while a DBNull or a non-numeric string
                     ' throws InvalidCastException and leaves the box empty.
@@ -33,7 +33,7 @@ Partial Public Class NewMortgage
                 Catch ex As InvalidCastException
                     numLoanAmount.Value = Nothing
                 End Try
-            Case 4
+            Case FieldBinding.LoanTerm
                 Try
                     ' CInt rounds half to even, so a bound term of 2.5 becomes 2 and 3.5 becomes
                     ' 4.

@@ -377,7 +377,7 @@ Namespace FactFindNew.Lanvalor
 			End If
 
 			If objError <> String.Empty Then
-				MessageBox.Show(objError, "Mortgage term ends after " & 65.ToString & "th birthday", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+				MessageBox.Show(objError, "Mortgage term ends after " & Validations.iRetirementAge.ToString & "th birthday", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 			End If
 
 			MyBase.numTerm_Leave(sender, e)
