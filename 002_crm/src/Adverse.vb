@@ -176,8 +176,7 @@ Public Class Adverse
             If Not m_ClientData.ClientMode Then
                 If Template <> "" Then
 
-                    Dim response As Integer = DataAccess.MsgBox("Would you like to complete the Adverse Credit supplementary questionnaire", MsgBoxStyle.YesNo, "The Key")
-                    If response = MsgBoxResult.Yes Then
+                    If DataAccess.MsgBox("Would you like to complete the Adverse Credit supplementary questionnaire", MsgBoxStyle.YesNo, "The Key") = MsgBoxResult.Yes Then
                         GlobalApp.CreateDocFromRef(Template)
 
                     End If
