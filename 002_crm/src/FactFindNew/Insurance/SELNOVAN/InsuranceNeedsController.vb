@@ -46,7 +46,7 @@ Public Class InsuranceNeedsController
         ' hiding below works on that result.
         MyBase.InitilizeScreen()
 
-        ' Ticket #53622 we removed PMi Option from FF Insurance Needs tab.
+        ' The PMI option is left off the fact find's Insurance Needs tab.
 
         'Remove Other stuff
         Me.PMILabel.Visible = False
