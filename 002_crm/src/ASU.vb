@@ -68,7 +68,7 @@ Public Class ASU
         End If
         cboASUtype.Text = m_ClientData.GetSalesRelatedValue("ASUtype")
         numASUbenefit.Text = m_ClientData.GetSalesRelatedValue("ASUbenefit")
-        ' With version 220 the frequency is neither loaded nor saved, so any stored ASUfeq value
+        ' In the Pink version the frequency is neither loaded nor saved, so any stored ASUfeq value
         ' is left unchanged.
         If GlobalApp.User.UserSettings().GetCDversion() <> crmDBA.SystemInfo.UserSettings.eCDversion.Pink Then
             cboASUfeq.Text = m_ClientData.GetSalesRelatedValue("ASUfeq")

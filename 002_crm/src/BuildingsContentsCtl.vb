@@ -39,11 +39,11 @@ Property ShowBuildings() As Boolean
                     ' Inserting at index 0 keeps Buildings ahead of Contents whichever setter runs
                     ' first.
                     TabControl1.TabPages.Insert(0, TabBuild)
-                    ' This enables every control on the page, including the version-220 ones. The
+                    ' This enables every control on the page, including the Pink-version ones. The
                     ' hiding and disabling below must therefore come after it, or those questions
                     ' would come back.
                     EnableDisableControls(TabBuild.Controls, True)
-                    ' With no user the page is added and enabled, but the version-220 questions
+                    ' With no user the page is added and enabled, but the Pink-version questions
                     ' stay shown.
                     If IsNothing(GlobalApp.User) Then
                         Exit Property
@@ -124,7 +124,7 @@ Property ShowBuildings() As Boolean
 
         m_ClientData = ClientData
         m_Loaded = True
-        ' Under version 220 these questions are hidden, so they are neither read nor written.
+        ' In the Pink version these questions are hidden, so they are neither read nor written.
         ' SaveData uses the same test, so values stored earlier under another version are kept
         ' rather than overwritten with blanks.
         If GlobalApp.User.UserSettings().GetCDversion <> CommercialDirectorVersion.Pink Then

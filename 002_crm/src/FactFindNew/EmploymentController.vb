@@ -100,7 +100,7 @@ Public Class EmploymentController
 
     ''' <summary>
     ''' The first digit is the applicant and the second is the slot, 1 to 3. These are filled by
-    ''' LoadData and the previous employment dialog, and written by SaveData, in version 370.
+    ''' LoadData and the previous employment dialog, and written by SaveData, in the Sesame version.
     ''' </summary>
     Private _objPrevEmp11 As crm.PreviousEmploymentRecord
     Private _objPrevEmp12 As crm.PreviousEmploymentRecord
@@ -220,10 +220,10 @@ Public Class EmploymentController
     End Property
     Dim m_FactFindType As String
     ''' <summary>
-    ''' Version 370 needs at least one status ticked for applicant 1, and for applicant 2 in a joint
+    ''' The Sesame version needs at least one status ticked for applicant 1, and for applicant 2 in a joint
     ''' case. Other versions also need employer, occupation and basis for an employed or
     ''' self-employed applicant, plus a retirement age for applicant 1 always and for applicant 2
-    ''' when joint. Version 340 also needs the probation yes/no answered.
+    ''' when joint. The Cobalt version also needs the probation yes/no answered.
     ''' </summary>
     Public Overridable ReadOnly Property IsComplete() As Boolean
         Get
@@ -814,7 +814,7 @@ Public Class EmploymentController
         ' designer layout.
         If IsNothing(GlobalApp.User) Then Exit Sub
 
-        ' Version 220 shows the hours fields here; the basis handler later narrows them to
+        ' The Pink version shows the hours fields here; the basis handler later narrows them to
         ' applicants in contract.
         If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Pink Then
             ' Show the input fields as they would not be validated against the option radio buttons
@@ -826,7 +826,7 @@ Public Class EmploymentController
             HoursWorkedLabel.Text = "Hours worked per week"
         End If
 
-        ' Version 340 swaps the free-text probation period for a yes/no; other versions show the
+        ' The Cobalt version swaps the free-text probation period for a yes/no; other versions show the
         ' text fields and hide the yes/no.
         If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Cobalt Then
 
@@ -897,7 +897,7 @@ Public Class EmploymentController
 
         bContract = (bApp1InContract Or bApp2InContract)
 
-        ' The hours fields follow the contract basis only in version 220. Other versions leave
+        ' The hours fields follow the contract basis only in the Pink version. Other versions leave
         ' their visibility alone here.
         If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Pink Then
             Me.HoursWorkedLabel.Visible = bContract
@@ -1093,7 +1093,7 @@ Public Class EmploymentController
     End Sub
 
     ''' <summary>
-    ''' Version 370 edits three structured records in a dialog. OK replaces all three, and Cancel
+    ''' The Sesame version edits three structured records in a dialog. OK replaces all three, and Cancel
     ''' keeps the current ones. The records reach the client data only in SaveData. Other versions
     ''' keep free notes under "Occ_PE1".
     ''' </summary>
@@ -1113,7 +1113,7 @@ Public Class EmploymentController
     End Sub
 
     ''' <summary>
-    ''' Version 370 edits applicant 2's three records; other versions keep free notes under
+    ''' The Sesame version edits applicant 2's three records; other versions keep free notes under
     ''' "Occ_PE2".
     ''' </summary>
     Protected Overridable Sub App2MorePreviousEmploymentButtonClickHandler(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -1308,14 +1308,14 @@ Public Class EmploymentController
         Me.App2BasicHoursWorked.Text = Me.ClientData.GetDataValue("Basic_Hours_Worked_2")
         Me.App2RetirementAge.Visible = True
 
-        ' The probation yes/no exists only in version 340, which loads and saves it under these
+        ' The probation yes/no exists only in the Cobalt version, which loads and saves it under these
         ' keys.
         If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Cobalt Then
             Me.App1InProbationRadioBtn.SetValue(Me.ClientData.GetDataValue("App1InProbation"))
             Me.App2InProbationRadioBtn.SetValue(Me.ClientData.GetDataValue("App2InProbation"))
         End If
 
-        ' Version 370 reads up to three extra previous employments per applicant, keyed by
+        ' The Sesame version reads up to three extra previous employments per applicant, keyed by
         ' applicant then slot. A slot is read only when the slot before it has an occupation, so
         ' an empty occupation in slot 1 skips slots 2 and 3.
         If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
@@ -1439,7 +1439,7 @@ Public Class EmploymentController
             Me.ClientData.SetDataValue("App2InProbation", Me.App2InProbationRadioBtn.GetValueString)
         End If
 
-        ' Version 370 writes the three structured previous employment slots per applicant. A slot
+        ' The Sesame version writes the three structured previous employment slots per applicant. A slot
         ' that is Nothing or empty clears its stored occupation.
         If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
 

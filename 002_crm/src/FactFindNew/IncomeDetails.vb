@@ -76,7 +76,7 @@ Public Class IncomeDetails
 
 #Region " Form Event Handlers "
     Private Sub IncomeDetails_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' The proof-of-earnings notice is shown only when the version setting is exactly 325.
+        ' The proof-of-earnings notice is shown only when the version setting is exactly Lanvalor.
         Me.lblLanvalorMessage.Visible = If(User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor, True, False)
         ' This runs after any ReadOnly set before Show, so a single client's second panel ends up
         ' locked whatever ReadOnly was set to.
