@@ -413,8 +413,6 @@ Namespace FactFindNew.Insurance.Pink
 			Me.CICChildrenLabelControl.Location = New Point(0, 48)
 			Me.CICChildrenOptionYesNoControl.Location = New Point(200, 48)
 
-			Dim Temp As Boolean
-
 			Me.ASUTabPage.Text = "Income Protection"
 
 			' GlobalApp.PinkMoveBuild is set once the move is done, so the move runs at most once
@@ -426,8 +424,7 @@ Namespace FactFindNew.Insurance.Pink
 					' Only controls below Y 48 move, and each moves up 64 pixels. For example, a
 					' control at Y 200 goes to Y 136, while a control at exactly Y 48 stays where
 					' it is.
-					Temp = DecControl.Location.Y > 48
-					If Temp Then DecControl.Location = New Point(DecControl.Location.X, DecControl.Location.Y - 64)
+					If DecControl.Location.Y > 48 Then DecControl.Location = New Point(DecControl.Location.X, DecControl.Location.Y - 64)
 
 				Next
 				' The explanatory label gets a fixed position rather than a shifted one, so it
