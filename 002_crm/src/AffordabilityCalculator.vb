@@ -88,10 +88,10 @@ Public Class AffordabilityCalculator
 	''' total's event fires before disposable income is recalculated.
 	''' </summary>
 	Private Sub CalculateClientsTotalNetIncome()
-		Dim temp As Double
-		temp = Me.mClient1NetIncome + Me.mClient2NetIncome
-		If Not Me.EqualTo2dp(temp, Me.mClientsTotalNetIncome) Then
-			Me.mClientsTotalNetIncome = temp
+		Dim newTotal As Double
+		newTotal = Me.mClient1NetIncome + Me.mClient2NetIncome
+		If Not Me.EqualTo2dp(newTotal, Me.mClientsTotalNetIncome) Then
+			Me.mClientsTotalNetIncome = newTotal
 			RaiseEvent OnClientsTotalNetIncomeChanged()
 			Me.CalculateNetDisposableIncome()
 		End If
@@ -281,8 +281,8 @@ Public Class AffordabilityCalculator
 	End Property
 
 	Private Sub CalculateTotalExpenditure()
-		Dim temp As Double
-		temp = _
+		Dim newTotal As Double
+		newTotal = _
 		 (Me.mMortgageRepayment) _
 		 + (Me.mExistingCommitments) _
 		 + (Me.mUtilityCosts) _
@@ -291,8 +291,8 @@ Public Class AffordabilityCalculator
 		 + (Me.mExistingProtectionCosts) _
 		 + (Me.mOtherRegularCommitments)
 
-		If Not Me.EqualTo2dp(temp, Me.mTotalExpenditure) Then
-			Me.mTotalExpenditure = temp
+		If Not Me.EqualTo2dp(newTotal, Me.mTotalExpenditure) Then
+			Me.mTotalExpenditure = newTotal
 			RaiseEvent OnTotalExpenditureChanged()
 			Me.CalculateNetDisposableIncome()
 		End If
@@ -309,10 +309,10 @@ Public Class AffordabilityCalculator
 #Region " Disposable Income "
 
 	Private Sub CalculateNetDisposableIncome()
-		Dim temp As Double
-		temp = Me.mClientsTotalNetIncome - Me.mTotalExpenditure
-		If Not Me.EqualTo2dp(temp, Me.mNetDisposableIncome) Then
-			Me.mNetDisposableIncome = temp
+		Dim newDisposableIncome As Double
+		newDisposableIncome = Me.mClientsTotalNetIncome - Me.mTotalExpenditure
+		If Not Me.EqualTo2dp(newDisposableIncome, Me.mNetDisposableIncome) Then
+			Me.mNetDisposableIncome = newDisposableIncome
 			RaiseEvent OnNetDisposableIncomeChanged()
 		End If
 	End Sub

@@ -1399,14 +1399,14 @@ Namespace FactFindNew.Insurance.Sesame
                 .CoverPeriodTerm.Months = 0
                 .CoverPeriodTerm.Years = 0
 
-                Dim decimalGetNewMortgageAmount As Decimal
-                decimalGetNewMortgageAmount = Me._objBuildingsContentsControl.numRebuildCost.GetDecimal
+                Dim rebuildCost As Decimal
+                rebuildCost = Me._objBuildingsContentsControl.numRebuildCost.GetDecimal
                 ' A positive rebuild cost is sent as the house price. Otherwise the purchase price
                 ' is used when it is not null. If neither applies, HousePrice is left as
                 ' GetClientInfo set it. For example, rebuild cost 0 and purchase price 250000
                 ' gives 250000.
-                If Decimal.Compare(decimalGetNewMortgageAmount, 0) > 0 Then
-                    .HousePrice = decimalGetNewMortgageAmount
+                If Decimal.Compare(rebuildCost, 0) > 0 Then
+                    .HousePrice = rebuildCost
                 Else
                     If Me.ClientData.MortgageFactFindRow.IsPurchase_PriceNull = False Then
                         .HousePrice = Me.ClientData.MortgageFactFindRow.Purchase_Price
