@@ -692,7 +692,7 @@ Namespace Insurance
       ' Reads the first Client row directly, so an empty Client table throws before the Nothing
       ' check below is reached.
       Dim dr As ClientDataSet.ClientRow = CType(ClientData.DB.Client.Rows(0), ClientDataSet.ClientRow)
-      Dim TempIncome As Integer
+      Dim jointIncome As Integer
       If dr Is Nothing Then
         Return 0
       End If
@@ -712,10 +712,10 @@ Namespace Insurance
         ' Joint adds both incomes and treats a null income as 0; for example, 25000 and null give
         ' 25000.
         Case "Joint"
-          TempIncome = 0
-          If Not dr.IsBasic_Income_1Null Then TempIncome = TempIncome + dr.Basic_Income_1
-          If Not dr.IsBasic_Income_2Null Then TempIncome = TempIncome + dr.Basic_Income_2
-          Return TempIncome
+          jointIncome = 0
+          If Not dr.IsBasic_Income_1Null Then jointIncome = jointIncome + dr.Basic_Income_1
+          If Not dr.IsBasic_Income_2Null Then jointIncome = jointIncome + dr.Basic_Income_2
+          Return jointIncome
         ' Both returns only the income of the applicant the call is made for, chosen by
         ' IsCalledFromFirstApp.
         Case "Both"
