@@ -247,8 +247,6 @@ Public Class ASUControl
 
         If mClientRow Is Nothing Then Return 0.0
 
-        Dim d As Decimal
-
         Select Case app
             Case "1st App"
                 If mClientRow.IsBasic_Income_1Null Then Return 0 Else Return mClientRow.Basic_Income_1
@@ -259,8 +257,8 @@ Public Class ASUControl
                 ' 43000. If either income is null, the result is 0 rather than a partial sum.
                 If mClientRow.IsBasic_Income_1Null Or mClientRow.IsBasic_Income_2Null Then Return 0 Else Return CDec(mClientRow.Basic_Income_1 + mClientRow.Basic_Income_2)
             Case Else
-                ' Any other label returns d, which holds its default of 0.
-                Return d
+                ' Any other label returns 0.
+                Return 0
         End Select
     End Function
 
