@@ -645,10 +645,7 @@ Public Class MortgageLinks
     End Sub
 
     Private Function saveClient(ByVal connection As String, ByVal caseID As Long) As Boolean
-        Dim Success As Boolean = True
-
-
-        Return Success
+        Return True
 
 
     End Function

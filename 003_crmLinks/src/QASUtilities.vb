@@ -39,7 +39,6 @@ Module QASUtilities
         iLine = 0
         Dim sNewLine As String
         Dim sInfo As String
-        Dim sResult As String
         Dim lLength As Integer = 100
         sNewLine = vbCrLf
         sInfo = ""
@@ -50,8 +49,7 @@ Module QASUtilities
             iLine += 1
         Loop
         iResult = CShort(QASDeclarations.QASystemInfo(-1, sBuffer, 100))
-        sResult = sInfo
-        Return sResult
+        Return sInfo
     End Function
 
     Public Function UnMakeCString(ByVal sArg As String) As String

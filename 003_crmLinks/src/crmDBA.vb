@@ -175,9 +175,8 @@ Friend Class EncryptionRC2
         memstream.Close()
         encstream.Close()
         Dim decryptedText As String = System.Text.Encoding.UTF8.GetString(decryptedBytes)
-        Dim decryp = decryptedText.Replace(vbNullChar, "")
 
-        Return decryp
+        Return decryptedText.Replace(vbNullChar, "")
 
     End Function
 

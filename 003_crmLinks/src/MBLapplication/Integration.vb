@@ -66,10 +66,8 @@ Public NotInheritable Class Integration
 	End Function
 	Private Function getUserName(ByVal UserRef As String) As String
 
-		Dim Name As String
 		Dim user As crmDBA.UserData.UsersRow = _ClientData.UserDataDS.Users.FindByUserRef(UserRef)
-		Name = user.Firstname & " " & user.Surname
-		Return Name
+		Return user.Firstname & " " & user.Surname
 
 	End Function
 	Friend Shared Sub Updatebroker(ByVal dataPath As String)
