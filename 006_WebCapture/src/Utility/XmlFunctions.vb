@@ -251,8 +251,6 @@ Namespace Utility
       ' This always returns True, so callers cannot use the result to detect a swap.
       On Error Resume Next
 
-      Dim blnReturnValue As Boolean = False
-
       ' Len treats Nothing as length 0. Strings of equal length are left in place. Example: ("ab",
       ' "abcd") becomes ("abcd", "ab").
       If Len(strFirstString) <> Len(strSecondString) Then
@@ -263,9 +261,7 @@ Namespace Utility
         End If
       End If
 
-      blnReturnValue = True
-
-      Return blnReturnValue
+      Return True
 
     End Function
 
