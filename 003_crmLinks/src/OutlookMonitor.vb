@@ -13,7 +13,7 @@ Public MustInherit Class OutlookMonitor
     ''' </summary>
     Friend Property LateBoundOutlook() As Object
         Get
-            Return CType(Olook, Object)
+            Return Olook
         End Get
         Set(ByVal Value As Object)
 
