@@ -350,7 +350,7 @@ Public Class CustomisableDataGridView
         Dim _ResultIndex As Integer
         Dim _Column As XmlNode
 
-        _ResultIndex = Convert.ToInt32(CInt(Me._MyResultType))
+        _ResultIndex = CInt(Me._MyResultType)
         ' This runs after the per-user pass, so a column listed here stays hidden even when
         ' the user's XML marks it visible. The id is the enum's integer value; a member with
         ' value 3 selects Result[@resultId='3'].
