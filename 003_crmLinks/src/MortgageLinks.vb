@@ -669,8 +669,8 @@ Public Class MortgageLinks
         Dim ts As String
         If addrbits.Length >= line Then
             ts = addrbits(line - 1).Trim(" ")
-            ts = ts.Trim(Chr(13))
-            ts = ts.Trim(Chr(10))
+            ts = ts.Trim(ControlChars.Cr)
+            ts = ts.Trim(ControlChars.Lf)
             ts = ts.TrimStart(" ")
             If ts.Length > 50 Then ts = ts.Substring(0, 50)
             Return ts

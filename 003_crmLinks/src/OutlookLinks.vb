@@ -260,7 +260,7 @@ Public Class OutlookLinks
             ' match runs to the last ">" on that line.
             ht = Regex.Match(HtmlBody.ToString, "<body .*>")
             Dim s As New System.Text.StringBuilder
-            s.Append(ht.Value & Body.Replace(Chr(13) & Chr(10), "<br>") & "<p />")
+            s.Append(ht.Value & Body.Replace(vbCrLf, "<br>") & "<p />")
             Return Regex.Replace(HtmlBody.ToString, "<body .*>", s.ToString)
         End If
     End Function
