@@ -36,7 +36,6 @@ Public Class AutoUpdate
     End Function
 
     Public Shared Sub MoveInstalledFileToMyDocs()
-        'Merged additional fix for D10720
         Dim filesToKeep As String() = {"offline.mdb", "clientData.mdb", "links.xml"}
 
         Try

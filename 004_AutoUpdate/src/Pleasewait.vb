@@ -40,7 +40,6 @@ Public Class Pleasewait
                 End If
                 z = Nothing
 
-                'MODIFIED FOR D10720 2009-11-11
                 AutoUpdate.MoveInstalledFileToMyDocs()
             Else
                 MsgBox("Error downloading update")
