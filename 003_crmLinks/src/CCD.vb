@@ -19,7 +19,7 @@ Public Class CCD
         End If
 
         Dim mCon As fileMessageMessage_content
-        Dim fFie As file
+        Dim fFile As file
         Dim mMsg As fileMessage
 
         Dim s As String = String.Empty
@@ -86,9 +86,9 @@ Public Class CCD
         s = s & Sp 'Spouse Dob
         s = s & r.National_InsuranceNo_1 & Sp
 
-        fFie = New file
+        fFile = New file
         ' Two slots are allocated, but only the first is filled.
-        ReDim fFie.Items(1)
+        ReDim fFile.Items(1)
 
         mMsg = New fileMessage
         mMsg.message_sender = "The Key"
@@ -106,11 +106,11 @@ Public Class CCD
         mCon.Value = s
         mMsg.message_content(0) = mCon
 
-        fFie.Items(0) = mMsg
+        fFile.Items(0) = mMsg
 
         ' The install path is joined without a separator, so the registry value must end with
         ' one.
-        DataAccess.SaveClass(Of file)(GetInstallPath() & "client.xml", fFie)
+        DataAccess.SaveClass(Of file)(GetInstallPath() & "client.xml", fFile)
 
         DataAccess.MsgBox("Client details sent", MsgBoxStyle.Information, "The Key")
 

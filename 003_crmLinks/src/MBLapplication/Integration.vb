@@ -234,67 +234,67 @@ Public NotInheritable Class Integration
 			crmDBA.DataAccess.LoadClass(Filename, t)
 
 			' Only the first HomeInOne entry is read.
-			Dim ab As TorratixCaseHomeInOne = t.HomeInOne(0)
+			Dim homeInOne As TorratixCaseHomeInOne = t.HomeInOne(0)
 
-			If ConvertStringToDouble(ab.ASUCoverAmount) > 0 Then
+			If ConvertStringToDouble(homeInOne.ASUCoverAmount) > 0 Then
 				Dim pcaproductRef As String = _ClientData.CreateProduct("Insurance", False, True, "Enquiry")
 				_ClientData.CreateInsurance(pcaproductRef)
 				Dim product As crmDBA.ClientDataSet.ClientProductsRow = _ClientData.DB.ClientProducts.FindByClientRefID(_ClientData.ClientRef, pcaproductRef)
 				Dim insurance As crmDBA.ClientDataSet.InsuranceDetailsRow = _ClientData.DB.InsuranceDetails.FindByClientRefID(_ClientData.ClientRef, pcaproductRef)
 				_ClientData.CreateCommission(pcaproductRef, 120, "Indemnity")
 				product.Basis = "MPPI"
-				insurance.SumAssured = CInt(ab.ASUPayment)
+				insurance.SumAssured = CInt(homeInOne.ASUPayment)
 				product.Provider = "Home In One"
-				product.Payment = CDbl(ab.ASUCoverAmount)
+				product.Payment = CDbl(homeInOne.ASUCoverAmount)
 				product.Payment_Feq = "M"
 				product.Status = "Proposed"
-				product.Description = "ASU Split App 1 : " & ab.ASUSplit1
+				product.Description = "ASU Split App 1 : " & homeInOne.ASUSplit1
 
 				counter += 1
 
 			End If
 
 
-			If ConvertStringToDouble(ab.BuildingsCoverAmount) > 0 Or ConvertStringToDouble(ab.ContentsCoverAmount) > 0 Then
+			If ConvertStringToDouble(homeInOne.BuildingsCoverAmount) > 0 Or ConvertStringToDouble(homeInOne.ContentsCoverAmount) > 0 Then
 				Dim productRef As String = _ClientData.CreateProduct("Insurance", False, True, "Enquiry")
 				_ClientData.CreateInsurance(productRef)
 				Dim product As crmDBA.ClientDataSet.ClientProductsRow = _ClientData.DB.ClientProducts.FindByClientRefID(_ClientData.ClientRef, productRef)
 				Dim insurance As crmDBA.ClientDataSet.InsuranceDetailsRow = _ClientData.DB.InsuranceDetails.FindByClientRefID(_ClientData.ClientRef, productRef)
 				_ClientData.CreateCommission(productRef, 50, "Indemnity")
-				If ConvertStringToDouble(ab.BuildingsCoverAmount) > 0 Then
+				If ConvertStringToDouble(homeInOne.BuildingsCoverAmount) > 0 Then
 					product.Basis = "Buildings"
 					insurance.BuildingsCover = True
 
 					' A non-numeric cover level leaves the field unset and does not stop the
 					' product being created.
 					Try
-						insurance.BuildingsRebuildCost = CInt(ab.BuildingsCoverLevel)
+						insurance.BuildingsRebuildCost = CInt(homeInOne.BuildingsCoverLevel)
 					Catch ex As Exception
 
 					End Try
 
-					notes &= "Buildings Cover Type : " & ab.BuildingsCoverType & vbCrLf
+					notes &= "Buildings Cover Type : " & homeInOne.BuildingsCoverType & vbCrLf
 				End If
-				If ConvertStringToDouble(ab.ContentsCoverAmount) > 0 Then
+				If ConvertStringToDouble(homeInOne.ContentsCoverAmount) > 0 Then
 					product.Basis = "Contents"
 					insurance.ContentsCover = True
 					Try
-						insurance.ContentsValue = CInt(ab.ContentsCoverLevel)
+						insurance.ContentsValue = CInt(homeInOne.ContentsCoverLevel)
 					Catch ex As Exception
 
 					End Try
-					notes &= "Contents Cover Type : " & ab.ContentsCoverType & vbCrLf
-					notes &= "Possessions Cover Amount : £" & ab.PossessionsCoverAmount & vbCrLf
+					notes &= "Contents Cover Type : " & homeInOne.ContentsCoverType & vbCrLf
+					notes &= "Possessions Cover Amount : £" & homeInOne.PossessionsCoverAmount & vbCrLf
 				End If
 
-				If ConvertStringToDouble(ab.BuildingsCoverAmount) > 0 Or ConvertStringToDouble(ab.ContentsCoverAmount) > 0 Then
+				If ConvertStringToDouble(homeInOne.BuildingsCoverAmount) > 0 Or ConvertStringToDouble(homeInOne.ContentsCoverAmount) > 0 Then
 					product.Basis = "Buildings/Contents"
 				End If
 
 				product.Provider = "Home In One"
 				' Monthly premium is the sum of both covers, e.g. buildings "20.50" plus contents
 				' "10" gives 30.5.
-				product.Payment = ConvertStringToDouble(ab.BuildingsCoverAmount) + ConvertStringToDouble(ab.ContentsCoverAmount)
+				product.Payment = ConvertStringToDouble(homeInOne.BuildingsCoverAmount) + ConvertStringToDouble(homeInOne.ContentsCoverAmount)
 				product.Payment_Feq = "M"
 				product.Status = "Proposed"
 
