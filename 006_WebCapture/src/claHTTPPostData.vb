@@ -261,14 +261,14 @@ Imports System.Linq
             End If
             If bIsArray And Not myParent.GetType.GetInterface("ICollection", True) Is Nothing Then
                 'get array item
-                Dim myVar As Object
+                Dim myCollection As Object
                 Try
-                    myVar = myParent
+                    myCollection = myParent
                     ' E.g. "[3]" on a two-item collection returns empty text.
-                    If iItemIndex + 1 > myVar.Count Then
+                    If iItemIndex + 1 > myCollection.Count Then
                         Return String.Empty
                     Else
-                        myParent = myVar.Item(iItemIndex)
+                        myParent = myCollection.Item(iItemIndex)
                     End If
 
                 Catch ex As Exception

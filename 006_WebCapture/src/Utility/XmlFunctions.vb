@@ -400,7 +400,7 @@ Namespace Utility
     Friend Shared Function XSLTransform(ByVal transformXML As XmlNode, ByVal inputXML As XmlNode) As String
 
       ' The stylesheet is compiled again on every call.
-      Dim xslFirad As New XslCompiledTransform
+      Dim xslt As New XslCompiledTransform
       Dim myXmlAnalys As XmlDocument
       Dim TmpIndataFile As String
       Dim TmpUtdataFile As String
@@ -427,10 +427,10 @@ Namespace Utility
         '
         '--- Load the XSL with the style sheet passed in
         '
-        xslFirad.Load(transformXML.CreateNavigator)
+        xslt.Load(transformXML.CreateNavigator)
 
         ' The output file from GetTempFileName is overwritten with the transform result.
-        xslFirad.Transform(TmpIndataFile, TmpUtdataFile)
+        xslt.Transform(TmpIndataFile, TmpUtdataFile)
 
         '
         '--- Check if it is a well formed XML
@@ -447,7 +447,7 @@ Namespace Utility
         Catch ex As Exception
           result = ""
         Finally
-          xslFirad = Nothing
+          xslt = Nothing
           myXmlAnalys = Nothing
         End Try
 
