@@ -69,8 +69,8 @@ Public Module DataAccess
     ''' shows the same text to the user.
     ''' </summary>
     Public Sub LogError(ByVal strInfo As String)
-        Dim inF1 As New FileStream(Application.StartupPath & "\error.txt", FileMode.Append)
-        Dim sW As New StreamWriter(inF1)
+        Dim errorFile As New FileStream(Application.StartupPath & "\error.txt", FileMode.Append)
+        Dim sW As New StreamWriter(errorFile)
 
         sW.WriteLine("--------------------------------" & Now())
         sW.Write(strInfo)
