@@ -39,7 +39,7 @@ Public Class LG2
     ''' with the default False.
     ''' </summary>
     Public Function Apply(ByVal mode As LG2.Mode, ByVal ProductID As String, ByVal status As String, ByVal quoteXML As String, ByVal ApplyXML As String, ByRef ApplySDFXML As ClientDataSet.DocumentsRow, ByRef TransmitSuccess As Boolean) As Boolean
-        Dim TEST As Boolean
+        Dim foundApplyXml As Boolean
         Dim InputFile As String = DataAccess.getTempFolder & "lg.xml"
         Dim msgtype As String
         Dim CompleteAppFilename As String
@@ -62,7 +62,7 @@ Public Class LG2
 
             Select Case app_doc.Description
                 Case "LG_QAT_APPLYXML"
-                    TEST = True
+                    foundApplyXml = True
 
                     m_ApplyResponseXML = app_doc
 

@@ -760,7 +760,7 @@ Namespace MBLapplication
     End Sub
 
     Private Sub SetMortgageInfoData(ByVal MortgageInfo As MortgageSourcingInfo, ByVal AppsTemp As Object)
-        Dim Val1 As Integer
+        Dim bedrooms As Integer
         Dim PropertyTypeOrFilterPattern As Integer
 
         With MortgageInfo
@@ -820,16 +820,16 @@ Namespace MBLapplication
 
             ' Bedrooms are clamped to 0..7 for entries 258 and 466. Example: 9 becomes 7 and -1
             ' becomes 0. The filter pattern above uses its own, different bands.
-            Val1 = 0
+            bedrooms = 0
             If .NumberOfBedrooms < 0 Then
-                Val1 = 0
+                bedrooms = 0
             ElseIf .NumberOfBedrooms > 7 Then
-                Val1 = 7
+                bedrooms = 7
             Else
-                Val1 = .NumberOfBedrooms
+                bedrooms = .NumberOfBedrooms
             End If
-            AppsTemp.SetEntry(258, Val1)
-            AppsTemp.SetEntry(466, Val1)
+            AppsTemp.SetEntry(258, bedrooms)
+            AppsTemp.SetEntry(466, bedrooms)
 
             AppsTemp.SetEntry(470, .Term)
             AppsTemp.SetEntry(471, .InterestOnly_Amount)
