@@ -28,7 +28,6 @@ Class Category
     ''' <summary>
     ''' Returns a array of strings that contains all the possible product categories that relate to the selected Product Type.
     ''' </summary>
-    ''' <remarks>Task 1 and 2 for the product slection form.</remarks>
     Public Shared Function GetProductCategories(ByVal ProductType As ProductType) As List(Of ProductCategory)
 
         ' The order added here is the order the selector shows, and the first item becomes its

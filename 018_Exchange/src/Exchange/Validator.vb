@@ -22,7 +22,7 @@ Public NotInheritable Class Validator
   ''' message. It is left unchanged when every check passes.
   ''' </summary>
   Public Sub New(ByRef lasterror As String)
-	'(67393) - the Exchange doesn't allow the use of a joint holder
+	'the Exchange doesn't allow the use of a joint holder
 	'A joint life product is fine but the holders must be selected as single lives
 	If isIncomeProtectionandJointHolder(lasterror) Then
         _isvalid = False
@@ -96,7 +96,7 @@ Public NotInheritable Class Validator
 
   End Function
   
-  ' changed to allow leap years
+  ' allows for leap years
   Private Shared Function GetNextBirthdayAge(ByVal Birthday As Date) As Integer
     Dim Today As Date = System.DateTime.Today
     ' Days since birth are divided by 365.25 and rounded up. For example, 10,000 days gives 27.38,
@@ -109,7 +109,7 @@ Public NotInheritable Class Validator
     Dim nextbirthdayage As Integer
 
 
-    'mantis 8891 - below code will change the actual age to next birthday age using GetNextBirthdayAge function
+    'below code will change the actual age to next birthday age using GetNextBirthdayAge function
     nextbirthdayage = GetNextBirthdayAge(client.Date_of_birth)
 
     Dim insurancerequest = Integration.ClientInfo.InsuranceRequest
@@ -134,7 +134,7 @@ Public NotInheritable Class Validator
   Private Shared Function isClientAgeValid(ByVal client As Intergration.Client, ByRef lasterror As String) As Boolean
     Dim nextbirthdayage As Integer
 
-    'mantis 8891 - below code will change the actual age to next birthday age using GetNextBirthdayAge function
+    'below code will change the actual age to next birthday age using GetNextBirthdayAge function
     nextbirthdayage = GetNextBirthdayAge(client.Date_of_birth)
 
 
@@ -198,7 +198,7 @@ Public NotInheritable Class Validator
   ''' True.
   ''' </summary>
   Private Shared Function isSumAssuredValid(ByRef lasterror As String) As Boolean
-	 '(7846) never passes a null sum assured
+	 'never passes a null sum assured
 	 If Integration.ClientInfo.IntegrationType = Intergration.eIntegrationType.GenLifeProtection Then
 
 		' A zero benefit is rejected before the critical illness limits are looked at.
@@ -211,7 +211,7 @@ Public NotInheritable Class Validator
 		  'if life protection/term products with critical illness product
 		ElseIf Integration.ClientInfo.InsuranceRequest.isCriticalIllness Then
 
-		  'Mantis 8911 The Exchange enforces range between 1,000-10,000,000
+		  'The Exchange enforces range between 1,000-10,000,000
 		  If Integration.ClientInfo.InsuranceRequest.BenefitAmount < 1000 Or Integration.ClientInfo.InsuranceRequest.BenefitAmount > 10000000 Then
 			 ' The currency symbol comes from the application culture, but the limits are fixed
 			 ' numbers.
@@ -219,7 +219,7 @@ Public NotInheritable Class Validator
 			 Return False
 		  End If
 
-		  'mantis 8911 The Exchange enforces range between 1,000-5,000,000
+		  'The Exchange enforces range between 1,000-5,000,000
 		  If Integration.ClientInfo.InsuranceRequest.CISumassured = 0 Then
 			 lasterror = String.Format("Please complete the Critical Illness Sum Assured Amount", My.Application.Culture.NumberFormat.CurrencySymbol)
 			 Return False
