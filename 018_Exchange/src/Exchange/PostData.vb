@@ -47,7 +47,7 @@ Public Class PostData
 
     Public Function Execute(ByVal clientinfo As ClientInformation, ByRef ws As quotepersist2.QuotePersist2) As Boolean
         Try
-            If clientinfo.mode = 0 Then
+            If clientinfo.mode = Mode.Quotation Then
                 Dim ClientProduct As New Product(clientinfo)
                 If Not ClientProduct.GetSelectedProduct(_SelectedProduct) Then
                     AddTraceLog("04 Unable to Select product Exit")
