@@ -23,8 +23,7 @@ Public Class CategorySelector
 
 
         InitializeComponent()
-        Dim list() As String = Category.GetProductCategoryList(productType)
-        ListBoxCategories.Items.AddRange(list)
+        ListBoxCategories.Items.AddRange(Category.GetProductCategoryList(productType))
 
         Dim productName As String = String.Empty
 

@@ -111,8 +111,7 @@ Public NotInheritable Class Integration
 
             If IsDebug Then
                 dataPost = New PostData
-                Dim ds As DiagnosticsForm = DebugForm
-                dataPost.DebugForm = ds
+                dataPost.DebugForm = DebugForm
             Else
                 dataPost = New PostData
             End If
@@ -185,7 +184,7 @@ Public NotInheritable Class Integration
     Private Function isWebServiceRunning() As Boolean
         Try
                 ws.Proxy = Proxy.GetProxy
-                Dim tmp As Boolean = ws.HasSession(Guid.NewGuid)
+                ws.HasSession(Guid.NewGuid)
                 Return True
         Catch ex As System.Net.WebException
             _LastError = "The WebService isnt avaliable " + ex.Message
@@ -240,8 +239,7 @@ Public NotInheritable Class Integration
         If _ClientInfo.mode = Mode.Quotation Then
             _id = Guid.NewGuid
         Else
-            Dim _g As New Guid(_ClientInfo.ApplicationData.ComparisonAdviceProcessID)
-            _id = _g
+            _id = New Guid(_ClientInfo.ApplicationData.ComparisonAdviceProcessID)
         End If
 
     End Function

@@ -55,8 +55,7 @@ Public NotInheritable Class Product
 
         ' Trim, then turn spaces back into underscores to match the enum names. For example,
         ' "Renewable Convertible Term" becomes Renewable_Convertible_Term.
-        Dim s_Temp As String = productCategory.ToString.Trim.Replace(" ", "_")
-        Return _ConvertStringToProductCategory(s_Temp)
+        Return _ConvertStringToProductCategory(productCategory.ToString.Trim.Replace(" ", "_"))
 
     End Function
 
@@ -167,8 +166,7 @@ Public NotInheritable Class Product
 
             ''The category being returnd does not exist in the Exchange. This situation is possible 
             ''if the Exchange product list has changed but Conductor is still using the older product vales.
-            Dim temp As String = String.Format(System.Globalization.CultureInfo.CurrentCulture, "The Category value '{0}' does not exist for the Exchange.", Me._Clientinfo.Category.Trim)
-            Return SelectCategoryFromList(temp)
+            Return SelectCategoryFromList(String.Format(System.Globalization.CultureInfo.CurrentCulture, "The Category value '{0}' does not exist for the Exchange.", Me._Clientinfo.Category.Trim))
 
         End Try
 
@@ -180,8 +178,7 @@ Public NotInheritable Class Product
             Return True
         Else
             'The Category Selected is different to that selcted for previous calulation Or technical their is a new current category
-            Dim temp As String = String.Format("The Category Supplied({0}) is not valid in the Exchange with this Product Type({1}).", Me._Clientinfo.Category, Me._SelectedProduct.Type.ToString.Replace("_", " "))
-            Return SelectCategoryFromList(temp)
+            Return SelectCategoryFromList(String.Format("The Category Supplied({0}) is not valid in the Exchange with this Product Type({1}).", Me._Clientinfo.Category, Me._SelectedProduct.Type.ToString.Replace("_", " ")))
         End If
 
 
@@ -193,9 +190,7 @@ Public NotInheritable Class Product
     ''' </summary>
     Private Function SelectCategoryFromList(ByVal message As String) As Boolean
 
-        Dim temp As String = String.Format(System.Globalization.CultureInfo.CurrentCulture, "{0}{1}Would you like to select a valid Category ?", message, Environment.NewLine)
-
-        If MessageBox.Show(temp, "Invalid Category", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+        If MessageBox.Show(String.Format(System.Globalization.CultureInfo.CurrentCulture, "{0}{1}Would you like to select a valid Category ?", message, Environment.NewLine), "Invalid Category", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
             Return SelectCategoryFromList()
         Else
             Throw New PostDataException(message)
