@@ -7,22 +7,22 @@ Namespace Exchange
 Class Category
 
 
-    Private Shared temp As List(Of String)
+    Private Shared categoryNames As List(Of String)
 
     Public Shared Function GetProductCategoryList(ByVal ProductType As ProductType) As String()
 
         ' Reset on every call so the array returned holds only this product type's categories.
-        temp = New List(Of String)
+        categoryNames = New List(Of String)
 
-        Array.ForEach(Of ProductCategory)(GetProductCategories(ProductType).ToArray, AddressOf Action)
-        Return temp.ToArray()
+        Array.ForEach(Of ProductCategory)(GetProductCategories(ProductType).ToArray, AddressOf AddCategoryName)
+        Return categoryNames.ToArray()
 
     End Function
 
-    Private Shared Sub Action(ByVal Pst As ProductCategory)
+    Private Shared Sub AddCategoryName(ByVal Pst As ProductCategory)
         ' Underscores become spaces for display, so Family_Income_Benefit shows as "Family Income
         ' Benefit". Product.ConvertStringToProductCategory reverses this.
-        temp.Add(Pst.ToString.Replace("_", " "))
+        categoryNames.Add(Pst.ToString.Replace("_", " "))
     End Sub
 
     ''' <summary>

@@ -158,9 +158,9 @@ Public Class DiagnosticsForm
             Dim result As Byte() = GetBytesFromGrid(columnName)
             ' Null, empty or one-byte values are treated as not a PDF.
             If Not result Is Nothing AndAlso result.Length > 1 Then
-                Dim text As String = My.Computer.FileSystem.GetTempFileName().Replace(".tmp", ".pdf")
-                My.Computer.FileSystem.WriteAllBytes(text, result, False)
-                Process.Start(text)
+                Dim fileName As String = My.Computer.FileSystem.GetTempFileName().Replace(".tmp", ".pdf")
+                My.Computer.FileSystem.WriteAllBytes(fileName, result, False)
+                Process.Start(fileName)
             Else
                 MessageBox.Show("This is not a pdf document")
             End If

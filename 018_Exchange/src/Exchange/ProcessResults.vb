@@ -174,11 +174,11 @@ Public Class ProcessResults
                 End If
                 Dim returnQuote As New InsuranceQuote
                 AddTraceLog("    quote added ")
-                Dim quote1 As InsuranceQuote = ProcessQuotes.FillQuote(quote, Counter)
+                Dim filledQuote As InsuranceQuote = ProcessQuotes.FillQuote(quote, Counter)
                 ' FillQuote returns Nothing when cancellation is seen mid-quote; such a quote is
                 ' not added.
-                If quote1 IsNot Nothing Then
-                    _returnData.InsuranceQuotes.Add(quote1)
+                If filledQuote IsNot Nothing Then
+                    _returnData.InsuranceQuotes.Add(filledQuote)
                 End If
 
             Next
