@@ -83,11 +83,11 @@ Public Class Network
         Select Case Direction
             Case 0
                 ButtonSync.Text = "(none)"
-            Case 1
+            Case crmDBA.DataAccess.SyncType.SyncUpload
                 ButtonSync.Text = "==>"
-            Case 2
+            Case crmDBA.DataAccess.SyncType.SyncDownload
                 ButtonSync.Text = "<=="
-            Case 3
+            Case crmDBA.DataAccess.SyncType.Both
                 ButtonSync.Text = "<==>"
         End Select
         ' Directions outside 0 to 3 keep the old caption but are still stored.
@@ -172,9 +172,9 @@ Public Class Network
         ' This must match the "Online" item text in DBType. Any other type is tested as an OLE DB
         ' connection string.
         If DBType.Text = "Online" Then
-            MsgBox(isConnectionWSOK(), 64 + 0, "The Key")
+            MsgBox(isConnectionWSOK(), MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "The Key")
         Else
-            MsgBox(isConnectionDbOK(), 64 + 0, "The Key")
+            MsgBox(isConnectionDbOK(), MsgBoxStyle.Information Or MsgBoxStyle.OkOnly, "The Key")
         End If
 
     End Sub
