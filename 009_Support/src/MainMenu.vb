@@ -87,7 +87,7 @@ Public Class MainMenu
     End Sub
 
     Private Sub Sync_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Sync.Click
-        Dim oTmp As New SystemData(g_Connections.DBSetting(1))
+        Dim oSystemData As New SystemData(g_Connections.DBSetting(1))
         Dim oSync As New Sync.Transfer
         Dim bRet As Boolean
 
@@ -98,7 +98,7 @@ Public Class MainMenu
             MsgBox("Sync Failed", MsgBoxStyle.Information, "The Key", False)
         Else
             ' The sync date is written through setting 1, and only after a successful sync.
-            oTmp.SetSyncDate(Now)
+            oSystemData.SetSyncDate(Now)
             DataAccess.SaveClass(getNetworkXMLfilename, g_Connections)
         End If
     End Sub
@@ -106,7 +106,7 @@ Public Class MainMenu
         Dim oZip As New ZipFunctions
         ' The zip name is the release version from cdVersion.xml. For example, version 42 gives
         ' setup\42.zip.
-        oZip.ZipFile = Application.StartupPath & "\setup\" & GetNetwork() & ".zip"
+        oZip.ZipFile = Application.StartupPath & "\setup\" & GetReleaseVersion() & ".zip"
 
         ' A missing zip ends quietly, with no message.
         If Dir(oZip.ZipFile) = "" Then
@@ -126,11 +126,11 @@ Public Class MainMenu
     ''' <summary>
     ''' Never returns on failure: it shows a message and ends the application.
     ''' </summary>
-    Private Function GetNetwork() As Long
+    Private Function GetReleaseVersion() As Long
         Try
             Dim oVersion As New ReleaseData
             DataAccess.LoadClass(Application.StartupPath & "\cdVersion.xml", oVersion)
-            GetNetwork = oVersion.Version
+            GetReleaseVersion = oVersion.Version
 
         Catch ex As Exception
             MsgBox("error loading cdVersion.xml", MsgBoxStyle.Information, "The Key", False)

@@ -178,9 +178,9 @@ Public Class Proxy
             Dim wResp As WebResponse = req.GetResponse()
 
             Dim sReader As New System.IO.StreamReader(wResp.GetResponseStream())
-            Dim tReader As String = sReader.ReadToEnd()
+            Dim responseText As String = sReader.ReadToEnd()
             sReader.Close()
-            Return tReader
+            Return responseText
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "The Key", False)
