@@ -16,7 +16,7 @@ Public Class Main
         Dim comparisonRef As String = ClientInfo.ApplicationData.ComparisonRef
         Dim InertiaInterfaceFilename As String = GetTempPath() & "i2.xml"
         Dim InertiaOutputFile As String
-        Dim property_Renamed As QuotationInformationProperty
+        Dim propertyDetails As QuotationInformationProperty
         Dim Inertia As New QuotationInformation
         Inertia.ClientGUID = comparisonRef
         Dim ClientNo1 As New QuotationInformationClient1
@@ -114,35 +114,35 @@ Public Class Main
         Solicitor.SolicitorName = ""
         Solicitor.SolicitorTelephoneNo = ""
         Inertia.Solicitor = Solicitor
-        property_Renamed = New QuotationInformationProperty
+        propertyDetails = New QuotationInformationProperty
         If ClientInfo.Mortgage.MortgageLender <> "" Then
-            property_Renamed.MortgageLender = ClientInfo.Mortgage.MortgageLender
+            propertyDetails.MortgageLender = ClientInfo.Mortgage.MortgageLender
         Else
-            property_Renamed.MortgageLender = ""
+            propertyDetails.MortgageLender = ""
         End If
-        property_Renamed.MortgageRepayment = ClientInfo.Mortgage.MonthlyPayment
-        property_Renamed.NumberOfBedrooms = ClientInfo.Mortgage.PropertyAddress.NumberBedrooms
-        property_Renamed.PostCode = ClientInfo.Mortgage.PropertyAddress.PostCode
-        property_Renamed.YearHouseBuilt = ClientInfo.Mortgage.PropertyAddress.ConstructionYear
+        propertyDetails.MortgageRepayment = ClientInfo.Mortgage.MonthlyPayment
+        propertyDetails.NumberOfBedrooms = ClientInfo.Mortgage.PropertyAddress.NumberBedrooms
+        propertyDetails.PostCode = ClientInfo.Mortgage.PropertyAddress.PostCode
+        propertyDetails.YearHouseBuilt = ClientInfo.Mortgage.PropertyAddress.ConstructionYear
         ' Maisonettes are sent with the same code as flats, and unknown types are sent as an empty
         ' string.
         Select Case ClientInfo.Mortgage.PropertyAddress.PropertyType
             Case "House Detached"
-                property_Renamed.Type = "DH"
+                propertyDetails.Type = "DH"
             Case "House Semi-Detached"
-                property_Renamed.Type = "SDH"
+                propertyDetails.Type = "SDH"
             Case "House Terraced"
-                property_Renamed.Type = "T"
+                propertyDetails.Type = "T"
             Case "Flat"
-                property_Renamed.Type = "F"
+                propertyDetails.Type = "F"
             Case "Bungalow"
-                property_Renamed.Type = "DB"
+                propertyDetails.Type = "DB"
             Case "Maisonette"
-                property_Renamed.Type = "F"
+                propertyDetails.Type = "F"
             Case Else
-                property_Renamed.Type = ""
+                propertyDetails.Type = ""
         End Select
-        Inertia.Property = property_Renamed
+        Inertia.Property = propertyDetails
 
 
         Inertia.KFIRef = ""
@@ -369,7 +369,7 @@ Public Class Main
     ''' </summary>
     Private Function RegValue(ByVal Hive As RegistryHive, ByVal Key As String, ByVal ValueName As String, Optional ByRef ErrInfo As String = "") As String
         Dim rk As RegistryKey = Nothing
-        Dim ok As RegistryKey, strRes As String = ""
+        Dim subKey As RegistryKey, strRes As String = ""
         Select Case Hive
             Case RegistryHive.ClassesRoot : rk = Registry.ClassesRoot
             Case RegistryHive.CurrentConfig : rk = Registry.CurrentConfig
@@ -380,15 +380,15 @@ Public Class Main
             Case RegistryHive.Users : rk = Registry.Users
         End Select
         Try
-            ok = rk.OpenSubKey(Key)
-            If Not ok Is Nothing Then
-                strRes = ok.GetValue(ValueName)
+            subKey = rk.OpenSubKey(Key)
+            If Not subKey Is Nothing Then
+                strRes = subKey.GetValue(ValueName)
             End If
         Catch ex As Exception
             ErrInfo = ex.Message
         Finally
-            If Not ok Is Nothing Then
-                ok.Close()
+            If Not subKey Is Nothing Then
+                subKey.Close()
             End If
             ' ErrInfo also reports an empty value as an error, so callers cannot tell a missing
             ' key from an empty value.
