@@ -156,14 +156,14 @@ Imports mshtml
 
             Dim fs As FileStream
             Dim file As thekeywebService.ZipFile
-            Dim file2 As System.Collections.DictionaryEntry
-            Dim file3 As System.Collections.DictionaryEntry
+            Dim unzippedEntry As System.Collections.DictionaryEntry
+            Dim quoteUnzippedEntry As System.Collections.DictionaryEntry
 
             Dim insquote As GalnoRix.Intergration.InsuranceQuote
             Dim quote As thekeywebService.Quote
             Dim strvalue As String
             Dim fs2 As FileStream
-            Dim file4 As thekeywebService.ZipFile
+            Dim quoteFile As thekeywebService.ZipFile
 
             For Each file In quoteinfo.Files
                 'Create a file for us to write to 
@@ -171,8 +171,8 @@ Imports mshtml
                 fs.Write(file.ZipFileBytes, 0, file.ZipFileBytes.Length())
                 fs.Flush()
                 fs.Close()
-                For Each file2 In ListUnzippedFiles(TempFilePath(file.FileName))
-                    retdata.Documents.Add(New GalnoRix.Intergration.Document(file2.Value, file.Description, False, False))
+                For Each unzippedEntry In ListUnzippedFiles(TempFilePath(file.FileName))
+                    retdata.Documents.Add(New GalnoRix.Intergration.Document(unzippedEntry.Value, file.Description, False, False))
                 Next
             Next
 
@@ -266,14 +266,14 @@ Imports mshtml
 
                 End With
 
-                For Each file4 In quote.Files
-                    fs2 = New FileStream(TempFilePath(file4.FileName), FileMode.Create)
-                    fs2.Write(file4.ZipFileBytes, 0, file4.ZipFileBytes.Length())
+                For Each quoteFile In quote.Files
+                    fs2 = New FileStream(TempFilePath(quoteFile.FileName), FileMode.Create)
+                    fs2.Write(quoteFile.ZipFileBytes, 0, quoteFile.ZipFileBytes.Length())
                     fs2.Flush()
                     fs2.Close()
-                    For Each file3 In ListUnzippedFiles(TempFilePath(file4.FileName))
-                        insquote.Documents.Add(New GalnoRix.Intergration.Document(file3.Value, file4.Description, False, False))
-                        retstring &= file3.Key.ToString & " "
+                    For Each quoteUnzippedEntry In ListUnzippedFiles(TempFilePath(quoteFile.FileName))
+                        insquote.Documents.Add(New GalnoRix.Intergration.Document(quoteUnzippedEntry.Value, quoteFile.Description, False, False))
+                        retstring &= quoteUnzippedEntry.Key.ToString & " "
                     Next
                 Next
 
@@ -367,13 +367,13 @@ Imports mshtml
             Select Case Clientinfo.InsuranceRequest.Holder
                 Case eClientInfoHolderInfo.joint_life_ex_spouses, eClientInfoHolderInfo.couple_life
                     Dim ClientCount As Integer
-                    Dim LastClient As Client
+                    Dim currentClient As Client
                     ' Placeholders are numbered by position in Clients, so the first client fills
                     ' C1 and the second fills C2. A client with no matching placeholders in the
                     ' template changes nothing.
-                    For Each LastClient In Clientinfo.Clients
+                    For Each currentClient In Clientinfo.Clients
                         ClientCount += 1
-                        CreateExtranetLinkingMessage = ConvertClientFromXML(LastClient, ClientCount, CreateExtranetLinkingMessage)
+                        CreateExtranetLinkingMessage = ConvertClientFromXML(currentClient, ClientCount, CreateExtranetLinkingMessage)
                     Next
                 Case eClientInfoHolderInfo.single_client, eClientInfoHolderInfo.single_life
                     ' Needs at least one entry in Clients, otherwise this throws and Start returns
