@@ -477,9 +477,7 @@ syncfailed:
         End Try
     End Function
     Private Function GetToken() As String
-        Dim Token As String
-        Token = "SYNC_TOKEN_PLACEHOLDER"
-        Return Token
+        Return "SYNC_TOKEN_PLACEHOLDER"
     End Function
 
 End Class
