@@ -418,8 +418,6 @@ Public Class ReportControl
             AvaliableFieldsListBox.ClearSelected()
             Select Case ds.ComboBoxSearchType.Text
                 Case "Name"
-                    Dim foo As Integer = 0
-                    Dim bar As Integer = -1
                     For i As Integer = 0 To AvaliableFieldsListBox.Items.Count - 1
                         ' Name search is a case-insensitive substring match. Type search below
                         ' needs the exact enum name.
@@ -431,8 +429,6 @@ Public Class ReportControl
                         End If
                     Next
                 Case "Type"
-                    Dim foo As Integer = 0
-                    Dim bar As Integer = -1
                     For i As Integer = 0 To AvaliableFieldsListBox.Items.Count - 1
                         If DirectCast(AvaliableFieldsListBox.Items(i), Field).Type.ToString = ds.ComboBoxvalues.Text Then
                             AvaliableFieldsListBox.SelectedIndex = i
