@@ -104,36 +104,36 @@ Public Class ReportControl
         DataBind()
         ButtonSql.Visible = False
     End Sub
-    Dim tempField As Field
+    Dim currentField As Field
     Private Sub FieldsChanged(ByRef bs As BindingSource)
-        tempField = bs.Current
-        If tempField Is Nothing Then Exit Sub
-        ComboBoxOperator.DataSource = Filter.GetOperators(tempField.Type)
+        currentField = bs.Current
+        If currentField Is Nothing Then Exit Sub
+        ComboBoxOperator.DataSource = Filter.GetOperators(currentField.Type)
         ' The data source and text are cleared before rebinding so values from the previous field
         ' don't linger in the editable box.
         ComboBoxTop30.DataSource = Nothing
         ComboBoxTop30.Text = ""
-        ComboBoxTop30.DataSource = Field.GetProbableValues(tempField, _report.ViewName)
-        NameLabel3.Text = tempField.Name
+        ComboBoxTop30.DataSource = Field.GetProbableValues(currentField, _report.ViewName)
+        NameLabel3.Text = currentField.Name
         ' Image and Text fields can be neither sorted nor filtered, so both add buttons are
         ' disabled.
-        If (tempField.Type = EType.Image) Or (tempField.Type = EType.Text) Then
-            NameLabel2.Text = "Sorting not avaliable on this data type " & tempField.Name
+        If (currentField.Type = EType.Image) Or (currentField.Type = EType.Text) Then
+            NameLabel2.Text = "Sorting not avaliable on this data type " & currentField.Name
             ButtonSortAdd.Enabled = False
             ButtonFilterAdd.Enabled = False
         Else
-            NameLabel2.Text = tempField.Name
+            NameLabel2.Text = currentField.Name
             ButtonSortAdd.Enabled = True
             ButtonFilterAdd.Enabled = True
         End If
         validateLogialOps()
-        showdatePickers(tempField)
+        showdatePickers(currentField)
     End Sub
 
 #Region " report filters "
     Private Sub ButtonSortAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSortAdd.Click
-        If Not tempField Is Nothing Then
-            _report.AddSortOrder(tempField, SortOrderComboBox.SelectedItem)
+        If Not currentField Is Nothing Then
+            _report.AddSortOrder(currentField, SortOrderComboBox.SelectedItem)
             SortTypesBindingSource.ResetBindings(False)
         End If
     End Sub
@@ -145,8 +145,8 @@ Public Class ReportControl
         ' The list is unbound while the filter is added and then rebound, so it re-reads the
         ' filters and shows the new entry.
         ListBoxFilters.DataSource = Nothing
-        Dim f As New Filter(ComboBoxTop30.Text, ComboBoxOperator.Text, tempField.Name)
-        If tempField.Type = EType.Boolean Then
+        Dim f As New Filter(ComboBoxTop30.Text, ComboBoxOperator.Text, currentField.Name)
+        If currentField.Type = EType.Boolean Then
             f.BoolValue(ComboBoxTop30.Text)
         End If
         ' No ValueMember is set, so SelectedValue is the ELogicalOperator item from lops.
@@ -243,7 +243,7 @@ Public Class ReportControl
         Else
             Label1.Visible = False
             DateTimePicker2.Visible = False
-            If tempField.Type = EType.Date Then
+            If currentField.Type = EType.Date Then
                 ComboBoxAdvancedfilters.Visible = True
             Else
                 ComboBoxAdvancedfilters.Visible = False

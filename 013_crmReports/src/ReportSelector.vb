@@ -22,10 +22,10 @@ Public Class ReportSelector
         Dim node As New TreeNode(name)
         node.ImageIndex = 0
         For Each item As Report In rptList
-            Dim node1 As New TreeNode(item.Name)
-            node1.Tag = item
-            node1.ImageIndex = 1
-            node.Nodes.Add(node1)
+            Dim reportNode As New TreeNode(item.Name)
+            reportNode.Tag = item
+            reportNode.ImageIndex = 1
+            node.Nodes.Add(reportNode)
         Next
         TreeViewReportLists.BeginUpdate()
         treeV.Nodes.Add(node)

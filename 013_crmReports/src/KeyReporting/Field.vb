@@ -229,16 +229,16 @@ Public Class Field
         If desc Then
             fields.Sort(AddressOf Compare)
 
-            Dim tmp(fields.Count - 1) As Field
+            Dim reversed(fields.Count - 1) As Field
             Dim j As Integer = 0
 
             For i As Integer = fields.Count - 1 To 0 Step -1
-                tmp(j) = fields.Item(i)
+                reversed(j) = fields.Item(i)
                 j = j + 1
             Next
 
             fields.RemoveRange(0, fields.Count)
-            fields.AddRange(tmp)
+            fields.AddRange(reversed)
         Else
             SortAlphabetically(fields)
         End If

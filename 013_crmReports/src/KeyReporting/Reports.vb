@@ -201,14 +201,14 @@ Namespace KeyReporting
             'need to remove the hidden uname and branch fields.
             'only on normal users
             'as these are hidden dremoving these makes the report look a lot safer.
-            Dim islist As New List(Of Field)
+            Dim fieldsToRemove As New List(Of Field)
             If HasHiddenFields("hidden UserName") Or HasHiddenFields("hidden Branch") Then
                 _AvaliableFields.GetFields.Reverse()
                 For Each f As Field In _AvaliableFields.GetFields
                     If f.Name = "hidden Branch" Or f.Name = "hidden UserName" Then
                         'hide these fields
-                        islist.Add(f)
-                        If islist.Count = 2 Then Exit For
+                        fieldsToRemove.Add(f)
+                        If fieldsToRemove.Count = 2 Then Exit For
 
                     End If
                 Next
@@ -216,13 +216,13 @@ Namespace KeyReporting
             End If
             For Each f As Field In _AvaliableFields.GetFields
                 If f.Name.Trim.EndsWith("ClientRef") Or f.Name.StartsWith("ClientRef") Then
-                    islist.Add(f)
+                    fieldsToRemove.Add(f)
                     _hasClientRef = True
                 End If
             Next
 
             'remove the hidden fields.
-            For Each i As Field In islist
+            For Each i As Field In fieldsToRemove
                 _AvaliableFields.Remove(i)
             Next
 
@@ -316,9 +316,9 @@ Namespace KeyReporting
 
         Public Sub AddSortOrder(ByRef field As Field, ByVal sortorder As ESortOrder)
             If field.Type = EType.Image Or field.Type = EType.Text Then Exit Sub
-            Dim tmp As New SortType
-            tmp.Field = field.Name
-            tmp.SortOrder = sortorder
+            Dim newSortType As New SortType
+            newSortType.Field = field.Name
+            newSortType.SortOrder = sortorder
             For Each sor As SortType In _SortTypes
 
                 If sor.Field = field.Name Then
@@ -330,7 +330,7 @@ Namespace KeyReporting
 
             Next
 
-            _SortTypes.Add(tmp)
+            _SortTypes.Add(newSortType)
         End Sub
 
         Public Shared Function LoadRpt(ByRef ReportXml As String, ByVal id As Int32, ByVal type As ReportType) As Report
@@ -354,14 +354,14 @@ Namespace KeyReporting
             'Here we have a report which may have some references to serialised items that are no longer around
             'remove fields that are no longer around then add fields that have been added since the last save
             'Fields
-            Dim tmplist As New List(Of Field)
+            Dim validFields As New List(Of Field)
             Dim avaliable As List(Of Field) = Field.GetFields(rpt._ViewName)
             For Each f As Field In rpt.SelectedFields.GetFields
                 'var to track what is what 
                 isValid = False
                 For Each af As Field In avaliable
                     If f.Name = af.Name Then
-                        tmplist.Add(af)
+                        validFields.Add(af)
                         isValid = True
                         Exit For
                     End If
@@ -373,14 +373,14 @@ Namespace KeyReporting
 
 
             Next
-            Dim tmpFilters As New List(Of Filter)
+            Dim validFilters As New List(Of Filter)
             For Each fil As Filter In rpt.Filters.GetFilters
                 'var to track what is what 
                 isValid = False
                 For Each af As Field In avaliable
                     'compare the names and add
                     If fil.FieldName = af.Name Then
-                        tmpFilters.Add(fil)
+                        validFilters.Add(fil)
                         isValid = True
                         Exit For
                     End If
@@ -400,10 +400,10 @@ Namespace KeyReporting
                 MsgBox(sb.ToString, MsgBoxStyle.Exclamation, "Reports missing fields and filters")
             End If
             rpt.Filters.Clear()
-            rpt.Filters.Add(tmpFilters.ToArray)
+            rpt.Filters.Add(validFilters.ToArray)
 
             rpt.SelectedFields.Clear()
-            rpt.SelectedFields.Add(tmplist.ToArray)
+            rpt.SelectedFields.Add(validFields.ToArray)
             rpt.AvaliableFields.Add(avaliable.ToArray)
             rpt._IsView = False
             rpt.removeUnwantedItemsFromAvaliableFieldsList()
