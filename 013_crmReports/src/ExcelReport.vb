@@ -68,7 +68,6 @@ Const TOPEND = " GROUP BY ClientProducts.Provider ORDER BY Sum(Commissions.Due_A
                         If oRow.value.ToUpper.IndexOf("RED") <> -1 Then oRng.Font.Color = RGB(255, 0, 0)
                         If oRow.value.ToUpper.IndexOf("BLUE") <> -1 Then oRng.Font.Color = RGB(0, 0, 255)
 
-                        'New additions
                         If oRow.value.ToUpper.IndexOf("HEIGHT") <> -1 Then oRng.RowHeight = 52
                         If oRow.value.ToUpper.IndexOf("WIDTH14") <> -1 Then oRng.ColumnWidth = 14.4
                         ' -4108 is Excel's xlCenter.
