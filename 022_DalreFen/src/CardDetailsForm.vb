@@ -28,14 +28,14 @@ Public Class CardDetailsForm
                 ComboBoxExpMonth.Items.Add(mth.ToString("00"))
                 ComboBoxStartMonth.Items.Add(mth.ToString("00"))
             Next
-            Dim st2 As DateTime = Now.AddYears(-10)
+            Dim tenYearsAgo As DateTime = Now.AddYears(-10)
             Dim maxYear As Integer = Now.Year
-            For yr = st2.Year To maxYear
+            For yr = tenYearsAgo.Year To maxYear
                 ComboBoxStartYear.Items.Add(yr.ToString("00"))
             Next
-            st2 = Now.AddYears(-10)
-            Dim et2 As DateTime = Now.AddYears(+10)
-            For yr = st2.Year To et2.Year
+            tenYearsAgo = Now.AddYears(-10)
+            Dim tenYearsAhead As DateTime = Now.AddYears(+10)
+            For yr = tenYearsAgo.Year To tenYearsAhead.Year
                 ComboBoxExpYear.Items.Add(yr.ToString("00"))
             Next
             With ClientInfo
@@ -137,7 +137,7 @@ Public Class CardDetailsForm
 
         Dim sandBox As Boolean = _ClientInfo.TestMode
         Dim WhichSite As String
-        Dim randomStr As String
+        Dim expiryDate As String
 
         If sandBox Then
             WhichSite = My.Settings.GatewayTestSite
@@ -145,18 +145,18 @@ Public Class CardDetailsForm
             WhichSite = My.Settings.GatewaySite
         End If
         Try
-            randomStr = ComboBoxExpYear.Text.Substring(2, 2) & ComboBoxExpMonth.Text
+            expiryDate = ComboBoxExpYear.Text.Substring(2, 2) & ComboBoxExpMonth.Text
 
             WhichSite &= "-mc" & cboMerchant.Text & "&-trB2&-cd" & TextBoxCardNumber.Text.Replace(" ", "") & "&"
-            WhichSite &= "-ed" & randomStr & "&-am" & CInt(CDbl(TextBoxTotalValue.Text) * 100).ToString & "&"
+            WhichSite &= "-ed" & expiryDate & "&-am" & CInt(CDbl(TextBoxTotalValue.Text) * 100).ToString & "&"
             WhichSite &= "-cu826&-cc826&-ds1""" & TextBoxDesc1.Text & """&"
             WhichSite &= "-ds2""" & TextBoxdesc2.Text & """&"
             WhichSite &= "-rfSOLRIVAN0001&-&-et32&-hn""" & _ClientInfo.CardPayment.HouseNumber & """&"
             WhichSite &= "-zp""" & TextBoxPostCode.Text & """&-sc" & TextBoxSecurityCode.Text & "&-x"
 
-            Dim objTest As New uk.co.mbl.thekey.MI
+            Dim miService As New uk.co.mbl.thekey.MI
             Dim reponse As String
-            reponse = objTest.GetRepsonse(WhichSite, "")
+            reponse = miService.GetRepsonse(WhichSite, "")
             Dim rcCode As String = getValue(reponse, "rc")
             Select Case rcCode
                 Case "00", "08", "11", "Y1", "Y3" 'funds have been taken
