@@ -247,7 +247,7 @@ Class Download
         Dim FullCount As Long
         Dim request As WebRequest = WebRequest.Create(URL)
         ' -1 means no timeout, so a slow download is never cut off by the request.
-        request.Timeout = -1
+        request.Timeout = System.Threading.Timeout.Infinite
         If Proxy.ProxyExist() And Proxy.ProxyEnabled() Then
             request.Proxy = Proxy.GetProxy()
         End If
