@@ -311,7 +311,7 @@ Class Download
         Dim Total As Long
         Dim webReq As WebRequest = WebRequest.Create(URL)
         ' -1 is Timeout.Infinite, so there is no limit on waiting for the response.
-        webReq.Timeout = -1
+        webReq.Timeout = System.Threading.Timeout.Infinite
 
         If Proxy.ProxyExist And Proxy.ProxyEnabled() Then webReq.Proxy = Proxy.GetProxy
 

@@ -58,7 +58,7 @@ Public Class Transfer
             DataAccess.MsgBox(lasterror, MsgBoxStyle.Information, "The Key")
             GoTo syncfailed
         End Try
-        opr.Timeout = -1
+        opr.Timeout = System.Threading.Timeout.Infinite
         ' check that the database versions match
         Dim cversion As Integer = opr.DBversion
 
