@@ -631,9 +631,9 @@ Public Class ClientList2
 
     Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
 
-        ' The submission lookup runs only when GetCDversion returns 370; otherwise deletion goes
+        ' The submission lookup runs only when GetCDversion returns Sesame; otherwise deletion goes
         ' straight to confirmation.
-        If User.UserSettings.GetCDversion = 370 Then
+        If User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
 
             Dim sql As String
             Dim selectedClientRef As String
