@@ -121,9 +121,9 @@ Friend Class NumericHandler
     ''' <param name="e">System.Windows.Forms.KeyPressEventArgs</param>
     ''' <remarks></remarks>
     Private Sub m_TextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles m_TextBox.KeyPress
-        ' Chr(8) is backspace. Digits, "." and "-" are the only other characters accepted, and
+        ' Backspace is accepted. Digits, "." and "-" are the only other characters accepted, and
         ' every other key press is swallowed.
-        If (Not Char.IsDigit(e.KeyChar) And e.KeyChar.ToString <> "." And e.KeyChar.ToString <> Chr(8) And e.KeyChar.ToString <> "-") Then ' 45 = - 
+        If (Not Char.IsDigit(e.KeyChar) And e.KeyChar.ToString <> "." And e.KeyChar.ToString <> ControlChars.Back And e.KeyChar.ToString <> "-") Then
             e.Handled = True
         End If
     End Sub
