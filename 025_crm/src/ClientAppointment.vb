@@ -45,7 +45,7 @@ Public Class ClientAppointment
 
   Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
     'get the email address of the adviser's attendee, if one populated
-    Dim y As String = GlobalApp.User.GetUserByFullName(CType(Advisor.SelectedItem, String)).Email
+    Dim advisorEmail As String = GlobalApp.User.GetUserByFullName(CType(Advisor.SelectedItem, String)).Email
 
     'says use exchange server
     If UseExchangeServer Then
@@ -53,9 +53,9 @@ Public Class ClientAppointment
       If Not Boolean.Parse(GlobalApp.User.GetValue("ExchangeMailboxFormat", "False")) Then
         ' With ExchangeMailboxFormat unset or "False", only the part of the email before "@" is
         ' appended to the server address; otherwise the whole email is.
-        ExchangeServer.Mailbox = ExchangeServerAddress & y.Split("@"c)(0)
+        ExchangeServer.Mailbox = ExchangeServerAddress & advisorEmail.Split("@"c)(0)
       Else
-        ExchangeServer.Mailbox = ExchangeServerAddress & y
+        ExchangeServer.Mailbox = ExchangeServerAddress & advisorEmail
       End If
 
       ' This check runs before any appointment is touched, so an inactive mailbox leaves
@@ -115,7 +115,7 @@ Public Class ClientAppointment
       Else
         _appointment = ultraCalendarInfo1.Appointments.Add(newAppointment)
         If UseExchangeServer Then
-          If y.Length > 0 Then
+          If advisorEmail.Length > 0 Then
             ExchangeServer.SyncronizeCalendar(DiaryAdapter.DiaryDataSet, ultraCalendarInfo1.Appointments)
           Else
             GlobalFunctions.MsgBox("Unable to create appointment no email address entered", _
