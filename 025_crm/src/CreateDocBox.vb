@@ -42,11 +42,11 @@ Partial Public Class CreateDocBox
         Else
             ' Non-empty text can still match no template row, so the lookup result gets the same
             ' prompt.
-            Dim rowTemp As crmDBA.UserData.DocTemplatesRow = GlobalApp.User.FindDocByDescription(TemplateList.Text)
-            If rowTemp Is Nothing Then
+            Dim templateRow As crmDBA.UserData.DocTemplatesRow = GlobalApp.User.FindDocByDescription(TemplateList.Text)
+            If templateRow Is Nothing Then
                 GlobalFunctions.MsgBox("Please select a template", MsgBoxStyle.Information, "The Key", False)
             Else
-                Call GlobalApp.CreateDoc(TemplateList.Text, m_ProductID, rowTemp._ReadOnly, m_TaskID)
+                Call GlobalApp.CreateDoc(TemplateList.Text, m_ProductID, templateRow._ReadOnly, m_TaskID)
                 ' Refresh after creation so the viewer lists the new document. Setup must have
                 ' supplied the viewer first.
                 Call m_docViewer.RefreshDocs()
