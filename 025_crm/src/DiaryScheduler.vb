@@ -1161,14 +1161,14 @@ Public Class DiaryScheduler
                         GlobalFunctions.MsgBox("No email address entered for user, no data saved", MsgBoxStyle.Information, "The Key", False)
                     End If
                 End If
-                Dim T1 As DateTime = Now
+                Dim clearStart As DateTime = Now
                 Me.RemoveAppointmentBindings()
                 Me.DiaryAdapter.DiaryDataSet.Appointments.Clear()
-                Dim T2 As DateTime = Now
+                Dim clearEnd As DateTime = Now
                 Using writer As New System.IO.StreamWriter(My.Application.Info.DirectoryPath & "\ExchangeTimings" & Now.ToShortDateString.Replace("/", String.Empty) & ".txt", True)
                     writer.WriteLine("Action: Removing bindings for diary control and clearing dataset")
-                    writer.WriteLine("Date: " & T1.ToString)
-                    writer.WriteLine("Time taken to bind data: " & T2.Subtract(T1).Seconds.ToString & " seconds")
+                    writer.WriteLine("Date: " & clearStart.ToString)
+                    writer.WriteLine("Time taken to bind data: " & clearEnd.Subtract(clearStart).Seconds.ToString & " seconds")
                     writer.WriteLine()
                 End Using
             End If
@@ -1188,13 +1188,13 @@ Public Class DiaryScheduler
                 End If
                 Me.Panel1.Enabled = True
             End If
-            Dim T3 As DateTime = Now
+            Dim bindStart As DateTime = Now
             Me.SetAppointmentBindings()
-            Dim T4 As DateTime = Now
+            Dim bindEnd As DateTime = Now
             Using writer As New System.IO.StreamWriter(My.Application.Info.DirectoryPath & "\ExchangeTimings" & Now.ToShortDateString.Replace("/", String.Empty) & ".txt", True)
                 writer.WriteLine("Action: Databind appointments to diary control")
-                writer.WriteLine("Time: " & T3.ToShortTimeString)
-                writer.WriteLine("Time taken to bind data: " & T4.Subtract(T3).Seconds.ToString & " seconds")
+                writer.WriteLine("Time: " & bindStart.ToShortTimeString)
+                writer.WriteLine("Time taken to bind data: " & bindEnd.Subtract(bindStart).Seconds.ToString & " seconds")
                 writer.WriteLine()
             End Using
         Else
