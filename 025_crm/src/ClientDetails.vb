@@ -325,8 +325,7 @@ Public Class ClientDetails
     End Function
 
     Private Function DOBIsSpecified() As Boolean
-        Dim dobText As String = DOB.Text.Trim
-        Return (dobText <> String.Empty)
+        Return (DOB.Text.Trim <> String.Empty)
     End Function
 #End Region
 
