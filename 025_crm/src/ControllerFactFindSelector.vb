@@ -107,7 +107,6 @@ Public Class ControllerFactFindSelector
         SetDetailViewData(SalesInfoRow)
         EnableSaleActions(SalesInfoRow)
 
-        'March 2007 #2265
         m_FFNotes.SaveNotesSettings()
         m_FFNotes.SalesInfoUID = SalesInfoRow.UID
         m_FFNotes.LoadNotes(GlobalApp.ClientData, "")
@@ -145,11 +144,10 @@ Public Class ControllerFactFindSelector
         ActionStrip.ReopenEnabled = Not mReadOnly AndAlso (SaleStatus = crmDBA.SalesInfoStatus.Closed Or SaleStatus = crmDBA.SalesInfoStatus.Abandoned)
         ActionStrip.CloseEnabled = Not mReadOnly AndAlso SaleStatus = crmDBA.SalesInfoStatus.Open
         ActionStrip.CopyEnabled = Not mReadOnly AndAlso SaleStatus <> Nothing
-        ActionStrip.NewEnabled = Not mReadOnly  '18.09.06 #4988
+        ActionStrip.NewEnabled = Not mReadOnly
         ' Open is not gated by ReadOnly, so a read-only screen can still open a sale.
         ActionStrip.OpenEnabled = SaleStatus <> Nothing
 
-        '30/07/09 #5616
         If Not GlobalApp.ClientData.IsClientStatusOpen Then
             ActionStrip.ReopenEnabled = False
             ActionStrip.CopyEnabled = False
@@ -166,7 +164,6 @@ Public Class ControllerFactFindSelector
         m_ViewList.DeleteEnabled = ActionStrip.DeleteEnabled
         m_ViewList.DescriptionEnabled = Not mReadOnly AndAlso SaleStatus <> Nothing
 
-        '26.05.06 #4602
         m_FFNotes.ReadOnly = Not mReadOnly AndAlso (SaleStatus = crmDBA.SalesInfoStatus.Closed Or SaleStatus = crmDBA.SalesInfoStatus.Abandoned)
     End Sub
 
