@@ -64,7 +64,7 @@ Partial Public Class ProductDetail
                 End Select
 
                 'added so people do not add protection products to mortgages
-                If (String.Compare(TypeList.Text, "Mortgage", True) = 0) AndAlso (GlobalApp.User.UserSettings().GetCDversion = 325) Then
+                If (String.Compare(TypeList.Text, "Mortgage", True) = 0) AndAlso (GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor) Then
                     Provider.DropDownStyle = Infragistics.Win.DropDownStyle.DropDown
                 End If
 
@@ -85,7 +85,7 @@ Partial Public Class ProductDetail
                 insurancesubtab.TabPages.Remove(TabInsuranceReplacement)
 
                 'added to prevent manual provide entry by advisers who are adding protection products
-                If (GlobalApp.User.UserSettings().GetCDversion = 325) Then
+                If (GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor) Then
                     Provider.Enabled = False
                 End If
 
@@ -168,7 +168,7 @@ Partial Public Class ProductDetail
 
                         ' This comes after the Whole of Life visibility step, so these hides win
                         ' over it when GetCDversion is 325.
-                        If (GlobalApp.User.UserSettings().GetCDversion = 325) Then
+                        If (GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor) Then
                             'no guarantees for premiums so not needed
                             Label20.Visible = False
                             CmbTermBB.Visible = False
@@ -180,7 +180,7 @@ Partial Public Class ProductDetail
                             OptionYesNoterminalIllness.Visible = False
                         End If
 
-                        If (GlobalApp.User.UserSettings().GetCDversion = 370) Then
+                        If (GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Sesame) Then
                             Select Case SubType.Text
                                 Case "Critical Illness", "Combined Term / CIC", "Term Assurance", "Whole of Life"
                                     FillInsuranceProductCategories(CategoryComboBox, SubType.Text)
@@ -262,7 +262,7 @@ Partial Public Class ProductDetail
                         End If
                         TextBoxMPPIPayableFor.Text = m_InsuranceRec.Payable_For
                         TextMPPIDefferedperiod.Text = m_InsuranceRec.Deferred_Period
-                        If (GlobalApp.User.UserSettings().GetCDversion = 325) Then
+                        If (GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor) Then
                             LbBenefitType.Visible = False
                             CboMPPIBenefitBasis.Visible = False
                             LbMPPIby.Visible = False
@@ -302,7 +302,7 @@ Partial Public Class ProductDetail
         ' When GetCDversion is 325, this block runs after everything above and overrides any
         ' provider suggested earlier. Insurance subtypes not listed here, and every non-insurance
         ' type, get Provider cleared and re-enabled.
-        If (GlobalApp.User.UserSettings().GetCDversion = 325) Then
+        If (GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor) Then
             If (String.Compare(TypeList.Text, "Insurance", True) = 0) Then
                 Select Case SubType.Text
                     Case "Life Cover", "Life Cover with Critical Illness", "Critical Illness"
@@ -362,7 +362,7 @@ Partial Public Class ProductDetail
 
         End With
 
-        If (GlobalApp.User.UserSettings().GetCDversion = 370) Then
+        If (GlobalApp.User.UserSettings().GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Sesame) Then
             FillInsuranceProductCategories(IPCategoryComboBox, SubType.Text)
             IPCategoryComboBox.Visible = True
             IPCategoryLabel.Visible = True
