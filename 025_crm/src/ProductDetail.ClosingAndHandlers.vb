@@ -51,8 +51,8 @@ Partial Public Class ProductDetail
         If User.UserSettings().isSesame() AndAlso isMortgageOrInsuranceProduct() AndAlso NewBusiness.Checked AndAlso DBsettings.IsOnlineDB Then
             ' A null code is written back as -2 so it takes the not-submitted path below. This
             ' changes the row even if the user goes on to close.
-            If m_ProductRec.IsCorporateSubmissionStatusCodeNull() Then m_ProductRec.CorporateSubmissionStatusCode = -2
-            If m_ProductRec.CorporateSubmissionStatusCode = -2 Then
+            If m_ProductRec.IsCorporateSubmissionStatusCodeNull() Then m_ProductRec.CorporateSubmissionStatusCode = crmDBA.CorporateSubmissionStatusCode.ReadyToSubmit
+            If m_ProductRec.CorporateSubmissionStatusCode = crmDBA.CorporateSubmissionStatusCode.ReadyToSubmit Then
                 'App date must be entered
                 If (TypeList.Text = "Mortgage" AndAlso Not AppDate.Text = String.Empty) OrElse (TypeList.Text <> "Mortgage" AndAlso Not InsSum.AppDate.Text = String.Empty) Then
                     ' The default button is No, so pressing Enter keeps the window open. Only an
@@ -886,7 +886,7 @@ Partial Public Class ProductDetail
         End Select
         Using frm
             Dim detail As IDetailInterface(Of ClientProductsRow) = CType(frm, IDetailInterface(Of ClientProductsRow))
-            If m_ProductRec.CorporateSubmissionStatusCode = -1 Then
+            If m_ProductRec.CorporateSubmissionStatusCode = crmDBA.CorporateSubmissionStatusCode.Submitted Then
                 CType(frm, Controller.ISubmiteNBS).ReadOnlyLoad(m_ProductRec)
                 frm.ShowDialog(Me)
             Else

@@ -81,15 +81,15 @@ Partial Public Class ProductDetail
 
         ' When the status code is already -3, the value this handler writes, or -1, the tick is
         ' accepted without asking.
-        If m_ProductRec.CorporateSubmissionStatusCode = -3 _
-            Or m_ProductRec.CorporateSubmissionStatusCode = -1 Then
+        If m_ProductRec.CorporateSubmissionStatusCode = crmDBA.CorporateSubmissionStatusCode.SubmittedExternally _
+            Or m_ProductRec.CorporateSubmissionStatusCode = crmDBA.CorporateSubmissionStatusCode.Submitted Then
             Exit Sub
         End If
 
         If MessageBox.Show("Are you sure you want to mark this as submitted externally ?", "Submit Externally ?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2, CType(0, MessageBoxOptions), False) = DialogResult.Yes Then
             ' Once confirmed, the box and the Sesame button are disabled so the submission cannot
             ' be undone or sent again from here.
-            m_ProductRec.CorporateSubmissionStatusCode = -3
+            m_ProductRec.CorporateSubmissionStatusCode = crmDBA.CorporateSubmissionStatusCode.SubmittedExternally
             CheckBoxSubmittedExternally.Enabled = False
             btnSesame_eNBS.Enabled = False
         Else

@@ -34,12 +34,12 @@ Partial Public Class ProductDetail
             Me.CorporateRefTextBox.Visible = True
             ' Status -3 locks the button and the external-submission box and shows the box ticked.
             ' Status -1 locks the box and makes the corporate reference read-only.
-            If m_ProductRec.CorporateSubmissionStatusCode = -3 Then
+            If m_ProductRec.CorporateSubmissionStatusCode = crmDBA.CorporateSubmissionStatusCode.SubmittedExternally Then
                 Me.btnSesame_eNBS.Enabled = False
                 CheckBoxSubmittedExternally.Enabled = False
                 CheckBoxSubmittedExternally.Checked = True
             End If
-            If m_ProductRec.CorporateSubmissionStatusCode = -1 Then
+            If m_ProductRec.CorporateSubmissionStatusCode = crmDBA.CorporateSubmissionStatusCode.Submitted Then
                 CheckBoxSubmittedExternally.Enabled = False
                 Me.CorporateRefTextBox.ReadOnly = True
             End If

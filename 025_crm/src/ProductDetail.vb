@@ -131,7 +131,7 @@ Partial Public Class ProductDetail
         ' the record.
         If m_ProductRec.IsCorporateSubmissionStatusCodeNull Then
             'Added so that the corp status was not assgined 
-            m_ProductRec.CorporateSubmissionStatusCode = -2
+            m_ProductRec.CorporateSubmissionStatusCode = crmDBA.CorporateSubmissionStatusCode.ReadyToSubmit
         End If
         ' MakeIntegrationButtonsVisible sets this visibility again later, and that later value is
         ' the one that stays.
