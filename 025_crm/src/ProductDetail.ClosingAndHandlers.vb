@@ -312,7 +312,7 @@ Partial Public Class ProductDetail
                                     ' cover type was ticked.
                                     Case "Buildings/Contents"
                                         'House tab
-                                        If Not CBool(Me.Buildings.Checked) AndAlso Not CBool(Me.Contents.Checked) Then
+                                        If Not Me.Buildings.Checked AndAlso Not Me.Contents.Checked Then
                                             Me.tabs.SelectedTab = Me.Insure1
                                             Me.insurancesubtab.SelectedTab = Me.houseTab
                                             MessageBox.Show("Please indicate the type(s) of cover required", "Required Field", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -320,14 +320,14 @@ Partial Public Class ProductDetail
                                             CancelCloseForm = True
                                         Else
                                             Dim sHouse As New System.Text.StringBuilder
-                                            If CBool(Me.Buildings.Checked) Then
+                                            If Me.Buildings.Checked Then
                                                 If Me.BuildCover.ValueAsDouble = 0 Then
                                                     Me.ErrorProv.SetError(Me.BuildCover, "Please enter the Buildings Cover Amount of the product")
                                                     sHouse.AppendLine("Please enter the Buildings Cover Amount of the product")
                                                     Me.BuildCover.Focus()
                                                 End If
                                             End If
-                                            If CBool(Me.Contents.Checked) Then
+                                            If Me.Contents.Checked Then
                                                 If Me.ContentsCover.ValueAsDouble = 0 Then
                                                     Me.ErrorProv.SetError(Me.ContentsCover, "Please enter the Contents Cover Amount of the product")
                                                     sHouse.AppendLine("Please enter the Contents Cover Amount of the product")
@@ -494,7 +494,7 @@ Partial Public Class ProductDetail
         ' With man set to Nothing, the mandatory-question check is skipped. It only covers the
         ' questions on the main mortgage tab.
         If Not man Is Nothing And Me.TypeList.Text = "Mortgage" Then
-            If Not man.IsMandatoryComplete(CType(Me.MortMaintab, TabPage)) Then
+            If Not man.IsMandatoryComplete(Me.MortMaintab) Then
                 GlobalFunctions.MsgBox("Please complete mandatory questions", MsgBoxStyle.Information, "The Key", False)
                 CancelCloseForm = True
             End If

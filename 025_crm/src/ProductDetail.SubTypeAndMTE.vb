@@ -484,9 +484,9 @@ Partial Public Class ProductDetail
         End If
 
         ' Each button is shown only when at least one form of that kind exists for the lender.
-        btnMTEKFI.Visible = CBool(_MTEforms.KFI.Count > 0)
-        btnMTEAIP.Visible = CBool(_MTEforms.AIP.Count > 0)
-        btnMTEFAF.Visible = CBool(_MTEforms.FAF.Count > 0)
+        btnMTEKFI.Visible = _MTEforms.KFI.Count > 0
+        btnMTEAIP.Visible = _MTEforms.AIP.Count > 0
+        btnMTEFAF.Visible = _MTEforms.FAF.Count > 0
         GroupBoxMTE.Visible = True
     End Sub
 

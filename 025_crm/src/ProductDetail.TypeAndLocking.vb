@@ -262,7 +262,7 @@ Partial Public Class ProductDetail
                 ' Sesame mortgages list only active corporate providers, and DropDownList prevents
                 ' free text. Loan and Other use the commission provider list.
                 If GlobalApp.User.UserSettings.isSesame() And TypeList.SelectedItem = "Mortgage" Then
-                    crmDBA.CorporateData.FillActiveProviders(CType(Me.Provider, Object), Orgprovider, crmDBA.ProviderType.Mortgage)
+                    crmDBA.CorporateData.FillActiveProviders(Me.Provider, Orgprovider, crmDBA.ProviderType.Mortgage)
                     Me.Provider.DropDownStyle = Infragistics.Win.DropDownStyle.DropDownList
                 Else
                     GlobalApp.Commission.FillProviderCombo(Me.Provider, Orgprovider)
@@ -475,7 +475,7 @@ Partial Public Class ProductDetail
                 InsReplacesPolicy.LoadData(Me.ClientD, m_ProductRec.ReplacesProductRef)
 
                 If GlobalApp.User.UserSettings.isSesame = True Then
-                    crmDBA.CorporateData.FillActiveProviders(CType(Me.Provider, Object), Orgprovider, crmDBA.ProviderType.Insurance)
+                    crmDBA.CorporateData.FillActiveProviders(Me.Provider, Orgprovider, crmDBA.ProviderType.Insurance)
                     Me.Provider.DropDownStyle = Infragistics.Win.DropDownStyle.DropDownList
                 Else
                     GlobalApp.Commission.FillProviderCombo(Me.Provider, Orgprovider)

@@ -134,7 +134,7 @@ Public Class ClientFactFind
         If sb.Length = 0 Then
             sb.Append("<?xml version='1.0' encoding='utf-8'?>")
             sb.Append("<OnlineFactFindTabs>")
-            sb.Append("<ClientTabs name='" & User.UserSettings.GetCDversion.ToString() & "' id='" & Convert.ToInt32(CInt(User.UserSettings.GetCDversion)) & "'>" & vbNewLine)
+            sb.Append("<ClientTabs name='" & User.UserSettings.GetCDversion.ToString() & "' id='" & CInt(User.UserSettings.GetCDversion) & "'>" & vbNewLine)
         Else
             sb.Replace("</ClientTabs></OnlineFactFindTabs>", "")
         End If
