@@ -108,8 +108,8 @@ Partial Public Class ProductDetail
     End Sub
 
     Private Sub Startup()
-        Dim holderTextbox As String
-        Dim integerholderTextbox As Integer
+        Dim holderText As String
+        Dim holderIndex As Integer
         Dim HoldersListNoLines As String()
         Dim bMBLNTUSubmitted As Boolean
         Dim initialClientPosition As String
@@ -216,18 +216,18 @@ Partial Public Class ProductDetail
 
         Dim HoldersList As String() = GlobalApp.ClientData.GetHolders(False)
         Holders.Items.AddRange(HoldersList)
-        holderTextbox = m_ProductRec.Holder.Trim()
+        holderText = m_ProductRec.Holder.Trim()
 
 
         HoldersListNoLines = GlobalApp.ClientData.GetHolders(True)
-        integerholderTextbox = Array.IndexOf(HoldersListNoLines, holderTextbox)
+        holderIndex = Array.IndexOf(HoldersListNoLines, holderText)
 
         ' This relies on both holder lists having the same order and length, because the index
         ' found in the plain list picks the display text from the other list. If the stored holder
         ' is not found, the raw stored text is shown instead.
-        If integerholderTextbox >= 0 Then holderTextbox = HoldersList(integerholderTextbox)
+        If holderIndex >= 0 Then holderText = HoldersList(holderIndex)
 
-        Me.Holders.Text = holderTextbox
+        Me.Holders.Text = holderText
 
         Me.DescriptionTextBox.Text = m_ProductRec.Description_Short
 
@@ -464,7 +464,7 @@ Partial Public Class ProductDetail
     ''' </summary>
     Private Sub SetUpCorporateSpecificControl()
         Dim productInfo As CorporateProductDetail.ProductInfo
-        Dim cpin As Windows.Forms.Control
+        Dim corporateControl As Windows.Forms.Control
 
         Select Case True
             Case GlobalApp.User.UserSettings.isTelbeRel
@@ -478,9 +478,9 @@ Partial Public Class ProductDetail
         If Me._CorporateSpecificControl IsNot Nothing Then
             productInfo = New CorporateProductDetail.ProductInfo(Me, m_MortgageRec, m_ProductRec)
             _CorporateSpecificControl.LoadData(productInfo)
-            cpin = Me._CorporateSpecificControl
-            Me.PanelCorporateCustomControl.Controls.Add(cpin)
-            Me.Height += cpin.Height
+            corporateControl = Me._CorporateSpecificControl
+            Me.PanelCorporateCustomControl.Controls.Add(corporateControl)
+            Me.Height += corporateControl.Height
         End If
 
     End Sub

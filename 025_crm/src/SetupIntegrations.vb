@@ -192,13 +192,13 @@ Public Class SetupIntegrations
     ''' </summary>
     Sub AUTOc()
         'outlook
-        Dim omod As Object
+        Dim outlookApp As Object
         Try
-            omod = CreateObject("Outlook.application")
+            outlookApp = CreateObject("Outlook.application")
             OutlookTrack.Checked = True
             OutlookMonitor.Checked = True
             sREPORT = "Outlook Installed" & vbCrLf
-            omod = Nothing
+            outlookApp = Nothing
         Catch objError As Exception
             ' Only the Outlook links box is cleared; the recording box keeps its value.
             OutlookTrack.Checked = False

@@ -135,7 +135,7 @@ Friend Class ParagraphControl
         Dim dsMergeFields As DataSet = GlobalFunctions.GetWordMergeFields()
         Dim treeN As TreeNode
         Dim treeChild As TreeNode
-        Dim tmts As String
+        Dim placeholder As String
         Dim sVal As String
 
         FieldsTree.BeginUpdate()
@@ -153,7 +153,7 @@ Friend Class ParagraphControl
                         ' For example, table Loan with column Amount gives <<LOAN.AMOUNT>>. The
                         ' node shows the column name as it is, and the tag holds the upper-case
                         ' placeholder.
-                        tmts = UCase("<<" + dtMergeFields.TableName + "." + mergeField.ColumnName + ">>")
+                        placeholder = UCase("<<" + dtMergeFields.TableName + "." + mergeField.ColumnName + ">>")
                         sVal = ""
                         If dtMergeFields.Rows.Count > 0 Then
                             If dtMergeFields.Rows(0).Item(mergeField) Is DBNull.Value Then
@@ -162,10 +162,10 @@ Friend Class ParagraphControl
                                 sVal = CStr(dtMergeFields.Rows(0).Item(mergeField))
                             End If
                         End If
-                        treeChild.Tag = tmts
+                        treeChild.Tag = placeholder
                         treeChild.Text = mergeField.ColumnName
                         treeN.Nodes.Add(treeChild)
-                        SelectWhere.Items.Add(tmts & ",=,value")
+                        SelectWhere.Items.Add(placeholder & ",=,value")
 
                     End If
                 Next
