@@ -5,13 +5,13 @@ Imports System.IO
 Public Class MoveClients
     Inherits System.Windows.Forms.Form
 
-    Private ds1 As DataSet
-    Private cl1 As crmDBA.Client
-    Private cl2 As crmDBA.Client
+    Private sourceClients As DataSet
+    Private sourceClient As crmDBA.Client
+    Private targetClient As crmDBA.Client
 
-    Private dsAd1 As DataSet
-    Private Ad1 As crmDBA.SystemData
-    Private Ad2 As crmDBA.SystemData
+    Private sourceUsers As DataSet
+    Private sourceSystem As crmDBA.SystemData
+    Private targetSystem As crmDBA.SystemData
 #Region " Windows Form Designer generated code "
 
     Public Sub New()
@@ -71,7 +71,7 @@ Public Class MoveClients
         Dim r As DataRow
 
 
-        Dim selectedUserRows() As DataRow = Me.dsAd1.Tables("users").Select("Select = True")
+        Dim selectedUserRows() As DataRow = Me.sourceUsers.Tables("users").Select("Select = True")
         Dim iCount As Long
 
         Dim iTotal As Long = selectedUserRows.Length
@@ -83,7 +83,7 @@ Public Class MoveClients
         For Each r In selectedUserRows
             ' load existing record
             Dim strUserRef As String = r("UserRef")
-            Dim UserRow As crmDBA.UserData.UsersRow = Ad1.db.Users.FindByUserRef(strUserRef)
+            Dim UserRow As crmDBA.UserData.UsersRow = sourceSystem.db.Users.FindByUserRef(strUserRef)
 
             ' The array stops two columns short because "Select" and "Comment" are appended last
             ' to this Users table when a database is picked. For example, 10 original columns plus
@@ -94,21 +94,21 @@ Public Class MoveClients
             For i = 0 To r.Table.Columns.Count - 3
                 newRowValues(i) = UserRow.Item(i)
             Next
-            ' With acceptChanges False the loaded row stays Added or Modified, so Ad2.Save still
+            ' With acceptChanges False the loaded row stays Added or Modified, so targetSystem.Save still
             ' writes it to the target.
-            Ad2.db.Users.LoadDataRow(newRowValues, False)
+            targetSystem.db.Users.LoadDataRow(newRowValues, False)
         Next
 
         ' Users are saved before any client is copied, because Client.Advisor refers to
         ' Users.UserRef in the listing query. If this save fails, no client is copied.
-        If Ad2.Save = False Then
+        If targetSystem.Save = False Then
             MsgBox("Error saving user info", MsgBoxStyle.Information, "The Key", False)
             EnableControls(True)
             Exit Sub
         End If
 
         ' User selects which clients from source to upload to target
-        selectedUserRows = Me.ds1.Tables(0).Select("Select = True")
+        selectedUserRows = Me.sourceClients.Tables(0).Select("Select = True")
         iTotal = selectedUserRows.Length
 
 
@@ -133,23 +133,23 @@ Public Class MoveClients
             Application.DoEvents()
             strNewRef = r("ClientRef")
 
-            cl1.SystemData = GlobalApp.User
+            sourceClient.SystemData = GlobalApp.User
 
-            If cl1.Load(strNewRef, "") Then
+            If sourceClient.Load(strNewRef, "") Then
 
                 ' set flags to 'updated'
-                cl1.Save(False, String.Empty, ShowErrors.Checked)
+                sourceClient.Save(False, String.Empty, ShowErrors.Checked)
 
-                If cl1.Export(strTempPath, False, False) Then
+                If sourceClient.Export(strTempPath, False, False) Then
 
-                    If cl2.Import(strTempPath, ShowErrors.Checked) Then
+                    If targetClient.Import(strTempPath, ShowErrors.Checked) Then
                         iCount = iCount + 1
                         ' For example, with 3 clients selected, the second success gives 100 / 3 *
                         ' 2 = 66.67, which rounds to 67. Only successful imports advance the bar,
                         ' so failures leave it short of 100.
                         ProgressBar.Value = CInt(100 / iTotal * iCount)
                         Application.DoEvents()
-                        cl2.Save(False, String.Empty, ShowErrors.Checked)
+                        targetClient.Save(False, String.Empty, ShowErrors.Checked)
                     Else
                         strError = "An Error occured during client import, ClientRef = " + strNewRef
 
@@ -201,17 +201,17 @@ Public Class MoveClients
                              "FROM Client LEFT JOIN Users ON Client.Advisor = Users.UserRef"
 
 
-        Dim db1 As crmDBA.DataAccess.DBSetting = Nothing
+        Dim sourceDB As crmDBA.DataAccess.DBSetting = Nothing
 
-        For Each db1 In GlobalApp.Connections.DBSetting
+        For Each sourceDB In GlobalApp.Connections.DBSetting
             ' The display name is rebuilt with the same replacement used when the list was filled,
             ' because the match is made on the shown text.
-            If db1.Name.Replace("Contoso Branch Hub", "CBH Hub") = DBList.Text Then
+            If sourceDB.Name.Replace("Contoso Branch Hub", "CBH Hub") = DBList.Text Then
                 Exit For
             End If
         Next
 
-        If db1 Is Nothing Then
+        If sourceDB Is Nothing Then
             MessageBox.Show("Cannot find source database. Please check the connection string for source database and try again.", "Cannot find source database", MessageBoxButtons.OK, MessageBoxIcon.Hand)
             Exit Sub
         End If
@@ -221,34 +221,34 @@ Public Class MoveClients
 
         ' Equal connection strings are treated as the same database. Clearing the grids and
         ' disabling Start stops a run against the earlier selection.
-        If db1.ConnectString = GlobalApp.ClientData.DBsetting.ConnectString Then
+        If sourceDB.ConnectString = GlobalApp.ClientData.DBsetting.ConnectString Then
             Call GlobalFunctions.MsgBox("Source and target databases cannot be the same.", MsgBoxStyle.Information, "The Key", False)
             btnRun.Enabled = False
             DataGrid1.DataSource = Nothing
             DataGrid2.DataSource = Nothing
             Exit Sub
         Else
-            cl1 = New crmDBA.Client(db1, "na", "")
+            sourceClient = New crmDBA.Client(sourceDB, "na", "")
         End If
 
 
-        If db1.Method = "WS" Then
+        If sourceDB.Method = "WS" Then
 
             Dim strWSUsername As String = InputBox("Username")
             Dim strWSPassword As String = InputBox("Password")
 
-            Ad1 = New crmDBA.SystemData(db1, strWSUsername, strWSPassword, "")
+            sourceSystem = New crmDBA.SystemData(sourceDB, strWSUsername, strWSPassword, "")
 
-            If IsNothing(Ad1) = False Then
-                If Not Ad1.m_lastError = "" Then
-                    LogError(Ad1.m_lastError, False, True)
+            If IsNothing(sourceSystem) = False Then
+                If Not sourceSystem.m_lastError = "" Then
+                    LogError(sourceSystem.m_lastError, False, True)
                     Exit Sub
                 End If
             End If
 
         Else
-            db1.RemovePassword = False
-            Ad1 = New crmDBA.SystemData(db1)
+            sourceDB.RemovePassword = False
+            sourceSystem = New crmDBA.SystemData(sourceDB)
         End If
 
         Dim extSchemaversion As Integer
@@ -257,7 +257,7 @@ Public Class MoveClients
         ' A missing DbInfo row or an unreadable version throws, and that stops the load just as a
         ' version mismatch does.
         Try
-            extSchemaversion = Ad1.Search(strSQLver).Tables(0).Rows(0)("Schemaversion")
+            extSchemaversion = sourceSystem.Search(strSQLver).Tables(0).Rows(0)("Schemaversion")
             userSchemaversion = GlobalApp.User.Search(strSQLver).Tables(0).Rows(0)("Schemaversion")
 
             If extSchemaversion <> userSchemaversion Then
@@ -273,27 +273,27 @@ Public Class MoveClients
             Exit Sub
         End Try
 
-        ds1 = cl1.GetSQLData(sSQL, "")
-        dsAd1 = Ad1.db
-        If IsNothing(dsAd1) Or IsNothing(ds1) Then
+        sourceClients = sourceClient.GetSQLData(sSQL, "")
+        sourceUsers = sourceSystem.db
+        If IsNothing(sourceUsers) Or IsNothing(sourceClients) Then
             LogError("Error occured", False, True)
             Exit Sub
         End If
 
         ' The Select and Comment columns must stay the last two columns. The user copy in
         ' btnRun_Click depends on this.
-        ds1.Tables(0).Columns.Add("Select", GetType(System.Boolean))
-        ds1.Tables(0).Columns.Add("Comment")
-        dsAd1.Tables("Users").Columns.Add("Select", GetType(System.Boolean))
-        dsAd1.Tables("Users").Columns.Add("Comment")
+        sourceClients.Tables(0).Columns.Add("Select", GetType(System.Boolean))
+        sourceClients.Tables(0).Columns.Add("Comment")
+        sourceUsers.Tables("Users").Columns.Add("Select", GetType(System.Boolean))
+        sourceUsers.Tables("Users").Columns.Add("Comment")
 
 
-        cl2 = GlobalApp.ClientData
+        targetClient = GlobalApp.ClientData
 
-        cl2.SystemData = GlobalApp.User
-        Ad2 = GlobalApp.User
+        targetClient.SystemData = GlobalApp.User
+        targetSystem = GlobalApp.User
 
-        Dim ds As DataSet = cl2.GetSQLData(sSQL, "")
+        Dim ds As DataSet = targetClient.GetSQLData(sSQL, "")
         If IsNothing(ds) Then
             MsgBox("Error reading data target", MsgBoxStyle.Information, "The Key", False)
             Exit Sub
@@ -303,12 +303,12 @@ Public Class MoveClients
         Dim r As DataRow
         Dim dr() As DataRow
 
-        For Each r In dsAd1.Tables("Users").Rows
+        For Each r In sourceUsers.Tables("Users").Rows
             r("Select") = False
             Dim strUserRef As String = r("UserRef")
             ' Single quotes are doubled so the key stays valid inside the Select filter
             ' expression.
-            dr = Ad2.db.Tables("Users").Select("UserRef = '" + strUserRef.Replace("'", "''") + "'")
+            dr = targetSystem.db.Tables("Users").Select("UserRef = '" + strUserRef.Replace("'", "''") + "'")
             If dr.Length > 0 Then
                 ' Equal dates are left unselected. A newer source row or a row missing from the
                 ' target is preselected. A newer target row is left unselected.
@@ -330,7 +330,7 @@ Public Class MoveClients
         Next
 
 
-        For Each r In Me.ds1.Tables(0).Rows
+        For Each r In Me.sourceClients.Tables(0).Rows
             r("Select") = False
             Dim strClientRef As String = r("ClientRef")
             dr = ds.Tables(0).Select("Clientref = '" + strClientRef.Replace("'", "''") + "'")
@@ -354,11 +354,11 @@ Public Class MoveClients
 
         ' The table name must match ClientTableStyle.MappingName, or the grid will not use the
         ' styled columns.
-        ds1.Tables(0).TableName = "Client"
+        sourceClients.Tables(0).TableName = "Client"
 
-        DataGrid1.SetDataBinding(ds1, ds1.Tables(0).TableName)
+        DataGrid1.SetDataBinding(sourceClients, sourceClients.Tables(0).TableName)
         ' "Users" must match DataGridTableStyle1.MappingName for the user grid columns to apply.
-        DataGrid2.SetDataBinding(dsAd1, "Users")
+        DataGrid2.SetDataBinding(sourceUsers, "Users")
 
 
         GridStyles.SetGridStyle(DataGrid1, Me.ClientTableStyle)
