@@ -125,7 +125,7 @@ Public Class ReportsSection
 
     End Sub
 
-    Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rList.SelectedIndexChanged
+    Private Sub rList_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rList.SelectedIndexChanged
 
         Dim rep As Report
 
@@ -256,7 +256,7 @@ Public Class ReportsSection
     ''' <summary>
     ''' This only catches FileNotFoundException from code outside the inner Try.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRun.Click
+    Private Sub BtnRun_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRun.Click
         Try
             Call RunCystalReport()
         Catch exc As System.IO.FileNotFoundException

@@ -168,7 +168,7 @@ Public Class Start
     End Sub
 
 
-    Private Sub Work1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles work0.LinkClicked
+    Private Sub work0_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles work0.LinkClicked
         ShowWork(work0.Tag)
     End Sub
 
@@ -190,19 +190,19 @@ Public Class Start
         frm = Nothing
     End Sub
 
-    Private Sub work2_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles work1.LinkClicked
+    Private Sub work1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles work1.LinkClicked
         ShowWork(work1.Tag)
     End Sub
 
-    Private Sub work3_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles work2.LinkClicked
+    Private Sub work2_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles work2.LinkClicked
         ShowWork(work2.Tag)
     End Sub
 
-    Private Sub work4_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles work3.LinkClicked
+    Private Sub work3_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles work3.LinkClicked
         ShowWork(work3.Tag)
     End Sub
 
-    Private Sub work5_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles work4.LinkClicked
+    Private Sub work4_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles work4.LinkClicked
         ShowWork(work4.Tag)
     End Sub
 
@@ -464,7 +464,7 @@ Public Class Start
         Main.MoveToScreen("ClientList", "")
     End Sub
 
-    Private Sub RibbonMenuButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSync.Click
+    Private Sub btnSync_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSync.Click
         ' Same rule as the link version, except the client is saved with True.
         If Not GlobalApp.SaveClient(True) Or Not GlobalApp.SaveSystemData() Then Exit Sub
 

@@ -222,7 +222,7 @@ Public Class WorkListDetail
         isLoading = False
     End Sub
 
-    Private Sub DataGridView1_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles DataGridViewTasks.DataError
+    Private Sub DataGridViewTasks_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles DataGridViewTasks.DataError
         ' DBNull conversion errors from empty cells are ignored silently. Every other grid data
         ' error is shown to the user.
         If e.Exception.Message.Contains("DBNull") Then
@@ -232,7 +232,7 @@ Public Class WorkListDetail
     End Sub
 
 
-    Private Sub DataGridView1_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridViewTasks.SelectionChanged
+    Private Sub DataGridViewTasks_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridViewTasks.SelectionChanged
         If Not isLoading Then LoadTaskItem()
     End Sub
 

@@ -81,12 +81,12 @@ Public Class WorkListTaskDetaiDisplay : Implements IDetailInterface(Of AdminTemp
 
     End Sub
 
-    Private Sub ButtonSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Private Sub ButtonOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles ButtonOk.Click
         _DoSaveWithoutConformation = True
     End Sub
 
-    Private Sub TaskItem1_DataIsValid() Handles TaskItem.DataIsValid
+    Private Sub TaskItem_DataIsValid() Handles TaskItem.DataIsValid
         ButtonOk.Enabled = True
     End Sub
 
