@@ -24,14 +24,14 @@ Partial Public Class ProductDetail
 
         ' This is declared outside the If so it can be used after the second save. While the
         ' TelbeRel setting is off it stays Nothing.
-        Dim isTelbeRelCriteriaCorrect As CorporateProductDetail.TelbeRel.Submitter = Nothing
+        Dim telbeRelSubmitter As CorporateProductDetail.TelbeRel.Submitter = Nothing
         If User.UserSettings().isTelbeRel() Then
-            isTelbeRelCriteriaCorrect = New CorporateProductDetail.TelbeRel.Submitter(New CorporateProductDetail.ProductInfo(Me, Me.m_MortgageRec, Me.m_ProductRec))
+            telbeRelSubmitter = New CorporateProductDetail.TelbeRel.Submitter(New CorporateProductDetail.ProductInfo(Me, Me.m_MortgageRec, Me.m_ProductRec))
 
             ' The close is blocked only when the TelbeRel criteria apply and the data is not
             ' valid. This happens before anything is saved.
-            If isTelbeRelCriteriaCorrect.IsCriteriaCorrect() Then
-                If Not isTelbeRelCriteriaCorrect.IsValid() Then
+            If telbeRelSubmitter.IsCriteriaCorrect() Then
+                If Not telbeRelSubmitter.IsValid() Then
                     e.Cancel = True
                     Exit Sub
                 End If
@@ -560,7 +560,7 @@ Partial Public Class ProductDetail
 
         ' AndAlso stops before the submitter is used when TelbeRel is off, which is the case in
         ' which it was never created.
-        If User.UserSettings.isTelbeRel AndAlso isTelbeRelCriteriaCorrect.IsOkToPost Then isTelbeRelCriteriaCorrect.PostData()
+        If User.UserSettings.isTelbeRel AndAlso telbeRelSubmitter.IsOkToPost Then telbeRelSubmitter.PostData()
 
         ' After this, any further FormClosing for this window stops at the first guard, so the
         ' checks and saves are not repeated.

@@ -119,27 +119,27 @@ Public Class WorkListDetail
     Private Function IsValid() As Boolean
         ' Starts True and is cleared by any failed check, so the result is True only when branch,
         ' type and description are all set.
-        Dim isinvalid As Boolean = True
+        Dim valid As Boolean = True
         ErrorProviderTask.Clear()
 
         ' The designer adds an empty item to this combo, so selecting it fails this check.
         If ComboBoxBranch.SelectedItem Is Nothing OrElse ComboBoxBranch.SelectedItem.Equals(String.Empty) Then
             Me.ErrorProviderTask.SetError(ComboBoxBranch, "A value is required for the Branch. ")
-            isinvalid = False
+            valid = False
         End If
 
         If ComboBoxTypeList.SelectedItem Is Nothing OrElse ComboBoxTypeList.SelectedItem.Equals(String.Empty) OrElse _
                 ComboBoxTypeList.SelectedItem.Equals("Please Select") Then
             Me.ErrorProviderTask.SetError(ComboBoxTypeList, "A value is required for the Type. ")
-            isinvalid = False
+            valid = False
         End If
 
         If TextBoxDescription.Text.Trim.Equals(String.Empty) Then
             Me.ErrorProviderTask.SetError(TextBoxDescription, "A value is required for the Description.")
-            isinvalid = False
+            valid = False
         End If
 
-        Return isinvalid
+        Return valid
 
     End Function
 
