@@ -400,8 +400,7 @@ Public Class LetterControl
 
         Catch ex As ArgumentException
             ' If the message lacks this prefix, the whole message is shown as the section name.
-            Dim errorMsg As String = ex.Message.Replace("Key already exists, key: ", "")
-            Dim paragraphGuid As String = errorMsg
+            Dim paragraphGuid As String = ex.Message.Replace("Key already exists, key: ", "")
             Dim displayBuilder As New Text.StringBuilder
             If paragraphGuid <> String.Empty Then
                 displayBuilder.Append("Unable to copy the section '")
