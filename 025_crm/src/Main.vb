@@ -1021,9 +1021,9 @@ startChecks:
 
         If GlobalApp.Links.AutoConfigRun = False Then
             GlobalApp.Links.AutoConfigRun = True
-            Dim tintSetup As New SetupIntegrations
-            tintSetup.AUTOc()
-            tintSetup.SaveLocalData()
+            Dim integrationSetup As New SetupIntegrations
+            integrationSetup.AUTOc()
+            integrationSetup.SaveLocalData()
         End If
         OutlookThread.Name = "OutlookThread"
         OutlookThread.Start()
@@ -1195,13 +1195,13 @@ startChecks:
         Dim SyncStartTime As Date = Now()
         Dim tSync As New Sync.Transfer
         AddHandler tSync.MIerror, AddressOf GlobalApp.AddMIerror
-        Dim ssets As DataAccess.DBSetting
-        Dim setsD As DataAccess.DBSetting
-        ssets = GlobalApp.DBsettings
-        setsD = GlobalApp.Connections.DBSetting(GlobalApp.DBsettings.SyncDB)
-        If ssets.Method = "WS" Then
-            ssets = GlobalApp.Connections.DBSetting(GlobalApp.DBsettings.SyncDB)
-            setsD = GlobalApp.DBsettings
+        Dim clientSetting As DataAccess.DBSetting
+        Dim serverSetting As DataAccess.DBSetting
+        clientSetting = GlobalApp.DBsettings
+        serverSetting = GlobalApp.Connections.DBSetting(GlobalApp.DBsettings.SyncDB)
+        If clientSetting.Method = "WS" Then
+            clientSetting = GlobalApp.Connections.DBSetting(GlobalApp.DBsettings.SyncDB)
+            serverSetting = GlobalApp.DBsettings
         End If
         If Not GlobalApp.User.m_DBsetting.Method = "WS" Then
             GlobalFunctions.LogError("You must login online to perform a sync", False, True)
@@ -1209,17 +1209,17 @@ startChecks:
         End If
 
 
-        If Not Synchronisation.SelectClientsForOfflineAccess(GlobalApp.User, ssets) Then
+        If Not Synchronisation.SelectClientsForOfflineAccess(GlobalApp.User, clientSetting) Then
             Return False
         End If
-        If Not tSync.syncDatabase(ssets, setsD, CurrentUserRef, Branch) Then
+        If Not tSync.syncDatabase(clientSetting, serverSetting, CurrentUserRef, Branch) Then
             GlobalFunctions.MsgBox("Sync Failed", vbInformation, "The Key", False)
             GlobalApp.AddMIerror("Sync Failed " & tSync.lasterror, "")
             Return False
         Else
 
             If Not CurrentUserRef = "na" Then
-                Dim sysD As New SystemData(ssets)
+                Dim sysD As New SystemData(clientSetting)
                 If IsNothing(sysD) Then
                     GlobalFunctions.LogError("Sync Setup Changes were not saved", False, True)
                     GlobalApp.AddMIerror("Sync System data Save Error " & sysD.m_lastError, "")
