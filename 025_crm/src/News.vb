@@ -51,18 +51,16 @@ Public Class News
     ''' </summary>
     Private Sub AddNewsItem(ByVal NewsUID As String, ByVal dateCreated As Date, ByVal title As String, ByVal notes As String)
         Dim lvi As ListViewItem = New ListViewItem
-        Dim f As Font
         Dim li() As ListViewItem
 
         If boldFont Is Nothing Then
             boldFont = New Font(Me.newsList.Font, FontStyle.Bold)
         End If
-        f = boldFont
         lvi.Text = Format(dateCreated, "dd/MM/yy") & ", " & title
         ' Every row of a bulletin carries the same UID, so selecting any of its lines opens it.
         ' The gap row has no tag, so selecting it yields no bulletin.
         lvi.Tag = NewsUID
-        lvi.Font = f
+        lvi.Font = boldFont
         Me.newsList.Items.Add(lvi)
 
         li = GetListViewItems(notes, NewsUID)
