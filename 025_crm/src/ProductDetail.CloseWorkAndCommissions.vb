@@ -228,19 +228,19 @@ Partial Public Class ProductDetail
         'calculate the commission amount
         If m_TotalCommisSplit = 0 Then Exit Sub
 
-        Dim a As Decimal = CalculateCommisionItem(AdvisorSplit.GetDecimal, txtAdvisor1Payment.GetDecimal, Advisor.Text)
-        Dim t As Decimal = CalculateCommisionItem(Advisor2Split.GetDecimal, txtAdvisor2Payment.GetDecimal, Advisor2.Text)
-        Dim i As Decimal = CalculateCommisionItem(IntroSplit.GetDecimal, txtIntroAmount.GetDecimal, Introducer.Text)
+        Dim advisorShare As Decimal = CalculateCommisionItem(AdvisorSplit.GetDecimal, txtAdvisor1Payment.GetDecimal, Advisor.Text)
+        Dim advisor2Share As Decimal = CalculateCommisionItem(Advisor2Split.GetDecimal, txtAdvisor2Payment.GetDecimal, Advisor2.Text)
+        Dim introducerShare As Decimal = CalculateCommisionItem(IntroSplit.GetDecimal, txtIntroAmount.GetDecimal, Introducer.Text)
 
         ' The firm keeps the split pool minus every payee's share, plus the client fee. With a
         ' split pool of 1000, payee shares of 450, 0 and 100, and a client fee of 200, the firm
         ' keeps 1000 - 550 + 200 = 650.
-        m_TotalCommisFirm = m_TotalCommisSplit - (a + t + i) + _ClientFee
+        m_TotalCommisFirm = m_TotalCommisSplit - (advisorShare + advisor2Share + introducerShare) + _ClientFee
 
         lblRemainTot.Text = "%  (£" & m_TotalCommisFirm.ToString("#.00") & ")"
-        lblAdvisorTot.Text = "%  (" & a.ToString("c") & ")"
-        Me.Label23.Text = "%  (" & t.ToString("c") & ")"
-        lblIntroTot.Text = "%  (" & i.ToString("c") & ")"
+        lblAdvisorTot.Text = "%  (" & advisorShare.ToString("c") & ")"
+        Me.Label23.Text = "%  (" & advisor2Share.ToString("c") & ")"
+        lblIntroTot.Text = "%  (" & introducerShare.ToString("c") & ")"
 
         'lock down the intro side for p1
         If GlobalApp.User.UserSettings.GetCDversion = CDversion.Cobalt Then
