@@ -255,9 +255,9 @@ Partial Public Class SetupGeneral
     End Sub
 
     Private Sub btnNews_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNews.Click
-        Dim Nwe As New News
-        Nwe.ShowDialog()
-        Nwe = Nothing
+        Dim newsForm As New News
+        newsForm.ShowDialog()
+        newsForm = Nothing
     End Sub
 
     Private Sub btnRWL_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRWL.Click

@@ -149,17 +149,17 @@ Public Class Start
             ' Recent clients are stored per user through GetSetting, with one registry section per
             ' UserRef. Key "r"n holds the client reference passed to ShowClient, and key "c"n
             ' holds the caption.
-            Dim pn As String = "LastClients" & GlobalApp.CurrentUser.UserRef
+            Dim section As String = "LastClients" & GlobalApp.CurrentUser.UserRef
             For i As Integer = 1 To 5
                 Dim lnk As LinkLabel = DirectCast(FindControl("last" & i, LastPanel), LinkLabel)
-                Dim tmp As String = GetSetting("thekey", pn, "r" & i, "")
+                Dim clientRef As String = GetSetting("thekey", section, "r" & i, "")
                 ' An empty reference hides that slot. Slots are read 1 to 5, matching the names
                 ' last1 to last5.
-                If tmp = "" Then
+                If clientRef = "" Then
                     lnk.Visible = False
                 Else
-                    lnk.Text = GetSetting("thekey", pn, "c" & i, "")
-                    lnk.Tag = tmp
+                    lnk.Text = GetSetting("thekey", section, "c" & i, "")
+                    lnk.Tag = clientRef
                 End If
             Next
         Catch ex As Exception
