@@ -136,17 +136,13 @@ Partial Public Class eNBSAddress
 
     Public Function isValid() As Boolean
 
-        Dim valid As Boolean = True
-
         ' A read-only panel always passes validation, without running the inner address checks.
         If Me._readOnly = True Then
             Return True
         End If
 
         Address1.Validate()
-        valid = Address1.IsValid()
-
-        Return valid
+        Return Address1.IsValid()
 
     End Function
 
