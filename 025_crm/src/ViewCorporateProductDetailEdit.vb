@@ -31,8 +31,8 @@ Public Class ViewCorporateProductDetailEdit
                 If Not Value Is Nothing Then
                     With Value
                         mId = .ID
-                        txtCode.Text = .Code.ToString.Trim
-                        txtDescription.Text = .Description.ToString.Trim
+                        txtCode.Text = .Code.Trim
+                        txtDescription.Text = .Description.Trim
                         cbxGIProduct.Checked = .GIProduct
                         cbxRepaymentType.Checked = .RepaymentType
                         cbxActive.Checked = .Active

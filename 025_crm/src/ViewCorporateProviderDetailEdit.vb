@@ -33,8 +33,8 @@ Public Class ViewCorporateProviderDetailEdit
             If Not value Is Nothing Then
                 With value
                     mId = value.ID
-                    txtCode.Text = .Code.ToString.Trim()
-                    txtDescription.Text = .Description.ToString.Trim()
+                    txtCode.Text = .Code.Trim()
+                    txtDescription.Text = .Description.Trim()
                     cbxLender.Checked = .Lender
                     cbxInsurer.Checked = .Insurer
                     cbxPackager.Checked = .Packager

@@ -180,7 +180,7 @@ Public Class eNBSInsurance
         Dim MaxClientENBSAmount As Decimal = 25000
         If Not Decimal.TryParse(clientenbsPersonalMaxValue, MaxClientENBSAmount) Then MaxClientENBSAmount = 25000
         If Me.NumberBoxPremium.GetDecimal() > MaxClientENBSAmount Then
-            MessageBox.Show("Your premium amount is " & ChrW(163) & Me.NumberBoxPremium.Text.ToString & " please check this is ok ?", "High Premium Warning [greater than " & ChrW(163) & MaxClientENBSAmount.ToString & "]", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Your premium amount is " & ChrW(163) & Me.NumberBoxPremium.Text & " please check this is ok ?", "High Premium Warning [greater than " & ChrW(163) & MaxClientENBSAmount.ToString & "]", MessageBoxButtons.OK, MessageBoxIcon.Information)
             PremiumWarningOk = True
             ' The flag is set before focus returns, so leaving the premium box again does not warn
             ' a second time.
