@@ -155,7 +155,7 @@ Public Class frmSesameInsuranceDetails
         SaveToeNBS(Data)
 
         If _eNBSSaved Then
-            Data.CorporateSubmissionStatusCode = -1 'Stop the eNBS indicator being shown in sourcing if we return to that screen
+            Data.CorporateSubmissionStatusCode = crmDBA.CorporateSubmissionStatusCode.Submitted 'Stop the eNBS indicator being shown in sourcing if we return to that screen
         End If
 
         _isDirty = False

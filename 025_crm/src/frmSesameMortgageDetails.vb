@@ -177,7 +177,7 @@ Public Class frmSesameMortgageDetails
         ' Provider receives the lender's display text, not its ID.
         Data.Provider = MortgageDetailEdit.cboLender.Text
         ' This runs only after a successful eNBS save.
-        Data.CorporateSubmissionStatusCode = -1
+        Data.CorporateSubmissionStatusCode = crmDBA.CorporateSubmissionStatusCode.Submitted
 
     End Sub
 
