@@ -204,17 +204,17 @@ Public Class frmSesameInsuranceDetails
             ' both slots. Any other index, including -1, leaves the name and DOB fields as they
             ' were loaded.
             Select Case .ComboBoxApplicant.SelectedIndex
-                Case 0
+                Case eNBSClientsNameAndDOB.enumApplicant.Client_1
                     drInsuranceDetail.ClientTitle1 = .ComboBoxTitle1.Text
                     drInsuranceDetail.ClientFirstName1 = .TextBoxName1.Text
                     drInsuranceDetail.ClientSurname1 = .TextBoxSurname1.Text
                     drInsuranceDetail.ClientDOB1 = .DateLookup1.DateValue
-                Case 1
+                Case eNBSClientsNameAndDOB.enumApplicant.Client_2
                     drInsuranceDetail.ClientTitle1 = .ComboBoxTitle2.Text
                     drInsuranceDetail.ClientFirstName1 = .TextBoxName2.Text
                     drInsuranceDetail.ClientSurname1 = .TextBoxSurname2.Text
                     drInsuranceDetail.ClientDOB1 = .DateLookup2.DateValue
-                Case 2
+                Case eNBSClientsNameAndDOB.enumApplicant.Joint
                     drInsuranceDetail.ClientTitle1 = .ComboBoxTitle1.Text
                     drInsuranceDetail.ClientFirstName1 = .TextBoxName1.Text
                     drInsuranceDetail.ClientSurname1 = .TextBoxSurname1.Text
