@@ -95,7 +95,7 @@ Public Class ViewCorporateProviderList
         ' The host sees the key before the grid handles it here.
         MyBase.OnKeyDown(e)
 
-        Dim sTmp As FindInDGVParams
+        Dim fp As FindInDGVParams
 
         Select Case e.KeyCode
             Case Keys.Enter, Keys.Return
@@ -122,14 +122,14 @@ Public Class ViewCorporateProviderList
                 ElseIf (e.KeyCode >= Keys.A AndAlso e.KeyCode <= Keys.Z) OrElse (e.KeyCode >= Keys.D0 AndAlso e.KeyCode <= Keys.D9) Then
                     ' A clone is used so the typed letter does not replace the value that F3
                     ' repeats, and no not-found message pops up while typing.
-                    sTmp = mFindInDGVParams.Clone
-                    With sTmp
+                    fp = mFindInDGVParams.Clone
+                    With fp
                         .ShowNotFoundMsgs = False
                         .FindValue = Chr(e.KeyCode) & "*"
                         .Direction = IIf(e.Shift, FindInDGVDirection.Backwards, FindInDGVDirection.Forwards)
                     End With
 
-                    FindInDGV.FindText(sTmp)
+                    FindInDGV.FindText(fp)
                 End If
         End Select
 

@@ -73,8 +73,8 @@ Public Class ViewVexReportList
         ' e.X and e.Y are relative to the cell, so the cell rectangle is added to open the menu at
         ' the pointer.
         If e.Button = Windows.Forms.MouseButtons.Right And e.RowIndex >= 0& And e.ColumnIndex >= 0& Then
-            Dim r3 As Rectangle = dgv.GetCellDisplayRectangle(e.ColumnIndex, e.RowIndex, True)
-            mnuStripList.Show(CType(sender, Windows.Forms.Control), r3.Left + e.X, r3.Top + e.Y)
+            Dim r As Rectangle = dgv.GetCellDisplayRectangle(e.ColumnIndex, e.RowIndex, True)
+            mnuStripList.Show(CType(sender, Windows.Forms.Control), r.Left + e.X, r.Top + e.Y)
         End If
     End Sub
     Private Sub ViewXMLReceivedToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ViewXMLReceivedToolStripMenuItem.Click

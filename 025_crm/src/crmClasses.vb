@@ -94,7 +94,7 @@ Public Class AutoUpdate
         If Directory.Exists(Application.StartupPath & "\data") Then
             Dim aryFiles1 As Array
             aryFiles1 = Directory.GetFiles(Application.StartupPath & "\data")
-            Dim dataDir As String
+            Dim dataFile As String
             For Each sSourceFile In aryFiles1
 
                 ' Don't replace files that already exist or we need to keep.
@@ -110,8 +110,8 @@ Public Class AutoUpdate
                 Next
 
                 If CopyFile Then
-                    dataDir = FileLocations.DataFilePath & Path.GetFileName(sSourceFile)
-                    System.IO.File.Copy(sSourceFile, dataDir, True)
+                    dataFile = FileLocations.DataFilePath & Path.GetFileName(sSourceFile)
+                    System.IO.File.Copy(sSourceFile, dataFile, True)
                 End If
             Next
         End If
