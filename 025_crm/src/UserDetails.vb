@@ -318,11 +318,11 @@ Public Class UserDetails
         Dim i As Integer
         For i = 0 To ActList.Items.Count - 1
             ' IndexOf is a substring test on the stored text. "Insurance, Mortgages" checks those
-            ' two items, and 1 converts to True.
-            If _UserRec.Activities.IndexOf(ActList.Items(i)) >= 0 Then ActList.SetItemChecked(i, 1)
+            ' two items.
+            If _UserRec.Activities.IndexOf(ActList.Items(i)) >= 0 Then ActList.SetItemChecked(i, True)
         Next
         For i = 0 To SuperList.Items.Count - 1
-            If _UserRec.Supervision_Types.IndexOf(SuperList.Items(i)) >= 0 Then SuperList.SetItemChecked(i, 1)
+            If _UserRec.Supervision_Types.IndexOf(SuperList.Items(i)) >= 0 Then SuperList.SetItemChecked(i, True)
         Next
 
         GlobalApp.User.FillCombo(Me.cboAdminis, False, _UserRec.AdministratorRef, True, False, False, False, False)
