@@ -632,7 +632,7 @@ Public Class UserDetails
         SetAdvisorState()
     End Sub
     ''' <summary>
-    ''' Applies only when GetCDversion is 370. Advisor roles force the advisor flag on, and Other
+    ''' Applies only when GetCDversion is Sesame. Advisor roles force the advisor flag on, and Other
     ''' and Administrator force it off. Through AdvisorCheck_CheckedChanged this also enables or
     ''' disables GroupBox1. Any role except the last, and any text not listed, leaves the boxes
     ''' unchanged.

@@ -431,7 +431,7 @@ Public Class ViewSalesInfoDetail
         ' Answering No to HasIssuedIDD makes the IDD date read-only and disables its button. No
         ' answer yet, or Yes, leaves both editable unless the whole control is read-only.
         If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Sesame Then
-            ' In 370 sequence was changed, so user is asked to issue an IDD first before
+            ' In Sesame sequence was changed, so user is asked to issue an IDD first before
             ' providing any advice or advice. So enable IDD button after the user has used this optionYesNo
             dtlProduceIDD.ReadOnly = mReadOnly OrElse Not (HasIssuedIDD.GetValueString = String.Empty OrElse HasIssuedIDD.GetValue = True)
             btnCreateIDD.Enabled = Not dtlProduceIDD.ReadOnly
