@@ -3,7 +3,7 @@ Imports crmDBA
 
 ''' <summary>
 ''' The administration, reports, commission and marketing jobs run from the program's menu after
-''' the start (J27–J36): tasks and diary, the new-business pipeline, reviews, complaints,
+''' the start: tasks and diary, the new-business pipeline, reviews, complaints,
 ''' contacts, compliance, reports, commission, promotions and mail shots.
 ''' </summary>
 <Collection("program")>
@@ -111,7 +111,7 @@ Public Class AdminJobsTests
     End Function
 
     ''' <summary>
-    ''' J27: a task due today is listed under "Today" and a task due in ten days only from "Next 14
+    ''' A task due today is listed under "Today" and a task due in ten days only from "Next 14
     ''' days" on, for the user they are assigned to; a task deleted there leaves the list.
     ''' </summary>
     <Fact>
@@ -214,7 +214,7 @@ Public Class AdminJobsTests
     End Function
 
     ''' <summary>
-    ''' J27: an appointment made in the diary for the loaded client gets the task (due its days
+    ''' An appointment made in the diary for the loaded client gets the task (due its days
     ''' before the start) and the client's e-mail set up for a booked appointment, and is kept in
     ''' the adviser's Exchange calendar when the screen is left; moved in the reopened diary, its
     ''' task gives way to the re-scheduled one and the client is e-mailed the new time; cancelled,
@@ -308,7 +308,7 @@ Public Class AdminJobsTests
     End Sub
 
     ''' <summary>
-    ''' J27: in his own diary (the owner box names him in full, not by his log-in name) the user may
+    ''' In his own diary (the owner box names him in full, not by his log-in name) the user may
     ''' work on appointments; one booked and cancelled before the diary is saved is gone, with the
     ''' question the only message.
     ''' </summary>
@@ -330,7 +330,7 @@ Public Class AdminJobsTests
     End Sub
 
     ''' <summary>
-    ''' J30: a complaint added on the client's admin screen is listed there with its dates and saved
+    ''' A complaint added on the client's admin screen is listed there with its dates and saved
     ''' with the client; the complaints list of all clients shows it, opening it there shows what
     ''' was entered, and closed there it leaves the list of open complaints.
     ''' </summary>
@@ -376,7 +376,7 @@ Public Class AdminJobsTests
     End Sub
 
     ''' <summary>
-    ''' J33: an ad-hoc report picked from the client record views, with the fields chosen, runs
+    ''' An ad-hoc report picked from the client record views, with the fields chosen, runs
     ''' its query and writes the rows entered (a case with its provider) to its results file.
     ''' </summary>
     <Fact>
@@ -406,7 +406,7 @@ Public Class AdminJobsTests
     End Sub
 
     ''' <summary>
-    ''' J33: a fixed report of a Reports section, with no Crystal file, runs to Excel, whose window
+    ''' A fixed report of a Reports section, with no Crystal file, runs to Excel, whose window
     ''' shows a row for each client's new-business case.
     ''' </summary>
     <Fact>
@@ -432,7 +432,7 @@ Public Class AdminJobsTests
     End Sub
 
     ''' <summary>
-    ''' J34: a receipt entered for a provider lists the commission due from it; allocated in full
+    ''' A receipt entered for a provider lists the commission due from it; allocated in full
     ''' to that commission (full payment received, as ticked) and reconciled, it leaves the receipts to reconcile
     ''' and is listed with the month's reconciled receipts, and the commission is no longer due.
     ''' </summary>
@@ -477,7 +477,7 @@ Public Class AdminJobsTests
     End Sub
 
     ''' <summary>
-    ''' J28: a client's open sale is in the new-business pipeline; opened there, its client is
+    ''' A client's open sale is in the new-business pipeline; opened there, its client is
     ''' loaded and the program moves on to the client's fact find or products.
     ''' </summary>
     <Fact>
@@ -495,7 +495,7 @@ Public Class AdminJobsTests
     End Sub
 
     ''' <summary>
-    ''' J29: a case whose review falls in the period is found for its advisor; a case reviewed
+    ''' A case whose review falls in the period is found for its advisor; a case reviewed
     ''' later is not.
     ''' </summary>
     <Fact>
@@ -517,7 +517,7 @@ Public Class AdminJobsTests
     End Sub
 
     ''' <summary>
-    ''' J31: an introducer added in the contacts directory is found by its name; the work it has
+    ''' An introducer added in the contacts directory is found by its name; the work it has
     ''' introduced that is still in progress is listed for it.
     ''' </summary>
     <Fact>
@@ -558,7 +558,7 @@ Public Class AdminJobsTests
     End Sub
 
     ''' <summary>
-    ''' J31: Copy in the contacts directory copies the contact chosen in the results, also when
+    ''' Copy in the contacts directory copies the contact chosen in the results, also when
     ''' that is the last of two contacts added in a row.
     ''' </summary>
     <Fact>
@@ -588,7 +588,7 @@ Public Class AdminJobsTests
     End Sub
 
     ''' <summary>
-    ''' J32: a firm added on the compliance screen is kept with its branch; an advisor audit
+    ''' A firm added on the compliance screen is kept with its branch; an advisor audit
     ''' raised on it is listed among the open audits.
     ''' </summary>
     <Fact>
@@ -622,7 +622,7 @@ Public Class AdminJobsTests
     End Sub
 
     ''' <summary>
-    ''' J35: an advert file added to the system is listed on the promotions screen and renamed in
+    ''' An advert file added to the system is listed on the promotions screen and renamed in
     ''' its settings; the advert file is fetched from the advert site, and the advert window shows
     ''' its adverts in turn.
     ''' </summary>
@@ -688,7 +688,7 @@ Public Class AdminJobsTests
     End Sub
 
     ''' <summary>
-    ''' J36: a letter mail shot over the two clients whose reviews fall in the period makes a
+    ''' A letter mail shot over the two clients whose reviews fall in the period makes a
     ''' letter from the template for each, filed with its client, and a follow-up task for each.
     ''' </summary>
     <Fact>
@@ -744,7 +744,7 @@ Public Class AdminJobsTests
     End Sub
 
     ''' <summary>
-    ''' J30: a complaint closed on an earlier day, with the PII notified, keeps its closed date, its
+    ''' A complaint closed on an earlier day, with the PII notified, keeps its closed date, its
     ''' PII tick and the PII date when it is opened again and closed.
     ''' </summary>
     <Fact>
@@ -780,7 +780,7 @@ Public Class AdminJobsTests
     End Sub
 
     ''' <summary>
-    ''' J35: an advert file fetched more than a week ago is due to be fetched again.
+    ''' An advert file fetched more than a week ago is due to be fetched again.
     ''' </summary>
     <Fact>
     Public Sub AdvertFileOlderThanAWeekIsFetchedAgain()

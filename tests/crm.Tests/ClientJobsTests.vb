@@ -81,7 +81,7 @@ Public Class ClientJobsTests
     End Function
 
     ''' <summary>
-    ''' J9 then J8: a client added on the new-client screen is saved with the names typed, and the
+    ''' A client added on the new-client screen is saved with the names typed, and the
     ''' client search finds it by surname; the results are kept for the list's next opening.
     ''' </summary>
     <Fact>
@@ -110,7 +110,7 @@ Public Class ClientJobsTests
     End Sub
 
     ''' <summary>
-    ''' J9: a user with read-only access to client data is told so and gets no new-client screen.
+    ''' A user with read-only access to client data is told so and gets no new-client screen.
     ''' </summary>
     <Fact>
     Public Sub ReadOnlyUserCannotAddAClient()
@@ -145,7 +145,7 @@ Public Class ClientJobsTests
     End Sub
 
     ''' <summary>
-    ''' J10: the appointment button saves the contact screen and opens the diary page of the diary.
+    ''' The appointment button saves the contact screen and opens the diary page of the diary.
     ''' </summary>
     <Fact>
     Public Sub AppointmentOpensTheDiary()
@@ -159,7 +159,7 @@ Public Class ClientJobsTests
     End Sub
 
     ''' <summary>
-    ''' J25: a text file is read with the delimiter its specification gives (written to Schema.ini
+    ''' A text file is read with the delimiter its specification gives (written to Schema.ini
     ''' beside the file, where the text driver reads it), quoted fields kept whole.
     ''' </summary>
     <Fact>
@@ -180,7 +180,7 @@ Public Class ClientJobsTests
     End Sub
 
     ''' <summary>
-    ''' J8: every filter of the client search at once finds the client; each column the custom
+    ''' Every filter of the client search at once finds the client; each column the custom
     ''' search offers runs as a query the database takes.
     ''' </summary>
     <Fact>
@@ -268,7 +268,7 @@ Public Class ClientJobsTests
     End Sub
 
     ''' <summary>
-    ''' J8: a client found is opened on its contact screen and a case found in its case window;
+    ''' A client found is opened on its contact screen and a case found in its case window;
     ''' the loaded client is unloaded from the list, and a client another party holds opens
     ''' read-only until the lock link takes it once it is free.
     ''' </summary>
@@ -335,7 +335,7 @@ Public Class ClientJobsTests
     End Sub
 
     ''' <summary>
-    ''' J8: of two clients found, the one clicked in the results is the one Open Client opens.
+    ''' Of two clients found, the one clicked in the results is the one Open Client opens.
     ''' </summary>
     <Fact>
     Public Sub ClientClickedInTheResultsIsTheOneOpened()
@@ -351,7 +351,7 @@ Public Class ClientJobsTests
     End Sub
 
     ''' <summary>
-    ''' J8: a user with the right to delete deletes the client found, after confirming.
+    ''' A user with the right to delete deletes the client found, after confirming.
     ''' </summary>
     <Fact>
     Public Sub ClientIsDeletedFromTheList()
@@ -377,7 +377,7 @@ Public Class ClientJobsTests
     End Function
 
     ''' <summary>
-    ''' J10 and J26: the contact details entered are saved with the salutation made from both
+    ''' The contact details entered are saved with the salutation made from both
     ''' applicants, the address copied to the second, the data protection choice, the ID check
     ''' and the marketing consent; a name on the sanctions list is noted on the client.
     ''' </summary>
@@ -485,7 +485,7 @@ Public Class ClientJobsTests
     End Sub
 
     ''' <summary>
-    ''' J11: the client's initial position and property status chosen on the services screen are
+    ''' The client's initial position and property status chosen on the services screen are
     ''' kept; a purchase needs the property status before Next is offered.
     ''' </summary>
     <Fact>
@@ -511,7 +511,7 @@ Public Class ClientJobsTests
     End Sub
 
     ''' <summary>
-    ''' J12: the personal details of both tabs (health, employment, marital status, contact
+    ''' The personal details of both tabs (health, employment, marital status, contact
     ''' preferences) are saved with the client; the doctor's address is copied to the second
     ''' applicant.
     ''' </summary>
@@ -592,7 +592,7 @@ Public Class ClientJobsTests
     End Sub
 
     ''' <summary>
-    ''' J20: a note added on the notes screen is kept with the client and listed when the client is
+    ''' A note added on the notes screen is kept with the client and listed when the client is
     ''' opened again.
     ''' </summary>
     <Fact>
@@ -634,7 +634,7 @@ Public Class ClientJobsTests
     End Sub
 
     ''' <summary>
-    ''' J21: the overview lists the client's products; the admin screen saves the advisor, the
+    ''' The overview lists the client's products; the admin screen saves the advisor, the
     ''' dates and the business source, and changes the client's status through its rules.
     ''' </summary>
     <Fact>
@@ -712,7 +712,7 @@ Public Class ClientJobsTests
     End Function
 
     ''' <summary>
-    ''' J23: a client exported to a file (in a folder whose name has spaces) and changed since
+    ''' A client exported to a file (in a folder whose name has spaces) and changed since
     ''' comes back as exported when the file is imported; its documents export as one zip.
     ''' </summary>
     <Fact>
@@ -770,7 +770,7 @@ Public Class ClientJobsTests
     End Sub
 
     ''' <summary>
-    ''' J25: the data import wizard takes a CSV file (in a folder whose name has spaces) through
+    ''' The data import wizard takes a CSV file (in a folder whose name has spaces) through
     ''' every page: its columns map to the client fields of the same name, one is mapped by hand,
     ''' the preview shows the rows, the clients are imported for the advisor chosen and the
     ''' specification saved; the saved specification reloads the source and the mappings.
@@ -902,7 +902,7 @@ Public Class ClientJobsTests
     End Sub
 
     ''' <summary>
-    ''' J24: a client chosen on the reassign window moves, with its case, from the user to
+    ''' A client chosen on the reassign window moves, with its case, from the user to
     ''' another user of the same kind; the user's other clients stay.
     ''' </summary>
     <Fact>
@@ -943,7 +943,7 @@ Public Class ClientJobsTests
     End Sub
 
     ''' <summary>
-    ''' J26: the name check over every client finds a client whose name is on the sanctions list.
+    ''' The name check over every client finds a client whose name is on the sanctions list.
     ''' </summary>
     <Fact>
     Public Sub SanctionsCheckOfAllClientsFindsAListedName()
@@ -992,7 +992,7 @@ Public Class ClientJobsTests
     End Function
 
     ''' <summary>
-    ''' J8: started by the telephone system with a caller's number (-telsearch), the program
+    ''' Started by the telephone system with a caller's number (-telsearch), the program
     ''' opens, without a log-in, the client with that home number for the user last logged in.
     ''' </summary>
     <Fact>
@@ -1007,7 +1007,7 @@ Public Class ClientJobsTests
     End Sub
 
     ''' <summary>
-    ''' J8: the case search finds a client's case by reference, type and status, advisor, branch,
+    ''' The case search finds a client's case by reference, type and status, advisor, branch,
     ''' each kind of date and the property's address.
     ''' </summary>
     <Fact>
@@ -1046,7 +1046,7 @@ Public Class ClientJobsTests
     End Sub
 
     ''' <summary>
-    ''' J8: the documents export (a support user's menu) writes a zip of its own for each of two
+    ''' The documents export (a support user's menu) writes a zip of its own for each of two
     ''' clients of the same name, so neither client's documents are lost.
     ''' </summary>
     <Fact>

@@ -5,7 +5,7 @@ Imports crmDBA
 Imports crm.Tests.ProgramFixture
 
 ''' <summary>
-''' The document jobs (J19) and the Outlook and Exchange ones (J48): letters merged from templates
+''' The document jobs and the Outlook and Exchange ones: letters merged from templates
 ''' into the client's documents, e-mails through Outlook, appointments in the Exchange calendar.
 ''' </summary>
 <Collection("program")>
@@ -77,7 +77,7 @@ Public Class DocumentJobsTests
     End Function
 
     ''' <summary>
-    ''' J19: a letter made on the client's documents screen from a template is merged with the
+    ''' A letter made on the client's documents screen from a template is merged with the
     ''' client's details, saved to the client when its window is closed, and listed there; Open
     ''' on it shows its merged text in Word.
     ''' </summary>
@@ -150,7 +150,7 @@ Public Class DocumentJobsTests
     End Sub
 
     ''' <summary>
-    ''' J19: the reason-why letter for a product puts the paragraphs of its product type, merged
+    ''' The reason-why letter for a product puts the paragraphs of its product type, merged
     ''' for the client, into the RWL template's &lt;&lt;RWL&gt;&gt; place.
     ''' </summary>
     <Fact>
@@ -198,7 +198,7 @@ Public Class DocumentJobsTests
     End Sub
 
     ''' <summary>
-    ''' J19: the IDD document (as the IDD set-up window generates it) is built in Word from the
+    ''' The IDD document (as the IDD set-up window generates it) is built in Word from the
     ''' firm's details and business types and saved, each option's box ticked or not.
     ''' </summary>
     <Fact>
@@ -243,7 +243,7 @@ Public Class DocumentJobsTests
     End Sub
 
     ''' <summary>
-    ''' J48: the e-mail button of a contact's window opens an Outlook mail to the contact's address;
+    ''' The e-mail button of a contact's window opens an Outlook mail to the contact's address;
     ''' sent, it is in Outlook's sent items.
     ''' </summary>
     <Fact>
@@ -278,7 +278,7 @@ Public Class DocumentJobsTests
     End Sub
 
     ''' <summary>
-    ''' J48 with J19: a letter e-mailed from its window for a client's product goes out with the
+    ''' A letter e-mailed from its window for a client's product goes out with the
     ''' product's tracker; Outlook's send event files the mail in that client's documents.
     ''' </summary>
     <Fact>
@@ -331,7 +331,7 @@ Public Class DocumentJobsTests
     End Sub
 
     ''' <summary>
-    ''' J48: a task saved with "Outlook" ticked opens an hour's Outlook appointment at its due
+    ''' A task saved with "Outlook" ticked opens an hour's Outlook appointment at its due
     ''' time; saved there, it is in Outlook's calendar.
     ''' </summary>
     <Fact>
@@ -365,7 +365,7 @@ Public Class DocumentJobsTests
     End Sub
 
     ''' <summary>
-    ''' J48: an appointment booked for a client in the appointment window goes to the adviser's
+    ''' An appointment booked for a client in the appointment window goes to the adviser's
     ''' Exchange calendar, and a diary synchronised from that calendar gets it back.
     ''' </summary>
     <Fact>

@@ -3,8 +3,8 @@ Imports crmDBA
 Imports crm.Tests.ProgramFixture
 
 ''' <summary>
-''' The fact-find jobs run from a client after the start: the sales of a client (J14) and the fact
-''' find of a sale (J13), in crmFactFind and in the Standard fact find the setting FactFindDllName
+''' The fact-find jobs run from a client after the start: the sales of a client and the fact
+''' find of a sale, in crmFactFind and in the Standard fact find the setting FactFindDllName
 ''' names.
 ''' </summary>
 <Collection("program")>
@@ -112,7 +112,7 @@ Public Class FactFindJobsTests
     End Function
 
     ''' <summary>
-    ''' J13: from a client, the fact find opens on its sale; with a mortgage and insurance ticked each
+    ''' From a client, the fact find opens on its sale; with a mortgage and insurance ticked each
     ''' tab shows, and an income on Financials and a life-cover answer on Insurance are saved to the
     ''' client as the tabs change, and read back from the database.
     ''' </summary>
@@ -163,7 +163,7 @@ Public Class FactFindJobsTests
     End Sub
 
     ''' <summary>
-    ''' J13 in the Standard fact find: chosen in the settings, it is the fact find the client's sale
+    ''' The Standard fact find: chosen in the settings, it is the fact find the client's sale
     ''' opens; an income and an insurance answer entered on its tabs are saved to the client.
     ''' </summary>
     <Fact>
@@ -204,7 +204,7 @@ Public Class FactFindJobsTests
     End Sub
 
     ''' <summary>
-    ''' J13: the print preview merges the fact find into the firm's mortgage fact-find template, and
+    ''' The print preview merges the fact find into the firm's mortgage fact-find template, and
     ''' the previous versions show a snapshot of the fact find as it was when it was taken.
     ''' </summary>
     <Fact>
@@ -255,7 +255,7 @@ Public Class FactFindJobsTests
     End Sub
 
     ''' <summary>
-    ''' J13: with the standard templates (Setup > General's "Use Standard paragraphs", ticked on a
+    ''' With the standard templates (Setup > General's "Use Standard paragraphs", ticked on a
     ''' new install), the print preview of a mortgage fact find merges the client's names and
     ''' figures into the mortgage template shipped in the Config folder.
     ''' </summary>
@@ -288,7 +288,7 @@ Public Class FactFindJobsTests
     End Sub
 
     ''' <summary>
-    ''' J13 with J46: the life-cover quote on the Insurance tab, once the firm offers a life quote
+    ''' The life-cover quote on the Insurance tab, once the firm offers a life quote
     ''' integration, saves the fact find and hands the integration runner a life request; the
     ''' mortgage sourcing button saves a snapshot of the fact find and hands it to the sourcing
     ''' runner, which finds no sourcing application installed here.
@@ -344,7 +344,7 @@ Public Class FactFindJobsTests
     End Sub
 
     ''' <summary>
-    ''' J13 with J47 on a new install (Standard, which hides the loan purpose; the sourcing button
+    ''' On a new install (Standard, which hides the loan purpose; the sourcing button
     ''' waits for a complete mortgage tab): once the New Mortgage tab and its Property page are
     ''' filled, leaving the tab enables "Mortgage Sourcing &gt;&gt;".
     ''' </summary>
@@ -383,7 +383,7 @@ Public Class FactFindJobsTests
     End Function
 
     ''' <summary>
-    ''' J14: a sale with no new-business product is closed (confirmed, as abandoned) and re-opened;
+    ''' A sale with no new-business product is closed (confirmed, as abandoned) and re-opened;
     ''' a new sale closes the open one first; a sale is deleted after the fact find was opened, and
     ''' the sales list moves on to the sale left; a copy of that sale is a new open sale with its
     ''' fact-find type and property details. Each of the six buttons of the sales strip, Copy and
@@ -435,7 +435,7 @@ Public Class FactFindJobsTests
     End Sub
 
     ''' <summary>
-    ''' J14: a sale whose new-business product is not yet closed cannot be closed: the products to
+    ''' A sale whose new-business product is not yet closed cannot be closed: the products to
     ''' close are listed, and cancelling leaves the sale open.
     ''' </summary>
     <Fact>
@@ -591,7 +591,7 @@ Public Class FactFindJobsTests
     End Function
 
     ''' <summary>
-    ''' J14: the reason-why letter for a sale: the sale's new-business product is associated with a
+    ''' The reason-why letter for a sale: the sale's new-business product is associated with a
     ''' paragraph set, and the letter of its paragraphs, merged for the client and the product, is
     ''' saved to the client's documents and stamped on the sale.
     ''' </summary>
@@ -646,7 +646,7 @@ Public Class FactFindJobsTests
     End Sub
 
     ''' <summary>
-    ''' J14 in the Lanvalor edition: a sale's fact find opens only once its client interview document
+    ''' In the Lanvalor edition: a sale's fact find opens only once its client interview document
     ''' (CID) is created; the CID is saved to the client's documents and stamped on the sale, and the
     ''' edition's fact find then opens and closes.
     ''' </summary>
@@ -704,7 +704,7 @@ Public Class FactFindJobsTests
     End Sub
 
     ''' <summary>
-    ''' J13: the previous versions compare the current fact find with a snapshot taken before, the
+    ''' The previous versions compare the current fact find with a snapshot taken before, the
     ''' snapshot's value as the old one and the current value as the new.
     ''' </summary>
     <Fact>

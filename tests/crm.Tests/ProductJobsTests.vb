@@ -181,7 +181,7 @@ Public Class ProductJobsTests
 #End Region
 
     ''' <summary>
-    ''' J15: on the products screen a new mortgage is added through the product list's New menu;
+    ''' On the products screen a new mortgage is added through the product list's New menu;
     ''' the amounts entered on the case are saved with it, and after the client is saved and loaded
     ''' again the case opens (as from the case search) with its values and LTV.
     ''' </summary>
@@ -231,7 +231,7 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
-    ''' J15: Delete on a new case added from the New menu asks once and deletes it; it is not
+    ''' Delete on a new case added from the New menu asks once and deletes it; it is not
     ''' listed, nor stored when the client is saved.
     ''' </summary>
     <Fact>
@@ -267,7 +267,7 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
-    ''' J16: a commission of 1000 with a network split of 10% of the gross nets 900; the advisor's
+    ''' A commission of 1000 with a network split of 10% of the gross nets 900; the advisor's
     ''' 50% and the introducer's fixed 100 leave the firm 350, stored on the case with the totals.
     ''' </summary>
     <Fact>
@@ -305,7 +305,7 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
-    ''' J17: a case fee entered on the case accounts is saved with the client; edited, its new
+    ''' A case fee entered on the case accounts is saved with the client; edited, its new
     ''' amount is kept; deleted (confirmed), it is gone after the next save.
     ''' </summary>
     <Fact>
@@ -353,7 +353,7 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
-    ''' J17 with J46: Take Card Payment on a case fee runs the card payment plug-in through the
+    ''' Take Card Payment on a case fee runs the card payment plug-in through the
     ''' integration runner; the gateway (through the MI service) takes the payment and the fee shows
     ''' the amount paid and the authorisation.
     ''' </summary>
@@ -403,7 +403,7 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
-    ''' J18: a task added on the case's task list is completed in the task window; closing the work
+    ''' A task added on the case's task list is completed in the task window; closing the work
     ''' marks the case's new business complete and the task still outstanding as not required.
     ''' </summary>
     <Fact>
@@ -439,7 +439,7 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
-    ''' J46 from the case: the household quote button, on the page that the sub type
+    ''' From the case: the household quote button, on the page that the sub type
     ''' Buildings/Contents shows first, runs the Elmelia plug-in against its service; the quote comes
     ''' back as an insurance product of the client with its premium and insurer, and the case made
     ''' only to launch it is removed.
@@ -466,7 +466,7 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
-    ''' J46 from a mortgage case: its household quote is for the case's property, whose address
+    ''' From a mortgage case: its household quote is for the case's property, whose address
     ''' the quote and the imported product carry; the quote opens at its status "Proposed", and the
     ''' mortgage case, not saved yet, stays and takes a status of the submission ("Ready for
     ''' submission") from its list.
@@ -498,7 +498,7 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
-    ''' J46 with Exchange from a mortgage case: its Life quote opens the portal's page in the
+    ''' With Exchange from a mortgage case: its Life quote opens the portal's page in the
     ''' browser and waits; the user closes the page window by its close box while the wait dialog
     ''' is up (pressing Cancel if it stays open), and the portal's quotes come back onto the client.
     ''' </summary>
@@ -647,7 +647,7 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
-    ''' J47: with the broker toolbox installed in the MBL folder (Links; the stand-in built from
+    ''' With the broker toolbox installed in the MBL folder (Links; the stand-in built from
     ''' stubs/MBL), mortgage sourcing from the case hands the client's fact find to the broker program,
     ''' waits for it to end and brings each quote it filed in the archive back as a mortgage case of
     ''' the client with its KFI.
@@ -685,7 +685,7 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
-    ''' J47 MTE: with MTE in the MBL folder (the stand-in layout, stubs/MBL) and the user's MTE login, the
+    ''' MTE: with MTE in the MBL folder (the stand-in layout, stubs/MBL) and the user's MTE login, the
     ''' case's MTE link sends the lender's form for the case; when MTE ends the case holds the form's
     ''' PDF, lists the form with its status, reads AppMethod "MTE" and the lender's reference. Track All
     ''' brings the lender's acknowledgement, and Open Form sends the listed form again.
@@ -741,7 +741,7 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
-    ''' J46: each plug-in of InsuranceConfig.xml offered in Setup runs from beside the program
+    ''' Each plug-in of InsuranceConfig.xml offered in Setup runs from beside the program
     ''' through the runner when chosen at a case's quote button: with their services down the two
     ''' Exchange plug-ins answer with their own errors, and Inertia writes the case for INERTIA.
     ''' </summary>
@@ -787,7 +787,7 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
-    ''' J46 with L&amp;G: Legal &amp; General chosen at a household quote goes to its quote engine
+    ''' With L&amp;G: Legal &amp; General chosen at a household quote goes to its quote engine
     ''' (LG2) with the adviser's agency login; the case it quotes holds the quote, so its L and G
     ''' Apply (on its Other Details page) applies with it, and a second Apply transmits the
     ''' completed application.
@@ -827,7 +827,7 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
-    ''' J46: a case quoted through a plug-in records the plug-in and the insurer's quote number, so
+    ''' A case quoted through a plug-in records the plug-in and the insurer's quote number, so
     ''' it offers Apply and Review, and Review runs the plug-in again from the case as an enquiry
     ''' about that quote: the same quote comes back, not a new one.
     ''' </summary>
@@ -889,7 +889,7 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
-    ''' J47 with Trigold's Prospector installed: mortgage sourcing from the case hands Prospector the
+    ''' With Trigold's Prospector installed: mortgage sourcing from the case hands Prospector the
     ''' client's fact find, and each product it prices becomes a mortgage case of the sale with its KFI.
     ''' </summary>
     <Fact>
@@ -910,7 +910,7 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
-    ''' J47 with Trigold: a fact find with no loan or term brings no product back from Prospector,
+    ''' With Trigold: a fact find with no loan or term brings no product back from Prospector,
     ''' and the sourcing says why instead of ending with no word.
     ''' </summary>
     <Fact>
@@ -922,7 +922,7 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
-    ''' J47: the wait for the broker's program, cancelled while the program runs, returns Cancel to
+    ''' The wait for the broker's program, cancelled while the program runs, returns Cancel to
     ''' its caller; the program's exit afterwards, handed to the closed dialog from a worker thread
     ''' as the process's Exited event hands it, throws nothing (it would end the program).
     ''' </summary>

@@ -1,7 +1,7 @@
 Imports crmDBA
 
 ''' <summary>
-''' The setup screens (jobs J37–J45), each opened from its main-menu tag and driven through its
+''' The setup screens, each opened from its main-menu tag and driven through its
 ''' own buttons and dialogs, as the logged-in first user does it.
 ''' </summary>
 <Collection("program")>
@@ -75,7 +75,7 @@ Public Class SetupJobsTests
 #End Region
 
     ''' <summary>
-    ''' J37: settings changed on the general setup screen are saved when the screen is left (the
+    ''' Settings changed on the general setup screen are saved when the screen is left (the
     ''' rest as the program closes), and a new log-in reads them back onto the screen.
     ''' </summary>
     <Fact>
@@ -231,7 +231,7 @@ Public Class SetupJobsTests
     End Sub
 
     ''' <summary>
-    ''' J41: a user added on the users screen (new user, name and password typed, OK) is saved
+    ''' A user added on the users screen (new user, name and password typed, OK) is saved
     ''' with the system data and can log in.
     ''' </summary>
     <Fact>
@@ -256,7 +256,7 @@ Public Class SetupJobsTests
     End Sub
 
     ''' <summary>
-    ''' J38: work-list templates made on the workflow screen (for mortgages, two tasks) are saved
+    ''' Work-list templates made on the workflow screen (for mortgages, two tasks) are saved
     ''' when the screen is left, and without a restart the case's work list offers the last one and
     ''' gives the case its items, the first with its task.
     ''' </summary>
@@ -314,7 +314,7 @@ Public Class SetupJobsTests
     End Sub
 
     ''' <summary>
-    ''' J42: the connection renamed on the network screen (its online connection tested there
+    ''' The connection renamed on the network screen (its online connection tested there
     ''' against the server) is written to Data\Network.xml, where the program reads it, when the
     ''' screen is left.
     ''' </summary>
@@ -358,7 +358,7 @@ Public Class SetupJobsTests
     End Function
 
     ''' <summary>
-    ''' J43 (with J41's own user details): the user gives himself the template right on his own
+    ''' The user gives himself the template right on his own
     ''' details (Logins); a file added on the templates screen is saved with the system data and
     ''' listed, also under the name its settings give it.
     ''' </summary>
@@ -400,7 +400,7 @@ Public Class SetupJobsTests
 
 
     ''' <summary>
-    ''' J44: a provider added on the corporate maintenance screen (its dialog: the code,
+    ''' A provider added on the corporate maintenance screen (its dialog: the code,
     ''' name and role, Save) is stored and listed; New Mapping maps a code of one of the sourcing
     ''' systems a new database holds to it. Each dialog, the product's too, is seen whole.
     ''' </summary>
@@ -450,7 +450,7 @@ Public Class SetupJobsTests
 
 
     ''' <summary>
-    ''' J45: the VEx link set up on the VEx screen (its instruction test reaches the service), a
+    ''' The VEx link set up on the VEx screen (its instruction test reaches the service), a
     ''' mortgage case's valuation instruction made in the instruction wizard (applicants and
     ''' property confirmed, Finish) is sent to VEx, listed as sent and marks the case instructed.
     ''' </summary>
@@ -519,7 +519,7 @@ Public Class SetupJobsTests
 
 
     ''' <summary>
-    ''' J37's hidden settings: a click on the general screen's title asks for the password; a wrong
+    ''' Hidden settings: a click on the general screen's title asks for the password; a wrong
     ''' one keeps the advanced settings shut, the right one opens them, and their values (with an
     ''' interface colour set in Appearance's colour picker) are kept on OK.
     ''' </summary>
@@ -569,7 +569,7 @@ Public Class SetupJobsTests
 
 
     ''' <summary>
-    ''' J40: on the links screen the firm's SMS account with TextAnywhere is set and its Test sends
+    ''' On the links screen the firm's SMS account with TextAnywhere is set and its Test sends
     ''' a text to the number asked for through the SMS service; a life quote integration ticked
     ''' there is one the firm offers.
     ''' </summary>
@@ -608,7 +608,7 @@ Public Class SetupJobsTests
 
 
     ''' <summary>
-    ''' J40: the links screen's Applications tab lists the application integrations of
+    ''' The links screen's Applications tab lists the application integrations of
     ''' InsuranceConfig.xml; WebCapture ticked there is what the insurance (application) quote
     ''' buttons offer, and a quote through it opens its capture form from the runner.
     ''' </summary>
@@ -648,7 +648,7 @@ Public Class SetupJobsTests
     End Sub
 
     ''' <summary>
-    ''' J41: a login to an outside service added on one's own logins tab of the users screen is
+    ''' A login to an outside service added on one's own logins tab of the users screen is
     ''' stored with the system data (its password not as typed), read by the integrations and shown
     ''' again when opened.
     ''' </summary>
@@ -687,7 +687,7 @@ Public Class SetupJobsTests
     End Sub
 
     ''' <summary>
-    ''' J41: a training event entered on one's own details (Logins, training and competence tab)
+    ''' A training event entered on one's own details (Logins, training and competence tab)
     ''' is kept with the user.
     ''' </summary>
     <Fact>
@@ -714,7 +714,7 @@ Public Class SetupJobsTests
     End Sub
 
     ''' <summary>
-    ''' J39: the file-check rules set on the compliance screen (for a user given the compliance
+    ''' The file-check rules set on the compliance screen (for a user given the compliance
     ''' right on his own details) are those the program reads, and are shown again.
     ''' </summary>
     <Fact>
@@ -737,7 +737,7 @@ Public Class SetupJobsTests
 
 
     ''' <summary>
-    ''' J37's provider tidying: a misspelt provider picked on the general screen's tidy window is
+    ''' Provider tidying: a misspelt provider picked on the general screen's tidy window is
     ''' changed to the right name on every case, and kept as the renaming rule for later cases; the
     ''' window's Close closes it.
     ''' </summary>
@@ -776,7 +776,7 @@ Public Class SetupJobsTests
     End Sub
 
     ''' <summary>
-    ''' J37's lists: a contact type added on the general screen's Lists (Client Contact History Type)
+    ''' Lists: a contact type added on the general screen's Lists (Client Contact History Type)
     ''' with "Is a meeting" ticked lets a contact history of that type take a meeting outcome.
     ''' </summary>
     <Fact>
@@ -812,7 +812,7 @@ Public Class SetupJobsTests
     End Sub
 
     ''' <summary>
-    ''' J44's provider dialog: a code of spaces alone, which the dialog would store trimmed to
+    ''' The provider dialog: a code of spaces alone, which the dialog would store trimmed to
     ''' nothing, leaves Save disabled.
     ''' </summary>
     <Fact>

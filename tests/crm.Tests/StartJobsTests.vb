@@ -2,7 +2,7 @@ Imports System.IO
 Imports crmDBA
 
 ''' <summary>
-''' The program as a new user starts it (jobs J2–J7): the trial licence, the log-in, the main menu,
+''' The program as a new user starts it: the trial licence, the log-in, the main menu,
 ''' the home page and the company news.
 ''' </summary>
 <Collection("program")>
@@ -15,7 +15,7 @@ Public Class StartJobsTests
     End Sub
 
     ''' <summary>
-    ''' J1: started again with the trial, the program passes its licence and boot checks and
+    ''' Started again with the trial, the program passes its licence and boot checks and
     ''' asks the update site of its settings for its network's release, then waits for the log-in.
     ''' </summary>
     <Fact>
@@ -57,7 +57,7 @@ Public Class StartJobsTests
     End Sub
 
     ''' <summary>
-    ''' J2: the trial a new user starts on the licence screen is a licence the program accepts,
+    ''' The trial a new user starts on the licence screen is a licence the program accepts,
     ''' for 30 days, in the company name entered.
     ''' </summary>
     <Fact>
@@ -70,7 +70,7 @@ Public Class StartJobsTests
     End Sub
 
     ''' <summary>
-    ''' J2: a licence file whose expiry date was moved on fails the program's check.
+    ''' A licence file whose expiry date was moved on fails the program's check.
     ''' </summary>
     <Fact>
     Public Sub ALicenceWithItsExpiryMovedOnIsRefused()
@@ -91,7 +91,7 @@ Public Class StartJobsTests
     End Sub
 
     ''' <summary>
-    ''' J2: once a trial was started, the licence window (as the start shows it when the trial
+    ''' Once a trial was started, the licence window (as the start shows it when the trial
     ''' has run out) offers no second trial; a key the licence server refuses leaves Next
     ''' disabled, so the window can only be cancelled, which ends the program.
     ''' </summary>
@@ -121,7 +121,7 @@ Public Class StartJobsTests
     End Sub
 
     ''' <summary>
-    ''' J4: the Login window refuses a wrong password with the program's message and logs the
+    ''' The Login window refuses a wrong password with the program's message and logs the
     ''' user in with the right one.
     ''' </summary>
     <Fact>
@@ -133,7 +133,7 @@ Public Class StartJobsTests
     End Sub
 
     ''' <summary>
-    ''' J6: the home page counts the user's open new business and the tasks due today, lists those
+    ''' The home page counts the user's open new business and the tasks due today, lists those
     ''' tasks, and its buttons open the screens they name.
     ''' </summary>
     <Fact>
@@ -164,7 +164,7 @@ Public Class StartJobsTests
     End Sub
 
     ''' <summary>
-    ''' J7: news written from the set-up screen's news window is saved for everyone; the home page
+    ''' News written from the set-up screen's news window is saved for everyone; the home page
     ''' shows the two latest, and each of its links opens its own item.
     ''' </summary>
     <Fact>

@@ -3,13 +3,13 @@ Imports System.Net
 Imports System.Xml
 
 ''' <summary>
-''' The program started as a process, as the README starts it (job J1): from a copy of its folder
+''' The program started as a process, as the README starts it: from a copy of its folder
 ''' (as installed), under the display the tests run on, with day-first dates.
 ''' </summary>
 Public Class StartTests
 
     ''' <summary>
-    ''' J1: on its first start a new install moves its install files into the data folders its
+    ''' On its first start a new install moves its install files into the data folders its
     ''' settings name, and with no licence yet waits at the licence window.
     ''' </summary>
     <Fact>

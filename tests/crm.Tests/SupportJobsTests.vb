@@ -4,7 +4,7 @@ Imports System.Reflection
 Imports crm.Tests.ProgramFixture
 
 ''' <summary>
-''' Support and diagnostics in the program (J50): the start screen's support panel with its Debug
+''' Support and diagnostics in the program: the start screen's support panel with its Debug
 ''' form, the version choice, the error log's tray viewer, and the MI service (its stand-in).
 ''' </summary>
 <Collection("program")>
