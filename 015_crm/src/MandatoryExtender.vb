@@ -822,7 +822,7 @@ Public Class MandatoryExtender
         Dim strFieldName As String = MandatoryPrefix & containerName.ToLower & "." & controlName.ToLower
 
         'Check if the SetupValues table has definition for it.
-        Dim arrSetupValues() As DataRow = CType(GlobalApp.User.db.SetupValues, DataTable).Select("FieldName = '" & strFieldName.Replace("'", "''") & "'")
+        Dim arrSetupValues() As DataRow = GlobalApp.User.db.SetupValues.Select("FieldName = '" & strFieldName.Replace("'", "''") & "'")
 
         ' When several rows share the same FieldName, only the first one returned is used.
         If arrSetupValues.Length > 0 Then
