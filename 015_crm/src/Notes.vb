@@ -139,8 +139,8 @@ Public Property [ReadOnly]() As Boolean
 
         chkPrivate.Visible = Not m_ClientData.ClientMode
 
-        ' A provider value of 0 keeps the text option hidden.
-        If CInt(GlobalApp.User.GetValue("SMS_Provider", "0")) <> 0 Then
+        ' A provider of none keeps the text option hidden.
+        If CInt(GlobalApp.User.GetValue("SMS_Provider", "0")) <> crmLinks.SMSProvider.none Then
             chkText.Visible = Not m_ClientData.ClientMode
         Else
             chkText.Visible = False
