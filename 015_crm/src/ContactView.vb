@@ -146,9 +146,9 @@ Public Class ContactView
             Dim Row As crmDBA.ContactData.ContactsRow
             Row = GlobalApp.Contacts.ContactDataSet.Contacts.FindByContactRef(m_contactRef)
             If Row Is Nothing Then Exit Sub
-            NameLabel.Text = Row.Company_Name & Chr(13) & Chr(10) & Row.Contact_Name
+            NameLabel.Text = Row.Company_Name & vbCrLf & Row.Contact_Name
             Me.Email.Text = Row.Email
-            Me.ToolTip1.SetToolTip(Me.NameLabel, "Mobile: " & Row.Mobile & Chr(13) & Chr(10) & _
+            Me.ToolTip1.SetToolTip(Me.NameLabel, "Mobile: " & Row.Mobile & vbCrLf & _
                     "Fax: " & Row.Fax)
             If Not Row.IsCommission_SplitNull Then m_CommisSplit = CStr(Row.Commission_Split)
             If Not Row.IsCommission_ValueNull Then m_CommisAmount = CStr(Row.Commission_Value)
@@ -161,9 +161,9 @@ Public Class ContactView
                 Me.Email.Text = ""
                 Me.ToolTip1.SetToolTip(Me.NameLabel, "")
             Else
-                NameLabel.Text = Row.Company_Name & Chr(13) & Chr(10) & Row.Contact_Name
+                NameLabel.Text = Row.Company_Name & vbCrLf & Row.Contact_Name
                 Me.Email.Text = Row.Email
-                Me.ToolTip1.SetToolTip(Me.NameLabel, "Mobile: " & Row.Mobile & Chr(13) & Chr(10) & _
+                Me.ToolTip1.SetToolTip(Me.NameLabel, "Mobile: " & Row.Mobile & vbCrLf & _
                     "Fax: " & Row.Fax)
                 If Not Row.IsCommission_SplitNull Then m_CommisSplit = CStr(Row.Commission_Split)
                 If Not Row.IsCommission_ValueNull Then m_CommisAmount = CStr(Row.Commission_Value)
