@@ -201,7 +201,7 @@ Imports System.drawing
         Dim PeriodLocation As Integer
         Dim NewNextText As String
         Dim dTest As Double
-        Dim dumbVar As Double
+        Dim dNewNext As Double
         Dim SS As Integer
         ' The text as it would look if this key replaced the current selection. For keys other
         ' than letters, digits and period it is the current text unchanged.
@@ -317,7 +317,7 @@ Imports System.drawing
             ' the field can be cleared.
             Case NewNextText.Trim = String.Empty
                 'Do nothing, not validating
-            Case Double.TryParse(NewNextText, dumbVar)
+            Case Double.TryParse(NewNextText, dNewNext)
                 'Legal, don't do anything
             Case Else
                 e.Handled = True
