@@ -258,10 +258,10 @@ Public Class AddressDetail
     ''' list falls back to "New Address".
     ''' </summary>
     Public Overloads Sub Delete()
-        Dim local As crmDBA.ClientDataSet.ClientAddressRow
+        Dim selectedAddress As crmDBA.ClientDataSet.ClientAddressRow
         If Me.IsExistingAddress() AndAlso (Not (Me.Addresses.SelectedItem) Is Nothing) Then
-            local = CType(Me.Addresses.SelectedItem, crmDBA.ClientDataSet.ClientAddressRow)
-            local.Delete()
+            selectedAddress = CType(Me.Addresses.SelectedItem, crmDBA.ClientDataSet.ClientAddressRow)
+            selectedAddress.Delete()
             Me.DataBindAddresses()
         End If
     End Sub
