@@ -16,16 +16,16 @@ Public Class ffNotes
         m_description = description
         m_SalesInfoUID = SalesInfoUID
 
-        Dim tmpData As String = ClientData.GetFactFindNote(notesRef, SalesInfoUID)
+        Dim noteText As String = ClientData.GetFactFindNote(notesRef, SalesInfoUID)
         ' A stored note may start with the description, so strip it to leave only the body. The
         ' CRLF form is tested first so no line break is left. Example: "Life/CIC Material Facts" &
         ' vbCrLf & "Smoker" shows "Smoker".
-        If Microsoft.VisualBasic.Left(tmpData, Len(description + vbCrLf)) = description + vbCrLf Then
-            tmpData = Mid(tmpData, Len(description + vbCrLf) + 1)
-        ElseIf Microsoft.VisualBasic.Left(tmpData, Len(description)) = description Then
-            tmpData = Mid(tmpData, Len(description) + 1)
+        If Microsoft.VisualBasic.Left(noteText, Len(description + vbCrLf)) = description + vbCrLf Then
+            noteText = Mid(noteText, Len(description + vbCrLf) + 1)
+        ElseIf Microsoft.VisualBasic.Left(noteText, Len(description)) = description Then
+            noteText = Mid(noteText, Len(description) + 1)
         End If
-        Me.txtnotes.Text = tmpData
+        Me.txtnotes.Text = noteText
         Me.Text = description
     End Sub
 
