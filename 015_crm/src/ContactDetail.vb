@@ -262,11 +262,11 @@ Public Class ContactDetail
                 String.Empty, _
                 "Please supply a contact type"))
 
-            Dim m_LanvalorType As Boolean = _
+            Dim isLanvalorSolicitor As Boolean = _
                 (String.Compare(TypeList.Text, "Solicitor", True) = 0) AndAlso _
                 GlobalApp.User.UserSettings().GetCDversion() = crmDBA.SystemInfo.UserSettings.eCDversion.Lanvalor
-            If m_LanvalorType <> m_LanvalorSolicitor Then
-                m_LanvalorSolicitor = m_LanvalorType
+            If isLanvalorSolicitor <> m_LanvalorSolicitor Then
+                m_LanvalorSolicitor = isLanvalorSolicitor
                 Address.IsRequired = m_LanvalorSolicitor
                 Validate()
             End If
