@@ -561,7 +561,7 @@ Partial Public Class Client
         ' A lock taken before midnight local time counts as old from midnight onwards, whatever
         ' its age. A lock taken at 23:59 is old at 00:00.
         Dim dtStartOfToday As New Date(Now.Year, Now.Month, Now.Day, 0, 0, 0, 0)
-        'BUG - View Bug 17553 - Product lock times out overnight, but won't lock properly after start of next day
+        'Product lock times out overnight, but won't lock properly after start of next day
         'Change to compare with start of today instead of set period, to deal with timezone variation for locks from overseas./ Allow all day locks
         If CType(ds.Tables(0).Rows(0)(1), Date) < dtStartOfToday Then
             LockedBy = dbnonull(ds.Tables(0).Rows(0)(2).ToString)

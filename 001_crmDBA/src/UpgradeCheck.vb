@@ -167,7 +167,7 @@ Public Class UpgradeCheck
         Dim readerGetUsers As OleDbDataReader = Nothing
         Dim readerGetGridConfig As OleDbDataReader = Nothing
 
-        'fixes case 23944  upgrade required to store info in user grid congif table not config
+        'upgrade required to store info in user grid congif table not config
 
         Try
 

@@ -549,7 +549,7 @@ Public Class MortPrefs : Inherits UserControl : Implements IFieldBinding
 
         If GlobalApp.User.UserSettings.GetCDversion = crmDBA.SystemInfo.UserSettings.eCDversion.Alranix_Ltd AndAlso MortgagePreferencesRateTypes.optFullExplanation.GetValueString = "Yes" Then
 
-            '#397 - TAFF article : Information displayed as a block with the border set to Red
+            'TAFF article : Information displayed as a block with the border set to Red
             If blnIncomplete Then
 
                 mandatoryExtenderPreferences.AddExternalAlert(lblRepayingYourMortgage, GroupBoxAttitude, MandatoryExtender.AlertStyle.IconRight)

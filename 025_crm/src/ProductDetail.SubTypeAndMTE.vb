@@ -89,7 +89,7 @@ Partial Public Class ProductDetail
                     Provider.Enabled = False
                 End If
 
-                'MAP #4650 - "Sum Assured Label" option for CIC Cover (values need to be manually entered)
+                '"Sum Assured Label" option for CIC Cover (values need to be manually entered)
                 Dim isCiCoverVisible As Boolean = SubType.Text.Equals("Combined Term / CIC") Or SubType.Text.Equals("Whole of Life")
                 CiSumAssuredLabel.Visible = isCiCoverVisible
                 CiSumAssuredNumberBox.Visible = isCiCoverVisible
