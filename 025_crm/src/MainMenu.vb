@@ -97,8 +97,7 @@ Public Class MainMenu
         RemoveSetUpNodeIfSecondInstance()
 
         ' Collapses the "Reports" branch when menu.xml has one. A branch removed above is still
-        ' referenced, so collapsing it has no visible
-        ' effect.
+        ' referenced, so collapsing it has no visible effect.
         If Not ReportNode Is Nothing Then ReportNode.Collapse()
 
         LogAction("Main Menu Form Load Complete")
