@@ -26,7 +26,7 @@ Public Class Zip
         If errStat.StatusCode = mbStatusCode.Success Then
             Return True
         Else
-            MsgBox(CType(errStat.MBError, mbError).ErrorDescription)
+            MsgBox(errStat.MBError.ErrorDescription)
             Return False
         End If
     End Function
