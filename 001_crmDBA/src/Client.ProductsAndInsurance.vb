@@ -145,7 +145,7 @@ Partial Public Class Client
         End If
 
         'default the Corporate Submission satus as Not Submitted
-        dr.CorporateSubmissionStatusCode = -2
+        dr.CorporateSubmissionStatusCode = crmDBA.CorporateSubmissionStatusCode.ReadyToSubmit
 
         DB.ClientProducts.AddClientProductsRow(dr)
 
