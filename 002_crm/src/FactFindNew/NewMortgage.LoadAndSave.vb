@@ -159,7 +159,7 @@ Partial Public Class NewMortgage
         cboLoanType.Text = m_ffMort.Loan_Purpose
 
         'Loan Purpose dropdown hidden for fearless, and disabled: a hidden field is not mandatory
-        If CDbl(crm.GlobalApp.User.UserSettings().GetCDversion()) = 100 Then
+        If crm.GlobalApp.User.UserSettings().GetCDversion() = crmDBA.SystemInfo.UserSettings.eCDversion.Standard Then
             Label12.Visible = False
             cboLoanType.Visible = False
             cboLoanType.Enabled = False
