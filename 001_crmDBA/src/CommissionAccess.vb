@@ -406,8 +406,9 @@ Public Class CommissionAccess
             End If
             Return False
         End Try
-        ' db is replaced only on success; a failure returns above and leaves db unchanged.
-        db = localDB
+        ' Only a load (Save False) replaces db, and only on success; a failure returns above and
+        ' leaves db unchanged. A save keeps db, which holds more than the change set.
+        If Not Save Then db = localDB
 
         CMD.Close()
         Return True
