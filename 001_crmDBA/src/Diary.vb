@@ -152,6 +152,7 @@ Public Class Diary
         If Not DiaryDataSet.HasChanges Then Return
 
         Dim needsRequery As Boolean
+        Dim saveFailed As Boolean
 
         Dim appointmentsAdded As DiaryDataSet.AppointmentsDataTable
         Dim appointments As DiaryDataSet.AppointmentsRow
@@ -252,6 +253,8 @@ Public Class Diary
 
                         appointments.AcceptChanges()
 
+                    Else
+                        saveFailed = True
                     End If
                 Next
 
@@ -343,6 +346,8 @@ Public Class Diary
                     _dbSettings) Then
 
                         appointments.AcceptChanges()
+                    Else
+                        saveFailed = True
                     End If
                 Next
 
@@ -364,6 +369,8 @@ Public Class Diary
                 For i = appointmentDeleted.Rows.Count - 1 To 0 Step -1
                     If RunSQL(String.Format(sqlDeleteAppointment, CLng(appointmentDeleted.Rows(i)(Me.DiaryDataSet.Appointments.AppointmentIdColumn.ColumnName, System.Data.DataRowVersion.Original))), _dbSettings) Then
                         appointmentDeleted.Rows(i).AcceptChanges()
+                    Else
+                        saveFailed = True
                     End If
                 Next
 
@@ -371,8 +378,9 @@ Public Class Diary
 
         End If
 
-        ' After this the data set reports no changes, whatever RunSQL returned above.
-        DiaryDataSet.AcceptChanges()
+        ' The changes are accepted only when every statement ran, so a failed one stays pending
+        ' and the next save runs it again.
+        If Not saveFailed Then DiaryDataSet.AcceptChanges()
 
         ' Any successful insert triggers a reload with the same UserRef filter, replacing the rows
         ' in memory with what the database returns.

@@ -255,6 +255,36 @@ Public Class WSJobsTests
     End Sub
 
     ''' <summary>
+    ''' An appointment saved while the server can't be reached stays pending, and the next save
+    ''' stores it.
+    ''' </summary>
+    <Fact>
+    Public Sub DiaryAppointmentSavedWhileTheServerIsDownIsStoredByTheNextSave()
+        Dim sd As SystemData = LogIn()
+        Dim setting As New DataAccess.DBSetting(m_Server.Setting.ConnectString, m_Server.Setting.TempFilePath) With {.Name = m_Server.Setting.Name, .Method = "WS"}
+        Dim diary As New Diary(setting)
+        diary.FillDiaryDataSetByUserRef(sd.CurrentUserRef)
+        Dim appointment As DiaryDataSet.AppointmentsRow = diary.DiaryDataSet.Appointments.NewAppointmentsRow
+        appointment.Subject = "Offline review"
+        appointment.StartDateTime = Today.AddHours(9)
+        appointment.EndDateTime = Today.AddHours(10)
+        appointment.AllDayEvent = False
+        appointment.ReminderEnabled = False
+        appointment.ReminderInterval = 0
+        appointment.ReminderUnits = 0
+        appointment.UserRef = sd.CurrentUserRef
+        appointment.EntryId = DataAccess.uniqueKey()
+        diary.DiaryDataSet.Appointments.AddAppointmentsRow(appointment)
+        setting.ConnectString = "http://127.0.0.1:1/"
+        diary.UpdateDiaryDataSet()
+
+        setting.ConnectString = m_Server.Setting.ConnectString
+        diary.UpdateDiaryDataSet()
+        diary.FillDiaryDataSetByUserRef(sd.CurrentUserRef)
+        Assert.Single(diary.DiaryDataSet.Appointments.Select("Subject = 'Offline review'"))
+    End Sub
+
+    ''' <summary>
     ''' The data import wizard's run: an XML lead mapped onto the Clients table by its column names
     ''' becomes a client of the chosen advisor that loads like any other.
     ''' </summary>
