@@ -91,6 +91,9 @@ Property ShowBuildings() As Boolean
                 If TabControl1.TabPages.IndexOf(TabContents) = -1 Then
                     TabControl1.TabPages.Add(TabContents)
                     EnableDisableControls(TabContents.Controls, True)
+                    If IsNothing(GlobalApp.User) Then
+                        Exit Property
+                    End If
                     If GlobalApp.User.UserSettings().GetCDversion = CommercialDirectorVersion.Pink Then
                         Label21.Visible = False
                         Label22.Visible = False

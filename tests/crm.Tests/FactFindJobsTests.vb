@@ -502,6 +502,24 @@ Public Class FactFindJobsTests
     End Sub
 
     ''' <summary>
+    ''' With no user signed in, the buildings and contents page shows its contents tab again.
+    ''' </summary>
+    <Fact>
+    Public Sub ContentsTabShowsWithNoUserSignedIn()
+        Dim user As SystemData = crm.GlobalApp.User
+        crm.GlobalApp.User = Nothing
+        Try
+            Using page As New crm.BuildingsContentsCtl
+                page.ShowContents = False
+                page.ShowContents = True
+                Assert.True(Find(Of TabControl)(page, "TabControl1").TabPages.ContainsKey("TabContents"))
+            End Using
+        Finally
+            crm.GlobalApp.User = user
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The monthly commitments of each applicant, as the Commitments screen adds them: an
     ''' applicant's own in full, a joint one half each, one repaid with the mortgage not at all.
     ''' </summary>
