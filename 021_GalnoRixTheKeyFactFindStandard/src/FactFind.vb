@@ -27,8 +27,8 @@ Public Class FactFind
         'This call is required by the Windows Form Designer.
         InitializeComponent()
         ' Without a user the control stops here and Controller stays Nothing, so every member
-        ' below that reaches Controller needs the user to be set first. Dispose and
-        ' TabPlans_Enter check for this case.
+        ' below that reaches Controller needs the user to be set first. Dispose, the load handler
+        ' and TabPlans_Enter check for this case.
         If GlobalApp.User Is Nothing Then Exit Sub
 
 
@@ -111,10 +111,10 @@ Public Class FactFind
         RaiseEvent OnAllCompleteChanged(IsComplete)
     End Sub
     Private Sub FactFind_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        If Not Controller.ClientData Is Nothing Then
+        If Not Controller Is Nothing AndAlso Not Controller.ClientData Is Nothing Then
             Notes1.SalesInfoUID = Controller.ClientData.CurrentSalesInfoUID
         End If
-        If Not Controller.ClientData Is Nothing Then
+        If Not Controller Is Nothing AndAlso Not Controller.ClientData Is Nothing Then
             EnableDisableExistingProductButtons()
         End If
         ' Raised last, so handlers of IFactFindControl.Load see the notes context and the

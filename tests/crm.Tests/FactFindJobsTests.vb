@@ -502,6 +502,26 @@ Public Class FactFindJobsTests
     End Sub
 
     ''' <summary>
+    ''' With no user signed in, the fact finds load.
+    ''' </summary>
+    <Fact>
+    Public Sub FactFindLoadsWithNoUserSignedIn()
+        Dim user As SystemData = crm.GlobalApp.User
+        crm.GlobalApp.User = Nothing
+        Try
+            Using form As New Form, factFind As New crm.FactFindNew.FactFind, standard As New GalnoRix.TheKey.FactFind.Standard.FactFind
+                form.Show()
+                Assert.Empty(Answered(AddressOf Ok, Sub()
+                                                        form.Controls.AddRange({factFind, standard})
+                                                        Application.DoEvents()
+                                                    End Sub))
+            End Using
+        Finally
+            crm.GlobalApp.User = user
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' With no user signed in, the buildings and contents page shows its contents tab again.
     ''' </summary>
     <Fact>

@@ -126,7 +126,7 @@ Public Class FactFind
 
 	#Region "cntrolEvents"
 	Private Sub FactFind_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-		If Not _objController.ClientData Is Nothing Then
+		If Not _objController Is Nothing AndAlso Not _objController.ClientData Is Nothing Then
 			Notes1.SalesInfoUID = _objController.ClientData.CurrentSalesInfoUID
 			EnableDisableExistingProductButtons()
 		End If
