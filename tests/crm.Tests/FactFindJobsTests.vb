@@ -502,6 +502,34 @@ Public Class FactFindJobsTests
     End Sub
 
     ''' <summary>
+    ''' In the Lanvalor edition, a client page whose short address history the setup makes
+    ''' optional is still incomplete while its other mandatory answers are empty.
+    ''' </summary>
+    <Fact>
+    Public Sub LanvalorClientPageWithOptionalAddressHistoryNeedsItsOtherAnswers()
+        AddClient("Olive", "Optionsmith")
+        Dim user As SystemData = crm.GlobalApp.User
+        Dim edition As String = user.GetValue("CDversion", "")
+        user.SetValue("CDversion", CStr(CInt(SystemInfo.UserSettings.eCDversion.Lanvalor)))
+        user.SetValue("MAN:mortpanel.btnprevaddr1", "False")
+        user.SetValue("MAN:panelapp2mort.btnprevaddr2", "False")
+        Try
+            Using form As New Form, page As New crm.FactFindNew.Lanvalor.ClientAdditional
+                form.Controls.Add(page)
+                form.Show()
+                page.LoadData(crm.GlobalApp.ClientData, crm.FactFindNew.Lanvalor.FactFindType.MortgageFound)
+                Find(Of crm.DateLookup)(page, "dteMoved1").DateValue = Date.Today.AddYears(-1)
+                Assert.True(Find(Of Button)(page, "btnPrevAddr1").Enabled)
+                Assert.False(CBool(page.GetType.GetProperty("IsComplete", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(page)))
+            End Using
+        Finally
+            user.SetValue("MAN:mortpanel.btnprevaddr1", "True")
+            user.SetValue("MAN:panelapp2mort.btnprevaddr2", "True")
+            user.SetValue("CDversion", edition)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' With no user signed in, the fact finds load.
     ''' </summary>
     <Fact>

@@ -159,7 +159,7 @@ Public Class ClientAdditionalController : Inherits crm.FactFindNew.ClientAdditio
 				End If
 			End If
 
-			Return App1Valid And App2Valid
+			Return App1Valid And App2Valid And MandatoryExtenderControl.IsValid
 		End Get
 
 	End Property
