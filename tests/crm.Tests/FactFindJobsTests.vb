@@ -568,6 +568,20 @@ Public Class FactFindJobsTests
     End Sub
 
     ''' <summary>
+    ''' The new mortgage page loads before its client data is given.
+    ''' </summary>
+    <Fact>
+    Public Sub NewMortgagePageLoadsBeforeItsClientData()
+        Using form As New Form, page As New crm.FactFindNew.NewMortgage
+            form.Show()
+            Assert.Empty(Answered(AddressOf Ok, Sub()
+                                                    form.Controls.Add(page)
+                                                    Application.DoEvents()
+                                                End Sub))
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' The monthly commitments of each applicant, as the Commitments screen adds them: an
     ''' applicant's own in full, a joint one half each, one repaid with the mortgage not at all.
     ''' </summary>

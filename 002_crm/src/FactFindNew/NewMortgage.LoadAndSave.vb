@@ -687,7 +687,7 @@ Partial Public Class NewMortgage
             OptPropNonStd.SalesInfoUID = m_ClientData.CurrentSalesInfoUID
         End If
 
-        MakeIntegrationsVisible()
+        If Not m_ClientData Is Nothing Then MakeIntegrationsVisible()
     End Sub
 
     Private Sub MakeIntegrationsVisible()
