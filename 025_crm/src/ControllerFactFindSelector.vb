@@ -164,7 +164,7 @@ Public Class ControllerFactFindSelector
         m_ViewList.DeleteEnabled = ActionStrip.DeleteEnabled
         m_ViewList.DescriptionEnabled = Not mReadOnly AndAlso SaleStatus <> Nothing
 
-        m_FFNotes.ReadOnly = Not mReadOnly AndAlso (SaleStatus = crmDBA.SalesInfoStatus.Closed Or SaleStatus = crmDBA.SalesInfoStatus.Abandoned)
+        m_FFNotes.ReadOnly = mReadOnly OrElse (SaleStatus = crmDBA.SalesInfoStatus.Closed Or SaleStatus = crmDBA.SalesInfoStatus.Abandoned)
     End Sub
 
 #Region "Data Methods"

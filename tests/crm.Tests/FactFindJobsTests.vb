@@ -457,6 +457,19 @@ Public Class FactFindJobsTests
     End Sub
 
     ''' <summary>
+    ''' The notes of an open sale can be written on the sales screen, and not once the screen is
+    ''' read-only.
+    ''' </summary>
+    <Fact>
+    Public Sub NotesOfAnOpenSaleAreReadOnlyOnAReadOnlySalesScreen()
+        AddClient("Rita", "Readsmith")
+        Dim selector As crm.ClientFactFindSelector = MoveTo(Of crm.ClientFactFindSelector)("ClientFactfind")
+        Assert.False(selector.FFNotes.ReadOnly)
+        selector.ReadOnly = True
+        Assert.True(selector.FFNotes.ReadOnly)
+    End Sub
+
+    ''' <summary>
     ''' The Insurance tab shows a cover page while an applicant wants that cover; the second
     ''' applicant's answer counts only for a joint client.
     ''' </summary>
