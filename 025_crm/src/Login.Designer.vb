@@ -50,7 +50,7 @@ Partial Class Login
         'LoginButton
         '
         Me.LoginButton.BackColor = System.Drawing.SystemColors.Control
-        Me.LoginButton.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.LoginButton.DialogResult = System.Windows.Forms.DialogResult.None
         Me.LoginButton.FlatStyle = System.Windows.Forms.FlatStyle.System
         Me.LoginButton.Location = New System.Drawing.Point(240, 248)
         Me.LoginButton.Name = "LoginButton"

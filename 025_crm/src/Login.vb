@@ -81,6 +81,7 @@ Public Class Login
 
         'Set Proxy to On or Off
         crmDBA.Proxy.SetProxyEnabled(_ProxyOn)
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     ''' <summary>

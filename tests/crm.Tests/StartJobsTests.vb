@@ -133,6 +133,27 @@ Public Class StartJobsTests
     End Sub
 
     ''' <summary>
+    ''' Login clicked with the password left empty leaves the Login window open (its message
+    ''' answered), where the password is then typed and Login clicked again.
+    ''' </summary>
+    <Fact>
+    Public Sub LogInWithAnEmptyPasswordStaysOpenForIt()
+        Dim passwords As New Queue(Of String)({"", CrmWSServer.Password})
+        Using logon As New crm.Login
+            ProgramFixture.Answering(Sub(f)
+                                         If f IsNot logon Then
+                                             f.Close()
+                                         ElseIf passwords.Count > 0 Then
+                                             logon.UserName.Text = CrmWSServer.UserName
+                                             logon.Password.Text = passwords.Dequeue()
+                                             logon.LoginButton.PerformClick()
+                                         End If
+                                     End Sub, Sub() Assert.Equal(DialogResult.OK, logon.ShowDialog()))
+            Assert.Equal(CrmWSServer.Password, logon.Password.Text)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' The home page counts the user's open new business and the tasks due today, lists those
     ''' tasks, and its buttons open the screens they name.
     ''' </summary>
