@@ -15,12 +15,12 @@ Partial Public Class FormWait
             ' thread, so ProcessExit closes the form through CloseForm.
             _Process.EnableRaisingEvents = True
             AddHandler _Process.Exited, New EventHandler(AddressOf ProcessExit)
-            'This call is required by the Windows Form Designer.
-            InitializeComponent()
-
-            'Add any initialization after the InitializeComponent() call
-            Lbl.Text = Description
         End If
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call
+        Lbl.Text = Description
     End Sub
     ''' <summary>
     ''' When the process exits, the dialog returns OK. The Cancel button returns Cancel, so the

@@ -942,6 +942,19 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
+    ''' The wait for a program whose start gave no process (MTE's Process.Start) shows its text,
+    ''' and its Cancel button ends the wait.
+    ''' </summary>
+    <Fact>
+    Public Sub WaitWithNoProcessShowsItsTextAndCancels()
+        Dim wait As New crmLinks.FormWait("Waiting for MTE to finish", CType(Nothing, Process))
+        Dim result As DialogResult
+        Answering(Sub(f) If f Is wait AndAlso f.CancelButton IsNot Nothing Then f.CancelButton.PerformClick() Else f.Close(), Sub() result = wait.ShowDialog())
+        Assert.Equal(DialogResult.Cancel, result)
+        Assert.Contains(wait.Controls.OfType(Of Label), Function(l) l.Text = "Waiting for MTE to finish")
+    End Sub
+
+    ''' <summary>
     ''' The household quote of a buildings and contents case, from the page the sub type shows
     ''' (a hidden button does not click).
     ''' </summary>
