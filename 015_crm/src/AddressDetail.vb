@@ -312,7 +312,7 @@ Public Class AddressDetail
                     .StartPosition = FormStartPosition.CenterScreen
                     .FormBorderStyle = FormBorderStyle.Sizable
                 End With
-                If selectForm.ShowDialog() Then
+                If selectForm.ShowDialog() = DialogResult.OK Then
                     CopyFromAddress = CType(selectForm.SelectedOject, crmDBA.ClientDataSet.ClientAddressRow)
                 Else
                     Return False

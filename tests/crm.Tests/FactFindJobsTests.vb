@@ -647,6 +647,25 @@ Public Class FactFindJobsTests
     End Sub
 
     ''' <summary>
+    ''' In the previous addresses dialog of applicant 2, linking to one of applicant 1's several
+    ''' addresses and then closing the picker links none: the new address stays blank.
+    ''' </summary>
+    <Fact>
+    Public Sub PreviousAddressLinkClosedUnchosenLinksNone()
+        AddClient("Adam", "Linksmith")
+        With crm.GlobalApp.ClientData
+            .DB.Client(0).PresentAddress_Line1_1 = "1 Old Road"
+            .UpdatePresentAddress("2 Mid Road", "", "", "", "MR1 1AA")
+            .UpdatePresentAddress("3 New Road", "", "", "", "NR1 1AA")
+        End With
+        Using dialog As New crm.AddressForm(AddressTypes.Previous_Address, Applicant.App2, False, crm.GlobalApp.ClientData)
+            Dim detail As crm.AddressDetail = Find(Of crm.AddressDetail)(dialog)
+            Answered(Sub(f) f.Close(), Sub() detail.Addresses.SelectedItem = crm.AddressDetail.COPY_ADDRESS)
+            Assert.Equal("", detail.Address.getAddress.Street)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' The Standard fact find offers to combine life cover with critical illness only to an
     ''' applicant who wants critical illness cover; otherwise the answer is set back to No.
     ''' </summary>
