@@ -316,7 +316,10 @@ namespace SourceLibrary
                 if (XmlTools.XMLTagExists(NodePath + NodeName, myDoc))
                 {
                     XmlNode xmlPath = myDoc.SelectSingleNode(NodePath + NodeName);
-                    currentVal = xmlPath.InnerText;
+                    // Both values are escaped as the document writes its text, so the current one
+                    // matches and the new one loads back as given.
+                    currentVal = myDoc.CreateTextNode(xmlPath.InnerText).OuterXml;
+                    NewValue = myDoc.CreateTextNode(NewValue).OuterXml;
 
                     // The replacement works on the XML text, so every element with the same name
                     // and value anywhere in the document changes, not only the selected one. Empty
@@ -334,8 +337,6 @@ namespace SourceLibrary
                     {
                         tempDoc = tempDoc.Replace("<" + NodeName + " />", "<" + NodeName + ">" + NewValue + "</" + NodeName + ">");
                     }
-                    // NewValue is inserted without escaping, so a value holding '<' or '&' fails
-                    // to load, and an empty document is returned.
                     resultDoc.LoadXml(tempDoc);
                 }
                 else
