@@ -341,7 +341,8 @@ namespace SourceLibrary
                 }
                 else
                 {
-                    resultDoc = XmlTools.AddThisNode(NodePath, NodeName, NewValue, myDoc);
+                    // NodePath ends in the '/' that joins it to NodeName; the parent's own path has none.
+                    resultDoc = XmlTools.AddThisNode(NodePath.TrimEnd('/'), NodeName, NewValue, myDoc);
                 }
                 return resultDoc;
             }
