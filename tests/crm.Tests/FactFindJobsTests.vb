@@ -543,34 +543,20 @@ Public Class FactFindJobsTests
     End Sub
 
     ''' <summary>
-    ''' With no user signed in, the fact finds load.
+    ''' With no user signed in, the fact finds load, and the buildings and contents page shows its
+    ''' contents tab again.
     ''' </summary>
     <Fact>
-    Public Sub FactFindLoadsWithNoUserSignedIn()
+    Public Sub FactFindPagesWorkWithNoUserSignedIn()
         Dim user As SystemData = crm.GlobalApp.User
         crm.GlobalApp.User = Nothing
         Try
-            Using form As New Form, factFind As New crm.FactFindNew.FactFind, standard As New GalnoRix.TheKey.FactFind.Standard.FactFind
+            Using form As New Form, factFind As New crm.FactFindNew.FactFind, standard As New GalnoRix.TheKey.FactFind.Standard.FactFind, page As New crm.BuildingsContentsCtl
                 form.Show()
                 Assert.Empty(Answered(AddressOf Ok, Sub()
                                                         form.Controls.AddRange({factFind, standard})
                                                         Application.DoEvents()
                                                     End Sub))
-            End Using
-        Finally
-            crm.GlobalApp.User = user
-        End Try
-    End Sub
-
-    ''' <summary>
-    ''' With no user signed in, the buildings and contents page shows its contents tab again.
-    ''' </summary>
-    <Fact>
-    Public Sub ContentsTabShowsWithNoUserSignedIn()
-        Dim user As SystemData = crm.GlobalApp.User
-        crm.GlobalApp.User = Nothing
-        Try
-            Using page As New crm.BuildingsContentsCtl
                 page.ShowContents = False
                 page.ShowContents = True
                 Assert.True(Find(Of TabControl)(page, "TabControl1").TabPages.ContainsKey("TabContents"))
