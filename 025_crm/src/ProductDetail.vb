@@ -73,7 +73,6 @@ Partial Public Class ProductDetail
         m_ProductRec = GlobalApp.ClientData.DB.ClientProducts.FindByClientRefID(GlobalApp.ClientData.ClientRef, ID)
         If m_ProductRec Is Nothing Then
             GlobalFunctions.MsgBox("Error loading productID " & m_ProductID, MsgBoxStyle.Information, "The Key", False)
-            Me.Close()
         End If
 
         ' The task list is scoped to this product's ID.
@@ -101,6 +100,8 @@ Partial Public Class ProductDetail
     End Sub
 
     Private Sub ProductDetail_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+        ' A product not found in the constructor closes here: a Close there disposes the form before it is shown.
+        If m_ProductRec Is Nothing Then Me.Close() : Exit Sub
         ' isloading is True only while Startup runs. If Startup throws, it stays True.
         isloading = True
         Startup()

@@ -647,6 +647,21 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
+    ''' A case not found for the current client says so, and the case form does not open on it.
+    ''' </summary>
+    <Fact>
+    Public Sub CaseNotFoundForTheClientSaysSoAndDoesNotOpen()
+        LoadNewClient("Missingsmith")
+        Dim opened As Boolean = False
+        Answering(Sub(f)
+                      opened = opened OrElse TypeOf f Is crm.ProductDetail
+                      f.Close()
+                  End Sub, Sub() crm.GlobalFunctions.OpenProductWindow("no such case"))
+        Assert.Contains(m_Boxes, Function(b) b.StartsWith("Error loading productID"))
+        Assert.False(opened)
+    End Sub
+
+    ''' <summary>
     ''' With the broker toolbox installed in the MBL folder (Links; the stand-in built from
     ''' stubs/MBL), mortgage sourcing from the case hands the client's fact find to the broker program,
     ''' waits for it to end and brings each quote it filed in the archive back as a mortgage case of
