@@ -25,7 +25,6 @@ Partial Public Class TaskDetail
         If m_TaskRec Is Nothing Then
             GlobalFunctions.LogError("Error opening taskID " + [ID], False, True)
             GlobalApp.AddMI(cMI.MiEventTypes.EventError, "Error opening task record task not found for this client - taskID=" + [ID] + ", ProductID=" + m_ProductID + ", ClientRef=" + GlobalApp.ClientData.ClientRef)
-            Me.Close()
         End If
     End Sub
 
@@ -33,12 +32,13 @@ Partial Public Class TaskDetail
 
     Private Sub TaskDetail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
+        ' A task that was not found is closed here, as it loads: a Close in the constructor
+        ' would dispose the form before its caller shows it.
+        If m_TaskRec Is Nothing Then Me.Close() : Return
+
         'check if h/o and change screen to read only if so
 
         ScreenToReadOnly()
-        ' The constructor's Close does not stop the form from loading, so a task that was not
-        ' found still reaches here with no record.
-        If m_TaskRec Is Nothing Then Return
 
         If m_TaskRec.IsProductIDNull OrElse m_TaskRec.ProductID.Trim = String.Empty Then
             Me.CreateDocBox1.Visible = False

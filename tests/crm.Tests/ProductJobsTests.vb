@@ -439,6 +439,24 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
+    ''' A task not found for the client (as one deleted since its work item was made) is reported,
+    ''' and its window closes as it opens.
+    ''' </summary>
+    <Fact>
+    Public Sub TaskNotFoundIsReportedAndItsWindowCloses()
+        LoadNewClient("Losttasksmith")
+        Answering(Sub(f)
+                      m_Boxes.Add(f.Text)
+                      f.Close()
+                  End Sub, Sub()
+                               Using task As New crm.TaskDetail(crm.GlobalApp.ClientData.CreateProduct("Mortgage"), "NoSuchTask")
+                                   Assert.Equal(DialogResult.Cancel, task.ShowDialog())
+                               End Using
+                           End Sub)
+        Assert.Equal({"Error opening taskID NoSuchTask"}, m_Boxes)
+    End Sub
+
+    ''' <summary>
     ''' From the case: the household quote button, on the page that the sub type
     ''' Buildings/Contents shows first, runs the Elmelia plug-in against its service; the quote comes
     ''' back as an insurance product of the client with its premium and insurer, and the case made
