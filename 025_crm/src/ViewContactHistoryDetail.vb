@@ -49,16 +49,17 @@ Public Class ViewContactHistoryDetail
                         End If
                         .ContactType = ContactType.Value
                         .Purpose = txtPurpose.Text
-                        ' Clear the meeting fields first, so a contact that is no longer a meeting
-                        ' does not keep an old outcome or next meeting.
+                        ' Clear the meeting fields first, so a contact that is no longer a meeting,
+                        ' or no longer a further meeting, keeps no old outcome or next meeting.
                         .MeetingOutcome = ""
                         .SetNextMeetingDateTimeNull()
                         .HasNextMeetingTime = False
                         ' Enabled is set from ContactType.IsMeeting, so this is the test for a
-                        ' meeting contact.
+                        ' meeting contact. The next meeting date is enabled only for a further
+                        ' meeting.
                         If MeetingOutcome.Enabled Then
                             .MeetingOutcome = MeetingOutcome.Value
-                            If dtlNextMeeting.DateString.Trim <> "" Then
+                            If dtlNextMeeting.Enabled AndAlso dtlNextMeeting.DateString.Trim <> "" Then
                                 .HasNextMeetingTime = (tmlNextMeeting.TimeString.Trim <> "")
                                 If .HasNextMeetingTime Then
                                     .NextMeetingDateTime = New Date(dtlNextMeeting.DateValue.Year, dtlNextMeeting.DateValue.Month, dtlNextMeeting.DateValue.Day, tmlNextMeeting.TimeOfDay.Hours, tmlNextMeeting.TimeOfDay.Minutes, 0)

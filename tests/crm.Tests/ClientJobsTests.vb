@@ -634,6 +634,30 @@ Public Class ClientJobsTests
     End Sub
 
     ''' <summary>
+    ''' A contact history of a further meeting, edited to a meeting signed up, keeps no next meeting.
+    ''' </summary>
+    <Fact>
+    Public Sub ContactHistoryNoLongerAFurtherMeetingKeepsNoNextMeeting()
+        AddClient("Mr", "Neil", "Nextsmith")
+        Dim contact As ClientDataSet.ContactHistoryRow = crm.GlobalApp.ClientData.DB.ContactHistory.NewContactHistoryRow
+        contact.ClientRef = crm.GlobalApp.ClientData.ClientRef
+        contact.UID = DataAccess.uniqueKey
+        contact.ContactDateTime = Today
+        contact.ContactType = "Meeting - Branch"
+        contact.MeetingOutcome = "Further meeting"
+        contact.NextMeetingDateTime = Today.AddDays(7)
+        crm.GlobalApp.ClientData.DB.ContactHistory.AddContactHistoryRow(contact)
+        Using dialog As New crm.frmContactHistoryDetail
+            Answered(Sub(f)
+                         Find(Of crm.ViewContactHistoryMeetingOutcome)(f, "MeetingOutcome").Value = "Sign up"
+                         Find(Of Button)(f, "btnSave").PerformClick()
+                     End Sub, Sub() DirectCast(dialog, crm.IFormContactHistoryDetail).Display(contact))
+        End Using
+        Assert.Equal("Sign up", contact.MeetingOutcome)
+        Assert.True(contact.IsNextMeetingDateTimeNull)
+    End Sub
+
+    ''' <summary>
     ''' The overview lists the client's products; the admin screen saves the advisor, the
     ''' dates and the business source, and changes the client's status through its rules.
     ''' </summary>
