@@ -66,7 +66,8 @@ Public Class ViewSalesInfoDetail
                 pnlCID.Visible = False
                 Height = 172
                 dtlProduceCID.ReadOnly = mReadOnly
-                dtlProduceIDD.ReadOnly = mReadOnly
+                ' The IDD date also follows the IDD answer, as EnableIDDControls sets it.
+                EnableIDDControls()
                 dtlFactFind.ReadOnly = mReadOnly
                 dtlRWL.ReadOnly = mReadOnly
             End If

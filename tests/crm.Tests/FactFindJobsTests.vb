@@ -470,6 +470,26 @@ Public Class FactFindJobsTests
     End Sub
 
     ''' <summary>
+    ''' In the Sesame edition a sale whose IDD was not issued keeps its IDD date locked, also once
+    ''' the sales screen is made editable again.
+    ''' </summary>
+    <Fact>
+    Public Sub SesameSaleWhoseIddWasNotIssuedKeepsItsIddDateLocked()
+        Dim user As SystemData = crm.GlobalApp.User
+        AddClient("Ivy", "Iddsmith")
+        Dim edition As String = user.GetValue("CDversion", "")
+        user.SetValue("CDversion", CStr(CInt(SystemInfo.UserSettings.eCDversion.Sesame)))
+        Try
+            Dim selector As crm.ClientFactFindSelector = MoveTo(Of crm.ClientFactFindSelector)("ClientFactfind")
+            Answered(AddressOf Ok, Sub() Find(Of crm.OptionYesNo)(selector, "HasIssuedIDD").SetValue(False))
+            selector.ReadOnly = False
+            Assert.True(Find(Of crm.DateLookup)(selector, "dtlProduceIDD").ReadOnly)
+        Finally
+            user.SetValue("CDversion", edition)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The Insurance tab shows a cover page while an applicant wants that cover; the second
     ''' applicant's answer counts only for a joint client.
     ''' </summary>
