@@ -926,6 +926,29 @@ Public Class ClientJobsTests
     End Sub
 
     ''' <summary>
+    ''' A saved specification whose source file has a name beyond ASCII (Café.csv) reloads with
+    ''' its table mapping.
+    ''' </summary>
+    <Fact>
+    Public Sub SpecificationOfASourceNamedBeyondAsciiReloadsItsMapping()
+        Dim folder As String = Path.Combine(m_Program.Folder, "Café files " & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(folder)
+        Dim csv As String = Path.Combine(folder, "Café.csv")
+        IO.File.WriteAllText(csv, "Surname_1" & vbCrLf & "Cafésmith" & vbCrLf)
+        Dim data As New DataImport.DataImportWizardData
+        data.DataSource = DataImportWizardDataSource.CSV
+        data.TextSettings.FullFileName = csv
+        data.TextSettings.Delimiter = "(COMMA)"
+        data.DataImport.GetTableMappings()(0).DestinationVirtualTableName = "Clients"
+        data.Save(Path.Combine(folder, "spec.xml"))
+        Dim reloaded As New DataImport.DataImportWizardData
+        reloaded.Load(Path.Combine(folder, "spec.xml"))
+        Dim mapping As DataImportDataSet.TableMappingsRow = Assert.Single(reloaded.DataImport.GetTableMappings())
+        Assert.Equal("Café#csv", mapping.SourceTableName)
+        Assert.False(mapping.IsDestinationVirtualTableNameNull)
+    End Sub
+
+    ''' <summary>
     ''' A client chosen on the reassign window moves, with its case, from the user to
     ''' another user of the same kind; the user's other clients stay.
     ''' </summary>

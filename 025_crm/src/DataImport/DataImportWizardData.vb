@@ -275,7 +275,7 @@ Public Class DataImportWizardData
 
         Me.AdvisorName = root.Item("AdvisorName").InnerText
 
-        Dim g As New System.Text.ASCIIEncoding
+        Dim g As New System.Text.UTF8Encoding
 
         Using m As New MemoryStream(g.GetBytes(root.Item("DataImportDataSet").InnerText))
             Me.DataImport.DataImportDataSet.ReadXml(m)
