@@ -47,14 +47,14 @@ Public Class eNBSClientsNameAndDOB
         Me.ComboBoxTitle1.SelectedIndex = Me.ComboBoxTitle1.FindStringExact(Data.Title_1)
         Me.TextBoxName1.Text = Data.FirstName_1
         Me.TextBoxSurname1.Text = Data.Surname_1
-        If Not Data.IsDOB_1Null Then Me.DateLookup1.DateValue = Data.DOB_1
+        If Not Data.IsDOB_1Null Then Me.DateLookup1.DateValue = Data.DOB_1 Else Me.DateLookup1.Clear()
         ' Second applicant fields are filled only for joint clients. Otherwise they keep what they
         ' held.
         If GlobalApp.ClientData.isJoint = True Then
             Me.ComboBoxTitle2.SelectedIndex = Me.ComboBoxTitle2.FindStringExact(Data.Title_2)
             Me.TextBoxName2.Text = Data.FirstName_2
             Me.TextBoxSurname2.Text = Data.Surname_2
-            If Not Data.IsDOB_2Null Then Me.DateLookup2.DateValue = Data.DOB_2
+            If Not Data.IsDOB_2Null Then Me.DateLookup2.DateValue = Data.DOB_2 Else Me.DateLookup2.Clear()
         End If
 
         ' Holder must be set before LoadData. The text must match an item in ComboBoxApplicant,

@@ -598,6 +598,23 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
+    ''' The eNBS name and birth date panel loaded with a client of no birth date, after a client
+    ''' with one, holds no date, so it is not valid and saves no earlier client's date.
+    ''' </summary>
+    <Fact>
+    Public Sub ENbsPanelLoadedWithAClientOfNoBirthDateHoldsNoEarlierDate()
+        LoadNewClient("Datedsmith")
+        Dim dated As ClientDataSet.ClientRow = crm.GlobalApp.ClientData.DB.Client(0)
+        crm.GlobalApp.ClientData.CreateClient("Mr", "Ned", "Undatedsmith", "", "", "")
+        Using panel As New crm.eNBSClientsNameAndDOB With {.DateBusinessWritten = Today}
+            panel.LoadData(dated)
+            Assert.True(panel.isValid())
+            panel.LoadData(crm.GlobalApp.ClientData.DB.Client(0))
+            Assert.False(panel.isValid())
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' With Setup > General's "Close all other products of same type when entering application
     ''' date" (ticked on a new install), the application date entered on one of the sale's two
     ''' mortgages offers the other in CloseProducts, and OK closes it with an NPW status of the new
