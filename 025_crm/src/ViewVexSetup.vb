@@ -121,7 +121,7 @@ Public Class ViewVexSetup
 
         Dim vex As VExData = New VExData(DBsettings, User)
         Try
-            Dim list As List(Of VExLender) = vex.GetVExLenders()
+            Dim list As List(Of VExLender) = vex.GetVExLenders(True)
             MessageBox.Show( _
             String.Format("Data was retrieved successfully from {0}", vex.InstructionURL()), _
             "Test PASSED: Instruction URL", _
@@ -147,8 +147,7 @@ Public Class ViewVexSetup
 
         Dim vex As VExData = New VExData(DBsettings, User)
         Try
-            ' Runs the same lender query as the instruction test; only the address named in the
-            ' message differs.
+            ' Runs the lender query against the information service, whose address the message names.
             Dim list As List(Of VExLender) = vex.GetVExLenders()
             MessageBox.Show( _
             String.Format("Data was retrieved successfully from {0}", vex.InformationURL()), _

@@ -519,6 +519,29 @@ Public Class SetupJobsTests
 
 
     ''' <summary>
+    ''' The VEx screen's instruction test tries the instruction address typed: one where no
+    ''' service answers fails, though the information address answers.
+    ''' </summary>
+    <Fact>
+    Public Sub VExInstructionTestFailsWhenTheInstructionAddressDoesNotAnswer()
+        Using services As New ServicesServer
+            IO.Directory.CreateDirectory(IO.Path.Combine(services.Folder, "vex"))
+            IO.File.WriteAllText(IO.Path.Combine(services.Folder, "vex", "lenders.txt"), "NWB" & vbTab & "Northern Building Society" & vbLf)
+            Assert.Empty(Open("SetupXit2VExInterface"))
+            Dim screen As crm.Xit2Interface = Assert.IsType(Of crm.Xit2Interface)(crm.Main.CurrentScreen)
+            Control(Of TabControl)(screen, "TabData").SelectedTab = Control(Of TabPage)(screen, "pageSetup")
+            Dim setup As crm.ViewVexSetup = Control(Of crm.ViewVexSetup)(screen, "VexSetup")
+            Control(Of Button)(setup, "btnEditVExAccess").PerformClick()
+            Control(Of TextBox)(setup, "txtInstructionURL").Text = "http://127.0.0.1:1/VEx.asmx"
+            Control(Of TextBox)(setup, "txtInformationURL").Text = services.BaseUrl & "VEx.asmx"
+            Dim test As List(Of String) = Driving(Function(f) False, Sub() Control(Of Button)(setup, "btnTestInstructionURL").PerformClick())
+            Assert.StartsWith("Data could not be retrieved from http://127.0.0.1:1/", Assert.Single(test))
+            Assert.Empty(Open("Start"))
+        End Using
+    End Sub
+
+
+    ''' <summary>
     ''' Hidden settings: a click on the general screen's title asks for the password; a wrong
     ''' one keeps the advanced settings shut, the right one opens them, and their values (with an
     ''' interface colour set in Appearance's colour picker) are kept on OK.

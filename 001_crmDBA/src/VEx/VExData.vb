@@ -168,12 +168,13 @@ Namespace VEx
 
         ''' <summary>
         ''' Blocking counterpart of GetVexLendersAsync. It maps to the same VExLender type, so both
-        ''' paths give callers the same shape.
+        ''' paths give callers the same shape. FromInstructionService asks the instruction service
+        ''' instead of the information service.
         ''' </summary>
-        Public Function GetVExLenders() As List(Of VExLender)
+        Public Function GetVExLenders(Optional ByVal FromInstructionService As Boolean = False) As List(Of VExLender)
             Dim l_Lenders As New List(Of VExLender)
 
-            For Each l_Lender As crmDBA.Evdetec.VExLender In WsVExInformation.GetVExLenders
+            For Each l_Lender As crmDBA.Evdetec.VExLender In If(FromInstructionService, WsVExInstruction, WsVExInformation).GetVExLenders
                 l_Lenders.Add(New VExLender(l_Lender.ID, l_Lender.Name))
             Next
 
