@@ -587,7 +587,8 @@ Public Class FactFindJobsTests
     End Sub
 
     ''' <summary>
-    ''' The new mortgage page loads before its client data is given.
+    ''' The new mortgage page loads, and takes a secured loan fact find, before its client data is
+    ''' given.
     ''' </summary>
     <Fact>
     Public Sub NewMortgagePageLoadsBeforeItsClientData()
@@ -597,6 +598,8 @@ Public Class FactFindJobsTests
                                                     form.Controls.Add(page)
                                                     Application.DoEvents()
                                                 End Sub))
+            page.FactFindType = "Secured Loan"
+            Assert.Equal("Loan", Find(Of TabPage)(page, "TabPage1").Text)
         End Using
     End Sub
 

@@ -448,7 +448,9 @@ Partial Public Class NewMortgage
             If crm.FormValidate.IsSecuredLoan(m_FactFindType) And Not (TabPage1.Text = "Loan") Then
                 'secured loans tab
 
-                If m_ClientData.ClientMode Then
+                ' Before LoadData there is no client yet, so the button stays hidden, as in client
+                ' mode.
+                If m_ClientData Is Nothing OrElse m_ClientData.ClientMode Then
                     SecuredLoans.Visible = False
                 Else
                     ' Outside client mode the integration button needs both the integration flag
