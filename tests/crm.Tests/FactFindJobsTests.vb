@@ -604,6 +604,28 @@ Public Class FactFindJobsTests
     End Sub
 
     ''' <summary>
+    ''' A loan amount bound into the affordability page and then blanked: the repayment shown is
+    ''' worked out again from no loan.
+    ''' </summary>
+    <Fact>
+    Public Sub AffordabilityRepaymentFollowsABlankedLoanAmount()
+        Dim rate As String = crm.GlobalApp.User.GetValue("Mortgage25YrPer1000", "-99")
+        crm.GlobalApp.User.SetValue("Mortgage25YrPer1000", "5")
+        Try
+            Using page As New crm.FactFindNew.Affordability
+                Dim repayment As crm.NumberBox = Find(Of crm.NumberBox)(page, "txtMortgageRepayment")
+                page.Controller.BindField(Nothing, crm.FactFindNew.FieldBinding.LoanTerm, 1, "25", GetType(Integer))
+                page.Controller.BindField(Nothing, crm.FactFindNew.FieldBinding.LoanAmount, 1, "100000", GetType(Double))
+                Assert.Equal(500.0, repayment.ValueAsDouble)
+                page.Controller.BindField(Nothing, crm.FactFindNew.FieldBinding.LoanAmount, 1, "", GetType(Double))
+                Assert.Equal(0.0, repayment.ValueAsDouble)
+            End Using
+        Finally
+            crm.GlobalApp.User.SetValue("Mortgage25YrPer1000", rate)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The monthly commitments of each applicant, as the Commitments screen adds them: an
     ''' applicant's own in full, a joint one half each, one repaid with the mortgage not at all.
     ''' </summary>

@@ -44,12 +44,12 @@ Namespace FactFindNew
                     Case FieldBinding.LoanAmount
                         If IsNumeric(pobjValue) Then
                             .txtLoanAmount.Value = CDbl(pobjValue)
-                            ' Setting Value does not fire Leave, so the calculator would keep the
-                            ' old loan amount without this call.
-                            Call ValueChangedOnLeave(.txtLoanAmount, Nothing)
                         Else
                             .txtLoanAmount.Value = Nothing
                         End If
+                        ' Setting Value does not fire Leave, so the calculator would keep the
+                        ' old loan amount without this call.
+                        Call ValueChangedOnLeave(.txtLoanAmount, Nothing)
 
                     Case FieldBinding.LoanTerm
                         If IsNumeric(pobjValue) Then
