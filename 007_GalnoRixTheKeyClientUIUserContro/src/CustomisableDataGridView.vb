@@ -501,8 +501,9 @@ Public Class CustomisableDataGridView
         ' the XML must match.
         Me._MyDataGridView.DataMember = resultDataSet.Tables(0).TableName
 
-        ' Only an empty name is caught here. The file itself is opened in ConfigureCustomGrid.
-        If customGridConfigXmlFileName.Length = 0 Then
+        ' An empty name, or one that names no file, is caught here. The file itself is opened in
+        ' ConfigureCustomGrid.
+        If Not IO.File.Exists(customGridConfigXmlFileName) Then
             MessageBox.Show("File does not exist : '" & customGridConfigXmlFileName & _
                             "'" & vbCrLf & "Default results will be displayed." & vbCrLf & _
                             "Please contact Key support to fix this problem.", "Missing custom grid config file", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -512,7 +513,7 @@ Public Class CustomisableDataGridView
         End If
 
         ' resultConfigXml must not be Nothing, or .Length throws.
-        If resultConfigXml.Length > 0 AndAlso customGridConfigXmlFileName.Length > 0 Then
+        If resultConfigXml.Length > 0 AndAlso IO.File.Exists(customGridConfigXmlFileName) Then
             Me.ConfigureCustomGrid()
         Else
             'If config xml is not passed in, then by logic default config xml will not be loaded

@@ -47,6 +47,34 @@ Public Class CustomGridTests
     End Sub
 
     ''' <summary>
+    ''' A column file name that names no file: after its message the grid shows the default
+    ''' results, every column.
+    ''' </summary>
+    <Fact>
+    Public Sub ShowResultsWithAMissingColumnFileShowsTheDefaultResults()
+        Dim grid As New CustomisableDataGridView()
+        Dim panel As New Panel()
+        Dim message As String = Nothing
+        Using form As New Form(), timer As New Timer With {.Interval = 100}
+            form.Controls.Add(panel)
+            form.Show()
+            AddHandler timer.Tick,
+                Sub()
+                    For Each open In Application.OpenForms.OfType(Of Form)().ToArray()
+                        If open IsNot form AndAlso open.Visible Then
+                            message = open.Text
+                            open.Close()
+                        End If
+                    Next
+                End Sub
+            timer.Start()
+            grid.ShowResults(panel, ClientResults(), CustomGridResultType.Client, "u1", "<GridColumns />", Path.Combine(Path.GetTempPath(), "none" & Guid.NewGuid.ToString("N") & ".xml"), Nothing)
+            Assert.True(CType(grid.CustomisedDataView, DataGridView).Columns("Surname").Visible)
+        End Using
+        Assert.Equal("Missing custom grid config file", message)
+    End Sub
+
+    ''' <summary>
     ''' Customising a grid, as the client search screen does it under its own name for the result
     ''' set: ShowConfig opens the configurator on the user's layout; a column added there and saved
     ''' comes back as the new layout XML, keyed by the set's ResultID, and shows in the grid.
