@@ -312,32 +312,12 @@ namespace SourceLibrary
 
                 String tempDoc = myDoc.OuterXml;
                 XmlDocument resultDoc = new XmlDocument();
-                String currentVal = "";
                 if (XmlTools.XMLTagExists(NodePath + NodeName, myDoc))
                 {
-                    XmlNode xmlPath = myDoc.SelectSingleNode(NodePath + NodeName);
-                    // Both values are escaped as the document writes its text, so the current one
-                    // matches and the new one loads back as given.
-                    currentVal = myDoc.CreateTextNode(xmlPath.InnerText).OuterXml;
-                    NewValue = myDoc.CreateTextNode(NewValue).OuterXml;
-
-                    // The replacement works on the XML text, so every element with the same name
-                    // and value anywhere in the document changes, not only the selected one. Empty
-                    // elements are covered by the two self-closing forms; an element with
-                    // attributes or child markup is left unchanged.
-                    if (tempDoc.Contains("<" + NodeName + ">" + currentVal + "</" + NodeName + ">"))
-                    {
-                        tempDoc = tempDoc.Replace("<" + NodeName + ">" + currentVal + "</" + NodeName + ">", "<" + NodeName + ">" + NewValue + "</" + NodeName + ">");
-                    }
-                    else if (tempDoc.Contains("<" + NodeName + "/>"))
-                    {
-                        tempDoc = tempDoc.Replace("<" + NodeName + "/>", "<" + NodeName + ">" + NewValue + "</" + NodeName + ">");
-                    }
-                    else if (tempDoc.Contains("<" + NodeName + " />"))
-                    {
-                        tempDoc = tempDoc.Replace("<" + NodeName + " />", "<" + NodeName + ">" + NewValue + "</" + NodeName + ">");
-                    }
+                    // The copy's element at NodePath takes the new value, escaped as text, whatever
+                    // attributes it has; no other element of that name changes.
                     resultDoc.LoadXml(tempDoc);
+                    resultDoc.SelectSingleNode(NodePath + NodeName).InnerText = NewValue;
                 }
                 else
                 {
