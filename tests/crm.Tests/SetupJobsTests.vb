@@ -450,9 +450,10 @@ Public Class SetupJobsTests
 
 
     ''' <summary>
-    ''' The VEx link set up on the VEx screen (its instruction test reaches the service), a
-    ''' mortgage case's valuation instruction made in the instruction wizard (applicants and
-    ''' property confirmed, Finish) is sent to VEx, listed as sent and marks the case instructed.
+    ''' The VEx link set up on the VEx screen (its instruction test fails where no service answers
+    ''' and passes at the service), a mortgage case's valuation instruction made in the instruction
+    ''' wizard (applicants and property confirmed, Finish) is sent to VEx, listed as sent and marks
+    ''' the case instructed.
     ''' </summary>
     <Fact>
     Public Sub ValuationInstructionIsSentToVExAndListed()
@@ -465,8 +466,11 @@ Public Class SetupJobsTests
             tabs.SelectedTab = Control(Of TabPage)(screen, "pageSetup")
             Dim setup As crm.ViewVexSetup = Control(Of crm.ViewVexSetup)(screen, "VexSetup")
             Control(Of Button)(setup, "btnEditVExAccess").PerformClick()
-            Control(Of TextBox)(setup, "txtInstructionURL").Text = services.BaseUrl & "VEx.asmx"
             Control(Of TextBox)(setup, "txtInformationURL").Text = services.BaseUrl & "VEx.asmx"
+            ' An instruction address where no service answers fails its test, though the information one answers.
+            Control(Of TextBox)(setup, "txtInstructionURL").Text = "http://127.0.0.1:1/VEx.asmx"
+            Assert.StartsWith("Data could not be retrieved from http://127.0.0.1:1/", Assert.Single(Driving(Function(f) False, Sub() Control(Of Button)(setup, "btnTestInstructionURL").PerformClick())))
+            Control(Of TextBox)(setup, "txtInstructionURL").Text = services.BaseUrl & "VEx.asmx"
             Control(Of TextBox)(setup, "txtSourceGUID").Text = "KEYFIRM"
             Dim test As List(Of String) = Driving(Function(f) False, Sub() Control(Of Button)(setup, "btnTestInstructionURL").PerformClick())
             Assert.StartsWith("Data was retrieved successfully from " & services.BaseUrl, Assert.Single(test))
@@ -513,29 +517,6 @@ Public Class SetupJobsTests
             Dim listed As VExDataSet.VExValuationInstructionRow = Assert.Single(Control(Of crm.ViewVexValuationInstructionList)(instructions, "ViewVexValuationInstructionList1").Data.Cast(Of VExDataSet.VExValuationInstructionRow))
             Assert.Equal(productID, listed.ID)
             Assert.Equal("Ann Valuer", listed.Client)
-            Assert.Empty(Open("Start"))
-        End Using
-    End Sub
-
-
-    ''' <summary>
-    ''' The VEx screen's instruction test tries the instruction address typed: one where no
-    ''' service answers fails, though the information address answers.
-    ''' </summary>
-    <Fact>
-    Public Sub VExInstructionTestFailsWhenTheInstructionAddressDoesNotAnswer()
-        Using services As New ServicesServer
-            IO.Directory.CreateDirectory(IO.Path.Combine(services.Folder, "vex"))
-            IO.File.WriteAllText(IO.Path.Combine(services.Folder, "vex", "lenders.txt"), "NWB" & vbTab & "Northern Building Society" & vbLf)
-            Assert.Empty(Open("SetupXit2VExInterface"))
-            Dim screen As crm.Xit2Interface = Assert.IsType(Of crm.Xit2Interface)(crm.Main.CurrentScreen)
-            Control(Of TabControl)(screen, "TabData").SelectedTab = Control(Of TabPage)(screen, "pageSetup")
-            Dim setup As crm.ViewVexSetup = Control(Of crm.ViewVexSetup)(screen, "VexSetup")
-            Control(Of Button)(setup, "btnEditVExAccess").PerformClick()
-            Control(Of TextBox)(setup, "txtInstructionURL").Text = "http://127.0.0.1:1/VEx.asmx"
-            Control(Of TextBox)(setup, "txtInformationURL").Text = services.BaseUrl & "VEx.asmx"
-            Dim test As List(Of String) = Driving(Function(f) False, Sub() Control(Of Button)(setup, "btnTestInstructionURL").PerformClick())
-            Assert.StartsWith("Data could not be retrieved from http://127.0.0.1:1/", Assert.Single(test))
             Assert.Empty(Open("Start"))
         End Using
     End Sub
