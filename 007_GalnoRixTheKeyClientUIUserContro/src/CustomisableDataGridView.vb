@@ -503,7 +503,8 @@ Public Class CustomisableDataGridView
 
         ' An empty name, or one that names no file, is caught here. The file itself is opened in
         ' ConfigureCustomGrid.
-        If Not IO.File.Exists(customGridConfigXmlFileName) Then
+        Dim configFileExists As Boolean = IO.File.Exists(customGridConfigXmlFileName)
+        If Not configFileExists Then
             MessageBox.Show("File does not exist : '" & customGridConfigXmlFileName & _
                             "'" & vbCrLf & "Default results will be displayed." & vbCrLf & _
                             "Please contact Key support to fix this problem.", "Missing custom grid config file", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -513,7 +514,7 @@ Public Class CustomisableDataGridView
         End If
 
         ' resultConfigXml must not be Nothing, or .Length throws.
-        If resultConfigXml.Length > 0 AndAlso IO.File.Exists(customGridConfigXmlFileName) Then
+        If resultConfigXml.Length > 0 AndAlso configFileExists Then
             Me.ConfigureCustomGrid()
         Else
             'If config xml is not passed in, then by logic default config xml will not be loaded
