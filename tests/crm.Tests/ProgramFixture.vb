@@ -157,8 +157,12 @@ Public Class ProgramFixture
                                                   Try
                                                       Dim front As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Visible AndAlso f.IsHandleCreated)
                                                       If front Is Nothing Then Return
-                                                      If answered.ContainsKey(front) AndAlso (answered(front) = Date.MaxValue OrElse Now < answered(front).AddSeconds(2)) Then Return
-                                                      answered(front) = Date.MaxValue
+                                                      ' Ticks can overlap on a slow run: the check and its mark are one step, or both
+                                                      ' ticks answer the same window.
+                                                      SyncLock answered
+                                                          If answered.ContainsKey(front) AndAlso (answered(front) = Date.MaxValue OrElse Now < answered(front).AddSeconds(2)) Then Return
+                                                          answered(front) = Date.MaxValue
+                                                      End SyncLock
                                                       front.BeginInvoke(answering, front)
                                                   Catch ex As InvalidOperationException
                                                       ' The windows changed while looked at (one closed): looked for again next time.
