@@ -295,9 +295,9 @@ Public Class CommissionAccess
             Else
                 res = FillUDataset(dset, True)
             End If
-            ' Changes are accepted whatever res is. Only a web service exception returns before
-            ' this, leaving the edits pending.
-            db.AcceptChanges()
+            ' Changes are accepted only when the save succeeded. A failed save leaves the edits
+            ' pending, so the next save sends them again.
+            If res Then db.AcceptChanges()
             Return res
         End If
         Return True
