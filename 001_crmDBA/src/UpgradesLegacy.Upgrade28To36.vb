@@ -260,7 +260,7 @@ Partial Public Class UpgradesLegacy
         Return True
     End Function
     ''' <summary>
-    ''' Adds RestrictToUserRef to DocTemplates plus one backend-specific column. Returns False only
+    ''' Adds RestrictToUserRef to DocTemplates and OtherData to UserLogins. Returns False only
     ''' when exclusive access is not available.
     ''' </summary>
     Private Function Upgrade33() As Boolean
@@ -276,7 +276,7 @@ Partial Public Class UpgradesLegacy
 
         If m_DBsetting.ConnectString.LastIndexOf("SQLOLEDB") > 0 Then
             UpgradeHelpers.ExSQL(conn, "ALTER TABLE DocTemplates ADD RestrictToUserRef VARCHAR(50)")
-            UpgradeHelpers.ExSQL(conn, "ALTER TABLE ffMortgage ADD AdditionalBorrowingAmount INT")
+            UpgradeHelpers.ExSQL(conn, "ALTER TABLE UserLogins ADD OtherData VARCHAR(50)")
             conn.Close()
             conn = Nothing
 
