@@ -237,7 +237,7 @@ Public Class Main
                         ins.BuildingsContentsQuote.ContentsCover = Quote.Type.IndexOf("C") <> -1
                         ins.ProductType = eIntegrationType.BuildingInsurance
                     Case "ASU", "AS", "U", "MPPI"
-                        ins.ProductType = eIntegrationType.HomePhoneInsurance
+                        ins.ProductType = eIntegrationType.MPPI
                 End Select
                 ins.Provider = Quote.Insurer
                 ins.ProviderId = Quote.InsurerCode

@@ -53,7 +53,7 @@ Public Class InertiaProgramTests
 
         Dim Quotes As List(Of InsuranceQuote) = Runner.QuoteInfo.InsuranceQuotes.Cast(Of InsuranceQuote).ToList
         Assert.Equal(2, Quotes.Where(Function(q) q.ProductType = eIntegrationType.BuildingInsurance AndAlso q.BuildingsContentsQuote.BuildingsCover AndAlso q.BuildingsContentsQuote.ContentsCover).Count)
-        Assert.Single(Quotes.Where(Function(q) q.ProductType = eIntegrationType.HomePhoneInsurance AndAlso q.Notes.Contains("Level Of Cover : 800.00")))
+        Assert.Single(Quotes.Where(Function(q) q.ProductType = eIntegrationType.MPPI AndAlso q.Notes.Contains("Level Of Cover : 800.00")))
         Assert.All(Quotes, Sub(q)
                                Assert.True(q.Premium > 0)
                                Assert.Equal("CMP-7", q.ApplicationData.ComparisonRef)
