@@ -234,7 +234,7 @@ Partial Public Class NewMortgage
         '***************** NEW CODE CALLED FROM BASE *******************************
 
 
-        updateNumeric(m_ffMort, "InterestOnly_Amount", NumberBoxInterestOnlyAmount.ValueAsText)
+        If crm.GlobalApp.User.UserSettings().GetCDversion <> crmDBA.SystemInfo.UserSettings.eCDversion.cdBrown Then updateNumeric(m_ffMort, "InterestOnly_Amount", NumberBoxInterestOnlyAmount.ValueAsText)
         updateString(m_ffProp, "Tenure", cboTenure.Text)
         updateString(m_ffMort, "Loan_Purpose", cboLoanType.Text)
         updateNumeric(m_ffProp, "LeaseYears", txtLease.Text)
