@@ -3,6 +3,7 @@ Imports System.IO
 Partial Public Class FormWait
 
     Private _watcher As FileSystemWatcher
+    Private _fileDone As Boolean
 
     Public Sub New(ByVal Text As String, ByRef process As System.Diagnostics.Process)
         MyBase.New()
@@ -92,6 +93,7 @@ Partial Public Class FormWait
             RemoveHandler _watcher.Changed, AddressOf filedone
         End If
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
+        _fileDone = True
         CloseForm()
     End Sub
 
@@ -129,7 +131,7 @@ Partial Public Class FormWait
     ''' <summary>
     ''' Closing can be requested from a process or watcher thread. BeginInvoke re-enters this method
     ''' on the UI thread without blocking the caller. A dialog already closed (Cancel) has no
-    ''' window left to close.
+    ''' window left to close; one not shown yet closes as it loads.
     ''' </summary>
     Public Sub CloseForm()
         If Not Me.IsHandleCreated Then Return
@@ -142,8 +144,9 @@ Partial Public Class FormWait
     End Sub
 
     Private Sub FormWait_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' A program that ended before the window was shown raised Exited too early to close it.
-        If _Process IsNot Nothing AndAlso _Process.HasExited Then ProcessExit(Me, EventArgs.Empty)
+        ' A program that ended, or a file that came, before the window was shown raised its event
+        ' too early to close it.
+        If (_Process IsNot Nothing AndAlso _Process.HasExited) OrElse _fileDone Then ProcessExit(Me, EventArgs.Empty)
     End Sub
 
     Private Sub Lbl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lbl.Click

@@ -1005,6 +1005,33 @@ Public Class ProductJobsTests
     End Sub
 
     ''' <summary>
+    ''' The wait for a file (Trigold's quotes) that is written before the wait's window is shown
+    ''' ends as the window opens, with OK, as when the file comes while it shows; it does not wait
+    ''' for Cancel.
+    ''' </summary>
+    <Fact>
+    Public Sub WaitForAFileWrittenBeforeItsWindowShowsEndsWithOk()
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "wait." & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        Try
+            Dim wait As New crmLinks.FormWait("Please be patient", IO.Path.Combine(folder, "quotes.xml"), crmLinks.WaitMode.FileWritenTo)
+            IO.File.WriteAllText(IO.Path.Combine(folder, "quotes.xml"), "<quotes/>")
+            ' The watcher's event comes on its own thread, before the window is shown.
+            Dim until As Date = Now.AddSeconds(10)
+            While wait.DialogResult <> DialogResult.OK AndAlso Now < until
+                Threading.Thread.Sleep(50)
+            End While
+            Assert.Equal(DialogResult.OK, wait.DialogResult)
+            Dim result As DialogResult
+            ' A window left open is cancelled, as a user ends a wait that does not end.
+            Answering(Sub(f) If f Is wait Then Find(Of Button)(f, "Bclose").PerformClick() Else f.Close(), Sub() result = wait.ShowDialog())
+            Assert.Equal(DialogResult.OK, result)
+        Finally
+            IO.Directory.Delete(folder, True)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The household quote of a buildings and contents case, from the page the sub type shows
     ''' (a hidden button does not click).
     ''' </summary>
