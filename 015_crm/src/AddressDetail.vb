@@ -204,8 +204,9 @@ Public Class AddressDetail
                 Save()
                 IsSaved = True
         End Select
-        ' Rebinding shows a newly added row in the list and keeps the current choice.
-        DataBindAddresses()
+        ' Rebinding shows a newly added row in the list and keeps the current choice. A refused
+        ' save added nothing, so the list stays and so does what the user typed.
+        If IsSaved Then DataBindAddresses()
         ' A refused save leaves the control dirty, so callers still see unsaved changes.
         _isDirty = Not IsSaved
         Return IsSaved

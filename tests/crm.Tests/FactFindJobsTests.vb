@@ -697,6 +697,32 @@ Public Class FactFindJobsTests
     End Sub
 
     ''' <summary>
+    ''' In the previous addresses dialog, a new address that the applicant already has is refused
+    ''' with a message, and what the user typed (address and moved-in date) stays on screen.
+    ''' </summary>
+    <Fact>
+    Public Sub PreviousAddressRefusedAsADuplicateKeepsWhatWasTyped()
+        AddClient("Dora", "Dupesmith")
+        Using dialog As New crm.AddressForm(AddressTypes.Previous_Address, Applicant.App1, False, crm.GlobalApp.ClientData)
+            Dim detail As crm.AddressDetail = Find(Of crm.AddressDetail)(dialog)
+            Dim street As TextBox = Find(Of TextBox)(detail.Address, "Street")
+            street.Text = "4 Elm Road"
+            detail.Address.PostCode = "EL1 4AA"
+            detail.DateMovedIn.Text = "01/02/2010"
+            Assert.Empty(Answered(Sub(f) f.Close(), Sub() Assert.True(detail.Save(AddressTypes.Previous_Address))))
+            ' The same address typed again, as a new one.
+            street.Text = "4 Elm Road"
+            detail.Address.PostCode = "EL1 4AA"
+            detail.DateMovedIn.Text = "01/02/2010"
+            Assert.Single(Answered(Sub(f) f.Close(), Sub() Assert.False(detail.Save(AddressTypes.Previous_Address))))
+            Assert.Equal("4 Elm Road", street.Text)
+            Assert.Equal("EL1 4AA", detail.Address.PostCode)
+            Assert.Equal("01/02/2010", detail.DateMovedIn.Text)
+            Assert.True(detail.IsNewAddress)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' The Standard fact find offers to combine life cover with critical illness only to an
     ''' applicant who wants critical illness cover; otherwise the answer is set back to No.
     ''' </summary>
