@@ -390,11 +390,10 @@ namespace SourceLibrary
                 currentVal = n.InnerText;
                 replacementVal = Strings.NegateBool(n.InnerText, Strings.ReturnFormat.RTNTRUEFALSE);
 
-                tempDoc = tempDoc.Replace("<" + NodeName + ">" + currentVal + "</" + NodeName + ">", "<" + NodeName + ">" + replacementVal + "</" + NodeName + ">");
-
                 resultDoc.LoadXml(tempDoc);
 
                 n = resultDoc.SelectSingleNode(NodePath + NodeName);
+                n.InnerText = replacementVal;
                 currentVal = n.InnerText;
 
                 return resultDoc;
