@@ -354,11 +354,10 @@ namespace SourceLibrary
                 currentVal = n.InnerText;
                 replacementVal = Strings.ConvertBool(n.InnerText, returnFormat);
 
-                tempDoc = tempDoc.Replace("<" + NodeName + ">" + currentVal + "</" + NodeName + ">", "<" + NodeName + ">" + replacementVal + "</" + NodeName + ">");
-
                 resultDoc.LoadXml(tempDoc);
 
                 n = resultDoc.SelectSingleNode(NodePath + NodeName);
+                n.InnerText = replacementVal;
                 currentVal = n.InnerText;
 
                 return resultDoc;
