@@ -111,8 +111,8 @@ namespace SourceLibrary
             String returnString = "";
             try
             {
-                returnString = myDoc.SelectSingleNode(StartNode).Attributes.GetNamedItem(AttributeName).ToString();
-                returnString = myDoc.SelectSingleNode(StartNode + "/@" + AttributeName).InnerText;
+                returnString = myDoc.SelectSingleNode(StartNode)?.Attributes?.GetNamedItem(AttributeName)?.ToString() ?? "";
+                returnString = myDoc.SelectSingleNode(StartNode + "/@" + AttributeName)?.InnerText ?? "";
                 return returnString;
             }
             catch (Exception ex)
