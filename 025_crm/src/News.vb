@@ -72,13 +72,13 @@ Public Class News
     End Sub
 
     ''' <summary>
-    ''' Returns one row per piece that fits the list width, found recursively on the rest of the
+    ''' Returns one row per piece that fits the list column, found recursively on the rest of the
     ''' text. Empty text gives an empty array, which ends the recursion.
     ''' </summary>
     Private Function GetListViewItems(ByVal value As String, ByVal valueId As String) As ListViewItem()
         If value.Length > 0 Then
             Dim i As Integer
-            Dim maxWidth As Single = Convert.ToSingle(Me.newsList.Width)
+            Dim maxWidth As Single = Convert.ToSingle(Me.ColumnHeader1.Width)
 
             i = 0
 

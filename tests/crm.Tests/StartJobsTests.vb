@@ -190,6 +190,9 @@ Public Class StartJobsTests
     ''' </summary>
     <Fact>
     Public Sub NewsWrittenInSetupIsSavedAndEachHomePageLinkOpensItsItem()
+        Dim notice As String = String.Join(" ", Enumerable.Repeat("Rates change on Monday for every lender on the panel.", 4))
+        WriteNews("Rate change", notice)
+        Threading.Thread.Sleep(1100)
         WriteNews("Office closed", "The office is closed on Friday.")
         Threading.Thread.Sleep(1100)
         WriteNews("New lender", "A new lender joins the panel.")
@@ -203,6 +206,24 @@ Public Class StartJobsTests
         Assert.Equal("A new lender joins the panel.", ReadNews(home, home.News1))
         Assert.Equal("The office is closed on Friday.", ReadNews(home, home.News2))
         Assert.Equal(rows, crm.GlobalApp.User.db.News.Count)
+
+        ' The news window wraps a long bulletin to its list's one column, so no line runs past it.
+        Dim widths As New List(Of Single)
+        Using news As New crm.News
+            ProgramFixture.Answering(Sub(f)
+                                         If f Is news Then
+                                             Dim list As ListView = ProgramFixture.Find(Of ListView)(news, "newsList")
+                                             Using g As Graphics = list.CreateGraphics
+                                                 For Each item As ListViewItem In list.Items
+                                                     If item.Text <> "" AndAlso notice.Contains(item.Text) Then widths.Add(g.MeasureString(item.Text, list.Font).Width)
+                                                 Next
+                                             End Using
+                                         End If
+                                         f.Close()
+                                     End Sub, Sub() news.ShowDialog())
+            Assert.True(widths.Count > 1)
+            Assert.All(widths, Sub(w) Assert.True(w <= news.ColumnHeader1.Width, w & " > " & news.ColumnHeader1.Width))
+        End Using
     End Sub
 
     ''' <summary>
