@@ -86,10 +86,10 @@ Public Class FirmDetail
     End Sub
     Private _firmsRow As ComplianceData.FirmsRow
     Public Sub SaveData(ByVal FirmRow As crmDBA.ComplianceData.FirmsRow)
-        ' In this edition the branch box is hidden, so the company name is copied into it before
-        ' saving and the Branch column receives that name.
+        ' In this edition the branch box is hidden, so the Branch property's cut of the company
+        ' name is copied into it before saving and the Branch column receives that cut.
         If GlobalApp.User.UserSettings.GetCDversion = eCDversion.Obbenor Then
-            txtBranch.Text = txtCompanyName.Text
+            txtBranch.Text = Branch
         End If
         DataAccess.updateString(FirmRow, "Branch", txtBranch.Text)
         DataAccess.updateString(FirmRow, "Reference", txtReference.Text)
